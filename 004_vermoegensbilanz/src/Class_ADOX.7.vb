@@ -1,0 +1,4 @@
+Partial Public Class Class_ADOX
+
+
+End Class

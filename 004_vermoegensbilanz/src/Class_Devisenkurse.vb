@@ -1,0 +1,3 @@
+Public Class Class_Devisenkurse
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class Form_Gehalt
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,57 @@
+Partial Class Form_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents EinnahmenAusgabenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DiagrammeToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DurchschnittProKategorieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AusgabenfilterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SparIdeenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VertraegeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VertragspartnerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparatorANALYSE As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents LiquiditaetFestlegungsdauerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMI_aktuelleInfos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMI_Videos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DatenbankenLoeschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMI_DS_sev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RücksicherungDialogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WertpapierkurseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KontostaendeWerteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButtonTermine As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSDropDownPersDaten As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents EinstellungenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSL_Hinweis As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents PruefungAufProgrammupdateTSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PanelF As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel_blau2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel_blau1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel_NavControl As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Label_Auswahl_Menue As System.Windows.Forms.Label
+    Friend WithEvents NavBarControl1 As DevExpress.XtraNavBar.NavBarControl
+    Friend WithEvents NavBarGroupUE As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarGroupVV As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarGroupEA As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarGroupHH As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarItem_VV_VV As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_VV_Verm As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_VV_Verb As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarGroupVT As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarGroupTT As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarGroupEI As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarGroupDE As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarItem_UE_UE As DevExpress.XtraNavBar.NavBarItem
+End Class

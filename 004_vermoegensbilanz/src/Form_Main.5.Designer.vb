@@ -1,0 +1,56 @@
+Partial Class Form_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MusterdatenLoeschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarItem_VV_Entwicklung As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents DatenbankExportierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents UebersichtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HinweiseZuNeuenProgrammversionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TEST_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarItem4 As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_VT_Versicherungen As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents VersicherungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarItem_AY_Analyse As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem6 As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents TSButtonDruckExport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NavBarItem_EI_Dokumente As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents Benutzerverwaltung_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel_User As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents BenutzerkennwortAendernTSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Dokumente_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarItem_VV_Assets As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem1 As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents AssetklassengliederungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarGroupAY As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NavBarItem_VV_HVE As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_VV_WP As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_VV_WP_AW As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents TSMI_WP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMI_WP_AW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VermögensentwicklungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlertControl1 As DevExpress.XtraBars.Alerter.AlertControl
+    Friend WithEvents NavBarItem_AY_ZI As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_AL_AU As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents AufgabenHistorieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersDatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarItem_AY_Analyse_Strategie As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents TSB_Analyse As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TSMI_Analyse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSB_Analyse_Strategie As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMI_Ziele As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SupportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarGroupPROF As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarItem_Prof_Kunden As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_Prof_Terminliste As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents NavBarItem_Prof_Wahl As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents VertreterAendern_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavBarItem_EA_chrono As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents EAChronoTSMI As System.Windows.Forms.ToolStripMenuItem
+End Class

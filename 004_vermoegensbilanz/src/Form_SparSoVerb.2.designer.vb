@@ -1,0 +1,71 @@
+Partial Class Form_SparSoVerb
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblwWertaktuell As System.Windows.Forms.Label
+    Friend WithEvents txtwKontostand As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Uebs As System.Windows.Forms.Label
+    Friend WithEvents dtp_DatumKtoStand As System.Windows.Forms.DateTimePicker
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents comiSicherheit As System.Windows.Forms.ComboBox
+    Friend WithEvents but_Details As System.Windows.Forms.Button
+    Friend WithEvents but_InfoSicherheit As System.Windows.Forms.Button
+    Friend WithEvents comiVertragseigner As System.Windows.Forms.ComboBox
+    Friend WithEvents comiVerwendung As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_Vertragspartner As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents LabelVerwendungText As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txt_Vertragsnummer As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_VerwendungText As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents but_RechnenKtoStand As System.Windows.Forms.Button
+    Friend WithEvents but_Hilfe As System.Windows.Forms.Button
+    Friend WithEvents but_loeschen As System.Windows.Forms.Button
+    Friend WithEvents but_weiter As System.Windows.Forms.Button
+    Friend WithEvents TabPageInformationen As System.Windows.Forms.TabPage
+    Friend WithEvents but_zurueck As System.Windows.Forms.Button
+    Friend WithEvents but_abbrechen As System.Windows.Forms.Button
+    Friend WithEvents but_ok As System.Windows.Forms.Button
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents chk_KontoAufgeloest As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_LoeschFrage As System.Windows.Forms.Label
+
+    Friend WithEvents TabPageDokumente As System.Windows.Forms.TabPage
+    Friend WithEvents PanelDiaZP As System.Windows.Forms.Panel
+    Friend WithEvents TabPageZPChart As System.Windows.Forms.TabPage
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtwKuendBetrag As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtdKuendAm As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtdKuendZum As System.Windows.Forms.TextBox
+    Friend WithEvents NumbKuendSperrfrist As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chk_MonatFrei As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents but_InfoKueSperrfrist As System.Windows.Forms.Button
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents NumlKuendfrist As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_KreditSicherheit As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtsMemo As System.Windows.Forms.TextBox
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents txtpHabenzinssatz As System.Windows.Forms.TextBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+
+End Class

@@ -1,0 +1,66 @@
+Partial Class Form_Sparbrief
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents comiVerwendung As System.Windows.Forms.ComboBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents txtdZinslaufAb As System.Windows.Forms.TextBox
+    Friend WithEvents chk_verlZiSchein As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_ZinslaufAb As System.Windows.Forms.Label
+    Friend WithEvents LabelSicherheit As System.Windows.Forms.Label
+    Friend WithEvents LabelISIN As System.Windows.Forms.Label
+    Friend WithEvents txt_ISIN As System.Windows.Forms.TextBox
+    Friend WithEvents but_Details As System.Windows.Forms.Button
+    Friend WithEvents but_WahlNeu As System.Windows.Forms.Button
+    Friend WithEvents lbl_Vertragspartner As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtwStueckzins As System.Windows.Forms.TextBox
+    Friend WithEvents txt_Bezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtpZinssatz1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtdAb As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtwStartwert As System.Windows.Forms.TextBox
+    Friend WithEvents txtdStartdatum As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents comiIntervallAllMon As System.Windows.Forms.ComboBox
+    Friend WithEvents txtpZinssatz2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtwNominalbetrag As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtwKaufspesen As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtdEnddatum As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents label_Stueckzins As System.Windows.Forms.Label
+    Friend WithEvents but_Stuckzinsrechnen As System.Windows.Forms.Button
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents txtwKurswertKauf As System.Windows.Forms.TextBox
+    Friend WithEvents but_InfoErwerbAm As System.Windows.Forms.Button
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents chk_effStuecke As System.Windows.Forms.CheckBox
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents comiVertragseigner As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_Inhaber As System.Windows.Forms.Label
+    Friend WithEvents TabPageInformationen As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_Uebs As System.Windows.Forms.Label
+    Friend WithEvents lbl_KreditSicherheit As System.Windows.Forms.Label
+    Friend WithEvents but_VP_loeschen As System.Windows.Forms.Button
+    Friend WithEvents TxtBezeichnungDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents JnVermFordDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents TxtKategorieDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WaeWertAktuellDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BytEigentuemerDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabPageZPChart As System.Windows.Forms.TabPage
+    Friend WithEvents PanelDiaZP As System.Windows.Forms.Panel
+    Friend WithEvents But_InfoVerlZinskupon As System.Windows.Forms.Button
+    Friend WithEvents but_berechnen As System.Windows.Forms.Button
+
+End Class

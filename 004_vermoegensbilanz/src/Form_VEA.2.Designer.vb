@@ -1,0 +1,66 @@
+Partial Class Form_VEA
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents but_zurueck As System.Windows.Forms.Button
+    Friend WithEvents But_Hilfe As System.Windows.Forms.Button
+    Friend WithEvents but_loeschen As System.Windows.Forms.Button
+    Friend WithEvents but_OK As System.Windows.Forms.Button
+    Friend WithEvents but_Abbrechen As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageVertrag As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents but_Seite2 As System.Windows.Forms.Button
+    Friend WithEvents txtsVBezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents lbl_VtrgUebs As System.Windows.Forms.Label
+    Friend WithEvents txtdgekuendigtAm As System.Windows.Forms.TextBox
+    Friend WithEvents txtdgekuendigtZum As System.Windows.Forms.TextBox
+    Friend WithEvents txtbKuendigungsfristMon As System.Windows.Forms.TextBox
+    Friend WithEvents txtdKuendFruehestens As System.Windows.Forms.TextBox
+    Friend WithEvents com_KueMoeglZum As System.Windows.Forms.ComboBox
+    Friend WithEvents but_WahlNeu As System.Windows.Forms.Button
+    Friend WithEvents lbl_Vertragspartner As System.Windows.Forms.Label
+    Friend WithEvents but_Details As System.Windows.Forms.Button
+    Friend WithEvents txt_Memo As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents comiVertragseigner As System.Windows.Forms.ComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtdVertragsende As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Vertragsende As System.Windows.Forms.Label
+    Friend WithEvents txtdVertragsbeginn As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents comiVKat As System.Windows.Forms.ComboBox
+    Friend WithEvents txt_Vertragsnummer As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabPage_EinAus As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblwMonBetrag As System.Windows.Forms.Label
+    Friend WithEvents but_Seite1 As System.Windows.Forms.Button
+    Friend WithEvents lbl_mB As System.Windows.Forms.Label
+    Friend WithEvents but_InfoFaellig As System.Windows.Forms.Button
+    Friend WithEvents txtdBis As System.Windows.Forms.TextBox
+    Friend WithEvents txtdAb As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents RaB_Einnahme As System.Windows.Forms.RadioButton
+    Friend WithEvents RaB_Ausgabe As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_EA As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents ComiKontoNr As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents comiZahlungsart As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents comiIntervallAllMon As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtwBetrag As System.Windows.Forms.TextBox
+    Friend WithEvents comiEAArt As System.Windows.Forms.ComboBox
+    Friend WithEvents comiEAKategorie As System.Windows.Forms.ComboBox
+    Friend WithEvents but_weiter As System.Windows.Forms.Button
+    Friend WithEvents lbl_LoeschFrage As System.Windows.Forms.Label
+
+End Class

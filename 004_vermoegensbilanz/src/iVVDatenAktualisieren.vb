@@ -1,0 +1,9 @@
+Interface iVVDatenAktualisieren
+
+    ''' <summary>
+    ''' Takes no arguments; an implementer reloads using only its own state.
+    ''' </summary>
+    Sub Daten_Aktualisieren()
+
+
+End Interface
