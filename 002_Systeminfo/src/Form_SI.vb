@@ -47,7 +47,7 @@ Public Class Form_SI
         s = s & Framework()
 
         'Konto:
-        Dim GetUser As New Class_User
+        Dim GetUser As New Class_PC_BS_USER
         GetUser.DoUSER()
         s = s & GetUser.Get_UserInfo
         GetUser = Nothing

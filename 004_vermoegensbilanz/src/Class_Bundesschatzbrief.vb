@@ -231,7 +231,7 @@ Public Class class_Bundesschatzbrief
         ' Liquidity is computed before the Try, so an exception there is not caught by this
         ' method.
         Liquiditaet_ermitteln()
-        oZP.Vorgaben_Setzen(0, 0, 0, 0, 0, 0, 2000)
+        oZP.Vorgaben_Setzen(0, 0, 0, 0, 0, 0, 2000, 0)
 
         Try
 

@@ -69,13 +69,13 @@ Public Class Class_DB_ProgEnde
                     ' failed backup still resets it.
                     Dat.INIWrite(System.IO.Path.Combine(oDBank.StdDBpfad, "db.ini"), "datensicherung", "progstarts", "1")
                     Dim ds As New Class_ZipSev 'Datensicherung durchführen
-                    ds.DatensicherungInZipDatei(iGeraet:=2,
-                                            cPfad:=sPfad,
-                                            bBak:=False,
-                                            bAnzeige:=True,
-                                            frmWait:=Nothing,
-                                            bWait:=False,
-                                            bOhneDok:=bOhneDok)
+                    ds.DatensicherungInZipDatei(Art:=2,
+                                            ZielpfadDatei:=sPfad,
+                                            MitPWEingabe:=False,
+                                            Abschlussdialog:=True,
+                                            TextBox:=Nothing,
+                                            MitProgressbar1:=False,
+                                            OhneUnterverz:=bOhneDok)
                     ds = Nothing
                     ' After a start-count backup the daily check is skipped and datelastds is not
                     ' updated.
@@ -90,13 +90,13 @@ Public Class Class_DB_ProgEnde
                     ' as today's.
                     Dat.INIWrite(System.IO.Path.Combine(oDBank.StdDBpfad, "db.ini"), "datensicherung", "datelastds", Format(Today.Date, "d"))
                     Dim ds As New Class_ZipSev 'Datensicherung durchführen
-                    ds.DatensicherungInZipDatei(iGeraet:=2,
-                                            cPfad:=sPfad,
-                                            bBak:=False,
-                                            bAnzeige:=True,
-                                            frmWait:=Nothing,
-                                            bWait:=False,
-                                            bOhneDok:=bOhneDok)
+                    ds.DatensicherungInZipDatei(Art:=2,
+                                            ZielpfadDatei:=sPfad,
+                                            MitPWEingabe:=False,
+                                            Abschlussdialog:=True,
+                                            TextBox:=Nothing,
+                                            MitProgressbar1:=False,
+                                            OhneUnterverz:=bOhneDok)
                     ds = Nothing
                 End If
             End If

@@ -1,4 +1,4 @@
-Public Class Class_EinAus_Umsaetze
+Partial Public Class Class_EinAus_Umsaetze
 
 #Region "Fields"
     Private DT_EinAus As New DataTable
@@ -726,9 +726,9 @@ Public Class Class_EinAus_Umsaetze
             DV_EinAus.Item(i).Item("wae_jahrNetto") = CDbl(Netto)
         End If
     End Sub
-    Default Public ReadOnly Property Get_Kategorien(ByVal ein1aus2 As Byte) As Dictionary(Of String, Double)
+    Default Public ReadOnly Property Item(ByVal ein1aus2 As Byte) As Dictionary(Of String, Double)
         Get
-            Get_Kategorien = EinAusKategorienSummen(ein1aus2)
+            Item = EinAusKategorienSummen(ein1aus2)
         End Get
     End Property
 #End Region

@@ -67,7 +67,7 @@ Public Class Class_Immobilie
                 oDetailImmo.DatenLesenAusDB(_ID_Details)
 
                 'Bei Erbbaurecht ID_Vertrag ermitteln
-                If oVermVerb.Art.StartsWith("20202") Then
+                If oVermVerb.Art.ToString.StartsWith("20202") Then
                     WertObject = DB_Scalar("SELECT ID FROM Vertrag WHERE ID__VermVerb = {Guid {" & oVermVerb.ID.ToString & "}}", M_Prog.oDB.Conn)
                     If Not WertObject Is Nothing Then
                         If Not IsDBNull(WertObject) Then
@@ -112,7 +112,7 @@ Public Class Class_Immobilie
                 oVermVerb.DatenSpeichernInDB(AenderArt, Trans)
                 oDetailImmo.VermVerb = oVermVerb.ID
                 oDetailImmo.DatenSpeichernInDB(AenderArt, Trans)
-                If oVermVerb.Art.StartsWith("20202") Then
+                If oVermVerb.Art.ToString.StartsWith("20202") Then
                     oVertrag.Vertragspartner = oVP.ID
                     oVertrag.VermVerb = oVermVerb.ID
                     oVertrag.Vertragsdetails = oDetailImmo.ID
@@ -135,7 +135,7 @@ Public Class Class_Immobilie
             If AenderArt = eAenderArt.Aendern Then
                 oDetailImmo.DatenSpeichernInDB(AenderArt, Trans)
                 oVermVerb.DatenSpeichernInDB(AenderArt, Trans)
-                If oVermVerb.Art.StartsWith("20202") Then
+                If oVermVerb.Art.ToString.StartsWith("20202") Then
                     oVertrag.Vertragspartner = oVP.ID
                     oVertrag.DatenSpeichernInDB(AenderArt, Trans)
                     oEinAus.DatenSpeichernInDB_EinAus(AenderArt, Trans)
@@ -151,7 +151,7 @@ Public Class Class_Immobilie
             If AenderArt = eAenderArt.Loeschen Then
                 oDetailImmo.DatenSpeichernInDB(AenderArt, Trans)
                 oVermVerb.DatenSpeichernInDB(AenderArt, Trans)
-                If oVermVerb.Art.StartsWith("20202") Then
+                If oVermVerb.Art.ToString.StartsWith("20202") Then
                     oVertrag.DatenSpeichernInDB(AenderArt, Trans)
                     oEinAus.DatenSpeichernInDB_EinAus(AenderArt, Trans)
                     ' A deadline without a memo is deleted with the contract. One with a memo is
@@ -192,7 +192,7 @@ Public Class Class_Immobilie
 #Region " Daten aktualisieren "
     Public Sub Daten_Aktualisieren() Implements iVVDatenAktualisieren.Daten_Aktualisieren
 
-        If oVertrag.VArt.StartsWith("20202") Then
+        If oVertrag.VArt.ToString.StartsWith("20202") Then
             With oEinAus
                 'Enddatum von Dauerauftraegen aktualisieren:
                 If (.Dynstart <> Nothing) And (.Dynstart <= Today.Date) Then
@@ -361,7 +361,7 @@ Public Class Class_Immobilie
             S.Append("<br>" & oDetailImmo.Adresse)
         End If
 
-        If oVermVerb.Art.StartsWith("20202") Then
+        If oVermVerb.Art.ToString.StartsWith("20202") Then
             S.Append("<br>" & "Erbbaurecht")
             S.Append("  " & "Eigentümer: " & oVP.Firma1)
             S.Append("  " & "Heimfall: " & oVertrag.Vertragsende.ToShortDateString)

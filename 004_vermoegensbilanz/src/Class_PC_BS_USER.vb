@@ -140,6 +140,8 @@ EH:
         UName = ""
         Rechner = ""
         Dim accountName As String = p.Identity.Name
+        ' Mono names the account without its computer ("root" instead of "PC\root")
+        If accountName.IndexOf("\") < 0 Then accountName = Environment.MachineName & "\" & accountName
         ' Hole den Account-Namen ohne Domain oder Computer-Namen
         UName = accountName.Substring(accountName.IndexOf("\") + 1)
 

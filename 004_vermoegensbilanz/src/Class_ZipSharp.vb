@@ -52,7 +52,7 @@ Public Class Class_ZipSharp
             End If
             ' Backup the folder
 
-            fz.CreateZip(ZipFile, backupFolderPath, _withSubFolders, Nothing, Nothing)
+            fz.CreateZip(ZipFile, backupFolderPath, _withSubFolders, vbNullString, vbNullString)
 
             If mitFortschrittsdialog Then f.Close()
             Return True

@@ -204,7 +204,7 @@ Partial Public Class Form_Bausparvertrag
 
                 With oBV.oVP
                     ' Shown with at most 30 characters, like the selection in but_WahlNeu_Click.
-                    lbl_Vertragspartner.Text = Left(.Firma1, 30)
+                    lbl_Vertragspartner.Text = Strings.Left(.Firma1, 30)
                 End With
 
                 With oBV.oEinAus
@@ -263,7 +263,7 @@ Partial Public Class Form_Bausparvertrag
         oWahlVP.Create(False, True, True, True, True, False, True)
 
         If oWahlVP.Result = M_Prog.eAenderArt.OK Then
-            lbl_Vertragspartner.Text = Left(oWahlVP.ResultName, 30)
+            lbl_Vertragspartner.Text = Strings.Left(oWahlVP.ResultName, 30)
             ' The new partner's data is reloaded from the database so that oBV.oVP matches the
             ' chosen ID.
             oBV.oVP.ID = oWahlVP.ID

@@ -46,7 +46,7 @@ Partial Public Class Form_Bundesschatzbrief
                           CDate(txtdZinslaufAb.Tag), _
                           CDate(txtdStartdatum.Tag))
                 txtwStartwert.Tag = txtwNominalbetrag.Tag + StueckZins
-                txtwStartwert.Text = Format(txtwStartwert.Tag, "n")
+                txtwStartwert.Text = Strings.Format(txtwStartwert.Tag, "n")
             Catch ex As Exception
             End Try
         End If
@@ -89,6 +89,20 @@ Partial Public Class Form_Bundesschatzbrief
         'Titel übertragen
         txt_Bezeichnung.Text = "Bundesschatzbrief " & comiArt1.Text & Mid(txt_Bezeichnung.Text, 24)
         UeberschriftSetzen()
+    End Sub
+    ''' <summary>
+    ''' Hat das gewählte Depot einen Verwendungszweck, gilt er auch für das Wertpapier (wie in Aufruf).
+    ''' </summary>
+    Private Sub comiDepot_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comiDepot.SelectedIndexChanged
+        If bListenladen OrElse comiDepot.SelectedValue Is Nothing Then Exit Sub
+        Dim cmd As New OleDb.OleDbCommand("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = ?", M_Prog.oDB.Conn)
+        cmd.Parameters.AddWithValue("ID", New Guid(comiDepot.SelectedValue.ToString))
+        If M_Prog.oDB.Conn.State <> ConnectionState.Open Then M_Prog.oDB.Conn.Open()
+        Dim o As Object = cmd.ExecuteScalar()
+        M_Prog.oDB.Conn.Close()
+        If IsNumeric(o) AndAlso o > 0 Then comiVerwendung.SelectedValue = CInt(o)
+        comiVerwendung.Enabled = Not (IsNumeric(o) AndAlso o > 0)
+        but_VwzDetails.Enabled = comiVerwendung.Enabled
     End Sub
     Private Sub comiVerwendung_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comiVerwendung.SelectedIndexChanged
         ' This skips the handler while the lists are being filled.

@@ -493,10 +493,10 @@ Partial Public Class Form_Bundesschatzbrief
                 ' The rate is rounded to 2 places but shown with 3.
                 txtpEffZins.Tag = Class_KfmRechnen.KfmRunden(oBUSCH.oZP.GetRendite, 2)
                 If txtpEffZins.Tag < 0 Then txtpEffZins.Text = ""
-                txtpEffZins.Text = Format(txtpEffZins.Tag, "#0.000")
+                txtpEffZins.Text = VB.Format(txtpEffZins.Tag, "#0.000")
                 txtpRenditeAktuell.Tag = Class_KfmRechnen.KfmRunden(oBUSCH.oZP.GetRenditeHEUTE, 2)
                 If txtpRenditeAktuell.Tag < 0 Then txtpRenditeAktuell.Text = ""
-                txtpRenditeAktuell.Text = Format(txtpRenditeAktuell.Tag, "#0.000")
+                txtpRenditeAktuell.Text = VB.Format(txtpRenditeAktuell.Tag, "#0.000")
 
                 txtwEndwert.Tag = oBUSCH.oZP.GetEndKapital
                 txtwEndwert.Text = FormatNumber(txtwEndwert.Tag, -1)

@@ -152,17 +152,6 @@ Partial Public Class Form_Bundesschatzbrief
 
     Dim StueckZins As Double
 
-    ''' <summary>
-    ''' The explicit values keep each member's number fixed even if members are reordered or
-    ''' inserted, so code that compares or stores Typ as an integer stays consistent.
-    ''' </summary>
-    Private Enum BuschTyp   '13.Jan.2012  (aus:Form_Geldmarkt.vb)
-        neu = 0
-        beobachten = 1
-        bestand = 2
-        ungueltig = 3
-    End Enum
-
     Private FDoc As Form_Dokumente
     Private FInfo As Form_Internet_Tab
     Private fDiaZP As Form_ChartZP   '7.Nov.2010

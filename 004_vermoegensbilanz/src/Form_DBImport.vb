@@ -125,8 +125,8 @@ Public Class Form_DBImport
             ' gives 2. Unregistered or non-numeric info counts as 0.
             If M_Prog.IsSevlockRegistered Then
                 '// Ermittelt die Sevlock-Version aus den ersten 3 Zeichen der UserOtherInfo
-                If IsNumeric(Left(Lizenz.sevLock_GetUserData(Lizenz.eUserData.UserOtherInfo), 3)) Then
-                    Sev_Version = CInt(Left(Lizenz.sevLock_GetUserData(Lizenz.eUserData.UserOtherInfo), 3))
+                If IsNumeric(Strings.Left(Lizenz.sevLock_GetUserData(Lizenz.eUserData.UserOtherInfo), 3)) Then
+                    Sev_Version = CInt(Strings.Left(Lizenz.sevLock_GetUserData(Lizenz.eUserData.UserOtherInfo), 3))
                 Else
                     Sev_Version = 0
                 End If

@@ -190,7 +190,7 @@ Partial Public Class Form_Depot1
 
 
 
-    Private FormNr As Int64
+    Private FormNr As Int64 = 9
     ''' <summary>
     ''' Every Boolean state field here starts as False until code sets it.
     ''' </summary>

@@ -61,7 +61,7 @@ Public Class Form_Dokument
                 but_Scannen.Enabled = True
                 Dim OSVersion As String = String.Empty
                 ' Scanning is offered only when GetOSVersion reports 8 or higher.
-                If GetOSVersion(OSVersion) < 8 Then
+                If New Class_PC_BS_USER().GetOSVersion(OSVersion) < 8 Then
                     but_Scannen.Visible = False
                 End If
 
@@ -410,4 +410,15 @@ Public Class Form_Dokument
         ' The view button follows whether any path is shown.
         If lbl_PfadDatei.Text.Length > 0 Then But_anzeigen.Enabled = True Else But_anzeigen.Enabled = False
     End Sub
+
+    ''' <summary>Kürzt einen Pfad mit "...", bis er in die Breite des Labels passt; der Dateiname bleibt.</summary>
+    Private Function CompactPath(ByVal Pfad As String, ByVal lbl As Label) As String
+        If TextRenderer.MeasureText(Pfad, lbl.Font).Width <= lbl.Width Then Return Pfad
+        Dim Anfang As String = Strings.Left(Pfad, 3) & "..."
+        For n As Integer = Pfad.Length - 4 To 1 Step -1
+            If TextRenderer.MeasureText(Anfang & Strings.Right(Pfad, n), lbl.Font).Width <= lbl.Width Then Return Anfang & Strings.Right(Pfad, n)
+        Next
+        Return Anfang & IO.Path.GetFileName(Pfad)
+    End Function
+
 End Class

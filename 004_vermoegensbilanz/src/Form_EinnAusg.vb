@@ -919,7 +919,7 @@ Public Class Form_EinnAusg
     End Sub
 
     Private Sub AnzBearbEINToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnzBearbEINToolStripMenuItem.Click
-        If ZeileGewaehlt(LiV_Einnahmen) Then
+        If oForm.ZeileGewaehlt(LiV_Einnahmen, ID) Then
             EADetailsAufruf(eAenderArt.Aendern, eAbsender.Einnahme)
         End If
     End Sub
@@ -933,13 +933,13 @@ Public Class Form_EinnAusg
     End Sub
 
     Private Sub LoeschenEINToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoeschenEINToolStripMenuItem.Click
-        If ZeileGewaehlt(LiV_Einnahmen) Then
+        If oForm.ZeileGewaehlt(LiV_Einnahmen, ID) Then
             EADetailsAufruf(eAenderArt.Loeschen, eAbsender.Einnahme)
         End If
     End Sub
 
     Private Sub LiV_Einnahmen_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LiV_Einnahmen.DoubleClick
-        If ZeileGewaehlt(LiV_Einnahmen) Then
+        If oForm.ZeileGewaehlt(LiV_Einnahmen, ID) Then
             EADetailsAufruf(eAenderArt.Aendern, eAbsender.Einnahme)
         End If
     End Sub
@@ -949,7 +949,7 @@ Public Class Form_EinnAusg
     End Sub
 
     Private Sub AnzBearbAUSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnzBearbAUSToolStripMenuItem.Click
-        If ZeileGewaehlt(LiV_Ausgaben) Then
+        If oForm.ZeileGewaehlt(LiV_Ausgaben, ID) Then
             EADetailsAufruf(eAenderArt.Aendern, eAbsender.Ausgabe)
         End If
     End Sub
@@ -967,13 +967,13 @@ Public Class Form_EinnAusg
     End Sub
 
     Private Sub LoeschenAUSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoeschenAUSToolStripMenuItem.Click
-        If ZeileGewaehlt(LiV_Ausgaben) Then
+        If oForm.ZeileGewaehlt(LiV_Ausgaben, ID) Then
             EADetailsAufruf(eAenderArt.Loeschen, eAbsender.Ausgabe)
         End If
     End Sub
 
     Private Sub LiV_Ausgaben_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LiV_Ausgaben.DoubleClick
-        If ZeileGewaehlt(LiV_Ausgaben) Then
+        If oForm.ZeileGewaehlt(LiV_Ausgaben, ID) Then
             EADetailsAufruf(eAenderArt.Aendern, eAbsender.Ausgabe)
         End If
     End Sub

@@ -5,7 +5,7 @@ Friend Class Form_Ertrag
    Private Byt_Kauf As Byte = 2
    Dim oForm As New Class_Fenster(Me)
    Dim Aenderart As M_Prog.eAenderArt
-   Dim Result As M_Prog.eAenderArt = eAenderArt.Abbruch
+   Friend Result As M_Prog.eAenderArt = eAenderArt.Abbruch
    Dim boTest As Boolean = False
    Private Start As Boolean = True
    Private wpArt, Art As Long
@@ -193,7 +193,7 @@ Friend Class Form_Ertrag
             .IDKaufVerkauf = oErtrag.ID
             .Datum = oErtrag.Datum
             ' Booking text is at most 45 characters: prefix plus 37.
-            .Text = "Ertrag: " & Left(oErtrag.Bezeichnung, 37)
+            .Text = "Ertrag: " & Strings.Left(oErtrag.Bezeichnung, 37)
             ' The cash account is credited with the net amount, not the gross.
             .Haben = txtwNetto.Tag
             oCash.DatenSpeichernInDB(Aenderart)
@@ -207,7 +207,7 @@ Friend Class Form_Ertrag
             End If
             If Aenderart = eAenderArt.Aendern Then
                .Datum = oErtrag.Datum
-               .Text = "Ertrag: " & Left(oErtrag.Bezeichnung, 37)
+               .Text = "Ertrag: " & Strings.Left(oErtrag.Bezeichnung, 37)
                .Haben = txtwNetto.Tag
             End If
             oCash.DatenSpeichernInDB(Aenderart)
@@ -259,7 +259,7 @@ Friend Class Form_Ertrag
 
          .Bezeichnung = ComiErtragsart.Text & " " & wpBezeichnung
          ' Stored description is cut to 30 characters.
-         .Bezeichnung = Left(.Bezeichnung, 30)
+         .Bezeichnung = Strings.Left(.Bezeichnung, 30)
          .Datum = txtdDatum.Tag
          .ArtText = ComiErtragsart.Tag
 

@@ -14,7 +14,7 @@ Friend Class Form_ErtragFondsThesau
     Private oForm As New Class_Fenster(Me)
     Private Aenderart As M_Prog.eAenderArt
 
-    Private Result As M_Prog.eAenderArt = M_Prog.eAenderArt.Abbruch
+    Friend Result As M_Prog.eAenderArt = M_Prog.eAenderArt.Abbruch
     Private boTest As Boolean = False
     Private Art_1Aktie2Fonds3Anleihe As Byte
 

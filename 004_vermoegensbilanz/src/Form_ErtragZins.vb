@@ -7,7 +7,7 @@ Public Class Form_ErtragZins
     ''' <summary>
     ''' Closing the window without a button leaves the result as Abbruch.
     ''' </summary>
-    Private Result As eAenderArt = eAenderArt.Abbruch
+    Friend Result As eAenderArt = eAenderArt.Abbruch
     Private Start As Boolean = True
 
     Private Art As Long

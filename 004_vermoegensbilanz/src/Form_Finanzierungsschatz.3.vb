@@ -267,8 +267,8 @@ ControlChars.NewLine &
         End If
 
         If FV.Pruefe_Betrag(txtwEndWert, True, 2, 500, 100000000) <> "" Then GoTo Ende
-        If FV.Pruefe_Datum(txtdStartdatum, True) <> "" Then GoTo Ende
-        If FV.Pruefe_Datum(TxtdVertragsende, True) <> "" Then GoTo Ende
+        If FV.Pruefe_Datum(txtdStartdatum, True, Date.MinValue, Date.MinValue) <> "" Then GoTo Ende
+        If FV.Pruefe_Datum(TxtdVertragsende, True, Date.MinValue, Date.MinValue) <> "" Then GoTo Ende
         If FV.Pruefe_Betrag(txtwStartwert, True, 2, 0, 0) <> "" Then GoTo Ende
         If FV.Pruefe_DoubleZahl(txtpEffZins, False, 1, 0, 100) <> "" Then GoTo Ende
 
@@ -511,8 +511,8 @@ Ende:
         FV.TabPageNr = 0
 
         If FV.Pruefe_Betrag(txtwEndWert, True, 2, 500, 10000000) <> "" Then GoTo Ende
-        If FV.Pruefe_Datum(txtdStartdatum, True) <> "" Then GoTo Ende
-        If FV.Pruefe_Datum(TxtdVertragsende, True) <> "" Then GoTo Ende
+        If FV.Pruefe_Datum(txtdStartdatum, True, Date.MinValue, Date.MinValue) <> "" Then GoTo Ende
+        If FV.Pruefe_Datum(TxtdVertragsende, True, Date.MinValue, Date.MinValue) <> "" Then GoTo Ende
         If FV.Pruefe_DoubleZahl(TxtPZinssatz1, True, 2, 0.1, 99) <> "" Then GoTo Ende
         FV = Nothing
 

@@ -2,7 +2,7 @@ Public Class Form_Freistellungsauftrag
     ''' <summary>
     ''' Starts as Abbruch, so closing the window without OK reports a cancel.
     ''' </summary>
-    Private Result As eAenderArt = eAenderArt.Abbruch
+    Friend Result As eAenderArt = eAenderArt.Abbruch
     Friend Property get_Result() As eAenderArt
         Get
             Return Result

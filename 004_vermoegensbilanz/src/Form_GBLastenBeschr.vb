@@ -8,7 +8,7 @@ Imports vermoegensbilanz.M_Prog
 ''' the caller reads Result once Aufruf returns.
 ''' </summary>
 Public Class Form_GBLastenBeschr
-    Private Result As M_Prog.eAenderArt
+    Friend Result As M_Prog.eAenderArt
     Friend Property get_Result() As M_Prog.eAenderArt
         Get
             Return Result

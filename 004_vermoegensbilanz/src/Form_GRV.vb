@@ -167,7 +167,7 @@ Public Class Form_GRV
                 With oVers.oVP
                     ' Only the first 30 characters of the insurer name are shown; shorter names
                     ' pass unchanged.
-                    lbl_Vertragspartner.Text = Left(.Firma1, 30)
+                    lbl_Vertragspartner.Text = Strings.Left(.Firma1, 30)
                 End With
 
                 'Label erzeugen bzw. aufrufen

@@ -36,7 +36,7 @@ Partial Public Class Form_Girokonto
         ' A new current account starts with usage 1.
         If comiKontoTyp.SelectedValue = 102010100 Then
             comiVerwendung.Tag = 1
-            TagToSTE_Com(comiVerwendung)
+            Class_Fenster.TagToSTE_Com(comiVerwendung)
         End If
 
         'es wird eine Fälligkeit angenommen. Es wird mindenstens der letzte des vorhergehenden Jahres angenommen, damit beim Listen-Update für die Vergangenheit keine Buchungen eingestellt werden

@@ -228,7 +228,7 @@ Partial Public Class Form_Girokonto
                     .Bezeichnung = comiKontoTyp.Text
                 Else
                     ' The description is cut to 50 characters.
-                    .Bezeichnung = Left(comiKontoTyp.Text & " " & Waehrung, 50)
+                    .Bezeichnung = Strings.Left(comiKontoTyp.Text & " " & Waehrung, 50)
                 End If
                 ' The sign of the entered balance decides asset versus liability. This must read
                 ' txtwWertAktuell.Tag, not .WertAktuell, because .WertAktuell is made positive
@@ -276,7 +276,7 @@ Partial Public Class Form_Girokonto
                 End If
                 .DialogSeite = 1 ' Seite 1
                 ' The account number is cut to 20 characters.
-                .KontoNr = Left(txt_Vertragsnummer.Tag, 20)
+                .KontoNr = Strings.Left(txt_Vertragsnummer.Tag, 20)
                 .Zinssatz = txtpHabenzinssatz.Tag
             End With
             ''''

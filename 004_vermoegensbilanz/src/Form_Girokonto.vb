@@ -49,7 +49,7 @@ Partial Public Class Form_Girokonto
     ''' Byte limits the value to 0 through 255. With integer overflow checks enabled, which is the
     ''' Visual Basic default, assigning 256 raises an OverflowException instead of wrapping to 0.
     ''' </summary>
-    Dim FormNr As Byte
+    Dim FormNr As Byte = 2
     ''' <summary>
     ''' ID_Vertrag is the only Public field declared here, so code outside the class can assign it
     ''' before the form is shown. The other fields are reachable only from inside this class.

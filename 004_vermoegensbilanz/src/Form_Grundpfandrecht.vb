@@ -1,6 +1,6 @@
 Public Class Form_Grundpfandrecht
 
-    Dim Result As eAenderArt = eAenderArt.Abbruch
+    Friend Result As eAenderArt = eAenderArt.Abbruch
     Dim AenderArt As eAenderArt
     Dim FormNr As Long = 203
     Dim boStart As Boolean = True

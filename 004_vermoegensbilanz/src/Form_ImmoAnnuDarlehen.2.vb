@@ -298,7 +298,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
             With oDR.oVP
                 ' The partner name is cut to 30 characters for the heading. Shorter names are kept
                 ' whole.
-                lbl_Vertragspartner.Text = Left(.Firma1, 30)
+                lbl_Vertragspartner.Text = Strings.Left(.Firma1, 30)
             End With
 
             ' Must run after every Tag above is set. The Tags hold the raw values and are copied

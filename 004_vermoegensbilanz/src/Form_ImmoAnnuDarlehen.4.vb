@@ -77,6 +77,48 @@ Partial Public Class Form_ImmoAnnuDarlehen
         obj_DL.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Zeigt den berechneten Tilgungsplan (DV_TilgPlan) mit den Spalten des Excel-Exports.
+    ''' </summary>
+    Private Sub TabPage_Tilgungsplan_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage_Tilgungsplan.Enter
+        If DV_TilgPlan Is Nothing Then Exit Sub
+        DV_TilgPlan.Sort = "Datum"
+        DGV_TP.DataSource = DV_TilgPlan
+        For Each col As DataGridViewColumn In DGV_TP.Columns
+            col.Visible = False
+        Next
+        Dim Spalten() As String = {"Datum", "sText", "Zinssatz", "bezZins", "Tilgung", "FaelligeRate", "Kapital"}
+        Dim Titel() As String = {"Datum", "Art/Text", "Zinssatz %", "Zins", "Tilgung", "Annuität", "Darlehensstand"}
+        For i As Integer = 0 To Spalten.Length - 1
+            With DGV_TP.Columns(Spalten(i))
+                .Visible = True : .HeaderText = Titel(i) : .DisplayIndex = i
+                If i > 1 Then .DefaultCellStyle.Format = "n" : .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            End With
+        Next
+        DGV_TP.ClearSelection()
+    End Sub
+
+    ''' <summary>
+    ''' Blättert im Tilgungsplan zur ersten Zeile ab heute.
+    ''' </summary>
+    Private Sub But_heute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_heute.Click
+        For Each row As DataGridViewRow In DGV_TP.Rows
+            If IsDate(row.Cells("Datum").Value) AndAlso CDate(row.Cells("Datum").Value) >= Date.Today Then
+                DGV_TP.FirstDisplayedScrollingRowIndex = row.Index
+                row.Selected = True
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Entwicklertest: berechnet den Tilgungsplan aus den Feldern neu, mit Fehleranzeige.
+    ''' </summary>
+    Private Sub but_TEST_Tilgungsplan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_TEST_Tilgungsplan.Click
+        Tilgungsplan_berechnen(True)
+        TabControl1.SelectedTab = TabPage_Tilgungsplan
+    End Sub
+
     Private Sub but_ReportTPEntwicklung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_ReportTPEntwicklung.Click
         oDR.Report_Tilgungsplan(DV_TilgPlan, 1)
     End Sub

@@ -356,7 +356,7 @@ Partial Public Class Form_Immobilie
                 Dim oVPa As cVertragspartner
                 oVPa = oImmo.oVP
                 ' Partner names are cut to 30 characters here and after a new choice.
-                lbl_Vertragspartner.Tag = Left(oVPa.Firma1, 30)
+                lbl_Vertragspartner.Tag = Strings.Left(oVPa.Firma1, 30)
                 oVPa = Nothing
 
 
@@ -469,7 +469,7 @@ Partial Public Class Form_Immobilie
         If oVPL.Result = eAenderArt.OK Then
 
             oImmo.oVP.ID = oVPL.ID
-            lbl_Vertragspartner.Text = Left(oVPL.ResultName, 30)
+            lbl_Vertragspartner.Text = Strings.Left(oVPL.ResultName, 30)
 
         End If
 

@@ -14,7 +14,7 @@ Friend Class Form_KaufVerkauf
     ''' <summary>
     ''' Stays Abbruch unless OK completes.
     ''' </summary>
-    Dim Result As M_prog.eAenderArt = M_prog.eAenderArt.Abbruch
+    Friend Result As M_prog.eAenderArt = M_prog.eAenderArt.Abbruch
     Dim boTest As Boolean = False 'Zur Umstellung bei Stückzinserfassung und -erfassung
     Dim sWhrg As String                     'WHRG des Wertpapiers
     Dim Art_1Aktie2Fonds3Anleihe As Byte

@@ -4,7 +4,7 @@ Public Class Form_Person
     ''' <summary>
     ''' Stays Abbruch unless Ende runs.
     ''' </summary>
-    Private Result As eAenderArt = eAenderArt.Abbruch
+    Friend Result As eAenderArt = eAenderArt.Abbruch
 
     Private oForm As Class_Fenster = New Class_Fenster(Me)
     Private AenderArt As eAenderArt = eAenderArt.Aendern

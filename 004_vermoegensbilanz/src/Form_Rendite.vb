@@ -351,4 +351,11 @@ Public Class Form_Rendite
         o.Report_Rendite(1, 1, False, AnzeigeFuerPerson)
         o = Nothing
     End Sub
+
+    Private Function SystemFontExists(ByVal Schriftname As String) As Boolean
+        Using fc As New Drawing.Text.InstalledFontCollection
+            Return fc.Families.Any(Function(f) f.Name = Schriftname)
+        End Using
+    End Function
+
 End Class

@@ -349,7 +349,7 @@ Public Class Form_SLK_Chart2
             ' Clear removes the designer's columns and sample items, so only the columns added
             ' below remain.
             .Clear()
-            .View = View.Details
+            .View = Windows.Forms.View.Details
             .ShowGroups = True
             .FullRowSelect = True
             .HideSelection = False

@@ -182,7 +182,7 @@ Partial Public Class Form_Sparkonto
 
                 'Vertragspartner
                 With oSp.oVP
-                    lbl_Vertragspartner.Text = Left(.Firma1, 30)
+                    lbl_Vertragspartner.Text = Strings.Left(.Firma1, 30)
                 End With
 
                 'EinAus
@@ -291,7 +291,7 @@ Partial Public Class Form_Sparkonto
         frm.Create(False, True, True, True, True, False, True)
         If frm.Result = eAenderArt.OK Then
             ' Names are cut to 30 characters, as in DatenLesen.
-            lbl_Vertragspartner.Text = Left(frm.ResultName, 30)
+            lbl_Vertragspartner.Text = Strings.Left(frm.ResultName, 30)
             oSp.oVP.ID = frm.ID
             ' Reloads the partner so the fields of oSp.oVP match the new ID.
             oSp.oVP.DatenLesenAusDB()

@@ -488,7 +488,7 @@ Partial Public Class Form_Sparkonto
         If Not Validierung(True) Then Exit Sub
         oSp.oZP = New Class_Zahlungsplan
         ChZP_einbetten()
-        Zahlungsplan_berechnen_1(False)
+        Zahlungsplan_berechnen(False)
         fDiaZP.Aufruf(CZWahl, False, False, True)
     End Sub
 

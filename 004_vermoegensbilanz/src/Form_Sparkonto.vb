@@ -71,7 +71,7 @@ Partial Class Form_Sparkonto
     ''' <summary>
     ''' As a Byte the form number is limited to the range 0 to 255.
     ''' </summary>
-    Private FormNr As Byte ' Formularnummer für die Optionsdefinition
+    Private FormNr As Byte = 16 ' Formularnummer für die Optionsdefinition
     ''' <summary>
     ''' Being Public, the contract ID can be read or set from outside the form, unlike the other
     ''' state fields here, which are Private.

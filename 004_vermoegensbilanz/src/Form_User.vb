@@ -9,7 +9,7 @@ Public Class Form_User
    ''' Stays Abbruch unless Ende reaches its save step, so closing by Escape, the window button or a
    ''' blocked delete reports a cancel.
    ''' </summary>
-   Private Result As M_Prog.eAenderArt = M_Prog.eAenderArt.Abbruch
+   Friend Result As M_Prog.eAenderArt = M_Prog.eAenderArt.Abbruch
    Private AenderArt As M_Prog.eAenderArt
    Private ID As System.Guid
    Private oForm As New Class_Fenster(Me)

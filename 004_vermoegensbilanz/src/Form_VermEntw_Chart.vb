@@ -372,7 +372,7 @@ Public Class Form_VermEntw_Chart
         Else
             strText = "Entwicklung der Verbindlichkeiten"
         End If
-        strText = strText & " vom " & Format(Startdatum, "dd.MM.yyyy") & " bis " & Format(Enddatum, "dd.MM.yyyy") & vbCrLf
+        strText = strText & " vom " & Strings.Format(Startdatum, "dd.MM.yyyy") & " bis " & Strings.Format(Enddatum, "dd.MM.yyyy") & vbCrLf
         strText &= "für " & M_Prog.oPersonen.Get_Name(getPersNr)
         Dim DGV As New Form_VermEntw_DGV("VermEntwicklung", DV_Chart, strText)
         DGV.Height = Me.Height

@@ -276,6 +276,28 @@ Public Class Form_WPNeu
         Return Ergebnis
     End Function
 
+    ''' <summary>
+    ''' Neuanlage eines Wertpapiers (Dialog 13 Anleihe, 14 Aktie, 18 Fonds) im Depot sDepotID. Danach
+    ''' stehen byteResult, ID_Depot, ID_WP, ID_Vertrag und ISIN für den Aufrufer bereit.
+    ''' </summary>
+    Friend Sub Aufruf(ByVal Absender_ As eAbsender, ByVal Kategorie_ As String, ByVal Art_ As String, ByVal Dialog As Byte, ByVal sDepotID As String)
+        Absender = Absender_
+        Kategorie = Kategorie_
+        Art = Art_
+        Art13Anl14Akt18Fon = Dialog
+        Service.ComboFuellen_DepotNr(comiDepot, False)
+        If sDepotID <> "" Then comiDepot.SelectedValue = sDepotID
+        Me.ShowDialog()
+    End Sub
+
+    Private Sub but_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_ok.Click
+        If Validierung(True) = False Then Exit Sub
+        ID_Depot = New Guid(comiDepot.SelectedValue.ToString)
+        ISIN = Trim(txt_ISIN.Text).ToUpper
+        Call Neuanlage_DatenLaden()
+        Me.Hide()
+    End Sub
+
     Private Sub but_Abbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Abbrechen.Click
         ' The form is hidden, not closed, so the caller can still read byteResult 0 and the
         ' fields.

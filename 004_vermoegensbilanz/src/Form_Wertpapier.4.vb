@@ -98,7 +98,6 @@ Partial Public Class Form_Wertpapier
             With .Columns("byt_lfdNr")
                 .DisplayIndex = 0
                 .Visible = False
-                .Width = 0
             End With
 
             With .Columns("dat_Kaufdatum")
@@ -128,7 +127,7 @@ Partial Public Class Form_Wertpapier
                 End If
             End With
 
-            With .Columns("dbl_Kaufkurs")
+            With .Columns("dbl_KaufKurs")
                 .DisplayIndex = 3
                 .Visible = True
                 .Width = 60
@@ -139,7 +138,7 @@ Partial Public Class Form_Wertpapier
             End With
 
 
-            With .Columns("dbl_KaufWkurs")
+            With .Columns("dbl_KaufWKurs")
                 .DisplayIndex = 4
                 ' Shown for any currency text other than EUR, compared case-insensitively. The
                 ' transaction grid instead uses oWP.wahrung > 0 for its rate column.
@@ -152,7 +151,7 @@ Partial Public Class Form_Wertpapier
             End With
 
 
-            With .Columns("wae_KaufkursWert")
+            With .Columns("wae_KaufKursWert")
                 .DisplayIndex = 5
                 .Visible = False
                 .DefaultCellStyle.Format = "##0.00"
@@ -160,7 +159,7 @@ Partial Public Class Form_Wertpapier
                 .SortMode = DataGridViewColumnSortMode.NotSortable
             End With
 
-            With .Columns("wae_Kaufspesen")
+            With .Columns("wae_KaufSpesen")
                 .DisplayIndex = 7
                 .Visible = True
                 .Width = 60
@@ -211,7 +210,7 @@ Partial Public Class Form_Wertpapier
                 .DefaultCellStyle.Format = "dd.MM.yyyy"
             End With
 
-            With .Columns("dbl_Verkaufkurs")
+            With .Columns("dbl_VerkaufKurs")
                 .DisplayIndex = 12
                 .Visible = True
                 .Width = 60
@@ -221,7 +220,7 @@ Partial Public Class Form_Wertpapier
                 .SortMode = DataGridViewColumnSortMode.NotSortable
             End With
 
-            With .Columns("dbl_VerkaufWkurs")
+            With .Columns("dbl_VerkaufWKurs")
                 .DisplayIndex = 13
                 .Visible = fWPDaten.comzWaehrung.Text.ToUpper <> "EUR"
                 .Width = 55
@@ -232,7 +231,7 @@ Partial Public Class Form_Wertpapier
             End With
 
 
-            With .Columns("wae_VerkaufkursWert")
+            With .Columns("wae_VerkaufKursWert")
                 .DisplayIndex = 14
                 .Visible = False
                 .Width = 80
@@ -240,7 +239,7 @@ Partial Public Class Form_Wertpapier
                 .DefaultCellStyle.Format = "n"
             End With
 
-            With .Columns("wae_Verkaufspesen")
+            With .Columns("wae_VerkaufSpesen")
                 .DisplayIndex = 15
                 .Visible = True
                 .Width = 60
@@ -299,7 +298,6 @@ Partial Public Class Form_Wertpapier
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                 .DisplayIndex = 20
                 .Visible = True
-                .Width = 0
                 .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 .HeaderText = ""
                 .SortMode = DataGridViewColumnSortMode.NotSortable
@@ -372,18 +370,15 @@ Partial Public Class Form_Wertpapier
                     DGV.Columns("wae_KaufSoEA").Visible = False
                 End If
 
-                ' Column names here differ in case from those set up in
-                ' DataGridView_Fifo_einrichten. The collection's string lookup ignores case, so
-                ' they still resolve.
                 tr1 = tr1 + .Columns("dat_Kaufdatum").Width
-                tr1 = tr1 + .Columns("dbl_Kaufstueck").Width
-                tr1 = tr1 + .Columns("dbl_Kaufkurs").Width
+                tr1 = tr1 + .Columns("dbl_KaufStueck").Width
+                tr1 = tr1 + .Columns("dbl_KaufKurs").Width
                 ' The currency rate columns count only when visible, so the bars follow the
                 ' EUR/foreign-currency layout.
                 If .Columns("dbl_KaufWKurs").Visible Then tr1 = tr1 + .Columns("dbl_KaufWKurs").Width
                 If .Columns("wae_KaufSoEA").Visible Then tr1 = tr1 + .Columns("wae_KaufSoEA").Width
 
-                tr1 = tr1 + .Columns("wae_Kaufgesamt").Width
+                tr1 = tr1 + .Columns("wae_KaufGesamt").Width
                 LabelfifoBalken1.Left = tr1
                 LabelErtraege.Left = tr1 + 10
 
@@ -394,11 +389,11 @@ Partial Public Class Form_Wertpapier
 
                 tr3 = tr2
                 tr3 = tr3 + .Columns("dat_Verkaufdatum").Width
-                tr3 = tr3 + .Columns("dbl_Verkaufkurs").Width
+                tr3 = tr3 + .Columns("dbl_VerkaufKurs").Width
                 If .Columns("dbl_VerkaufWKurs").Visible Then tr3 = tr3 + .Columns("dbl_VerkaufWKurs").Width
                 tr3 = tr3 + .Columns("wae_VerkaufSpesen").Width
                 tr3 = tr3 + .Columns("wae_VerkaufGesamt").Width
-                tr3 = tr3 + .Columns("wae_Gewinnsteuer").Width
+                tr3 = tr3 + .Columns("wae_GewinnSteuer").Width
 
                 LabelfifoBalken3.Left = tr3
                 LabelErfolg.Left = tr3 + 10

@@ -136,7 +136,6 @@ Partial Public Class Form_Wertpapier
             ACol = .Columns("ID")
             ACol.DisplayIndex = 0
             ACol.Visible = False
-            ACol.Width = 0
             ACol.HeaderText = "ID"
             ACol = Nothing
 
@@ -353,7 +352,6 @@ Partial Public Class Form_Wertpapier
             ACol = .Columns("ID")
             ACol.DisplayIndex = 0
             ACol.Visible = False
-            ACol.Width = 0
             ACol = Nothing
 
 
@@ -361,7 +359,6 @@ Partial Public Class Form_Wertpapier
             ACol = .Columns("ID__IDWP")
             ACol.DisplayIndex = 0
             ACol.Visible = False
-            ACol.Width = 0
             ACol = Nothing
 
 
@@ -530,7 +527,7 @@ Partial Public Class Form_Wertpapier
         Me.Kurs_Neu()
     End Sub
 
-    Private Sub but_KursNeu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_KursNeu.Click
+    Private Sub but_KursNeu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_KursNeu.Click, but_Kurs_aendern.Click
         Me.Kurs_Neu()
     End Sub
 

@@ -11,12 +11,6 @@ Partial Public Class Form_Wertpapier
     'Datentabelle für die Events 
 #End Region
 
-#Region "Declarationen"
-    Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Long, ByVal hWndInsertAfter As Long, _
-            ByVal x As Long, ByVal y As Long, ByVal cx As Long, ByVal cy As Long, ByVal wFlags As Long) As Long
-
-#End Region
-
 #Region "DGV WPKurse DataGridView Events"
     Private Sub DGV_WKurse_einrichten()
         With DGV_WKurse                       ' Einstellungen für das Datagridview allgemein
@@ -69,7 +63,7 @@ Partial Public Class Form_Wertpapier
             End With
 
             ' WKurs
-            With .Columns("whrg")
+            With .Columns("WHRG")
                 .DisplayIndex = 3
                 .Visible = True
                 .Width = 40

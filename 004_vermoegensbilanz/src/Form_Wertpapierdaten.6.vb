@@ -284,7 +284,7 @@ Partial Public Class Form_Wertpapierdaten
         End Try
     End Sub
 
-    Private Sub but_wwwElradorMusterAufruf_Click(sender As Object, e As EventArgs) Handles but_wwwElradorMuster.Click
+    Private Sub but_wwwElradorMusterAufruf_Click(sender As Object, e As EventArgs) Handles but_wwwWokalMuster.Click
         Try
             Process.Start("https://www.elrador.example/infos/pb/paufruf/kursetext.html")
         Catch ex As Exception

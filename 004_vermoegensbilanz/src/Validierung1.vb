@@ -236,10 +236,10 @@ Fehlermeldung:
     ''' turns the range check off. The sign rules are the same as in Pruefe_GanzZahl.
     ''' </summary>
     Public Function Pruefe_Betrag(ByVal MyControl As Control, _
-          ByVal bolMussfeld As Boolean, _
-          ByVal OPosUndNeg_1PosMitNull_2PosOhneNull As Byte, _
-          ByVal decMin As Double, _
-          ByVal decMax As Double) As String
+          Optional ByVal bolMussfeld As Boolean = False, _
+          Optional ByVal OPosUndNeg_1PosMitNull_2PosOhneNull As Byte = 0, _
+          Optional ByVal decMin As Double = 0, _
+          Optional ByVal decMax As Double = 0) As String
 
         'Gespiegelte Prüfung wie Pruefe_DoubleZahl und Pruefe_Ganzzahl
 
@@ -345,10 +345,10 @@ Fehlermeldung:
     ''' Same flow as Pruefe_Betrag, but the fourth name character must be "p", "4" or "5".
     ''' </summary>
     Public Function Pruefe_DoubleZahl(ByVal MyControl As Control, _
-          ByVal bolMussfeld As Boolean, _
-          ByVal OPosUndNeg_1NurPosMitNull_2NurPosOhneNull As Byte, _
-          ByVal decMin As Double, _
-          ByVal decMax As Double) As String
+          Optional ByVal bolMussfeld As Boolean = False, _
+          Optional ByVal OPosUndNeg_1NurPosMitNull_2NurPosOhneNull As Byte = 0, _
+          Optional ByVal decMin As Double = 0, _
+          Optional ByVal decMax As Double = 0) As String
 
         Dim Fehler As String = ""
         Dim decWert As Double
@@ -455,9 +455,9 @@ Fehlermeldung:
     ''' any limit to apply.
     ''' </summary>
     Public Function Pruefe_Datum(ByVal MyControl As Control, _
-          ByVal bolMussfeld As Boolean, _
-          ByVal datMin As Date, _
-          ByVal datMax As Date) As String
+          Optional ByVal bolMussfeld As Boolean = False, _
+          Optional ByVal datMin As Date = Nothing, _
+          Optional ByVal datMax As Date = Nothing) As String
         '       --------------------------------
         '       datMin und datMax: 
         '           Minimal und Maximalwert für Prüfung, wenn datMin=datMax, dann wird 

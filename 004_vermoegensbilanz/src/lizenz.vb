@@ -34,6 +34,7 @@ Module Lizenz
         UserName = 0
         UserCompany = 1
         UserAddress = 2
+        UserStreet = 2
         UserPostalcode = 3
         UserCity = 4
         UserOtherInfo = 5

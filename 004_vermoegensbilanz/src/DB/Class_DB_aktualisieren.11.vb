@@ -1,8 +1,8 @@
 Imports ADOX
 
-Imports DBTabelle = vermoegensbilanz.DB.Class_DBTabelle
-Imports DBCmd = vermoegensbilanz.DB.Class_DBCmd
-Imports KursAkt = vermoegensbilanz.DB.Class_KursAktualisierung
+Imports DBTabelle = vermoegensbilanz.Class_DBTabelle
+Imports DBCmd = vermoegensbilanz.Class_DBCmd
+Imports KursAkt = vermoegensbilanz.Class_KursAktualisierung
 
 Imports System.Data.OleDb
 

@@ -1,4 +1,4 @@
-Imports vermoegensbilanz.DB.Class_DBCmd
+Imports vermoegensbilanz.Class_DBCmd
 Imports ADODB
 Imports ADOX
 Imports System.Security.Cryptography

@@ -64,43 +64,43 @@ Partial Public Class Class_DB_aktualisieren
                     .JetCreateTable(oCon_Umsaetze, tabUmsaetze)
 
                     'Spalten anlegen
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "ID", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "Primärschlüssel") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "ID", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "Primärschlüssel") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "id__idKonto", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "ID Vertrag") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "id__idKonto", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "ID Vertrag") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "dat_Buchungsdatum", Class_ADOX.Jet_FieldTypeEnum.ftDateTime, , False, 1, True, True, , "Buchungsdatum") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "dat_Buchungsdatum", Class_ADOX.Jet_FieldTypeEnum.ftDateTime, , False, 1, True, True, , "Buchungsdatum") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "dat_Valuta", Class_ADOX.Jet_FieldTypeEnum.ftDateTime, , False, 1, True, True, , "Wert") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "dat_Valuta", Class_ADOX.Jet_FieldTypeEnum.ftDateTime, , False, 1, True, True, , "Wert") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "dat_Datum", Class_ADOX.Jet_FieldTypeEnum.ftDateTime, , False, 1, True, True, , "Datum (Mussfeld)") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "dat_Datum", Class_ADOX.Jet_FieldTypeEnum.ftDateTime, , False, 1, True, True, , "Datum (Mussfeld)") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "wae_Betrag", Class_ADOX.Jet_FieldTypeEnum.ftCurrency, , False, 1, True, True, , "Betrag") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "wae_Betrag", Class_ADOX.Jet_FieldTypeEnum.ftCurrency, , False, 1, True, True, , "Betrag") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "wae_Saldo", Class_ADOX.Jet_FieldTypeEnum.ftCurrency, , False, 1, True, True, , "Saldo") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "wae_Saldo", Class_ADOX.Jet_FieldTypeEnum.ftCurrency, , False, 1, True, True, , "Saldo") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_waehrung", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 5, False, 1, True, True) Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_waehrung", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 5, False, 1, True, True) IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Vorgang", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 30, False, 1, True, True, , "Vorgang") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Vorgang", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 30, False, 1, True, True, , "Vorgang") IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Verwendungszweck", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 110, False, 1, True, True) Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Verwendungszweck", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 110, False, 1, True, True) IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Sonstiges", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 110, False, 1, True, True) Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Sonstiges", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 110, False, 1, True, True) IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_BeguenstigterAuftraggeber", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 60, False, 1, True, True) Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_BeguenstigterAuftraggeber", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 60, False, 1, True, True) IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Konto", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 10, False, 1, True, True) Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Konto", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 10, False, 1, True, True) IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_BLZ", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 8, False, 1, True, True) Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_BLZ", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 8, False, 1, True, True) IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Kategorie", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 50, False, 1, True, True) Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "txt_Kategorie", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 50, False, 1, True, True) IsNot Nothing Then
                     End If
-                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "byt_tmpKZ", Class_ADOX.Jet_FieldTypeEnum.ftByte, , False, 1, True, True, , "1=Saldo manuell erfasst") Then
+                    If .JetCreateField(oCon_Umsaetze, tabUmsaetze, "byt_tmpKZ", Class_ADOX.Jet_FieldTypeEnum.ftByte, , False, 1, True, True, , "1=Saldo manuell erfasst") IsNot Nothing Then
                     End If
 
                     'Index anlegen
-                    If .JetCreateIndex(oCon_Umsaetze, tabUmsaetze, "idxID", "ID", True, True, ADOX.AllowNullsEnum.adIndexNullsDisallow) Then
+                    If .JetCreateIndex(oCon_Umsaetze, tabUmsaetze, "idxID", "ID", True, True, ADOX.AllowNullsEnum.adIndexNullsDisallow) IsNot Nothing Then
                     End If
-                    If .JetCreateIndex(oCon_Umsaetze, tabUmsaetze, "idxIDV", "ID__idKonto") Then
+                    If .JetCreateIndex(oCon_Umsaetze, tabUmsaetze, "idxIDV", "ID__idKonto") IsNot Nothing Then
                     End If
                     oCon_Umsaetze.Close()
                     oCon_Umsaetze = Nothing
@@ -123,7 +123,7 @@ Partial Public Class Class_DB_aktualisieren
                     .JetCreateTable(oCon_CSV_Einst, tabCSVEinst)
 
                     'Spalten anlegen
-                    If .JetCreateField(oCon_CSV_Einst, tabCSVEinst, "ID", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "Primaerschluessel") Then
+                    If .JetCreateField(oCon_CSV_Einst, tabCSVEinst, "ID", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "Primaerschluessel") IsNot Nothing Then
                     End If
                     .JetCreateField(oCon_CSV_Einst, tabCSVEinst, "txt_Art", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 20, False, 1, True, True)
                     .JetCreateField(oCon_CSV_Einst, tabCSVEinst, "txt_Bezeichnung", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 50, False, 1, True, True)
@@ -140,7 +140,7 @@ Partial Public Class Class_DB_aktualisieren
                     .JetCreateField(oCon_CSV_Einst, tabCSVEinst, "txt_UserKW", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 50, False, 1, True, True)
 
                     'Index anlegen
-                    If .JetCreateIndex(oCon_CSV_Einst, tabCSVEinst, "idxID", "ID", True, True, ADOX.AllowNullsEnum.adIndexNullsDisallow) Then
+                    If .JetCreateIndex(oCon_CSV_Einst, tabCSVEinst, "idxID", "ID", True, True, ADOX.AllowNullsEnum.adIndexNullsDisallow) IsNot Nothing Then
                     End If
 
                     oCon_CSV_Einst.Close()
@@ -414,10 +414,10 @@ Partial Public Class Class_DB_aktualisieren
                     .JetCreateTable(oCon, tabKunde)
 
                     ' Spalten anlegen
-                    If .JetCreateField(oCon, tabKunde, "ID", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "Primärschlüssel") Then
+                    If .JetCreateField(oCon, tabKunde, "ID", Class_ADOX.Jet_FieldTypeEnum.ftGuid, , False, 1, False, False, , "Primärschlüssel") IsNot Nothing Then
                     End If
 
-                    If .JetCreateField(oCon, tabKunde, "txt_name", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 100, False, 1, True, True, , "Name") Then
+                    If .JetCreateField(oCon, tabKunde, "txt_name", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 100, False, 1, True, True, , "Name") IsNot Nothing Then
                     End If
 
                     .JetCreateField(oCon, tabKunde, "txt_kategorie", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 30, False, 1, True, True, , "Betreuer etc.")
@@ -430,7 +430,7 @@ Partial Public Class Class_DB_aktualisieren
                     .JetCreateField(oCon, tabKunde, "txt_UserAnlage", Class_ADOX.Jet_FieldTypeEnum.ftVarWChar, 50, False, 1, True, True)
 
                     ' Index anlegen
-                    If .JetCreateIndex(oCon, tabKunde, "idxID", "ID", True, True, ADOX.AllowNullsEnum.adIndexNullsDisallow) Then
+                    If .JetCreateIndex(oCon, tabKunde, "idxID", "ID", True, True, ADOX.AllowNullsEnum.adIndexNullsDisallow) IsNot Nothing Then
                     End If
 
                     oCon.Close()

@@ -1,0 +1,348 @@
+' Stand-in for System.Data.OleDb.OleDbDataReader (Jet provider) over Mono.Data.Sqlite's reader. Values
+' come back typed as Jet gives them, from the type each column was declared with (SQLite keeps the
+' declared name): GUID -> Guid, DATETIME -> Date, YESNO/BIT -> Boolean, CURRENCY/MONEY -> Decimal,
+' LONG/INTEGER/COUNTER -> Integer, SHORT/SMALLINT -> Short, BYTE/TINYINT -> Byte, DOUBLE -> Double,
+' SINGLE/REAL -> Single, TEXT/VARCHAR/MEMO -> String, LONGBINARY/IMAGE -> Byte().
+Option Strict On
+Option Explicit On
+
+Imports System.Data.Common
+Imports System.Globalization
+Imports Mono.Data.Sqlite
+
+Namespace Global.System.Data.OleDb
+
+    Friend Module JetTypen
+
+        ''' <summary>The .NET type of a declared Jet column type, Nothing for none or an unknown one.</summary>
+        Friend Function NetTyp(ByVal Deklariert As String) As Type
+            If Deklariert Is Nothing Then Return Nothing
+            Dim t As String = Deklariert.ToUpperInvariant
+            If t.IndexOf("("c) >= 0 Then t = t.Substring(0, t.IndexOf("("c))
+            Select Case t.Trim
+                Case "GUID", "UNIQUEIDENTIFIER" : Return GetType(Guid)
+                Case "DATETIME", "DATE", "TIME", "TIMESTAMP" : Return GetType(Date)
+                Case "BIT", "YESNO", "LOGICAL", "LOGICAL1", "BOOLEAN" : Return GetType(Boolean)
+                Case "MONEY", "CURRENCY", "DECIMAL", "NUMERIC" : Return GetType(Decimal)
+                Case "LONG", "INT", "INTEGER", "INTEGER4", "COUNTER", "AUTOINCREMENT" : Return GetType(Integer)
+                Case "SHORT", "SMALLINT", "INTEGER2" : Return GetType(Short)
+                Case "BYTE", "TINYINT", "INTEGER1" : Return GetType(Byte)
+                Case "DOUBLE", "FLOAT", "FLOAT8", "NUMBER", "IEEEDOUBLE" : Return GetType(Double)
+                Case "SINGLE", "REAL", "FLOAT4", "IEEESINGLE" : Return GetType(Single)
+                Case "TEXT", "VARCHAR", "CHAR", "CHARACTER", "MEMO", "LONGTEXT", "LONGCHAR", "NOTE", "NTEXT", "NVARCHAR", "NCHAR", "STRING", "ALPHANUMERIC"
+                    Return GetType(String)
+                Case "IMAGE", "LONGBINARY", "OLEOBJECT", "GENERAL", "BINARY", "VARBINARY", "BLOB" : Return GetType(Byte())
+            End Select
+            Return Nothing
+        End Function
+
+        ''' <summary>The OLE DB type number of a declared column type (GetSchema "Columns" DATA_TYPE).</summary>
+        Friend Function OleDbTyp(ByVal Deklariert As String) As Integer
+            Dim t As Type = NetTyp(Deklariert)
+            If t Is GetType(Guid) Then Return 72
+            If t Is GetType(Date) Then Return 7
+            If t Is GetType(Boolean) Then Return 11
+            If t Is GetType(Decimal) Then Return 6
+            If t Is GetType(Integer) Then Return 3
+            If t Is GetType(Short) Then Return 2
+            If t Is GetType(Byte) Then Return 17
+            If t Is GetType(Double) Then Return 5
+            If t Is GetType(Single) Then Return 4
+            If t Is GetType(Byte()) Then Return 128
+            Return 130
+        End Function
+
+        Friend Const DatumsFormat As String = "yyyy-MM-dd HH:mm:ss"
+
+        ''' <summary>A date as stored: ISO text, or a number (OLE automation date).</summary>
+        Friend Function Datum(ByVal Wert As Object) As Date
+            If TypeOf Wert Is String Then
+                Dim d As Date
+                If Date.TryParseExact(CStr(Wert), {DatumsFormat, "yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-ddTHH:mm:ss"}, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
+                Return Date.Parse(CStr(Wert), CultureInfo.CurrentCulture)
+            End If
+            Return Date.FromOADate(Convert.ToDouble(Wert, CultureInfo.InvariantCulture))
+        End Function
+
+        ''' <summary>The value of a parameter as SQLite stores it: GUID as text, Date as ISO text, Boolean -1/0.</summary>
+        Friend Function SqlWert(ByVal p As OleDbParameter) As Object
+            Dim v As Object = p.Value
+            If v Is Nothing OrElse TypeOf v Is DBNull Then Return DBNull.Value
+            Dim Typ As OleDbType? = p.GesetzterTyp
+            If Typ.HasValue AndAlso TypeOf v Is String Then
+                Select Case Typ.Value
+                    Case OleDbType.Guid : v = New Guid(CStr(v))
+                    Case OleDbType.Date, OleDbType.DBDate : v = Date.Parse(CStr(v), CultureInfo.CurrentCulture)
+                    Case OleDbType.Boolean : v = Boolean.Parse(CStr(v))
+                    Case OleDbType.Currency, OleDbType.Decimal, OleDbType.Double, OleDbType.Integer, OleDbType.SmallInt,
+                         OleDbType.TinyInt, OleDbType.UnsignedTinyInt, OleDbType.BigInt
+                        v = Double.Parse(CStr(v), CultureInfo.CurrentCulture)
+                End Select
+            ElseIf Typ.HasValue AndAlso Typ.Value = OleDbType.Boolean AndAlso Not TypeOf v Is Boolean Then
+                v = Convert.ToBoolean(v, CultureInfo.InvariantCulture)
+            End If
+            If TypeOf v Is Guid Then Return DirectCast(v, Guid).ToString("D")
+            If TypeOf v Is Date Then Return DirectCast(v, Date).ToString(DatumsFormat, CultureInfo.InvariantCulture)
+            If TypeOf v Is Boolean Then Return If(DirectCast(v, Boolean), -1L, 0L)
+            If TypeOf v Is Decimal OrElse TypeOf v Is Single Then Return Convert.ToDouble(v, CultureInfo.InvariantCulture)
+            If TypeOf v Is [Enum] OrElse TypeOf v Is Byte OrElse TypeOf v Is SByte OrElse TypeOf v Is Short OrElse TypeOf v Is Integer OrElse
+               TypeOf v Is UShort OrElse TypeOf v Is UInteger OrElse TypeOf v Is ULong Then Return Convert.ToInt64(v, CultureInfo.InvariantCulture)
+            If TypeOf v Is Char Then Return v.ToString
+            Return v
+        End Function
+
+        ''' <summary>
+        ''' Column i of the current row as type t. The reader of Mono.Data.Sqlite refuses a getter
+        ''' that does not fit the value's storage class; the next one is tried then.
+        ''' </summary>
+        Friend Function Wert(ByVal rd As SqliteDataReader, ByVal i As Integer, ByVal t As Type) As Object
+            If t Is GetType(String) Then Return Convert.ToString(rd.GetValue(i), CultureInfo.InvariantCulture)
+            If t Is GetType(Guid) Then Return rd.GetGuid(i)
+            If t Is GetType(Byte()) Then
+                Dim b(CInt(rd.GetBytes(i, 0, Nothing, 0, 0)) - 1) As Byte
+                rd.GetBytes(i, 0, b, 0, b.Length)
+                Return b
+            End If
+            Dim Roh As Object
+            If t Is GetType(Date) Then
+                Try
+                    Roh = rd.GetString(i)
+                Catch ex As InvalidCastException
+                    Roh = rd.GetDouble(i)
+                End Try
+                Return Datum(Roh)
+            End If
+            Try
+                If t Is GetType(Double) OrElse t Is GetType(Single) OrElse t Is GetType(Decimal) Then
+                    Roh = rd.GetDouble(i)
+                Else
+                    Roh = rd.GetInt64(i)
+                End If
+            Catch ex As InvalidCastException
+                Try
+                    Roh = rd.GetDouble(i)
+                Catch ex2 As InvalidCastException
+                    Roh = rd.GetString(i)
+                End Try
+            End Try
+            If t Is GetType(Boolean) Then
+                If TypeOf Roh Is String Then Return CStr(Roh) = "-1" OrElse CStr(Roh).Equals("True", StringComparison.OrdinalIgnoreCase)
+                Return Convert.ToDouble(Roh, CultureInfo.InvariantCulture) <> 0
+            End If
+            If TypeOf Roh Is Double AndAlso (t Is GetType(Integer) OrElse t Is GetType(Short) OrElse t Is GetType(Byte)) Then Roh = Math.Round(CDbl(Roh))
+            Return Convert.ChangeType(Roh, t, CultureInfo.InvariantCulture)
+        End Function
+
+    End Module
+
+    Public NotInheritable Class OleDbDataReader
+        Inherits DbDataReader
+
+        Private mSqlite As SqliteDataReader
+        Private mConnection As OleDbConnection
+        Private mVerhalten As CommandBehavior
+        Private mTypen As Type()
+
+        Friend Sub New(ByVal rd As SqliteDataReader, ByVal Verbindung As OleDbConnection, ByVal Verhalten As CommandBehavior)
+            mSqlite = rd
+            mConnection = Verbindung
+            mVerhalten = Verhalten
+            Typen_lesen()
+        End Sub
+
+        Private Sub Typen_lesen()
+            ReDim mTypen(mSqlite.FieldCount - 1)
+            For i As Integer = 0 To mTypen.Length - 1
+                mTypen(i) = NetTyp(mSqlite.GetDataTypeName(i))
+            Next
+        End Sub
+
+        Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
+            If mSqlite.IsDBNull(ordinal) Then Return DBNull.Value
+            If mTypen(ordinal) IsNot Nothing Then Return Wert(mSqlite, ordinal, mTypen(ordinal))
+            ' Ausdrücke ohne deklarierten Typ (Count, Max …): ganze Zahlen und Datumswerte wie Jet
+            Dim v As Object = mSqlite.GetValue(ordinal)
+            If TypeOf v Is Long AndAlso CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue Then Return CInt(v)
+            If TypeOf v Is String AndAlso Datumstext.IsMatch(CStr(v)) Then Return Datum(v)
+            Return v
+        End Function
+
+        Private Shared ReadOnly Datumstext As New Text.RegularExpressions.Regex("^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$")
+
+        Public Overrides Function GetFieldType(ByVal ordinal As Integer) As Type
+            If mTypen(ordinal) IsNot Nothing Then Return mTypen(ordinal)
+            Dim t As Type = mSqlite.GetFieldType(ordinal)
+            If t Is GetType(Long) Then Return GetType(Integer)
+            If t Is GetType(String) AndAlso Datumstext.IsMatch(Convert.ToString(mSqlite.GetValue(ordinal))) Then Return GetType(Date)
+            Return t
+        End Function
+
+        Public Overrides Function GetSchemaTable() As DataTable
+            Dim dt As DataTable = mSqlite.GetSchemaTable()
+            For i As Integer = 0 To dt.Rows.Count - 1
+                Dim r As DataRow = dt.Rows(i)
+                r(SchemaTableColumn.DataType) = GetFieldType(i)
+                r(SchemaTableOptionalColumn.ProviderSpecificDataType) = GetFieldType(i)
+                ' Jet kennt keine Kataloge: Namen bleiben einteilig (CommandBuilder)
+                r(SchemaTableOptionalColumn.BaseCatalogName) = DBNull.Value
+                r(SchemaTableOptionalColumn.BaseServerName) = DBNull.Value
+            Next
+            dt.AcceptChanges()
+            Return dt
+        End Function
+
+        Public Overrides Function GetOrdinal(ByVal name As String) As Integer
+            For i As Integer = 0 To FieldCount - 1
+                If mSqlite.GetName(i) = name Then Return i
+            Next
+            For i As Integer = 0 To FieldCount - 1
+                If String.Equals(mSqlite.GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+            Next
+            Throw New IndexOutOfRangeException(name)
+        End Function
+
+        Public Overrides Function GetName(ByVal ordinal As Integer) As String
+            Return mSqlite.GetName(ordinal)
+        End Function
+
+        Public Overrides Function GetDataTypeName(ByVal ordinal As Integer) As String
+            Return mSqlite.GetDataTypeName(ordinal)
+        End Function
+
+        Public Overrides Function IsDBNull(ByVal ordinal As Integer) As Boolean
+            Return mSqlite.IsDBNull(ordinal)
+        End Function
+
+        Default Public Overrides ReadOnly Property Item(ByVal ordinal As Integer) As Object
+            Get
+                Return GetValue(ordinal)
+            End Get
+        End Property
+
+        Default Public Overrides ReadOnly Property Item(ByVal name As String) As Object
+            Get
+                Return GetValue(GetOrdinal(name))
+            End Get
+        End Property
+
+        Public Overrides Function GetValues(ByVal values As Object()) As Integer
+            Dim n As Integer = Math.Min(values.Length, FieldCount)
+            For i As Integer = 0 To n - 1
+                values(i) = GetValue(i)
+            Next
+            Return n
+        End Function
+
+        Public Overrides Function GetBoolean(ByVal ordinal As Integer) As Boolean
+            Return CBool(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetByte(ByVal ordinal As Integer) As Byte
+            Return CByte(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetChar(ByVal ordinal As Integer) As Char
+            Return CChar(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetDateTime(ByVal ordinal As Integer) As Date
+            Return CDate(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetDecimal(ByVal ordinal As Integer) As Decimal
+            Return CDec(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetDouble(ByVal ordinal As Integer) As Double
+            Return CDbl(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetFloat(ByVal ordinal As Integer) As Single
+            Return CSng(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetGuid(ByVal ordinal As Integer) As Guid
+            Return DirectCast(GetValue(ordinal), Guid)
+        End Function
+
+        Public Overrides Function GetInt16(ByVal ordinal As Integer) As Short
+            Return CShort(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetInt32(ByVal ordinal As Integer) As Integer
+            Return CInt(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetInt64(ByVal ordinal As Integer) As Long
+            Return CLng(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetString(ByVal ordinal As Integer) As String
+            Return CStr(GetValue(ordinal))
+        End Function
+
+        Public Overrides Function GetBytes(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Byte(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
+            Return mSqlite.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length)
+        End Function
+
+        Public Overrides Function GetChars(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Char(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
+            Return mSqlite.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
+        End Function
+
+        Public Overrides ReadOnly Property FieldCount() As Integer
+            Get
+                Return mSqlite.FieldCount
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property HasRows() As Boolean
+            Get
+                Return mSqlite.HasRows
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property IsClosed() As Boolean
+            Get
+                Return mSqlite.IsClosed
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property RecordsAffected() As Integer
+            Get
+                Return mSqlite.RecordsAffected
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property Depth() As Integer
+            Get
+                Return 0
+            End Get
+        End Property
+
+        Public Overrides Function Read() As Boolean
+            Return mSqlite.Read()
+        End Function
+
+        Public Overrides Function NextResult() As Boolean
+            If Not mSqlite.NextResult() Then Return False
+            Typen_lesen()
+            Return True
+        End Function
+
+        Public Overrides Function GetEnumerator() As IEnumerator
+            Return New DbEnumerator(Me, (mVerhalten And CommandBehavior.CloseConnection) <> 0)
+        End Function
+
+        Public Overrides Sub Close()
+            If Not mSqlite.IsClosed Then mSqlite.Close()
+            If (mVerhalten And CommandBehavior.CloseConnection) <> 0 Then mConnection.Close()
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then Close()
+            MyBase.Dispose(disposing)
+        End Sub
+
+    End Class
+
+End Namespace

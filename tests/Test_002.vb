@@ -1,0 +1,64 @@
+Imports System.IO
+Imports Systeminfo
+Imports Xunit
+
+''' <summary>
+''' 002's report as Form_SI builds it when shown: this machine's processor, system, user, screen
+''' and drive, and the data folder that vermoegensbilanz.ini names (in a temporary settings
+''' folder, XDG_CONFIG_HOME). Needs DISPLAY.
+''' </summary>
+Public Class Test_002
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>Runs Aktion with a settings folder whose vermoegensbilanz.ini holds DBPfad.</summary>
+    Private Shared Sub MitEinstellungen(ByVal DBPfad As String, ByVal Aktion As Action(Of String))
+        Dim Basis As String = Path.Combine(Path.GetTempPath, "Test_002_" & Guid.NewGuid.ToString("N"))
+        Dim Anw As String = Path.Combine(Basis, "elrador", "Vermoegensbilanz")
+        Dim Vorher As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+        Directory.CreateDirectory(Anw)
+        File.WriteAllText(Path.Combine(Anw, "vermoegensbilanz.ini"), "[Pfade]" & vbCrLf & "DBPfad=" & DBPfad & vbCrLf)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Basis)
+        Try
+            Aktion(Anw)
+        Finally
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Vorher)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Bericht_aus_diesem_Rechner()
+        Dim Daten As String = Path.Combine(Path.GetTempPath, "Test_002_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Daten)
+        File.WriteAllText(Path.Combine(Daten, "db.ini"), "[datensicherung]" & vbCrLf & "progstarts=7" & vbCrLf)
+        MitEinstellungen(Daten, Sub(Anw)
+                                    Dim f As New Form_SI
+                                    f.Show()
+                                    Application.DoEvents()
+                                    Dim s As String = f.Controls.Find("TextBox1", True)(0).Text
+                                    f.Close()
+                                    Dim Modell As String = File.ReadAllLines("/proc/cpuinfo").First(Function(z) z.StartsWith("model name")).Split(":"c)(1).Trim
+                                    Assert.Contains("  Name: " & Modell & vbNewLine, s)
+                                    Assert.Contains(vbTab & New Microsoft.VisualBasic.Devices.ComputerInfo().OSFullName & vbNewLine, s)
+                                    Assert.Contains(vbTab & "Benutzer: " & Environment.UserName & vbNewLine, s)
+                                    Assert.Contains("Benutzername: " & Environment.UserName & vbCrLf, s)
+                                    Assert.Contains("Bildschirmauflösung: " & Screen.PrimaryScreen.Bounds.Width & " x " & Screen.PrimaryScreen.Bounds.Height & " Pixel", s)
+                                    Assert.Contains("DB-Pfad:  " & Daten & vbNewLine, s)
+                                    Assert.Contains("Laufwerk:" & vbTab & "Caption: /" & vbNewLine, s)
+                                    Assert.Contains("Dateien in " & Daten & vbNewLine & vbTab & "db.ini", s)
+                                    Assert.Contains("DB.INI:" & vbNewLine & vbNewLine & "[datensicherung]" & vbCrLf & "progstarts=7", s)
+                                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Leerer_DBPfad_ergibt_Anwendungsordner()
+        MitEinstellungen("", Sub(Anw)
+                                 Dim dbpfad As String = ""
+                                 Assert.Equal(Anw, Form_SI.Ermittle_DBPfad(dbpfad))
+                                 Assert.Equal(Anw, dbpfad)
+                             End Sub)
+    End Sub
+
+End Class

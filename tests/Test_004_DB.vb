@@ -1,0 +1,65 @@
+Imports System.IO
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' The database templates vb2.mdb and vbdaten.mdb (004_vermoegensbilanz/src/vb2.sql, vbdaten.sql) as the
+''' program uses them behind the licence check: DBank.ProgrammStart with an empty data folder, customer 1,
+''' and the look-ups in vbdaten.mdb. Needs DISPLAY (Form_warten).
+''' </summary>
+Public Class Test_004_DB
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    Private Shared ReadOnly IDKunde1 As New Guid("764B6536-7FFB-4A3F-B277-56EB80EAFCBB")
+
+    ''' <summary>ProgrammStart with a new, empty data folder; returns the folder.</summary>
+    Private Shared Function Starten() As String
+        Dim Pfad As String = Path.Combine(Path.GetTempPath, "Test_004_DB_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Pfad)
+        M_Prog.oDBank = New DBank
+        M_Prog.oDBank.StdDBpfad = Pfad
+        Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
+        Assert.Equal("vb2.mdb", M_Prog.oDBank.DBName)
+        Return Pfad
+    End Function
+
+    <Fact>
+    Public Sub ProgrammStart_kopiert_die_Vorlagen_findet_Version_18_und_laedt_Kunde_1()
+        Dim Pfad As String = Starten()
+        Assert.True(File.Exists(Path.Combine(Pfad, "vb2.mdb")))
+        Assert.True(File.Exists(Path.Combine(Pfad, "vbdaten.mdb")))
+        Assert.Equal(18, M_Prog.oDB.Get_Version)
+        ' an upgrade would first have saved a copy vb2_V<n>-….mdb
+        Assert.Empty(Directory.GetFiles(Pfad, "vb2_V*"))
+
+        M_Prog.IDKunde = IDKunde1
+        M_Prog.oPersonen.Kunde_laden(IDKunde1, False)
+        ' Kunde_laden updated the customer's row and then refreshed its data (dat_aktualisiert)
+        Dim Wert As Object = Class_DBCmd.DB_Scalar("SELECT dat_aktualisiert FROM Kunden WHERE ID={Guid {" & IDKunde1.ToString & "}}", M_Prog.oDB.Conn)
+        Assert.Equal(Today, CDate(Wert).Date)
+    End Sub
+
+    <Fact>
+    Public Sub Bankleitzahl_und_Fonds_in_vbdaten_nachschlagen()
+        Starten()
+        ' as Form_Giro_Umsatz: vbdaten.mdb read-only, KI by Bankleitzahl (the templates hold no banks)
+        Dim DBDaten As New Class_DB_Access
+        Assert.Equal(0, CInt(DBDaten.InitDBnurLesen("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
+        DBDaten.Conn.Open()
+        Dim cmd = DBDaten.Conn.CreateCommand()
+        cmd.CommandText = "SELECT Bezeichnung FROM KI WHERE Bankleitzahl=" & 10020030L.ToString
+        Assert.Null(cmd.ExecuteScalar())
+        DBDaten.Conn.Close()
+
+        ' as Class_WP_FONDS_DB's callers: a fund by ISIN (none in the template)
+        Dim Bezeichnung As String = "", Waehrung As String = ""
+        Dim WP As New Class_WP_FONDS_DB
+        Assert.False(WP.WPinWPDatenbankSuchen("DE0008474503", "", Bezeichnung, Waehrung))
+        Assert.Equal("", Waehrung)
+    End Sub
+
+End Class

@@ -1,0 +1,33 @@
+Imports vermoegensbilanz
+Imports Xunit
+
+''' <summary>
+''' Rechenregeln von 004: der effektive Jahreszins nach PAngV 2000 (Class_EffZiPAngV2000).
+''' </summary>
+Public Class Test_004_Rechnen
+
+    <Fact>
+    Public Sub Effektivzins_Anlage_ueber_zwei_Jahre()
+        ' 10000 angelegt, nach zwei Jahren 11500 zurück: (1,15)^(1/2) - 1 = 7,238 %
+        Dim eff As New Class_EffZiPAngV2000
+        eff.Start(#1/1/2001#, 10000)
+        eff.Hinzu(#1/1/2003#, 11500)
+        Assert.Equal(7.2381, eff.GetEffzinssatz, 3)
+    End Sub
+
+    <Fact>
+    Public Sub Effektivzins_Ratenkredit_zaehlt_Monate_als_Zwoelftel()
+        ' 10000 ausgezahlt, 12 Monatsraten zu 1 % je Monat: effektiv 1,01^12 - 1 = 12,683 % p.a.
+        Dim Rate As Double = 10000 * 0.01 / (1 - Math.Pow(1.01, -12))
+        Dim eff As New Class_EffZiPAngV2000
+        eff.Start(#1/31/2020#, 10000)
+        For m As Integer = 1 To 12
+            eff.Hinzu(#1/31/2020#.AddMonths(m), Rate)
+        Next
+        Assert.Equal(12.6825, eff.GetEffzinssatz, 3)
+        ' ohne Rückzahlungen gibt es keinen Zinssatz
+        eff.Start(#1/31/2020#, 10000)
+        Assert.Equal(Double.MinValue, eff.GetEffzinssatz)
+    End Sub
+
+End Class
