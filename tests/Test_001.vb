@@ -36,11 +36,11 @@ Public Class Test_001
 
     ''' <summary>
     ''' Runs the backup while a timer answers each dialog: Form_PW2 gets Kennwort, the save dialog
-    ''' gets Zieldatei, every message box is closed and its caption kept in Meldungen.
+    ''' gets Zieldatei; the message boxes are left to the watcher of Meldungen.
     ''' </summary>
     Private Shared Sub Sichern(ByVal Art As Byte, ByVal Quelle As String, ByVal Ziel As String, ByVal MitPW As Boolean, _
-                               ByVal Meldungen As List(Of String), Optional ByVal Kennwort As String = "", _
-                               Optional ByVal Zieldatei As String = "")
+                               Optional ByVal Kennwort As String = "", Optional ByVal Zieldatei As String = "")
+        Meldungen.Abholen()
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -49,10 +49,7 @@ Public Class Test_001
                                        f.Controls("txt_PW1").Text = Kennwort
                                        f.Controls("txt_PW2").Text = Kennwort
                                        CType(f.Controls("but_OK"), Button).PerformClick()
-                                   ElseIf f.GetType.Name.Contains("MessageBox") Then
-                                       Meldungen.Add(f.Text)
-                                       f.Close()
-                                   Else
+                                   ElseIf Not f.GetType.Name.Contains("MessageBox") Then
                                        Dim Speichern = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
                                        If Speichern IsNot Nothing Then
                                            Alle(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Zieldatei
@@ -78,8 +75,7 @@ Public Class Test_001
     Public Sub Art2_sichert_den_Ordner_mit_Zeitstempel_in_den_Zielordner()
         Dim Quelle As String = Datenordner()
         Dim Ziel As String = Datenordner()
-        Dim Meldungen As New List(Of String)
-        Sichern(2, Quelle, Ziel, False, Meldungen)
+        Sichern(2, Quelle, Ziel, False)
 
         Dim Zip As String = Directory.GetFiles(Ziel, "vermoegensbilanz-*.zip").Single
         Assert.Matches("^vermoegensbilanz-\d{4}-\d\d-\d\d-\d{4}\.zip$", Path.GetFileName(Zip))
@@ -87,14 +83,14 @@ Public Class Test_001
         ' db.ini and Error.log carry their own names again; the save_ copies are gone.
         Assert.True(File.Exists(Path.Combine(Quelle, "db.ini")) AndAlso File.Exists(Path.Combine(Quelle, "Error.log")))
         Assert.Empty(Directory.GetFiles(Quelle, "save_*"))
-        Assert.Single(Meldungen) ' only the warning of the unregistered library
+        Assert.Equal("Datensicherung: RegKeySevZip falsch", Meldungen.Abholen()) ' only the warning of the unregistered library
     End Sub
 
     <Fact>
     Public Sub Art1_sichert_in_die_im_Dialog_gewaehlte_Datei()
         Dim Quelle As String = Datenordner()
         Dim Zieldatei As String = Path.Combine(Datenordner(), "gewaehlt.zip")
-        Sichern(1, Quelle, "", False, New List(Of String), , Zieldatei)
+        Sichern(1, Quelle, "", False, , Zieldatei)
 
         Assert.Equal(4, Eintraege(Zieldatei).Count)
     End Sub
@@ -103,7 +99,7 @@ Public Class Test_001
     Public Sub Art3_Export_mit_Kennwort_ist_AES256_und_oeffnet_nur_mit_dem_Kennwort()
         Dim Quelle As String = Datenordner()
         Dim Zieldatei As String = Path.Combine(Datenordner(), "export.zip")
-        Sichern(3, Quelle, Zieldatei, True, New List(Of String), "geheim123")
+        Sichern(3, Quelle, Zieldatei, True, "geheim123")
 
         Using zf As New ZipFile(Zieldatei)
             Dim e As ZipEntry = zf.GetEntry("vermoegensbilanz.mdb")
@@ -118,10 +114,9 @@ Public Class Test_001
     <Fact>
     Public Sub Art3_ohne_Ziel_wird_mit_Meldung_abgewiesen()
         Dim Quelle As String = Datenordner()
-        Dim Meldungen As New List(Of String)
-        Sichern(3, Quelle, "", False, Meldungen)
+        Sichern(3, Quelle, "", False)
 
-        Assert.Equal(New String() {"Fehler"}, Meldungen)
+        Assert.Equal("Fehler: Kein Zielpfad angegeben -ohne Dialog-", Meldungen.Abholen())
         Assert.Empty(Directory.GetFiles(Quelle, "*.zip"))
     End Sub
 

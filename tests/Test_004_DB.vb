@@ -20,6 +20,7 @@ Public Class Test_004_DB
     Private Shared Function Starten() As String
         Dim Pfad As String = Path.Combine(Path.GetTempPath, "Test_004_DB_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Pfad)
+        Meldungen.Abholen() ' what earlier tests left
         M_Prog.oDBank = New DBank
         M_Prog.oDBank.StdDBpfad = Pfad
         Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
@@ -46,20 +47,39 @@ Public Class Test_004_DB
     <Fact>
     Public Sub Bankleitzahl_und_Fonds_in_vbdaten_nachschlagen()
         Starten()
-        ' as Form_Giro_Umsatz: vbdaten.mdb read-only, KI by Bankleitzahl (the templates hold no banks)
+        ' the templates hold no banks or funds: one of each, put into the copied vbdaten.mdb
         Dim DBDaten As New Class_DB_Access
-        Assert.Equal(0, CInt(DBDaten.InitDBnurLesen("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
+        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
         DBDaten.Conn.Open()
         Dim cmd = DBDaten.Conn.CreateCommand()
-        cmd.CommandText = "SELECT Bezeichnung FROM KI WHERE Bankleitzahl=" & 10020030L.ToString
-        Assert.Null(cmd.ExecuteScalar())
+        cmd.CommandText = "INSERT INTO KI (Bankleitzahl, Bezeichnung) VALUES (?, ?)"
+        cmd.Parameters.AddWithValue("@BLZ", 10020030)
+        cmd.Parameters.AddWithValue("@Bez", "Testbank Berlin")
+        cmd.ExecuteNonQuery()
+        cmd = DBDaten.Conn.CreateCommand()
+        cmd.CommandText = "INSERT INTO Fonds (Bezeichnung, ISIN, WKN, Waehrung) VALUES (?, ?, ?, ?)"
+        cmd.Parameters.AddWithValue("@Bez", "Testfonds")
+        cmd.Parameters.AddWithValue("@ISIN", "DE0008474503")
+        cmd.Parameters.AddWithValue("@WKN", "847450")
+        cmd.Parameters.AddWithValue("@Whrg", "EUR")
+        cmd.ExecuteNonQuery()
         DBDaten.Conn.Close()
 
-        ' as Class_WP_FONDS_DB's callers: a fund by ISIN (none in the template)
+        ' Form_Giro_Umsatz: the button shows the bank's name for the booking's bank code
+        Dim f As New Form_Giro_Umsatz
+        f.Show()
+        f.lbl_BLZ.Text = "10020030"
+        f.but_BLZ_Klartext.PerformClick()
+        Assert.Equal("Testbank Berlin", f.LabelBLZKlartext.Text)
+        f.Close()
+
+        ' Class_WP_FONDS_DB: a fund by ISIN
         Dim Bezeichnung As String = "", Waehrung As String = ""
         Dim WP As New Class_WP_FONDS_DB
-        Assert.False(WP.WPinWPDatenbankSuchen("DE0008474503", "", Bezeichnung, Waehrung))
-        Assert.Equal("", Waehrung)
+        Assert.True(WP.WPinWPDatenbankSuchen(" DE0008474503 ", "", Bezeichnung, Waehrung))
+        Assert.Equal("Testfonds", Bezeichnung)
+        Assert.Equal("EUR", Waehrung)
+        Assert.Equal("", Meldungen.Abholen())
     End Sub
 
 End Class

@@ -24,9 +24,13 @@ Public Class Test_004_Rechnen
         For m As Integer = 1 To 12
             eff.Hinzu(#1/31/2020#.AddMonths(m), Rate)
         Next
-        Assert.Equal(12.6825, eff.GetEffzinssatz, 3)
+        Assert.Equal((Math.Pow(1.01, 12) - 1) * 100, eff.GetEffzinssatz, 6)
         ' ohne Rückzahlungen gibt es keinen Zinssatz
         eff.Start(#1/31/2020#, 10000)
+        Assert.Equal(Double.MinValue, eff.GetEffzinssatz)
+        ' ebenso ohne Kauf (Class_Wertpapier: nur der Stand 0 von heute, kein Start)
+        eff = New Class_EffZiPAngV2000
+        eff.Hinzu(Date.Today, 0)
         Assert.Equal(Double.MinValue, eff.GetEffzinssatz)
     End Sub
 

@@ -8,7 +8,8 @@ Imports Xunit
 
 ''' <summary>
 ''' Form_Wertpapier behind the licence check, on a data folder made by DBank.ProgrammStart: a share in a
-''' depot with prices over six years, opened as the dispatcher opens it. Needs DISPLAY.
+''' depot with prices over six years, opened as the dispatcher opens it and used from a timer while the
+''' dialog runs. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Wertpapier
 
@@ -26,8 +27,8 @@ Public Class Test_004_Wertpapier
         Return "{Guid {" & ID.ToString & "}}"
     End Function
 
-    <Fact>
-    Public Sub Zeitraum_setzt_den_Beginn_der_Datumsachse()
+    ''' <summary>A new data folder with a share (bought six years ago) in a depot; returns its VermVerb ID.</summary>
+    Private Shared Function Aktie_anlegen() As Guid
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         Dim Pfad As String = Path.Combine(Path.GetTempPath, "Test_004_Wertpapier_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Pfad)
@@ -39,11 +40,15 @@ Public Class Test_004_Wertpapier
 
         Dim IDBank As Guid = Guid.NewGuid, IDDepot As Guid = Guid.NewGuid, IDWP As Guid = Guid.NewGuid
         Dim IDVV As Guid = Guid.NewGuid, IDDetail As Guid = Guid.NewGuid, IDVertrag As Guid = Guid.NewGuid
+        ' the lists the security data choose from (the user's own entries)
+        Sql("INSERT INTO Listen (byt_Nr, lon_IdentNr, txt_kategorie, txt_text) VALUES (1, 1, 'ArtAktien', 'Stammaktie')")
+        Sql("INSERT INTO Listen (byt_Nr, lon_IdentNr, txt_kategorie, txt_text) VALUES (1, 3, 'Sicherheit', 'mittel')")
+        Sql("INSERT INTO Liste (int_Zahl, txt_Kategorie, txt_Text) VALUES (0, 'Branche', 'Chemie')")
         Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES (" & G(IDBank) & ", 'Testbank', False)")
         Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES (" &
             G(IDDepot) & ", " & G(IDKunde1) & ", " & G(IDBank) & ", 702010001, 9, '4711', 1, False)")
-        Sql("INSERT INTO WP (ID, txt_ISIN, txt_Bezeichnung, lon_WPArt1, lon_WPArt2, lon_KursProXNW, lon_wahrung, dbl_waehrungskurs, dbl_aktKurs, dat_Kursdatum) VALUES (" &
-            G(IDWP) & ", 'DE0005557508', 'Test AG', 1, 1, 1, 0, 1, 20, " & Service.DatumInSQL(Today.AddDays(-30)) & ")")
+        Sql("INSERT INTO WP (ID, txt_ISIN, txt_Bezeichnung, lon_WPArt1, lon_WPArt2, lon_Risiko, lon_KursProXNW, lon_wahrung, dbl_waehrungskurs, dbl_aktKurs, dat_Kursdatum, byt_ArtKursAktu) VALUES (" &
+            G(IDWP) & ", 'DE0005557508', 'Test AG', 1, 1, 3, 1, 0, 1, 20, " & Service.DatumInSQL(Today.AddDays(-30)) & ", 0)")
         Sql("INSERT INTO VermVerb (ID, ID__idWP, ID__idDepot, ID__idKunde, txt_Bezeichnung, byt_Dialog) VALUES (" &
             G(IDVV) & ", " & G(IDWP) & ", " & G(IDDepot) & ", " & G(IDKunde1) & ", 'Aktie: Test AG', 14)")
         Sql("INSERT INTO DetailWertpapier (ID, ID__IDDepot) VALUES (" & G(IDDetail) & ", " & G(IDDepot) & ")")
@@ -51,32 +56,80 @@ Public Class Test_004_Wertpapier
             G(IDVertrag) & ", " & G(IDKunde1) & ", " & G(IDVV) & ", " & G(IDDetail) & ", 105020101, 14, 'Aktie: Test AG', 1, False)")
         Sql("INSERT INTO EinAus (ID, ID__VERTRAG, ID__idKunde, JN__EINAUS, byt_lfdNr, LON_ART, TXT_BEZEICHNUNG) VALUES (" &
             G(Guid.NewGuid) & ", " & G(IDVertrag) & ", " & G(IDKunde1) & ", True, 1, 11, 'Dividende: Test AG')")
+        For lfdNr As Integer = 1 To 2
+            Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) VALUES (" & G(Guid.NewGuid) & ", " & G(IDVertrag) & ", " & lfdNr & ")")
+        Next
         Sql("INSERT INTO KaufVerkauf (ID, ID__idVermVerb, dat_Datum, byt_Kauf, txt_Art, dbl_Stueck, dbl_Kurs, dbl_WhrgKurs, wae_SpesenGesamt, wae_soEAGesamt, wae_Gesamt) VALUES (" &
             G(Guid.NewGuid) & ", " & G(IDVV) & ", " & Service.DatumInSQL(Today.AddYears(-6)) & ", 1, 'Kauf', 10, 20, 1, 0, 0, 200)")
         For Each d As Date In New Date() {Today.AddYears(-6), Today.AddYears(-2), Today.AddDays(-30)}
             Sql("INSERT INTO Kurse (ID__IDWP, dat_Datum, dbl_Erster, dbl_Hoch, dbl_Tief, dbl_Schluss, lon_Anzahl) VALUES (" &
                 G(IDWP) & ", " & Service.DatumInSQL(d) & ", 20, 21, 19, 20, 1000)")
         Next
+        Return IDVV
+    End Function
 
+    ''' <summary>
+    ''' Opens the share through M_Prog.Dialogaufruf; once the dialog shows, Bedienen runs on it. A dialog
+    ''' still open afterwards is cancelled, so nothing is left waiting.
+    ''' </summary>
+    Private Shared Sub Dialog_bedienen(ByVal IDVV As Guid, ByVal Bedienen As Action(Of Form_Wertpapier))
+        Dim Fehler As Exception = Nothing
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim f As Form_Wertpapier = Application.OpenForms.OfType(Of Form_Wertpapier).FirstOrDefault
+                                 If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                                 Uhr.Stop()
+                                 Try
+                                     Bedienen(f)
+                                 Catch ex As Exception
+                                     Fehler = ex
+                                 End Try
+                                 If f.Visible Then f.but_abbrechen.PerformClick()
+                             End Sub
+        Uhr.Start()
+        Assert.Equal(M_Prog.eAenderArt.Aendern, M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern))
+        Uhr.Dispose()
+        If Fehler IsNot Nothing Then Throw New Exception("im Dialog", Fehler)
+    End Sub
+
+    <Fact>
+    Public Sub Zeitraum_setzt_den_Beginn_der_Datumsachse()
+        Dim IDVV As Guid = Aktie_anlegen()
         Dim Beginn1J As Object = Nothing, BeginnAlles As Object = Nothing
-        Dim f As New Form_Wertpapier
-        AddHandler f.Shown, Sub()
-                                f.TabControl1.Focus()
-                                f.TabControl1.SelectedTab = f.TabPageChart
-                                Application.DoEvents()
-                                f.rad_1J.Checked = True
-                                Beginn1J = CType(f.ChartControl1.Diagram, XYDiagram).AxisX.Range.MinValue
-                                f.rad_Alles.Checked = True
-                                BeginnAlles = CType(f.ChartControl1.Diagram, XYDiagram).AxisX.Range.MinValue
-                                f.but_abbrechen.PerformClick()
-                            End Sub
-        f.Aufruf(Guid.Empty, IDVertrag, M_Prog.eAenderArt.Aendern, 1, M_Prog.eAbsender.Vermoegen)
-        f.Dispose()
+        Dialog_bedienen(IDVV, Sub(f)
+                                  f.TabControl1.SelectedTab = f.TabPageChart
+                                  Application.DoEvents()
+                                  f.rad_1J.Checked = True
+                                  Beginn1J = CType(f.ChartControl1.Diagram, XYDiagram).AxisX.Range.MinValue
+                                  f.rad_Alles.Checked = True
+                                  BeginnAlles = CType(f.ChartControl1.Diagram, XYDiagram).AxisX.Range.MinValue
+                              End Sub)
 
         ' one year: monthly labels from the first of the month a year ago; all: yearly from the first price
         Dim VorEinemJahr As Date = Today.AddYears(-1)
         Assert.Equal(New Date(VorEinemJahr.Year, VorEinemJahr.Month, 1), CDate(Beginn1J))
         Assert.Equal(New Date(Today.Year - 6, 1, 1), CDate(BeginnAlles))
+        Assert.Equal("", Meldungen.Abholen())
+    End Sub
+
+    <Fact>
+    Public Sub OK_speichert_Portfolio_und_Limit()
+        Dim IDVV As Guid = Aktie_anlegen()
+        Dialog_bedienen(IDVV, Sub(f)
+                                  Dim Daten As Form_Wertpapierdaten = f.TabPageWP1.Controls.OfType(Of Form_Wertpapierdaten).First
+                                  Daten.comzLand.SelectedIndex = 0
+                                  Daten.ComzBranche.SelectedIndex = 0
+                                  Daten.comzWaehrung.SelectedIndex = 0
+                                  f.Com_Portfolio.Text = "Langfristig"
+                                  f.txtwStopPKurs.Text = "25,00"
+                                  f.but_ok.PerformClick()
+                                  Assert.False(f.Visible)
+                              End Sub)
+
+        Assert.Equal("", Meldungen.Abholen())
+        Dim IDDetail As Object = Class_DBCmd.DB_Scalar("SELECT ID__Vertragsdetails FROM Vertrag WHERE ID__VermVerb = " & G(IDVV), M_Prog.oDB.Conn)
+        Assert.Equal("Langfristig", Class_DBCmd.DB_Scalar("SELECT txt_Portfolio FROM DetailWertpapier WHERE ID = " & G(IDDetail), M_Prog.oDB.Conn))
+        Assert.Equal(25.0, CDbl(Class_DBCmd.DB_Scalar("SELECT dbl_StopPKurs FROM DetailWertpapier WHERE ID = " & G(IDDetail), M_Prog.oDB.Conn)))
     End Sub
 
 End Class

@@ -74,7 +74,7 @@ Public Class Class_DB_ProgEnde
                                             MitPWEingabe:=False,
                                             Abschlussdialog:=True,
                                             TextBox:=Nothing,
-                                            MitProgressbar1:=False,
+                                            MitProgressbar1:=True,
                                             OhneUnterverz:=bOhneDok)
                     ds = Nothing
                     ' After a start-count backup the daily check is skipped and datelastds is not
@@ -95,7 +95,7 @@ Public Class Class_DB_ProgEnde
                                             MitPWEingabe:=False,
                                             Abschlussdialog:=True,
                                             TextBox:=Nothing,
-                                            MitProgressbar1:=False,
+                                            MitProgressbar1:=True,
                                             OhneUnterverz:=bOhneDok)
                     ds = Nothing
                 End If

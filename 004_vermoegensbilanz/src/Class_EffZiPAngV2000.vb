@@ -56,7 +56,7 @@ Public Class Class_EffZiPAngV2000
             Dim oben As Double = 1
             Dim fUnten As Double = Differenz(unten)
             Dim fOben As Double = Differenz(oben)
-            Do While Math.Sign(fUnten) = Math.Sign(fOben) AndAlso oben < 1000000.0
+            Do While Not Double.IsNaN(fUnten + fOben) AndAlso Math.Sign(fUnten) = Math.Sign(fOben) AndAlso oben < 1000000.0
                 oben *= 2
                 fOben = Differenz(oben)
             Loop

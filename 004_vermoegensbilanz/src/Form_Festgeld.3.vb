@@ -58,6 +58,7 @@ Partial Public Class Form_Festgeld
         oFG.Projektdaten_Speichern(AenderArt)
         Result = AenderArt
         oFG = Nothing
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -222,6 +222,7 @@ ControlChars.NewLine &
         oFS.oDetail = Nothing
         oFS.oEinAus = Nothing
         oFS = Nothing
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
 
     End Sub

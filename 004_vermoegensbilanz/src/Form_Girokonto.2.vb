@@ -2,6 +2,23 @@ Option Strict Off
 Partial Public Class Form_Girokonto
     Inherits System.Windows.Forms.Form
 
+#Region "Constructor"
+    Public Sub New()
+        MyBase.New()
+
+        'Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+        oForm = New Class_Fenster(Me)
+        oGK = New Class_Girokonto
+        DTLaender = New Class_DBTabelleZumAnzeigen("Laender", oDB.Conn)
+        ot = New Class_DBTabelle("EinAusEinzeln", oDB.Conn)
+        oForm.FormStarten()
+        SetGradientToLabel(Lbl_Uebs, Color.FromArgb(-329227), Color.FromArgb(-4144984), 90)
+
+        oForm.ForSmallScreens(True)
+    End Sub
+#End Region
+
 #Region "New Girokonto/Tagesgeldkonto"
     Friend Sub AufrufNeu(ByVal Absender_ As eAbsender, ByVal Kategorie As String, ByVal Art As String)
         Me.Text = Me.Text & " | Neuanlage"

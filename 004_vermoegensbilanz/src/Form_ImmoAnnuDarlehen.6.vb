@@ -199,6 +199,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
         oDR.oEinAus = Nothing
         oDR.oTP = Nothing
         oDR = Nothing
+        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

@@ -242,6 +242,7 @@ Partial Class Form_Sonstiges
         oSO.Projektdaten_Speichern(AenderArt)
         Result = AenderArt
         oSO = Nothing
+        Me.DialogResult = DialogResult.OK
         Hide()
     End Sub
 

@@ -86,7 +86,7 @@ Partial Public Class Form_Sparbrief
     Private Sub Ertrag_Stand_Berechnen()
         Try
             oForm.STEtoTag()
-            If txtwNominalbetrag.Tag = Double.MinValue OrElse txtdStartdatum.Tag = Date.MinValue OrElse txtdEnddatum.Tag = Date.MinValue Then Exit Sub
+            If txtwNominalbetrag.Tag = Double.MinValue OrElse txtdStartdatum.Tag = Date.MinValue OrElse txtdEnddatum.Tag = Date.MinValue OrElse CInt(comiIntervallAllMon.Tag) < 1 Then Exit Sub
 
             Dim Gesamtzins, ZinsBisHeute As Double
             oSpBr.ZINS_Ertrag_Ermitteln(txtdStartdatum.Tag, txtdEnddatum.Tag, txtwNominalbetrag.Tag, txtpZinssatz1.Tag, CInt(comiIntervallAllMon.Tag), chk_verlZiSchein.Checked, txtdZinslaufAb.Tag, txtdAb.Tag, Gesamtzins, ZinsBisHeute)
@@ -323,6 +323,7 @@ Partial Public Class Form_Sparbrief
         End If
         DatenSpeichernInDB()
         Result = AenderArt
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

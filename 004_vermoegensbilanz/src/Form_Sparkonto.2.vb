@@ -12,6 +12,8 @@ Partial Public Class Form_Sparkonto
 
         'Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
+        oForm = New Class_Fenster(Me)
+        oSp = New Class_Sparkonto
         oForm.FormStarten()
         SetGradientToLabel(Lbl_Uebs, Color.FromArgb(-329227), Color.FromArgb(-4144984), 90)
 

@@ -291,10 +291,13 @@ Public Class Form_WPNeu
     End Sub
 
     Private Sub but_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_ok.Click
+        ' Die Prüfung liest die Eingaben aus dem Tag.
+        txt_ISIN.Tag = txt_ISIN.Text : txt_KennNr.Tag = txt_KennNr.Text
         If Validierung(True) = False Then Exit Sub
         ID_Depot = New Guid(comiDepot.SelectedValue.ToString)
         ISIN = Trim(txt_ISIN.Text).ToUpper
         Call Neuanlage_DatenLaden()
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
@@ -302,6 +305,7 @@ Public Class Form_WPNeu
         ' The form is hidden, not closed, so the caller can still read byteResult 0 and the
         ' fields.
         byteResult = 0
+        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

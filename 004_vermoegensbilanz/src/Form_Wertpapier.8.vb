@@ -17,17 +17,21 @@ Partial Public Class Form_Wertpapier
     End Sub
 
     ''' <summary>
-    ''' Neuanlage nach Form_WPNeu: Dialog 13 Anleihe, 14 Aktie, 18 Fonds im Depot ID_Depot_. Ist das
-    ''' Wertpapier schon gespeichert (ID_WP_), werden seine Daten übernommen.
+    ''' Neuanlage nach Form_WPNeu: Dialog 13 Anleihe, 14 Aktie, 18 Fonds im Depot ID_Depot_. ActionTODO_
+    ''' ist die Wahl in Form_WPNeu: 1 das gespeicherte Wertpapier ID_WP_ ins Depot übernehmen, 2 seine
+    ''' Daten für ein neues Wertpapier übernehmen, 3 ein neues Wertpapier.
     ''' </summary>
-    Friend Sub AufrufNEU(ByVal Absender_ As M_Prog.eAbsender, ByVal Dialog As Byte, ByVal ID_Depot_ As Guid, ByVal ID_WP_ As Guid, ByVal ISIN As String)
+    Friend Sub AufrufNEU(ByVal Absender_ As M_Prog.eAbsender, ByVal Dialog As Byte, ByVal ID_Depot_ As Guid, ByVal ID_WP_ As Guid, ByVal ISIN As String, ByVal ActionTODO_ As Byte)
         AenderArt = M_Prog.eAenderArt.Neu
         Absender = Absender_
-        If ID_WP_ <> Guid.Empty Then
+        ActionTODO = ActionTODO_
+        If ActionTODO < 3 AndAlso ID_WP_ <> Guid.Empty Then
             oWertpapier.WPBeiNeuanlageVorhanden = True
             oWertpapier.ID_WP_WPUebernahmeBeiNeu = ID_WP_
         End If
         oWertpapier.Projektdaten_Laden(AenderArt, Guid.Empty, Guid.Empty)
+        ' Die Kopie wird als neues Wertpapier gespeichert.
+        If ActionTODO = 2 Then oWertpapier.WPBeiNeuanlageVorhanden = False
         ID_Vertrag = oWertpapier.ID_Vertrag
         Select Case Dialog
             Case 14 : bWPArt = 1
@@ -54,8 +58,15 @@ Partial Public Class Form_Wertpapier
             TabPageWP1.Controls.Add(fWPDaten)
             .BringToFront()
             .Aufruf(oWertpapier.oWP, AenderArt, False)
+            ' Ein neues Wertpapier bekommt hier seine Bezeichnung (sonst über "ändern").
+            If AenderArt = M_Prog.eAenderArt.Neu Then .txt_Bezeichnung.Enabled = True
         End With
         Me.Activate()
+        ' Die Tabellen bekommen ihr Fenster vor den Daten: Mono baut die Spalten beim Anlegen des Fensters
+        ' neu auf, ihre Einstellungen (sichtbar, Reihenfolge, Format) gingen sonst beim Anzeigen verloren.
+        For Each Tabelle As DataGridView In New DataGridView() {DGV, DGV_KaufVerkauf, DGV_Ertraege, DGV_Kurse, DGV_WKurse, DGV_Splits}
+            Dim Fenster As IntPtr = Tabelle.Handle
+        Next
         Reiter_ordnen()
         Listenladen()
 
@@ -102,6 +113,8 @@ Partial Public Class Form_Wertpapier
     End Sub
 
     Private Sub Form_Wertpapier_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' Mono sperrt beim modalen Anzeigen alle anderen Formulare, auch die eingebetteten Wertpapierdaten.
+        fWPDaten.Enabled = True
         If Not M_Prog.InformationsseitenAnzeigen Then TabControl1.TabPages.Remove(TabPageInformationen)
         If AenderArt = M_Prog.eAenderArt.Aufloesen Then but_KontoAufloesen_Click(Nothing, Nothing)
         If AenderArt = M_Prog.eAenderArt.Loeschen Then but_loeschen_Click(Nothing, Nothing)
@@ -257,8 +270,9 @@ Partial Public Class Form_Wertpapier
             fWPDaten.txt_Bezeichnung.Tag = .Bezeichnung
             fWPDaten.LabelW3.Text = .waehrungskuerzel
             fWPDaten.comzWaehrung.Tag = .wahrung
-            fWPDaten.comiWPArt.Tag = .WPArt2
-            fWPDaten.comiSicherheit.Tag = .Risiko
+            ' Art und Risiko eines neuen Wertpapiers wählt der Benutzer.
+            If .WPArt2 > Int64.MinValue Then fWPDaten.comiWPArt.Tag = .WPArt2
+            If .Risiko > Int64.MinValue Then fWPDaten.comiSicherheit.Tag = .Risiko
             fWPDaten.comzLand.Tag = .Region
             fWPDaten.ComzBranche.Tag = .Branche
             fWPDaten.comzBoerse.Tag = .Boerse

@@ -248,19 +248,19 @@ Partial Public Module M_Prog
             Case 6
                 Dim f As New Form_gesetzlAE : f.Aufruf(ID_Vertrag, sArt, DialogSeite, Absender) : f.Dispose()
             Case 7
-                Dim f As Object = New Form_Festgeld : f.Aufruf(ID_Vertrag, sArt, DialogSeite, Absender) : f.Dispose()
+                Dim f As New Form_Festgeld : f.Aufruf(ID_Vertrag, sArt, DialogSeite, Absender) : f.Dispose()
             Case eDialog.Bausparvertrag
                 Dim f As New Form_Bausparvertrag : f.Aufruf(ID_Vertrag, sArt, DialogSeite, Absender) : f.Dispose()
             Case 9
                 Dim f As New Form_Depot1 : f.Aufruf(ID_VermVerb, ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
             Case 10, 17
-                Dim f As Object = New Form_Sonstiges : f.Aufruf(ID_VermVerb, ID_Vertrag, sArt, DialogSeite, AbsVV) : f.Dispose()
+                Dim f As New Form_Sonstiges : f.Aufruf(ID_VermVerb, ID_Vertrag, sArt, DialogSeite, AbsVV) : f.Dispose()
             Case 11
                 Dim f As New Form_Bundesschatzbrief : f.Aufruf(ID_VermVerb, ID_Vertrag, sArt, DialogSeite, Absender) : f.Dispose()
             Case 12
                 Dim f As New Form_Finanzierungsschatz : f.Aufruf(ID_VermVerb, ID_Vertrag, sArt, DialogSeite, Absender) : f.Dispose()
             Case 13, 14, 18
-                Dim f As Object = New Form_Wertpapier : f.Aufruf(ID_VermVerb, ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
+                Dim f As New Form_Wertpapier : f.Aufruf(ID_VermVerb, ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
             Case 15
                 Dim f As New Form_Fondssparen : f.Aufruf(ID_VermVerb, ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
             Case 16
@@ -324,24 +324,27 @@ Partial Public Module M_Prog
             Case 6
                 Dim f As New Form_gesetzlAE : f.AufrufNeu(Absender, Kat, Art, VNr) : f.Dispose()
             Case 7
-                Dim f As Object = New Form_Festgeld : f.AufrufNeu(Absender, Kat, Art) : f.Dispose()
+                Dim f As New Form_Festgeld : f.AufrufNeu(Absender, Kat, Art) : f.Dispose()
             Case eDialog.Bausparvertrag
                 Dim f As New Form_Bausparvertrag : f.AufrufNEU(Absender, Kat, Art) : f.Dispose()
             Case 9
                 Dim f As New Form_Depot1 : f.AufrufNEU(Absender, Kat, Art) : f.Dispose()
             Case 10, 17
-                Dim f As Object = New Form_Sonstiges : f.AufrufNeu(Absender, Kat, Art) : f.Dispose()
+                Dim f As New Form_Sonstiges : f.AufrufNeu(Absender, Kat, Art) : f.Dispose()
             Case 11
                 Dim f As New Form_Bundesschatzbrief : f.Aufruf(Guid.Empty, Guid.Empty, CInt(eAenderArt.Neu).ToString, 1, Absender) : f.Dispose()
             Case 12
                 Dim f As New Form_Finanzierungsschatz : f.Aufruf(Guid.Empty, Guid.Empty, CInt(eAenderArt.Neu).ToString, 1, Absender) : f.Dispose()
             Case 13, 14, 18
-                ' Wertpapier per Kennnummer/ISIN suchen und ins Depot aufnehmen, dann seinen Dialog öffnen.
+                ' Wertpapier per Kennnummer/ISIN suchen und ins Depot aufnehmen, dann seinen Dialog öffnen:
+                ' 1 bis 3 als Neuanlage, schon im Depot (4) zum Ändern.
                 Dim f As New Form_WPNeu
-                If sDepotID <> "" Then f.ID_Depot = New Guid(sDepotID)
-                f.ShowDialog()
+                f.Aufruf(Absender, Kat, Art, Nr, sDepotID)
                 Dim ID_Vertrag As Guid = f.ID_Vertrag
                 Dim bErg As Byte = f.byteResult
+                If bErg >= 1 AndAlso bErg <= 3 Then
+                    Dim fWP As New Form_Wertpapier : fWP.AufrufNEU(Absender, Nr, f.ID_Depot, f.ID_WP, f.ISIN, bErg) : fWP.Dispose()
+                End If
                 f.Dispose()
                 If bErg = 0 Then Return eAenderArt.Abbruch
                 If ID_Vertrag <> Guid.Empty Then Dialogaufruf(eAbsender.Vertrag, 1, ID_Vertrag, eAenderArt.Aendern)

@@ -496,7 +496,7 @@ CREATE TABLE [Listen] (
 );
 CREATE TABLE [ListenKategorie] (
     [byt_Dialog] BYTE,
-    [byt_Nr] BYTE,
+    [byt_Nr] SHORT,
     [lon_identNr] LONG,
     [lon_KatNr] LONG,
     [lon_VNr] LONG,

@@ -953,9 +953,14 @@ Namespace DevExpress.XtraCharts
             Next
         End Sub
 
-        ' Bars side by side (stacked for stacked views) or lines, over the arguments in their order.
+        ' Bars side by side (stacked for stacked views) or lines, over the arguments in their order; date
+        ' arguments in time order and only those within the X axis range.
         Private Sub DrawXY(g As Graphics, area As Rectangle, shown As List(Of Series))
-            Dim args As List(Of String) = shown.SelectMany(Function(s) s.Points.Select(Function(p) p.Argument)).Distinct().ToList()
+            Dim rangeX As AxisRange = If(TypeOf Diagram Is XYDiagram, DirectCast(Diagram, XYDiagram).AxisX.Range, New AxisRange)
+            Dim inRange As Func(Of SeriesPoint, Boolean) = Function(p) Not TypeOf p.ArgumentValue Is Date OrElse
+                ((rangeX.MinValue Is Nothing OrElse CDate(p.ArgumentValue) >= CDate(rangeX.MinValue)) AndAlso (rangeX.MaxValue Is Nothing OrElse CDate(p.ArgumentValue) <= CDate(rangeX.MaxValue)))
+            Dim pts As List(Of SeriesPoint) = shown.SelectMany(Function(s) s.Points).Where(inRange).ToList()
+            Dim args As List(Of String) = pts.OrderBy(Function(p) If(TypeOf p.ArgumentValue Is Date, CDate(p.ArgumentValue).Ticks, 0L)).Select(Function(p) p.Argument).Distinct().ToList()
             Dim plot As New Rectangle(area.X + 50, area.Y + 4, area.Width - 54, area.Height - 24)
             g.DrawLine(Pens.Gray, plot.Left, plot.Top, plot.Left, plot.Bottom)
             g.DrawLine(Pens.Gray, plot.Left, plot.Bottom, plot.Right, plot.Bottom)
@@ -964,18 +969,23 @@ Namespace DevExpress.XtraCharts
             Dim sums As New Dictionary(Of String, Double)
             Dim negs As New Dictionary(Of String, Double)
             For Each s As Series In shown
-                For Each p As SeriesPoint In s.Points
+                For Each p As SeriesPoint In s.Points.Where(inRange)
                     Dim v As Double = If(p.Values.Length > 0, p.Values(0), 0)
                     Dim d As Dictionary(Of String, Double) = If(v >= 0, sums, negs)
-                    d(p.Argument) = If(stacked AndAlso d.ContainsKey(p.Argument), d(p.Argument), 0) + v
-                    If Not stacked Then d(p.Argument) = Math.Max(Math.Abs(v), Math.Abs(If(d.ContainsKey(p.Argument), d(p.Argument), 0))) * Math.Sign(v)
+                    If stacked Then
+                        d(p.Argument) = If(d.ContainsKey(p.Argument), d(p.Argument), 0) + v
+                    Else
+                        d(p.Argument) = Math.Max(Math.Abs(v), Math.Abs(If(d.ContainsKey(p.Argument), d(p.Argument), 0))) * Math.Sign(v)
+                    End If
                 Next
             Next
             Dim max As Double = Math.Max(0, If(sums.Count > 0, sums.Values.Max(), 0))
             Dim min As Double = Math.Min(0, If(negs.Count > 0, negs.Values.Min(), 0))
+            Dim axisY As Axis = If(TypeOf Diagram Is XYDiagram, DirectCast(Diagram, XYDiagram).AxisY, New Axis)
+            ' Lines without the zero level: the Y axis spans the values only.
+            If Not axisY.Range.AlwaysShowZeroLevel AndAlso Not shown.Any(Function(s) TypeOf s.View Is BarSeriesView) Then min = pts.Min(Function(p) If(p.Values.Length > 0, p.Values(0), 0))
             If max = min Then max = min + 1
             Dim yOf As Func(Of Double, Single) = Function(v) CSng(plot.Bottom - (v - min) / (max - min) * plot.Height)
-            Dim axisY As Axis = If(TypeOf Diagram Is XYDiagram, DirectCast(Diagram, XYDiagram).AxisY, New Axis)
             For k As Integer = 0 To 4
                 Dim v As Double = min + (max - min) * k / 4
                 g.DrawLine(Pens.Gainsboro, plot.Left, yOf(v), plot.Right, yOf(v))
@@ -992,7 +1002,7 @@ Namespace DevExpress.XtraCharts
                 Dim o As New BarDrawOptions With {.Color = ColorOf(si, s.View)}
                 RaiseEvent CustomDrawSeries(Me, New CustomDrawSeriesEventArgs(s, o))
                 Dim last As PointF = PointF.Empty
-                For Each p As SeriesPoint In s.Points
+                For Each p As SeriesPoint In s.Points.Where(inRange)
                     Dim i As Integer = args.IndexOf(p.Argument)
                     Dim v As Double = If(p.Values.Length > 0, p.Values(0), 0)
                     If TypeOf s.View Is BarSeriesView Then
