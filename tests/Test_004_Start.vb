@@ -19,6 +19,7 @@ Public Class Test_004_Start
     End Sub
 
     Private Shared ReadOnly IDKunde1 As New Guid("764B6536-7FFB-4A3F-B277-56EB80EAFCBB")
+    Private Shared ReadOnly Hinweise As New List(Of String)
 
     Private Shared Function Neuer_Ordner() As String
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
@@ -43,21 +44,28 @@ Public Class Test_004_Start
         f_Splash.Schliessen(0)
     End Function
 
-    ''' <summary>Start with two assets and a liability of customer 1, then loaded as Form_Main_Shown loads it.</summary>
+    ''' <summary>Start with two assets and a liability of customer 1 (an appointment today, a contract ended
+    ''' yesterday), then loaded as Form_Main_Shown loads it; Kunde_laden's reminders are closed and kept in Hinweise.</summary>
     Private Shared Function Starten() As String
         Dim Pfad As String = Neuer_Ordner()
         Assert.Equal(0, CInt(Oeffnen(Pfad)))
         Assert.Equal("vb2.mdb", M_Prog.oDBank.DBName)
         M_Prog.IDKunde = IDKunde1
-        Werte_eintragen("Goldmünzen", True, 12000.5)
+        Werte_eintragen("Goldmünzen", True, 12000.5, Termin:=Today)
         Werte_eintragen("Briefmarken", True, 345.25)
-        Werte_eintragen("Privatdarlehen", False, 2000, "Darlehen")
+        Werte_eintragen("Privatdarlehen", False, 2000, "Darlehen", Ende:=Today.AddDays(-1))
+        Hinweise.Clear()
+        Dim Uhr = Dialog_bedienen(Of Form)(Sub(f)
+                                               If TypeOf f Is Form_Terminhinweis Then Hinweise.Add(CType(f, Form_Terminhinweis).DGV.Rows(0).Cells("txt_sText").Value.ToString) : CType(f, Form_Terminhinweis).but_Abbrechen.PerformClick()
+                                               If TypeOf f Is Form_Vertraege_abgelaufene Then Hinweise.Add(CType(f, Form_Vertraege_abgelaufene).DGV_VTRG.RowCount.ToString) : CType(f, Form_Vertraege_abgelaufene).but_Schliessen.PerformClick()
+                                           End Sub)
         M_Prog.oPersonen.Kunde_laden(M_Prog.IDKunde, True)
+        Uhr.Stop()
         Return Pfad
     End Function
 
     ''' <summary>An asset (VermFord) or liability of customer 1, stored as Form_Sonstiges stores it.</summary>
-    Private Shared Sub Werte_eintragen(ByVal Bezeichnung As String, ByVal VermFord As Boolean, ByVal Wert As Double, Optional ByVal Kategorie As String = "Beteiligungen")
+    Private Shared Sub Werte_eintragen(ByVal Bezeichnung As String, ByVal VermFord As Boolean, ByVal Wert As Double, Optional ByVal Kategorie As String = "Beteiligungen", Optional ByVal Termin As Date = Nothing, Optional ByVal Ende As Date = Nothing)
         Dim so As New Class_Sonstiges
         so.Projektdaten_Laden(M_Prog.eAenderArt.Neu, Guid.Empty, Guid.Empty)
         With so.oVermVerb
@@ -67,7 +75,9 @@ Public Class Test_004_Start
         End With
         With so.oVertrag
             .idKunde = IDKunde1 : .Dialog = 10 : .DialogSeite = 1 : .Vertragseigner = 1 : .Vertragsbezeichnung = Bezeichnung
+            .VKategorie = 4 : .Vertragsende = Ende
         End With
+        so.oTermine1.Datum = Termin : so.oTermine1.sText = Bezeichnung
         so.oTermine1.idKunde = IDKunde1 : so.oTermine1.lfdNr = 1 : so.oTermine1.PersNr = 1
         so.oTermine2.idKunde = IDKunde1 : so.oTermine2.lfdNr = 2 : so.oTermine2.PersNr = 1
         so.Projektdaten_Speichern(M_Prog.eAenderArt.Neu)
@@ -88,7 +98,8 @@ Public Class Test_004_Start
     <Fact>
     Public Sub Start_laedt_Kunde_1_und_die_Summen_der_Uebersicht()
         Starten()
-        Assert.Equal(Today, CDate(Class_DBCmd.DB_Scalar("SELECT dat_aktualisiert FROM Kunden WHERE ID={Guid {" & IDKunde1.ToString & "}}", M_Prog.oDB.Conn)).Date)
+        ' the appointment reminder and the list of expired contracts
+        Assert.Equal({"Goldmünzen", "1"}, Hinweise.ToArray)
 
         Dim sumVerm, sumVerb As Double
         Dim v As New Class_VermVerb

@@ -1589,7 +1589,7 @@ Public Class Class_Fenster
                                 Next
                             Case "z"
                                 'SelectedValue = Tag
-                                CType(ctrl, ComboBox).SelectedValue = CType(ctrl, ComboBox).Tag
+                                CType(ctrl, ComboBox).SelectedValue = TagImTypDerListe(CType(ctrl, ComboBox))
                             ' Every ComboBox reached by this loop must carry one of the known
                             ' fourth letters; otherwise a message box appears each time values are
                             ' loaded.
@@ -1914,11 +1914,25 @@ Public Class Class_Fenster
                 Next
             Case "z"
                 'SelectedValue = Tag
-                c.SelectedValue = c.Tag
+                c.SelectedValue = TagImTypDerListe(c)
             Case Else
                 MsgBox("Falsche 4.Stelle im Namen für Combobox: " & c.Name)
         End Select
     End Sub
+    ''' <summary>
+    ''' The Tag in the type of the list's value column (DataTable/DataView), as .NET's DataView look-up
+    ''' converts it when SelectedValue is set; Mono compares the values as they are.
+    ''' </summary>
+    Private Shared Function TagImTypDerListe(ByVal c As ComboBox) As Object
+        Dim dv As DataView = TryCast(c.DataSource, DataView)
+        If TypeOf c.DataSource Is DataTable Then dv = CType(c.DataSource, DataTable).DefaultView
+        If dv Is Nothing OrElse c.Tag Is Nothing OrElse IsDBNull(c.Tag) OrElse Not dv.Table.Columns.Contains(c.ValueMember) Then Return c.Tag
+        Try
+            Return Convert.ChangeType(c.Tag, dv.Table.Columns(c.ValueMember).DataType)
+        Catch ex As Exception
+            Return c.Tag ' not representable in the column: no entry fits, as on .NET
+        End Try
+    End Function
     ''' <summary>
     ''' Setzt die Schriftfarbe bei Negativwerten in einer Textbox oder Label auf dunkelrot
     ''' Positive Werte werden schwarz geschrieben

@@ -312,7 +312,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
                 .DisplayIndex = 1
                 .Visible = False
             End With
-            With .Columns("dat_Datum")
+            With .Columns("Dat_Datum")
                 .DisplayIndex = 2
                 .Visible = True
                 .Width = 100
@@ -350,7 +350,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
                 .Visible = False
             End With
             ' Changes are listed in date order, oldest first.
-            .Sort(.Columns("dat_Datum"), System.ComponentModel.ListSortDirection.Ascending)
+            .Sort(.Columns("Dat_Datum"), System.ComponentModel.ListSortDirection.Ascending)
         End With
     End Sub
 

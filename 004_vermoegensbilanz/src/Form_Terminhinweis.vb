@@ -35,7 +35,6 @@ Public Class Form_Terminhinweis
             Me.Dispose()
         Else
             Me.DGV.DataSource = oTermine.DV_Termine
-            DataGridView_Einrichten()
             ' The title shows the day window the filter was built with.
             Me.Text = " Aktuelle Termine (" & TermineAktivTage.ToString & " Tage)"
             ShowDialog()
@@ -50,6 +49,8 @@ Public Class Form_Terminhinweis
     End Sub
 
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        ' Set up only once shown: Mono rebuilds the generated columns when the form is shown.
+        DataGridView_Einrichten()
         Try
             Me.DGV.ClearSelection()
         Catch ex As Exception
