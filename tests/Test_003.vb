@@ -33,7 +33,7 @@ Public Class Test_003
             Dim t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
                                    For Each d As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       If d IsNot f AndAlso d.Visible Then CType(d.AcceptButton, Button).PerformClick()
+                                       If d IsNot f AndAlso d.Visible AndAlso d.AcceptButton IsNot Nothing Then CType(d.AcceptButton, Button).PerformClick()
                                    Next
                                End Sub
             t.Start()

@@ -12,33 +12,9 @@ Public Class Test_004_Darlehen
         Meldungen.Beobachten()
     End Sub
 
-    ''' <summary>Adds a choice-list row (Listen, or ListenKategorie with its dialog) where the template lacks it.</summary>
-    Private Shared Sub Listenzeile(ByVal Tabelle As String, ByVal Kategorie As String, ByVal Text As String, ByVal Nr As Byte, ByVal IdentNr As Integer, ByVal Dialog As Byte)
-        Dim Conn = M_Prog.oDB.Conn
-        Dim Cmd = Conn.CreateCommand()
-        Cmd.CommandText = "SELECT COUNT(*) FROM " & Tabelle & " WHERE txt_kategorie = ? AND lon_IdentNr = ?"
-        Cmd.Parameters.AddWithValue("@Kat", Kategorie)
-        Cmd.Parameters.AddWithValue("@Ident", IdentNr)
-        Conn.Open()
-        Try
-            If CInt(Cmd.ExecuteScalar) > 0 Then Return
-            Cmd.CommandText = "INSERT INTO " & Tabelle & " (txt_kategorie, lon_IdentNr, txt_text, byt_Nr, byt_Dialog) VALUES (?, ?, ?, ?, ?)"
-            If Dialog = 0 Then Cmd.CommandText = Cmd.CommandText.Replace(", byt_Dialog", "").Replace(", ?)", ")")
-            Cmd.Parameters.AddWithValue("@Text", Text)
-            Cmd.Parameters.AddWithValue("@Nr", Nr)
-            If Dialog > 0 Then Cmd.Parameters.AddWithValue("@Dialog", Dialog)
-            Cmd.ExecuteNonQuery()
-        Finally
-            Conn.Close()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub Annuitaetendarlehen_wird_gespeichert_und_zeigt_den_Tilgungsplan()
         Test_004_Formulare.Starten()
-        Listenzeile("ListenKategorie", "Immobiliendarlehen", "Annuitätendarlehen", 1, 301010000, 101)
-        Listenzeile("ListenKategorie", "Immobiliendarlehen", "Festdarlehen", 2, 301020000, 101)
-        Listenzeile("Listen", "Zinsberechnungsart", "30/360", 1, 1, 0)
 
         Dim Zeilen As Integer, Heute As Object = Nothing, Gespeichert As String = ""
         Dim f As New Form_ImmoAnnuDarlehen
@@ -70,8 +46,11 @@ Public Class Test_004_Darlehen
                 Zeilen = d.DGV_TP.Rows.Count
                 Console.WriteLine("DBG Aend=" & CStr(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Aenderungsdaten")) & " rows=" & Zeilen & " tab=" & d.TabControl1.SelectedTab.Name & " fehler=" & d.LabelFehlerImDarlehen.Text & " msgs=" & String.Join("; ", Meldungen.Texte))
                 d.But_heute.PerformClick()
+                Console.WriteLine("DBG heute sel=" & d.DGV_TP.SelectedRows.Count & " first=" & d.DGV_TP.FirstDisplayedScrollingRowIndex)
                 Heute = d.DGV_TP.SelectedRows(0).Cells("Datum").Value
+                Console.WriteLine("DBG vor OK")
                 d.but_OK.PerformClick()
+                Console.WriteLine("DBG nach OK " & d.Visible & " " & String.Join("; ", Meldungen.Texte))
             End Sub))
         Console.WriteLine("AUS1: " & Aus1 & " | GESP: " & Gespeichert & " | " & Meldungen.Texte.Count & String.Join("; ", Meldungen.Texte))
         f.Dispose()
@@ -92,6 +71,11 @@ Public Class Test_004_Darlehen
                 d.TabControl1.Focus()
                 d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
                 Plan = d.DGV_TP.Rows.Count
+                Dim HMEnde As Date = Now.AddSeconds(CInt("0" & Environment.GetEnvironmentVariable("HM_HAND"))) 'HMTEMP
+                While Now < HMEnde AndAlso d.Visible 'HMTEMP
+                    Application.DoEvents() : Threading.Thread.Sleep(20) 'HMTEMP
+                End While 'HMTEMP
+                If Not d.Visible Then Return 'HMTEMP
                 d.but_Abbrechen.PerformClick()
             End Sub))
         Assert.Equal("100.000,00", Startwert)

@@ -84,6 +84,13 @@ Partial Public Class Form_ImmoAnnuDarlehen
         If DV_TilgPlan Is Nothing Then Exit Sub
         DV_TilgPlan.Sort = "Datum"
         DGV_TP.DataSource = DV_TilgPlan
+    End Sub
+
+    ''' <summary>
+    ''' Richtet die Spalten nach jeder Bindung ein: beim ersten Anzeigen der Seite bindet die Tabelle
+    ''' neu, und die Spalten entstehen neu.
+    ''' </summary>
+    Private Sub DGV_TP_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles DGV_TP.DataBindingComplete
         For Each col As DataGridViewColumn In DGV_TP.Columns
             col.Visible = False
         Next
@@ -104,8 +111,8 @@ Partial Public Class Form_ImmoAnnuDarlehen
     Private Sub But_heute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_heute.Click
         For Each row As DataGridViewRow In DGV_TP.Rows
             If IsDate(row.Cells("Datum").Value) AndAlso CDate(row.Cells("Datum").Value) >= Date.Today Then
+                DGV_TP.CurrentCell = row.Cells("Datum")
                 DGV_TP.FirstDisplayedScrollingRowIndex = row.Index
-                row.Selected = True
                 Exit For
             End If
         Next

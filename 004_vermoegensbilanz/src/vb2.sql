@@ -468,7 +468,7 @@ CREATE TABLE [KVE] (
     CONSTRAINT [PK_KVE] PRIMARY KEY ([ID])
 );
 CREATE TABLE [Laender] (
-    [ISONum] SHORT,
+    [ISONum] LONG,
     [EU] YESNO,
     [KursBrief] DOUBLE,
     [KursGeld] DOUBLE,
