@@ -15,10 +15,9 @@ Public Class Test_004_Darlehen
     <Fact>
     Public Sub Annuitaetendarlehen_wird_gespeichert_und_zeigt_den_Tilgungsplan()
         Test_004_Formulare.Starten()
-
-        Dim Zeilen As Integer, Heute As Object = Nothing, Gespeichert As String = ""
+        Dim Gespeichert As String = "", Zeilen As Integer, Spalten As Integer, Heute As Date, Vorher As Date
         Dim f As New Form_ImmoAnnuDarlehen
-        Dim Aus1 As String = (Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() f.AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "Immobiliendarlehen", "Annuitätendarlehen"),
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() f.AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "Immobiliendarlehen", "Annuitätendarlehen"),
             Sub(d)
                 d.txt_Vertragsnummer.Text = "D 4711"
                 d.lbl_Vertragspartner.Text = "Testbank"
@@ -31,9 +30,9 @@ Public Class Test_004_Darlehen
                         b.txtdfaellig1.Text = "28.02.2020"
                         b.but_OK.PerformClick()
                     End Sub))
+                ' a new loan is stored before its payout; the plan follows from the payout
                 d.but_Speichern.PerformClick()
                 Gespeichert = Meldungen.Abholen()
-                ' the payout is entered once the loan is stored; the plan follows from it
                 d.TabControl1.Focus()
                 d.TabControl1.SelectedTab = d.TabPage_Aenddaten
                 Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Darlehensauszahlung)(Sub() d.but_NeuAuszahlung.PerformClick(),
@@ -44,25 +43,24 @@ Public Class Test_004_Darlehen
                     End Sub))
                 d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
                 Zeilen = d.DGV_TP.Rows.Count
-                Console.WriteLine("DBG Aend=" & CStr(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Aenderungsdaten")) & " rows=" & Zeilen & " tab=" & d.TabControl1.SelectedTab.Name & " fehler=" & d.LabelFehlerImDarlehen.Text & " msgs=" & String.Join("; ", Meldungen.Texte))
+                Spalten = d.DGV_TP.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.Visible)
                 d.But_heute.PerformClick()
-                Console.WriteLine("DBG heute sel=" & d.DGV_TP.SelectedRows.Count & " first=" & d.DGV_TP.FirstDisplayedScrollingRowIndex)
-                Heute = d.DGV_TP.SelectedRows(0).Cells("Datum").Value
-                Console.WriteLine("DBG vor OK")
+                Heute = CDate(d.DGV_TP.CurrentRow.Cells("Datum").Value)
+                Vorher = CDate(d.DGV_TP.Rows(d.DGV_TP.CurrentRow.Index - 1).Cells("Datum").Value)
                 d.but_OK.PerformClick()
-                Console.WriteLine("DBG nach OK " & d.Visible & " " & String.Join("; ", Meldungen.Texte))
             End Sub))
-        Console.WriteLine("AUS1: " & Aus1 & " | GESP: " & Gespeichert & " | " & Meldungen.Texte.Count & String.Join("; ", Meldungen.Texte))
+        Assert.Equal(M_Prog.eAenderArt.Aendern, f.GetResult)
         f.Dispose()
         Assert.Equal("", Gespeichert)
         Assert.Equal("", Meldungen.Abholen())
-        Assert.True(Zeilen > 12)
-        Assert.True(CDate(Heute) >= Date.Today)
-
-        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'D 4711' AND byt_Dialog = 101")
-        Assert.IsType(Of Guid)(ID)
+        ' monthly 500 on 100.000 at 3 %: about 23 years of rates, shown in the 7 columns of the plan
+        Assert.InRange(Zeilen, 270, 290)
+        Assert.Equal(7, Spalten)
+        Assert.True(Heute >= Date.Today AndAlso Vorher < Date.Today)
 
         ' opened again as the program opens a stored contract
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'D 4711' AND byt_Dialog = 101")
+        Assert.IsType(Of Guid)(ID)
         Dim Startwert As String = "", Rate As String = "", Plan As Integer
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
             Sub(d)
@@ -71,11 +69,6 @@ Public Class Test_004_Darlehen
                 d.TabControl1.Focus()
                 d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
                 Plan = d.DGV_TP.Rows.Count
-                Dim HMEnde As Date = Now.AddSeconds(CInt("0" & Environment.GetEnvironmentVariable("HM_HAND"))) 'HMTEMP
-                While Now < HMEnde AndAlso d.Visible 'HMTEMP
-                    Application.DoEvents() : Threading.Thread.Sleep(20) 'HMTEMP
-                End While 'HMTEMP
-                If Not d.Visible Then Return 'HMTEMP
                 d.but_Abbrechen.PerformClick()
             End Sub))
         Assert.Equal("100.000,00", Startwert)

@@ -81,6 +81,19 @@ Public Class Class_Fenster
     ''' </summary>
     Public Sub New(ByVal f As Object)
         MyForm = f
+        AddHandler MyForm.VisibleChanged, AddressOf Dialog_verborgen
+    End Sub
+
+    ' Under Mono, ShowDialog gives the windows it disabled back only when the dialog closes, not when
+    ' it ends with Me.Hide() as the program's dialogs do; give them back then, as on Windows.
+    Private Shared Sub Dialog_verborgen(sender As Object, e As EventArgs)
+        Dim Dialog As Form = CType(sender, Form)
+        Dim Gesperrt = GetType(Form).GetField("disabled_by_showdialog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If Dialog.Visible OrElse Not Dialog.Modal OrElse Gesperrt Is Nothing Then Return
+        For Each f As Form In CType(Gesperrt.GetValue(Dialog), ArrayList)
+            f.Enabled = True
+        Next
+        CType(Gesperrt.GetValue(Dialog), ArrayList).Clear()
     End Sub
 
 

@@ -177,7 +177,7 @@ Public Class Form_Bargeld
         txt_Art1.MaxLength = 50
         txtwWertAktuell.MaxLength = 12
         DTP_Wertdatum.MinDate = Nothing
-        DTP_Wertdatum.MaxDate = Nothing
+        DTP_Wertdatum.MaxDate = DateTimePicker.MaximumDateTime
         DTP_Wertdatum.ShowCheckBox = False
     End Sub
 

@@ -8,6 +8,8 @@ Partial Public Class Form_Depot1
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        oForm = New Class_Fenster(Me)
+        oDepot = New class_Depot
         Me.oForm.FormStarten() ' immer
 
         ' The mode suffix is appended to this text later, and LabelUEBS copies the title each time

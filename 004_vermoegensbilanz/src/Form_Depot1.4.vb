@@ -211,6 +211,7 @@ Partial Public Class Form_Depot1
         End If
 
         If AenderArt = eAenderArt.Abbruch Then
+            Me.DialogResult = DialogResult.Cancel
             Me.Hide()
         End If
         '#############################################################################################

@@ -39,6 +39,7 @@ Partial Public Class Form_Depot1
         oDepot = Nothing
         ' Maske schließen
         ' .................................................
+        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

@@ -191,10 +191,7 @@ Partial Public Class Form_Depot1
 
 
     Private FormNr As Int64 = 9
-    ''' <summary>
-    ''' Every Boolean state field here starts as False until code sets it.
-    ''' </summary>
-    Private Start As Boolean
+    Private Start As Boolean = True
     Private oDepot As class_Depot
     ''' <summary>
     ''' Result and AenderArt share the enum type M_Prog.eAenderArt, so one can be assigned or
@@ -241,7 +238,7 @@ Partial Public Class Form_Depot1
     Private SDepotNameLang As String
     Private f As Form_PortfDepotWahl
     Private bListenLaden As Boolean
-    Private boStart As Boolean
+    Private boStart As Boolean = True
     Private boStops As Boolean
 
     ''' <summary>

@@ -266,6 +266,7 @@ Partial Public Class Form_Girokonto
         If AenderArt = eAenderArt.Neu Then
             ' A new record takes the ID that loading created.
             ID_Vertrag = oGK.ID_Vertrag
+            Waehrung = CType(comzWaehrung.SelectedItem, DataRowView)("whrg")
         Else
             Try
                 With oGK.oVertrag ' VermVera

@@ -96,7 +96,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
         Next
         Dim Spalten() As String = {"Datum", "sText", "Zinssatz", "bezZins", "Tilgung", "FaelligeRate", "Kapital"}
         Dim Titel() As String = {"Datum", "Art/Text", "Zinssatz %", "Zins", "Tilgung", "Annuität", "Darlehensstand"}
-        For i As Integer = 0 To Spalten.Length - 1
+        For i As Integer = Spalten.Length - 1 To 0 Step -1 ' rückwärts: Mono verschiebt die DisplayIndex sonst anders
             With DGV_TP.Columns(Spalten(i))
                 .Visible = True : .HeaderText = Titel(i) : .DisplayIndex = i
                 If i > 1 Then .DefaultCellStyle.Format = "n" : .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

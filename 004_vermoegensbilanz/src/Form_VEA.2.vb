@@ -24,6 +24,7 @@ Partial Public Class Form_VEA
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        oForm = New Class_Fenster(Me)
         oForm.FormStarten()
         M_Prog.SetGradientToLabel(lbl_Uebs, Color.FromArgb(255, 245, 245, 245), Color.FromArgb(255, 213, 213, 213), 90)
 

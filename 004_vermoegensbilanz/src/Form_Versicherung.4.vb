@@ -228,7 +228,7 @@ Partial Public Class Form_Versicherung
                 .SortMode = DataGridViewColumnSortMode.NotSortable
             End With
             '-------------------------------
-            With .Columns("dbl_dynamik")
+            With .Columns("dbl_Dynamik")
                 .DisplayIndex = 3
                 .Visible = True
                 .Width = 60

@@ -1,0 +1,111 @@
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' Form_Depot1 and Form_VEA behind the licence check, opened through the program's dispatcher
+''' (Form_Wahl, then the dialog) as a new user would; the modal dialogs are worked while shown. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Depot
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>A bank and a current account of customer 1 to choose in the dialogs.</summary>
+    Private Shared Sub Bank_und_Girokonto()
+        Dim IDBank As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__jnKI, jn__Auslandsbank) VALUES ({Guid {" & IDBank.ToString & "}}, 'Testbank', True, False)")
+        Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES ({Guid {" &
+            Guid.NewGuid.ToString & "}}, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}, {Guid {" & IDBank.ToString & "}}, 101010100, 2, 'GK 1', 1, False)")
+    End Sub
+
+    ''' <summary>Picks category (and type) in Form_Wahl and confirms.</summary>
+    Private Shared Function Wahl(ByVal Kategorie As String, ByVal Art As String) As Action(Of Form_Wahl)
+        Return Sub(w)
+                   w.LiB_Kategorie.SelectedItem = Kategorie
+                   If Art <> "" Then w.LiB_Art.SelectedItem = Art
+                   w.but_OK.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Chooses the first bank in the partner list that Knopf opens.</summary>
+    Private Shared Function Bank_waehlen(ByVal Knopf As Button) As String
+        Return Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Knopf.PerformClick(),
+                                                                          Sub(l)
+                                                                              l.LiV_Liste.Items(0).Selected = True
+                                                                              l.but_OK.PerformClick()
+                                                                          End Sub)
+    End Function
+
+    <Fact>
+    Public Sub Depot_wird_neu_angelegt_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Bank_und_Girokonto()
+        Dim Dialog As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(
+            Sub() Dialog = Test_004_Formulare.Bedienen(Of Form_Depot1)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(M_Prog.eAbsender.Vermoegen, ""),
+                                                                        Sub(d)
+                                                                            d.txt_Vertragsnummer.Text = "DP 4711"
+                                                                            Assert.Equal("", Bank_waehlen(d.but_wahlNeu))
+                                                                            d.txtwBetrag.Text = "0"
+                                                                            d.but_ok.PerformClick()
+                                                                            d.but_abbrechen.PerformClick()
+                                                                        End Sub),
+            Wahl("Wertpapiere", "Depot")))
+        Assert.Equal("", Dialog)
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'DP 4711' AND lon_VArt = 702010001 AND byt_Dialog = 9")
+        Assert.IsType(Of Guid)(ID)
+
+        Dim Nummer As String = "", Bank As String = "", Konto As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Depot1)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                     Sub(d)
+                                                                         Nummer = d.txt_Vertragsnummer.Text
+                                                                         Bank = d.lbl_Vertragspartner.Text
+                                                                         Konto = d.comiKontoNr.Text
+                                                                         d.but_abbrechen.PerformClick()
+                                                                     End Sub))
+        Assert.Equal("DP 4711", Nummer)
+        Assert.Equal("Testbank", Bank)
+        Assert.Equal("GK 1 Testbank", Konto)
+    End Sub
+
+    <Fact>
+    Public Sub Einnahme_Zinsen_wird_neu_angelegt_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Bank_und_Girokonto()
+        Dim Dialog As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(
+            Sub() Dialog = Test_004_Formulare.Bedienen(Of Form_VEA)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(M_Prog.eAbsender.Einnahme, ""),
+                                                                     Sub(d)
+                                                                         d.comiEAArt.SelectedIndex = 0
+                                                                         d.txtwBetrag.Text = "25,00"
+                                                                         d.comiIntervallAllMon.Text = "jährlich"
+                                                                         d.comiZahlungsart.Text = "Überweisung"
+                                                                         d.ComiKontoNr.SelectedIndex = 1
+                                                                         Assert.Equal("", Bank_waehlen(d.but_WahlNeu))
+                                                                         d.but_OK.PerformClick()
+                                                                     End Sub),
+            Wahl("Zinsen, Kapitalerträge", "")))
+        Assert.Equal("", Dialog)
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM EinAus WHERE JN__EINAUS = True AND WAE_BETRAG = 25")
+        Assert.IsType(Of Guid)(ID)
+
+        Dim Betrag As String = "", Bank As String = "", Einnahme As Boolean
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_VEA)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Einnahme, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                  Sub(d)
+                                                                      Betrag = d.txtwBetrag.Text
+                                                                      Bank = d.lbl_Vertragspartner.Text
+                                                                      Einnahme = d.RaB_Einnahme.Checked
+                                                                      d.but_Abbrechen.PerformClick()
+                                                                  End Sub))
+        Assert.Equal("25,00", Betrag)
+        Assert.Equal("Testbank", Bank)
+        Assert.True(Einnahme)
+    End Sub
+
+End Class

@@ -1,0 +1,107 @@
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' Form_Girokonto, Form_Bargeld and Form_gesetzlAE behind the licence check, on a data folder made by
+''' DBank.ProgrammStart: each is created as a new user does it, through the program's choice dialog
+''' (M_Prog.Dialogaufruf_NEUANLAGE), and opened again through M_Prog.Dialogaufruf. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Konten
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>New entry of the given category and type as chosen in Form_Wahl; Eingabe works the dialog T that opens then.</summary>
+    Private Shared Function Neuanlage(Of T As Form)(ByVal Absender As M_Prog.eAbsender, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
+        Dim Wahl As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(Absender, ""),
+                                                                                                                     Sub(w)
+                                                                                                                         w.LiB_Kategorie.SelectedItem = Kategorie
+                                                                                                                         If Art <> "" Then w.LiB_Art.SelectedItem = Art
+                                                                                                                         w.but_OK.PerformClick()
+                                                                                                                     End Sub),
+                                                                 Eingabe)
+        Return Wahl & Dialog
+    End Function
+
+    <Fact>
+    Public Sub Girokonto_wird_angelegt_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Neuanlage(Of Form_Girokonto)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Girokonto",
+                                                      Sub(d)
+                                                          d.txt_Vertragsnummer.Text = "GK 4711"
+                                                          d.lbl_Vertragspartner.Text = "Testbank"
+                                                          d.txtwWertAktuell.Text = "1.234,56"
+                                                          d.but_ok.PerformClick()
+                                                      End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'GK 4711' AND byt_Dialog = 2")
+        Assert.IsType(Of Guid)(ID)
+
+        Dim Betrag As String = "", Nummer As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                        Sub(d)
+                                                                            Betrag = d.txtwWertAktuell.Text
+                                                                            Nummer = d.txt_Vertragsnummer.Text
+                                                                            d.but_abbrechen.PerformClick()
+                                                                        End Sub))
+        Assert.Equal("1.234,56", Betrag)
+        Assert.Equal("GK 4711", Nummer)
+    End Sub
+
+    <Fact>
+    Public Sub Bargeld_wird_angelegt_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
+                                                    Sub(d)
+                                                        d.txt_Art1.Text = "Tresor"
+                                                        d.txtwWertAktuell.Text = "500,00"
+                                                        d.but_ok.PerformClick()
+                                                    End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM VermVerb WHERE byt_Dialog = 3")
+        Assert.IsType(Of Guid)(ID)
+
+        Dim Betrag As String = "", Art As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bargeld)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                      Sub(d)
+                                                                          Betrag = d.txtwWertAktuell.Text
+                                                                          Art = d.txt_Art1.Text
+                                                                          d.but_abbrechen.PerformClick()
+                                                                      End Sub))
+        Assert.Equal("500,00", Betrag)
+        Assert.Equal("Tresor", Art)
+    End Sub
+
+    <Fact>
+    Public Sub GesetzlicheEinnahme_wird_angelegt_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        ' a type under the category, where the template lacks one
+        If CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM ListenKategorie WHERE txt_Kategorie = 'staatliche Leistungen'")) = 0 Then
+            Test_004_Formulare.Sql("INSERT INTO ListenKategorie (txt_Kategorie, txt_Text, byt_Dialog, byt_Nr, lon_identNr, lon_VNr) VALUES ('staatliche Leistungen', 'Kindergeld', 6, 1, 210401, 501010000)")
+        End If
+        Dim X = Neuanlage(Of Form_gesetzlAE)(M_Prog.eAbsender.Einnahme, "staatliche Leistungen", "Kindergeld",
+                                                      Sub(d)
+                                                          d.txtwBetrag.Text = "250,00"
+                                                          d.lbl_Vertragspartner.Text = "Familienkasse"
+                                                          d.but_OK.PerformClick()
+                                                      End Sub)
+        Assert.Equal("", X & Meldungen.Abholen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE byt_Dialog = 6")
+        Assert.IsType(Of Guid)(ID)
+        Assert.Equal(3000D, CDec(Test_004_Formulare.Sql("SELECT wae_jahrBetrag FROM EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+
+        Dim Betrag As String = "", Bezeichnung As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_gesetzlAE)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                        Sub(d)
+                                                                            Betrag = d.txtwBetrag.Text
+                                                                            Bezeichnung = d.txtsBezeichnung.Text
+                                                                            d.but_Abbrechen.PerformClick()
+                                                                        End Sub))
+        Assert.Equal("250,00", Betrag)
+        Assert.Equal("Kindergeld", Bezeichnung)
+    End Sub
+
+End Class

@@ -1,0 +1,64 @@
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' Form_Versicherung and Form_Lebensversicherung behind the licence check, opened through the
+''' program's own dispatcher (Form_Wahl, then the chosen dialog) on a data folder made by
+''' DBank.ProgrammStart; the modal dialogs are worked as a user would while they are shown. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Versicherung
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>Neuanlage as the program starts it: Form_Wahl chooses category and type, then the dialog T is worked.</summary>
+    Private Shared Function Neuanlage(Of T As Form)(ByVal Absender As M_Prog.eAbsender, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
+        Dim Wahl As String = ""
+        Dim Offen As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(Absender, ""),
+                                                                                                                 Sub(w)
+                                                                                                                     w.LiB_Kategorie.SelectedItem = Kategorie
+                                                                                                                     w.LiB_Art.SelectedItem = Art
+                                                                                                                     w.but_OK.PerformClick()
+                                                                                                                 End Sub),
+                                                                Eingabe)
+        Return Wahl & Offen
+    End Function
+
+    <Fact>
+    Public Sub Versicherung_mit_Beitrag_wird_gespeichert_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
+                                                         Sub(d)
+                                                             d.lbl_Vertragspartner.Text = "Testversicherung"
+                                                             d.txt_Vertragsnummer.Text = "HV 4711"
+                                                             d.txtdVertragsbeginn.Text = "01.01.2024"
+                                                             ' the premium, entered in its own dialog
+                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                             Sub(b)
+                                                                                                                                 b.txtwBetrag.Text = "12,50"
+                                                                                                                                 b.txtdAb.Text = "01.01.2024"
+                                                                                                                                 b.but_ok.PerformClick()
+                                                                                                                             End Sub))
+                                                             d.but_OK.PerformClick()
+                                                         End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'HV 4711' AND lon_VArt = 601080000 AND byt_Dialog = 23")
+        Assert.IsType(Of Guid)(ID)
+        Assert.Equal(12.5D, CDec(Test_004_Formulare.Sql("SELECT wae_Betrag FROM EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+
+        ' opened again as the program opens a stored contract
+        Dim Nummer As String = "", Beitraege As Integer
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Versicherung)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                           Sub(d)
+                                                                               Nummer = d.txt_Vertragsnummer.Text
+                                                                               Beitraege = d.DGV.Rows.Count
+                                                                               d.but_Abbrechen.PerformClick()
+                                                                           End Sub))
+        Assert.Equal("HV 4711", Nummer)
+        Assert.Equal(1, Beitraege)
+    End Sub
+
+End Class
