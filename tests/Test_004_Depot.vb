@@ -49,6 +49,7 @@ Public Class Test_004_Depot
                                                                             d.txt_Vertragsnummer.Text = "DP 4711"
                                                                             Assert.Equal("", Bank_waehlen(d.but_wahlNeu))
                                                                             d.txtwBetrag.Text = "0"
+                                                                            d.comiKontoNr.SelectedIndex = 1
                                                                             d.but_ok.PerformClick()
                                                                             d.but_abbrechen.PerformClick()
                                                                         End Sub),
@@ -73,22 +74,25 @@ Public Class Test_004_Depot
     End Sub
 
     <Fact>
-    Public Sub Einnahme_Zinsen_wird_neu_angelegt_und_wieder_gelesen()
+    Public Sub Einnahme_wird_neu_angelegt_und_wieder_gelesen()
         Test_004_Formulare.Starten()
         Bank_und_Girokonto()
         Dim Dialog As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(
             Sub() Dialog = Test_004_Formulare.Bedienen(Of Form_VEA)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(M_Prog.eAbsender.Einnahme, ""),
                                                                      Sub(d)
-                                                                         d.comiEAArt.SelectedIndex = 0
+                                                                         d.txtsEABezeichnung.Text = "Zinsen Privatdarlehen"
                                                                          d.txtwBetrag.Text = "25,00"
                                                                          d.comiIntervallAllMon.Text = "jährlich"
                                                                          d.comiZahlungsart.Text = "Überweisung"
                                                                          d.ComiKontoNr.SelectedIndex = 1
+                                                                         d.TabControl1.SelectedIndex = 1
                                                                          Assert.Equal("", Bank_waehlen(d.but_WahlNeu))
+                                                                         d.comiVKat.SelectedIndex = 1
+                                                                         d.txtsVBezeichnung.Text = "Privatdarlehen"
                                                                          d.but_OK.PerformClick()
                                                                      End Sub),
-            Wahl("Zinsen, Kapitalerträge", "")))
+            Wahl("sonstige Einkommen", "sonstige Einnahme")))
         Assert.Equal("", Dialog)
         Assert.Equal("", Meldungen.Abholen())
 

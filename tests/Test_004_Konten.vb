@@ -40,15 +40,24 @@ Public Class Test_004_Konten
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'GK 4711' AND byt_Dialog = 2")
         Assert.IsType(Of Guid)(ID)
 
-        Dim Betrag As String = "", Nummer As String = ""
+        Dim Betrag As String = "", Nummer As String = "", Ueberdeckt As Boolean = True
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
                                                                         Sub(d)
                                                                             Betrag = d.txtwWertAktuell.Text
                                                                             Nummer = d.txt_Vertragsnummer.Text
+                                                                            Ueberdeckt = d.GroupBoxGeb.Bounds.IntersectsWith(d.GroupBoxKonto.Bounds)
                                                                             d.but_abbrechen.PerformClick()
                                                                         End Sub))
         Assert.Equal("1.234,56", Betrag)
         Assert.Equal("GK 4711", Nummer)
+        ' the fee box keeps its place below the account box
+        Assert.False(Ueberdeckt)
+
+        ' deleting from a list opens the account with the question; the default answer No keeps it
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Loeschen),
+                                                                        Sub(d) d.but_abbrechen.PerformClick()))
+        Assert.StartsWith("Löschen: Dieses Konto mit allen Daten unwiderrufbar löschen?", Meldungen.Abholen())
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertrag WHERE byt_Dialog = 2")))
     End Sub
 
     <Fact>
@@ -84,8 +93,10 @@ Public Class Test_004_Konten
         End If
         Dim X = Neuanlage(Of Form_gesetzlAE)(M_Prog.eAbsender.Einnahme, "staatliche Leistungen", "Kindergeld",
                                                       Sub(d)
-                                                          d.txtwBetrag.Text = "250,00"
                                                           d.lbl_Vertragspartner.Text = "Familienkasse"
+                                                          d.txtwBetrag.Focus()
+                                                          d.txtwBetrag.Text = "250,00"
+                                                          d.but_OK.Focus()
                                                           d.but_OK.PerformClick()
                                                       End Sub)
         Assert.Equal("", X & Meldungen.Abholen())

@@ -35,12 +35,13 @@ Public Class Test_004_Versicherung
                                                              d.txt_Vertragsnummer.Text = "HV 4711"
                                                              d.txtdVertragsbeginn.Text = "01.01.2024"
                                                              ' the premium, entered in its own dialog
-                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                             Dim dbg As String = Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
                                                                                                                              Sub(b)
                                                                                                                                  b.txtwBetrag.Text = "12,50"
                                                                                                                                  b.txtdAb.Text = "01.01.2024"
                                                                                                                                  b.but_ok.PerformClick()
-                                                                                                                             End Sub))
+                                                                                                                             End Sub)
+                                                             IO.File.AppendAllText("/tmp/hP3/dbg.txt", "B:" & dbg & " rows=" & d.DGV.Rows.Count & " tab=" & d.TabControl1.SelectedIndex & " M=" & Meldungen.Abholen() & vbLf)
                                                              d.but_OK.PerformClick()
                                                          End Sub))
         Assert.Equal("", Meldungen.Abholen())

@@ -241,6 +241,8 @@ Partial Public Class Form_Depot1
         Catch ex As Exception
         End Try
 
+        ' Mono rebuilds the generated columns when the form is shown: set them up again.
+        If Not oDepot.oWPTabelle Is Nothing Then DGV_einrichten_WP_GV()
         If Not oDepot.oWPTabelle Is Nothing Then DGV_Hoehe_einstellen()
 
 
@@ -259,7 +261,7 @@ Partial Public Class Form_Depot1
         bListenLaden = True
 
         ComboFuellen_Personen(comiVertragseigner, False, False)
-        ComboFuellen_KontoNr(comiKontoNr, False)
+        ComboFuellen_KontoNr(comiKontoNr, True)
         ComboFuellen_Listen(comiIntervallAllMon, "Intervallow", False)
         ComboFuellen_Listen(comiVerwendung, "Anlagezweck", True)
 

@@ -237,7 +237,7 @@ Partial Public Class Form_Depot1
                 With .Columns.Item("ID")
                     .DisplayIndex = 0
                     .ReadOnly = True
-                    .Width = 3
+                    .Width = 5
                     .HeaderText = ""
                     .Visible = False
                 End With
@@ -621,7 +621,7 @@ Partial Public Class Form_Depot1
                 .ReadOnly = True
             End With
 
-            With .Columns("dbl_aktKurs")
+            With .Columns("dbl_AktKurs")
                 .DisplayIndex = 4
                 .Visible = True
                 .Width = 80
@@ -664,7 +664,7 @@ Partial Public Class Form_Depot1
                 Me.Label4.Text = .HeaderText
                 .ReadOnly = True
             End With
-            With .Columns("wae_Std")
+            With .Columns("wae_std")
                 .DisplayIndex = 8
                 .Visible = True
                 .Width = 100

@@ -116,7 +116,7 @@ Partial Public Class Form_Depot1
 
         If LCase(DGV_WP.Columns(e.ColumnIndex).Name) = LCase("txt_Bezeichnung") Then
             ' AndAlso makes sure the hint is compared with "" only when it is not DBNull.
-            If DGV_WP.Rows(e.RowIndex).Cells("txt_stopHinweis").Value Is DBNull.Value = False AndAlso DGV_WP.Rows(e.RowIndex).Cells("txt_stopHinweis").Value <> "" Then
+            If DGV_WP.Rows(e.RowIndex).Cells("txt_StopHinweis").Value Is DBNull.Value = False AndAlso DGV_WP.Rows(e.RowIndex).Cells("txt_StopHinweis").Value <> "" Then
                 ' zugekarrt Değeri için sarı yap 2009.03.10 
                 e.CellStyle.BackColor = SystemColors.Info
                 e.CellStyle.SelectionBackColor = Color.Beige

@@ -8,6 +8,7 @@ Partial Public Class Form_Girokonto
 
         'Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
+        GebPos = GroupBoxGeb.Location
         oForm = New Class_Fenster(Me)
         oGK = New Class_Girokonto
         DTLaender = New Class_DBTabelleZumAnzeigen("Laender", oDB.Conn)
@@ -76,7 +77,7 @@ Partial Public Class Form_Girokonto
         Start = False
         ShowDialog()
     End Sub
-    Private Sub Form_Girokonto_Shown(sender As System.Object, e As System.EventArgs)
+    Private Sub Form_Girokonto_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
         If Not InformationsseitenAnzeigen Then
             TabControl1.TabPages.Remove(TabPageInformationen)
 

@@ -104,7 +104,7 @@ Partial Public Class Form_Girokonto
                 Spalte.Visible = False
             Next
 
-            With .Columns("dat_datum")
+            With .Columns("dat_Datum")
                 ' DisplayIndex 3 is not assigned here.
                 .DisplayIndex = 1
                 .Visible = True
@@ -149,7 +149,7 @@ Partial Public Class Form_Girokonto
                 .SortMode = DataGridViewColumnSortMode.Automatic
             End With
 
-            With .Columns("dbl_wKurs")
+            With .Columns("dbl_WKurs")
                 .DisplayIndex = 7
                 .Visible = True
                 .Width = 70
@@ -160,7 +160,7 @@ Partial Public Class Form_Girokonto
             End With
 
 
-            .Sort(.Columns("dat_datum"), System.ComponentModel.ListSortDirection.Ascending)       'Sortiertaste wird NICHT angezeigt
+            .Sort(.Columns("dat_Datum"), System.ComponentModel.ListSortDirection.Ascending)       'Sortiertaste wird NICHT angezeigt
 
         End With
 
@@ -179,10 +179,10 @@ Partial Public Class Form_Girokonto
 
             If Me.comzWaehrung.SelectedValue = 0 Then            'Währung=EUR
                 Me.DGV_Ertraege.Columns("wae_wBrutto").Visible = False
-                Me.DGV_Ertraege.Columns("dbl_wKurs").Visible = False
+                Me.DGV_Ertraege.Columns("dbl_WKurs").Visible = False
             Else                                                            'Andere Währung als EUR
                 Me.DGV_Ertraege.Columns("wae_wBrutto").Visible = True
-                Me.DGV_Ertraege.Columns("dbl_wKurs").Visible = True
+                Me.DGV_Ertraege.Columns("dbl_WKurs").Visible = True
                 ' The header uses the field Waehrung, so it must be set before this runs.
                 Me.DGV_Ertraege.Columns("wae_wBrutto").HeaderText = "Brutto " & Waehrung
             End If
