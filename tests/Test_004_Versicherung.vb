@@ -34,14 +34,14 @@ Public Class Test_004_Versicherung
                                                              d.lbl_Vertragspartner.Text = "Testversicherung"
                                                              d.txt_Vertragsnummer.Text = "HV 4711"
                                                              d.txtdVertragsbeginn.Text = "01.01.2024"
-                                                             ' the premium, entered in its own dialog
-                                                             Dim dbg As String = Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                             ' the premium, entered in its own dialog from the page of the premiums
+                                                             d.TabControl1.SelectedIndex = 2
+                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
                                                                                                                              Sub(b)
                                                                                                                                  b.txtwBetrag.Text = "12,50"
                                                                                                                                  b.txtdAb.Text = "01.01.2024"
                                                                                                                                  b.but_ok.PerformClick()
-                                                                                                                             End Sub)
-                                                             IO.File.AppendAllText("/tmp/hP3/dbg.txt", "B:" & dbg & " rows=" & d.DGV.Rows.Count & " tab=" & d.TabControl1.SelectedIndex & " M=" & Meldungen.Abholen() & vbLf)
+                                                                                                                             End Sub))
                                                              d.but_OK.PerformClick()
                                                          End Sub))
         Assert.Equal("", Meldungen.Abholen())
@@ -59,6 +59,45 @@ Public Class Test_004_Versicherung
                                                                                d.but_Abbrechen.PerformClick()
                                                                            End Sub))
         Assert.Equal("HV 4711", Nummer)
+        Assert.Equal(1, Beitraege)
+    End Sub
+
+    <Fact>
+    Public Sub Lebensversicherung_mit_Beitrag_wird_gespeichert_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Neuanlage(Of Form_Lebensversicherung)(M_Prog.eAbsender.Vermoegen, "Lebens- und Rentenversicherungen", "Kapitallebensversicherung",
+                                                               Sub(d)
+                                                                   d.txtsVertragsnummer.Text = "LV 4711"
+                                                                   d.lbl_Vertragspartner.Text = "Testversicherung"
+                                                                   d.txtdVertragsbeginn.Text = "01.01.2010"
+                                                                   d.txtdVertragsende.Text = "01.01.2040"
+                                                                   d.txtwNominalbetrag.Text = "50.000,00"
+                                                                   d.txtwWertAktuell.Text = "8.000,00"
+                                                                   d.txtdWertdatum.Text = "31.12.2023"
+                                                                   Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu_DGV.PerformClick(),
+                                                                                                                                   Sub(b)
+                                                                                                                                       b.txtwBetrag.Text = "100,00"
+                                                                                                                                       b.txtdAb.Text = "01.01.2010"
+                                                                                                                                       b.but_ok.PerformClick()
+                                                                                                                                   End Sub))
+                                                                   d.but_ok.PerformClick()
+                                                               End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'LV 4711' AND byt_Dialog = 20")
+        Assert.IsType(Of Guid)(ID)
+        ' the premium beside the contract's own benefit entry
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus WHERE wae_Betrag = 100 AND ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+
+        ' opened again as the program opens a stored contract
+        Dim Nummer As String = "", Beitraege As Integer
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Lebensversicherung)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                                 Sub(d)
+                                                                                     Nummer = d.txtsVertragsnummer.Text
+                                                                                     Beitraege = d.DGV.Rows.Count
+                                                                                     d.but_abbrechen.PerformClick()
+                                                                                 End Sub))
+        Assert.Equal("LV 4711", Nummer)
         Assert.Equal(1, Beitraege)
     End Sub
 

@@ -255,8 +255,8 @@ Partial Public Class Form_Lebensversicherung
         ' Each check stops at the first failure. Exit Function then returns the default False,
         ' which keeps the form open.
         If oVali.Pruefe_comi(comiArt1, True) <> "" Then Exit Function
-        If oVali.Pruefe_comi(comiArt2, True) <> "" Then Exit Function
-        If oVali.Pruefe_comi(comiArt3, True) <> "" Then Exit Function
+        If oVali.Pruefe_comi(comiArt2, False) <> "" Then Exit Function
+        If oVali.Pruefe_comi(comiArt3, False) <> "" Then Exit Function
         If oVali.Pruefe_Text(txtsVertragsnummer, True, 1, 50) <> "" Then Exit Function
         If oVali.Pruefe_Text(lbl_Vertragspartner, True, 1, 50) <> "" Then Exit Function
         If oVali.Pruefe_comi(ComiSicherheit, False) <> "" Then Exit Function

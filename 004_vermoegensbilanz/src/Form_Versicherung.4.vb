@@ -288,6 +288,11 @@ Partial Public Class Form_Versicherung
         End With
     End Sub
 
+    Private Sub DGV_Deckung_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles DGV_Deckung.DataBindingComplete
+        ' Mono rebuilds the generated columns when the grid is first shown: set them up again.
+        DGV_Deckung_einrichten()
+    End Sub
+
     Private Sub DGV_Deckung_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
     DGV_Deckung.CellDoubleClick
         If e.RowIndex > -1 Then

@@ -1498,3 +1498,43 @@ INSERT INTO [Laender] ([ISONum], [Land], [WHRG], [WK], [EU], [sort]) VALUES (276
 INSERT INTO [Laender] ([ISONum], [Land], [WHRG], [WK]) VALUES (756, 'Schweiz', 'CHF', TRUE);
 INSERT INTO [Laender] ([ISONum], [Land], [WHRG], [WK]) VALUES (826, 'Großbritannien u. Nordirland', 'GBP', TRUE);
 INSERT INTO [Laender] ([ISONum], [Land], [WHRG], [WK]) VALUES (840, 'USA', 'USD', TRUE);
+
+-- VNR: the insurance types that the ListenKategorie rows above offer (Form_Versicherung and
+-- Form_Lebensversicherung look the chosen type up here).
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (104000000, 20, 'Lebens-/Rentenversicherung private');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (104010000, 20, 'Kapitallebensversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (104020000, 20, 'Rentenversicherung private');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (104030000, 20, 'Rentenversicherung betriebliche');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (601010000, 23, 'Haftpflichtversicherung privat');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (601020000, 23, 'Tierhalterhaftpflichtversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (601030000, 23, 'Öltank-/Gewässerschaden-Haftpflichtversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (601040000, 23, 'Bootversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (601050000, 23, 'Jagdhaftpflichtversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (602010000, 23, 'Krankenversicherung gesetzl. (GKV)');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (602020000, 23, 'Krankenvollversicherung privat');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (602030000, 23, 'Krankenzusatzversicherung private');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (602040000, 23, 'Krankentagegeldversicherung priv.');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (602050000, 23, 'Krankenhaustagegeldversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (602060000, 23, 'Pflegeversicherung gesetzl.');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (602070000, 23, 'Pflegepflichtversicherung privat');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (603010000, 23, 'Rentenversicherung Bund');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (603020000, 23, 'Arbeitslosenversicherung gesetzliche');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (603030000, 23, 'Berufsunfähigkeitsversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (603040000, 23, 'Risikolebensversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (603050000, 23, 'Unfallversicherung privat');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (603060000, 23, 'Arbeitslosenversicherung freiwillige');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (604020000, 23, 'Hausratversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (604030000, 23, 'Gebäudeversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (604040000, 23, 'Fahrradversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (604050000, 23, 'Glasbruchversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (604120000, 23, 'Versicherung gegen häusliche Notfälle');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (604130000, 23, 'Wohnungsschutzbrief');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (605020000, 23, 'KFZ-Teilkaskoversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (605030000, 23, 'KFZ-Haftpflichtversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (606010000, 23, 'Verkehrsrechtsschutzversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (606020000, 23, 'Rechtsschutzversicherung privat (unselbst.)');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (607010000, 23, 'Auslandsreisekrankenversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (607020000, 23, 'Reisegepäckversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (607030000, 23, 'Reiserücktrittskostenversicherung');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (607040000, 23, 'Reise-/Urlaubs-Schutzbrief');
+INSERT INTO [VNR] ([lon_VNr], [byt_DialogNr], [txt_VBezeichnung]) VALUES (699990000, 23, 'sonstige Versicherung');
