@@ -81,6 +81,19 @@ Public Class Test_004_Formulare
         Return Offen
     End Function
 
+    ''' <summary>New entry of the given category and type as chosen in Form_Wahl; Eingabe works the dialog T that opens then.</summary>
+    Friend Shared Function Neuanlage(Of T As Form)(ByVal Absender As M_Prog.eAbsender, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
+        Dim Wahl As String = ""
+        Dim Dialog As String = Bedienen(Of T)(Sub() Wahl = Bedienen(Of Form_Wahl)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(Absender, ""),
+                                                                           Sub(w)
+                                                                               w.LiB_Kategorie.SelectedItem = Kategorie
+                                                                               If Art <> "" Then w.LiB_Art.SelectedItem = Art
+                                                                               w.but_OK.PerformClick()
+                                                                           End Sub),
+                                              Eingabe)
+        Return Wahl & Dialog
+    End Function
+
     <Fact>
     Public Sub Sparbrief_wird_gespeichert_und_wieder_gelesen()
         Starten()

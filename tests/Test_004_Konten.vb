@@ -13,23 +13,10 @@ Public Class Test_004_Konten
         Meldungen.Beobachten()
     End Sub
 
-    ''' <summary>New entry of the given category and type as chosen in Form_Wahl; Eingabe works the dialog T that opens then.</summary>
-    Private Shared Function Neuanlage(Of T As Form)(ByVal Absender As M_Prog.eAbsender, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
-        Dim Wahl As String = ""
-        Dim Dialog As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(Absender, ""),
-                                                                                                                     Sub(w)
-                                                                                                                         w.LiB_Kategorie.SelectedItem = Kategorie
-                                                                                                                         If Art <> "" Then w.LiB_Art.SelectedItem = Art
-                                                                                                                         w.but_OK.PerformClick()
-                                                                                                                     End Sub),
-                                                                 Eingabe)
-        Return Wahl & Dialog
-    End Function
-
     <Fact>
     Public Sub Girokonto_wird_angelegt_und_wieder_gelesen()
         Test_004_Formulare.Starten()
-        Assert.Equal("", Neuanlage(Of Form_Girokonto)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Girokonto",
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Girokonto)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Girokonto",
                                                       Sub(d)
                                                           d.txt_Vertragsnummer.Text = "GK 4711"
                                                           d.lbl_Vertragspartner.Text = "Testbank"
@@ -63,7 +50,7 @@ Public Class Test_004_Konten
     <Fact>
     Public Sub Bargeld_wird_angelegt_und_wieder_gelesen()
         Test_004_Formulare.Starten()
-        Assert.Equal("", Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
                                                     Sub(d)
                                                         d.txt_Art1.Text = "Tresor"
                                                         d.txtwWertAktuell.Text = "500,00"
@@ -91,7 +78,7 @@ Public Class Test_004_Konten
         If CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM ListenKategorie WHERE txt_Kategorie = 'staatliche Leistungen'")) = 0 Then
             Test_004_Formulare.Sql("INSERT INTO ListenKategorie (txt_Kategorie, txt_Text, byt_Dialog, byt_Nr, lon_identNr, lon_VNr) VALUES ('staatliche Leistungen', 'Kindergeld', 6, 1, 210401, 501010000)")
         End If
-        Dim X = Neuanlage(Of Form_gesetzlAE)(M_Prog.eAbsender.Einnahme, "staatliche Leistungen", "Kindergeld",
+        Dim X = Test_004_Formulare.Neuanlage(Of Form_gesetzlAE)(M_Prog.eAbsender.Einnahme, "staatliche Leistungen", "Kindergeld",
                                                       Sub(d)
                                                           d.lbl_Vertragspartner.Text = "Familienkasse"
                                                           d.txtwBetrag.Focus()

@@ -13,23 +13,10 @@ Public Class Test_004_Versicherung
         Meldungen.Beobachten()
     End Sub
 
-    ''' <summary>Neuanlage as the program starts it: Form_Wahl chooses category and type, then the dialog T is worked.</summary>
-    Private Shared Function Neuanlage(Of T As Form)(ByVal Absender As M_Prog.eAbsender, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
-        Dim Wahl As String = ""
-        Dim Offen As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(Absender, ""),
-                                                                                                                 Sub(w)
-                                                                                                                     w.LiB_Kategorie.SelectedItem = Kategorie
-                                                                                                                     w.LiB_Art.SelectedItem = Art
-                                                                                                                     w.but_OK.PerformClick()
-                                                                                                                 End Sub),
-                                                                Eingabe)
-        Return Wahl & Offen
-    End Function
-
     <Fact>
     Public Sub Versicherung_mit_Beitrag_wird_gespeichert_und_wieder_gelesen()
         Test_004_Formulare.Starten()
-        Assert.Equal("", Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
                                                          Sub(d)
                                                              d.lbl_Vertragspartner.Text = "Testversicherung"
                                                              d.txt_Vertragsnummer.Text = "HV 4711"
@@ -65,7 +52,7 @@ Public Class Test_004_Versicherung
     <Fact>
     Public Sub Lebensversicherung_mit_Beitrag_wird_gespeichert_und_wieder_gelesen()
         Test_004_Formulare.Starten()
-        Assert.Equal("", Neuanlage(Of Form_Lebensversicherung)(M_Prog.eAbsender.Vermoegen, "Lebens- und Rentenversicherungen", "Kapitallebensversicherung",
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Lebensversicherung)(M_Prog.eAbsender.Vermoegen, "Lebens- und Rentenversicherungen", "Kapitallebensversicherung",
                                                                Sub(d)
                                                                    d.txtsVertragsnummer.Text = "LV 4711"
                                                                    d.lbl_Vertragspartner.Text = "Testversicherung"
