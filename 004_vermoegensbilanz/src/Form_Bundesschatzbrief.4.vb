@@ -231,7 +231,6 @@ Partial Public Class Form_Bundesschatzbrief
         oBUSCH.oVertrag = Nothing : oBUSCH.oVermVerb = Nothing
         oBUSCH.oVP = Nothing
         oBUSCH.oDetail = Nothing : oBUSCH.oEinAus = Nothing : oBUSCH = Nothing
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
     Private Function Validierung(ByVal FuerZahlungsplan) As Boolean

@@ -715,7 +715,6 @@ Public Class Form_DarlehenBerechnen
         Result = eAenderArt.OK
         ' Hide leaves the form, its fields and Result readable afterwards; Cancel uses Close
         ' instead.
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
     ''' <summary>

@@ -62,7 +62,6 @@ Public Class Form_Darlehensauszahlung
         Daten_Speichern()
         result = eAenderArt.OK
         ' The caller reads Get_Result after the dialog closes.
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
     Private Sub Daten_Speichern()
@@ -105,7 +104,6 @@ Public Class Form_Darlehensauszahlung
     End Function
     Private Sub but_Abbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Abbrechen.Click
         result = eAenderArt.Abbruch
-        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

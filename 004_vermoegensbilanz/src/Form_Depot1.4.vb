@@ -211,7 +211,6 @@ Partial Public Class Form_Depot1
         End If
 
         If AenderArt = eAenderArt.Abbruch Then
-            Me.DialogResult = DialogResult.Cancel
             Me.Hide()
         End If
         '#############################################################################################

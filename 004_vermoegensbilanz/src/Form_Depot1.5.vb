@@ -39,7 +39,6 @@ Partial Public Class Form_Depot1
         oDepot = Nothing
         ' Maske schließen
         ' .................................................
-        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

@@ -58,7 +58,6 @@ Partial Public Class Form_Festgeld
         oFG.Projektdaten_Speichern(AenderArt)
         Result = AenderArt
         oFG = Nothing
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -222,7 +222,6 @@ ControlChars.NewLine &
         oFS.oDetail = Nothing
         oFS.oEinAus = Nothing
         oFS = Nothing
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
 
     End Sub

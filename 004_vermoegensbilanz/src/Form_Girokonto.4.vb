@@ -445,7 +445,6 @@ Partial Public Class Form_Girokonto
         oGK.oEinAus_SollZi = Nothing
         oGK = Nothing
 
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
 
     End Sub

@@ -322,7 +322,6 @@ Partial Public Class Form_ImmoAnnuDarlehen
         oDR.oEinAus = Nothing
         ' oDR is Nothing from here on, so no other handler that uses it may run after Ende.
         oDR = Nothing
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -199,7 +199,6 @@ Partial Public Class Form_ImmoAnnuDarlehen
         oDR.oEinAus = Nothing
         oDR.oTP = Nothing
         oDR = Nothing
-        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

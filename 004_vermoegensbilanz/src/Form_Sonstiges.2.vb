@@ -242,7 +242,6 @@ Partial Class Form_Sonstiges
         oSO.Projektdaten_Speichern(AenderArt)
         Result = AenderArt
         oSO = Nothing
-        Me.DialogResult = DialogResult.OK
         Hide()
     End Sub
 

@@ -273,7 +273,6 @@ Partial Public Class Form_Sparbrief
     Private Sub but_Abbrechen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_abbrechen.Click
         ' The form is only hidden, so the caller can still read GetResult after cancelling.
         Result = eAenderArt.Abbruch
-        Me.DialogResult = DialogResult.Cancel
         Hide()
     End Sub
 

@@ -323,7 +323,6 @@ Partial Public Class Form_Sparbrief
         End If
         DatenSpeichernInDB()
         Result = AenderArt
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

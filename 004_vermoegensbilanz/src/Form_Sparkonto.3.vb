@@ -167,7 +167,6 @@ Partial Public Class Form_Sparkonto
         oSp.oVP = Nothing
         oSp.oEinAus = Nothing
         oSp = Nothing
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -259,7 +259,6 @@ Public Class Form_Vertragspartner_Dialog
         ' The mode becomes the result, so the caller can tell a new record, a change and a delete
         ' apart.
         Me.Result = AenderArt
-        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
@@ -284,7 +283,6 @@ Public Class Form_Vertragspartner_Dialog
 
             DatenSpeichernInDB()
             Me.Result = AenderArt
-            Me.DialogResult = DialogResult.OK
             Me.Hide()
         End If
     End Sub

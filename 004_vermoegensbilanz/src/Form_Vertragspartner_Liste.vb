@@ -272,7 +272,6 @@ Public Class Form_Vertragspartner_Liste
         If AuswahlMoeglich Then
             If ZeileGewaehlt() = False Then Exit Sub
             Result = M_Prog.eAenderArt.OK
-            Me.DialogResult = DialogResult.OK
             Me.Hide()
         End If
         ' Without selection mode, OK and double-click open the chosen partner in the Ändern dialog
