@@ -28,15 +28,6 @@ Public Class Test_004_Formulare
         Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
         M_Prog.IDKunde = IDKunde1
         M_Prog.oPersonen.Kunde_laden(IDKunde1, False)
-        ' the choice lists of risk class and interest interval, where the template lacks them
-        If CInt(Sql("SELECT COUNT(*) FROM Listen WHERE txt_kategorie = 'Sicherheit'")) = 0 Then
-            Sql("INSERT INTO Listen (txt_kategorie, txt_text, byt_Nr, lon_IdentNr) VALUES ('Sicherheit', 'sehr sicher', 1, 1)")
-        End If
-        If CInt(Sql("SELECT COUNT(*) FROM Listen WHERE txt_kategorie = 'Intervallow'")) = 0 Then
-            For Each Monate As Byte In New Byte() {1, 3, 6, 12}
-                Sql("INSERT INTO Listen (txt_kategorie, txt_text, byt_Nr, lon_IdentNr) VALUES ('Intervallow', '" & M_EinAus.GetIntervall(Monate) & "', " & Monate & ", " & Monate & ")")
-            Next
-        End If
         Meldungen.Abholen()
     End Sub
 
