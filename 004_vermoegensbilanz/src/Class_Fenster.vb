@@ -88,8 +88,9 @@ Public Class Class_Fenster
     ' it ends with Me.Hide() as the program's dialogs do; give them back then, as on Windows.
     Private Shared Sub Dialog_verborgen(sender As Object, e As EventArgs)
         Dim Dialog As Form = CType(sender, Form)
+        If Dialog.Visible OrElse Not Dialog.Modal Then Return
         Dim Gesperrt = GetType(Form).GetField("disabled_by_showdialog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        If Dialog.Visible OrElse Not Dialog.Modal OrElse Gesperrt Is Nothing Then Return
+        If Gesperrt Is Nothing Then Return
         For Each f As Form In CType(Gesperrt.GetValue(Dialog), ArrayList)
             f.Enabled = True
         Next
