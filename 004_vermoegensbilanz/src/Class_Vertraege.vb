@@ -1,3 +1,4 @@
+Imports DevExpress.XtraReports.UI
 ''' <summary>
 ''' Loads contracts and insurance policies of one customer into a shared table or new report tables,
 ''' builds reports and the Excel list, and moves dates of auto-renewing contracts forward.
@@ -279,7 +280,7 @@ Public Class Class_Vertraege
                     dro("dbl_dynamik") = dro("dbl_dynamik") / 100
                 End If
 
-                dro("txt_Selbstbeteiligung") = IIf(String.IsNullOrEmpty(dro("txt_Selbstbeteiligung")), "", "SB: " + dro("txt_Selbstbeteiligung"))
+                dro("txt_Selbstbeteiligung") = IIf(dro("txt_Selbstbeteiligung").ToString = "", "", "SB: " & dro("txt_Selbstbeteiligung").ToString)
 
                 If IsNumeric(dro("byt_bBeguenstigter")) Then
                     ' 0 means the beneficiary is free text in txt_Beguenstigter. Any other number

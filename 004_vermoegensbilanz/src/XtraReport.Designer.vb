@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Public Class XtraReport
+Public Class XtraReport_VV1
     Inherits DevExpress.XtraReports.UI.XtraReport
 
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -26,7 +26,7 @@ Public Class XtraReport
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(XtraReport))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(XtraReport_VV1))
         Me.Detail = New DevExpress.XtraReports.UI.DetailBand
         Me.PageHeader = New DevExpress.XtraReports.UI.PageHeaderBand
         Me.PageFooter = New DevExpress.XtraReports.UI.PageFooterBand
@@ -58,7 +58,7 @@ Public Class XtraReport
         Me.PageFooter.Padding = New DevExpress.XtraPrinting.PaddingInfo(0, 0, 0, 0, 254.0!)
         Me.PageFooter.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopLeft
         '
-        'XtraReport
+        'XtraReport_VV1
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.Detail, Me.PageHeader, Me.PageFooter})
         Me.Dpi = 254.0!

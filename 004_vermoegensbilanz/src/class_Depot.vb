@@ -1,4 +1,5 @@
 Option Explicit On
+Imports DevExpress.XtraReports.UI
 
 ''' <summary>
 ''' Depot contract handler for iVVDaten. It loads and saves the asset entry, the contract, the

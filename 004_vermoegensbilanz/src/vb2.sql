@@ -898,6 +898,11 @@ INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [Bemerkung]) VALUES (10, 'StopMKur
 INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [Bemerkung]) VALUES (11, 'StopMProzent', 'Stop-Grenze');
 INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [Bemerkung]) VALUES (12, 'StopMGewinn', 'Stop-Grenze');
 INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (19, '', 14, 'Termine');
+-- Daten: the report header (Class_Chartlaufzeiten.ReportHeader_EinLesen), as the database update writes it
+INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (20, 'ELRADOR-Vermögensbilanz  www.elrador.de', 0, 'Rep Fa');
+INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (21, 'Vermögensbilanz', 0, 'Rep Text1');
+INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (22, '', 0, 'Rep Text2');
+INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (23, '', 0, 'Rep Text3');
 INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (27, '', 0, 'Testversion Benutzer');
 INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (28, '', 0, 'Startassistent');
 INSERT INTO [Daten] ([int_lfdNr], [txt_Text], [lon_Zahl], [Bemerkung]) VALUES (30, '', 0, 'Internetprüfung ausschalten');

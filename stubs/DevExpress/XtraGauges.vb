@@ -150,6 +150,7 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Circular
     End Class
 
     Public Class ArcScaleComponent
+        Implements ISupportInitialize
         Public Property Name As String
         Public ReadOnly Property AppearanceTickmarkText As New TickmarkTextAppearance
         Public Property Center As PointF2D
@@ -164,12 +165,25 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Circular
         Public Property RadiusX As Single = 100
         Public Property RadiusY As Single = 100
         Public Property Value As Single
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
     Public Class ArcScaleLayer
+        Implements ISupportInitialize
         Public Property Name As String
         Public Property ArcScale As ArcScaleComponent
         Public Property ZOrder As Integer
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
     Public Class ArcScaleBackgroundLayerComponent

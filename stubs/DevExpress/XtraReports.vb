@@ -133,7 +133,9 @@ Namespace DevExpress.XtraReports.UI
             Get
                 Dim b As Band = Me.FirstOrDefault(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase))
                 If b Is Nothing Then
-                    b = New Band With {.Name = name}
+                    Dim n As String = name.ToLowerInvariant()
+                    b = If(n.StartsWith("detail"), New DetailBand, If(n.StartsWith("pageheader"), New PageHeaderBand, If(n.StartsWith("pagefooter"), CType(New PageFooterBand, Band), New Band)))
+                    b.Name = name
                     Add(b)
                 End If
                 Return b
@@ -179,6 +181,10 @@ Namespace DevExpress.XtraReports.UI
         Public Property Text As String = ""
     End Class
 
+    ' A report: the layout file (.repx, read by LoadLayout) gives its title, the parameters shown under the title,
+    ' the fields of the data source shown as a table and optionally a parameter that names an image file:
+    '   <XtraReport Title="..." Parameters="firma,text1" Fields="txt_Name,wae_Wert" Image="bildparameter" />
+    ' The document is drawn onto A4 page images; each page keeps its text lines (Tag) for the PDF export.
     Public Class XtraReport
         Inherits Component
         Implements ISupportInitialize
@@ -188,10 +194,14 @@ Namespace DevExpress.XtraReports.UI
         Public ReadOnly Property ExportOptions As New ExportOptions
         Public ReadOnly Property Watermark As New Watermark
         Public ReadOnly Property PrintingSystem As New PrintingSystem
-        Private ReadOnly _lines As New List(Of String)
         Public Property DataSource As Object
+        Public Property DataMember As String = ""
         Public Property FilterString As String = ""
         Public Property LayoutFile As String
+        Public Property Title As String = ""
+        Public Property Fields As String() = {}
+        Public Property ShownParameters As String() = {}
+        Public Property ImageParameter As String = ""
         Public Property Dpi As Single = 100
         Public Property Margins As New Margins
         Public Property PageHeight As Integer
@@ -209,8 +219,15 @@ Namespace DevExpress.XtraReports.UI
             Return r
         End Function
 
+        ' Reads the layout; a missing or unreadable file throws, as the real report does.
         Public Sub LoadLayout(path As String)
+            Dim x As XElement = XElement.Load(path)
+            Dim list As Func(Of String, String()) = Function(a) If(CStr(x.Attribute(a)), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(t) t.Trim()).ToArray()
             LayoutFile = path
+            Title = If(CStr(x.@Title), "")
+            ShownParameters = list("Parameters")
+            Fields = list("Fields")
+            ImageParameter = If(CStr(x.@Image), "")
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -225,35 +242,85 @@ Namespace DevExpress.XtraReports.UI
             End Get
         End Property
 
-        ' The document as text lines: the parameters, the labels' texts, then one line per data row (filtered by
-        ' FilterString); drawn onto A4 page images with the watermark.
-        Public Sub CreateDocument()
-            _lines.Clear()
-            For Each p As Parameter In Parameters
-                _lines.Add(p.Name & ": " & Convert.ToString(p.Value))
-            Next
-            For Each b As Band In Bands
-                For Each c As XRControl In b.Controls
-                    If c.Visible AndAlso c.Text <> "" Then _lines.Add(c.Text)
+        ' The rows of the data source (a DataView, DataTable, DataSet or a list of objects), filtered by FilterString.
+        Private Function Rows() As List(Of Func(Of String, Object))
+            Dim result As New List(Of Func(Of String, Object))
+            Dim source As Object = DataSource
+            If TypeOf source Is DataSet Then
+                Dim ds As DataSet = DirectCast(source, DataSet)
+                source = If(DataMember <> "" AndAlso ds.Tables.Contains(DataMember), ds.Tables(DataMember), If(ds.Tables.Count > 0, ds.Tables(0), Nothing))
+            End If
+            If TypeOf source Is DataTable Then source = DirectCast(source, DataTable).DefaultView
+            If TypeOf source Is DataView Then
+                Dim dv As DataView = DirectCast(source, DataView)
+                If FilterString <> "" Then dv = New DataView(dv.ToTable(), FilterString, "", DataViewRowState.CurrentRows)
+                For Each r As DataRowView In dv
+                    Dim row As DataRowView = r
+                    result.Add(Function(f) If(row.Row.Table.Columns.Contains(f), row(f), Nothing))
                 Next
-            Next
-            Dim dv As DataView = TryCast(DataSource, DataView)
-            If dv Is Nothing AndAlso TypeOf DataSource Is DataTable Then dv = New DataView(DirectCast(DataSource, DataTable))
-            If dv IsNot Nothing Then
-                Dim rows As IEnumerable(Of DataRowView) = dv.Cast(Of DataRowView)()
-                If FilterString <> "" Then rows = New DataView(dv.ToTable(), FilterString, "", DataViewRowState.CurrentRows).Cast(Of DataRowView)()
-                For Each r As DataRowView In rows
-                    _lines.Add(String.Join(vbTab, r.Row.ItemArray.Select(Function(v) Convert.ToString(v))))
+            ElseIf TypeOf source Is IEnumerable Then
+                For Each o As Object In DirectCast(source, IEnumerable)
+                    Dim item As Object = o
+                    result.Add(Function(f)
+                                   Dim p As Reflection.PropertyInfo = item.GetType().GetProperty(f)
+                                   Return If(p Is Nothing, Nothing, p.GetValue(item, Nothing))
+                               End Function)
                 Next
             End If
+            Return result
+        End Function
+
+        ' The document: title, the layout's parameters, the labels' texts, the image, then the fields of each row
+        ' under a header (the field names without their type prefix), drawn onto A4 pages with the watermark.
+        Public Sub CreateDocument()
+            Dim lines As New List(Of String())
+            If Title <> "" Then lines.Add({Title})
+            For Each n As String In ShownParameters
+                Dim v As String = Convert.ToString(Parameters(n).Value)
+                If v <> "" Then lines.Add({v})
+            Next
+            Dim images As New List(Of Image)
+            For Each b As Band In Bands
+                For Each c As XRControl In b.Controls
+                    If c.Visible AndAlso c.Text <> "" Then lines.Add({c.Text})
+                    If c.Visible AndAlso TypeOf c Is XRPictureBox AndAlso DirectCast(c, XRPictureBox).Image IsNot Nothing Then images.Add(DirectCast(c, XRPictureBox).Image)
+                Next
+            Next
+            If ImageParameter <> "" AndAlso IO.File.Exists(Convert.ToString(Parameters(ImageParameter).Value)) Then
+                images.Add(Image.FromFile(Convert.ToString(Parameters(ImageParameter).Value)))
+            End If
+            Dim head As Integer = lines.Count
+            If Fields.Length > 0 Then
+                lines.Add(Fields.Select(Function(f) If(f.Length > 4 AndAlso f(3) = "_"c, f.Substring(4), f)).ToArray())
+                For Each r As Func(Of String, Object) In Rows()
+                    lines.Add(Fields.Select(Function(f) CellText(r(f))).ToArray())
+                Next
+            End If
+
             Pages.Clear()
-            Const perPage As Integer = 70
-            For i As Integer = 0 To Math.Max(0, _lines.Count - 1) \ perPage
-                Dim page As New Bitmap(794, 1123)
-                Using g As Graphics = Graphics.FromImage(page), f As New Font("Arial", 9)
+            Const perPage As Integer = 60
+            Dim first As Integer = 0
+            Do
+                Dim pageLines As List(Of String()) = lines.Skip(first).Take(perPage).ToList()
+                Dim page As New Bitmap(794, 1123) With {.Tag = pageLines}
+                Using g As Graphics = Graphics.FromImage(page), f As New Font("Arial", 8), tf As New Font("Arial", 12, FontStyle.Bold)
                     g.Clear(Color.White)
-                    For k As Integer = 0 To Math.Min(perPage, _lines.Count - i * perPage) - 1
-                        g.DrawString(_lines(i * perPage + k), f, Brushes.Black, 40, 40 + k * 15)
+                    Dim y As Single = 40
+                    For k As Integer = 0 To pageLines.Count - 1
+                        Dim cells As String() = pageLines(k)
+                        Dim width As Single = 714 / cells.Length
+                        For c As Integer = 0 To cells.Length - 1
+                            Dim bold As Boolean = first + k = 0 AndAlso Title <> "" OrElse first + k = head AndAlso Fields.Length > 0
+                            g.DrawString(cells(c), If(bold, tf, f), Brushes.Black, New RectangleF(40 + c * width, y, width - 4, 16))
+                        Next
+                        y += If(first + k = 0, 22, 15)
+                        If first + k = head - 1 OrElse head = 0 AndAlso k = 0 AndAlso first = 0 Then
+                            For Each im As Image In images
+                                Dim h As Single = Math.Min(1083 - y, im.Height * 714.0F / Math.Max(im.Width, 714))
+                                g.DrawImage(im, 40, y, h * im.Width / im.Height, h)
+                                y += h + 8
+                            Next
+                        End If
                     Next
                     If Watermark.Text <> "" Then
                         Using wf As New Font("Arial", 60)
@@ -264,31 +331,45 @@ Namespace DevExpress.XtraReports.UI
                     End If
                 End Using
                 Pages.Add(page)
-            Next
+                first += perPage
+            Loop While first < lines.Count
         End Sub
+
+        Private Shared Function CellText(v As Object) As String
+            If TypeOf v Is Date Then Return DirectCast(v, Date).ToShortDateString()
+            If TypeOf v Is Double OrElse TypeOf v Is Decimal OrElse TypeOf v Is Single Then Return CDec(v).ToString("#,##0.00")
+            Return Convert.ToString(v)
+        End Function
 
         Public Sub ShowDesignerDialog()
             CreateDocument()
             Using f As New Form With {.Text = If(LayoutFile, "Report"), .Size = New Size(700, 600), .StartPosition = FormStartPosition.CenterScreen}
-                f.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill, .Text = String.Join(vbCrLf, _lines)})
+                f.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill,
+                               .Text = String.Join(vbCrLf, Pages.SelectMany(Function(p) DirectCast(p.Tag, List(Of String()))).Select(Function(l) String.Join(vbTab, l)))})
                 f.ShowDialog()
             End Using
         End Sub
 
-        ' A one-page PDF holding the document's lines.
+        ' A PDF of the document's pages (made now if there are none yet), one PDF page per page, with their text.
         Public Sub ExportToPdf(path As String)
-            CreateDocument()
-            Dim content As New Text.StringBuilder("BT /F1 10 Tf 40 800 Td 12 TL" & vbLf)
-            For Each l As String In _lines.Take(60)
-                content.Append("(" & l.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") '" & vbLf)
+            If Pages.Count = 0 Then CreateDocument()
+            Dim objs As New List(Of String) From {"<< /Type /Catalog /Pages 2 0 R >>", "", "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica /Encoding /WinAnsiEncoding >>"}
+            Dim kids As New List(Of String)
+            For Each p As Image In Pages
+                Dim content As New Text.StringBuilder("BT /F1 8 Tf" & vbLf)
+                Dim y As Integer = 800
+                For Each cells As String() In If(TryCast(p.Tag, List(Of String())), New List(Of String()))
+                    For c As Integer = 0 To cells.Length - 1
+                        content.Append("1 0 0 1 " & (40 + c * 515 \ cells.Length) & " " & y & " Tm (" & cells(c).Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") Tj" & vbLf)
+                    Next
+                    y -= 12
+                Next
+                content.Append("ET")
+                objs.Add("<< /Length " & content.Length & " >>" & vbLf & "stream" & vbLf & content.ToString() & vbLf & "endstream")
+                objs.Add("<< /Type /Page /Parent 2 0 R /MediaBox [0 0 595 842] /Contents " & (objs.Count) & " 0 R /Resources << /Font << /F1 3 0 R >> >> >>")
+                kids.Add(objs.Count & " 0 R")
             Next
-            content.Append("ET")
-            Dim objs As New List(Of String) From {
-                "<< /Type /Catalog /Pages 2 0 R >>",
-                "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
-                "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 595 842] /Contents 4 0 R /Resources << /Font << /F1 5 0 R >> >> >>",
-                "<< /Length " & content.Length & " >>" & vbLf & "stream" & vbLf & content.ToString() & vbLf & "endstream",
-                "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica /Encoding /WinAnsiEncoding >>"}
+            objs(1) = "<< /Type /Pages /Kids [" & String.Join(" ", kids) & "] /Count " & kids.Count & " >>"
             Dim enc As Text.Encoding = Text.Encoding.GetEncoding(1252)
             Using s As New IO.FileStream(path, IO.FileMode.Create)
                 Dim offsets As New List(Of Long)

@@ -1,0 +1,206 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+Imports vermoegensbilanz
+Imports Xunit
+
+''' <summary>
+''' 004's reports and Excel exports behind the licence check, through the buttons of the main window's
+''' views: each report opens its print preview (the layout from the program folder), which is saved as
+''' PDF through its own button; the Excel exports write their sheet through the Excel stand-in. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Reports
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>Answers the next file dialog with Datei, as a user types the name and presses Save.</summary>
+    Private Shared Sub SpeichernAls(ByVal Datei As String)
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.FullName = "System.Windows.Forms.CommonDialog+DialogForm")
+                                 If d Is Nothing Then Return
+                                 Uhr.Dispose()
+                                 Dim Alle As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+                                 Dim Dialog As Object = d.GetType.GetField("owner", Alle).GetValue(d)
+                                 CType(GetType(FileDialog).GetField("fileNameComboBox", Alle).GetValue(Dialog), ComboBox).Text = Datei
+                                 CType(GetType(FileDialog).GetField("openSaveButton", Alle).GetValue(Dialog), Button).PerformClick()
+                             End Sub
+        Uhr.Start()
+    End Sub
+
+    ''' <summary>The texts of a PDF's pages, one line per text piece.</summary>
+    Friend Shared Function PdfText(ByVal Datei As String) As String
+        Dim Inhalt As String = File.ReadAllText(Datei, System.Text.Encoding.GetEncoding(1252))
+        Assert.StartsWith("%PDF", Inhalt)
+        Return String.Join(vbLf, Regex.Matches(Inhalt, "\(((?:\\.|[^\\)])*)\) Tj").Cast(Of Match).Select(Function(m) Regex.Unescape(m.Groups(1).Value)))
+    End Function
+
+    ''' <summary>
+    ''' Works the print preview that Aufruf opens: saves it as PDF through its button and closes it. Returns the
+    ''' PDF's text.
+    ''' </summary>
+    Friend Shared Function Vorschau(ByVal Aufruf As Action) As String
+        Dim Datei As String = Path.Combine(Path.GetTempPath, "Test_004_Reports_" & Guid.NewGuid.ToString("N") & ".pdf")
+        Dim Seiten As Integer = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Druckvorschau)(Aufruf,
+                                                                         Sub(d)
+                                                                             Seiten = d.PrintControl1.Controls.Count
+                                                                             SpeichernAls(Datei)
+                                                                             d.PrintPreviewBarItemPDF.PerformClick()
+                                                                             d.Close()
+                                                                         End Sub))
+        Assert.True(Seiten > 0)
+        Return PdfText(Datei)
+    End Function
+
+    ''' <summary>The main window with one cash asset ("Tresor", 500,00) of customer 1.</summary>
+    Private Shared Function MitBargeld() As Form_Main
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
+                                                    Sub(d)
+                                                        d.txt_Art1.Text = "Tresor"
+                                                        d.txtwWertAktuell.Text = "500,00"
+                                                        d.but_ok.PerformClick()
+                                                    End Sub))
+        Meldungen.Abholen()
+        Return f
+    End Function
+
+    ''' <summary>The newest workbook the Excel stand-in wrote since Beginn, as lines.</summary>
+    Private Shared Function Excelmappe(ByVal Beginn As Date) As String()
+        Dim Bis As Date = Now.AddSeconds(10)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(300)
+            Dim Datei As FileInfo = New DirectoryInfo(Path.Combine(Path.GetTempPath, "Excel")).GetFiles("Mappe*.csv") _
+                .Where(Function(x) x.LastWriteTime >= Beginn AndAlso x.Length > 0).OrderBy(Function(x) x.LastWriteTime).LastOrDefault
+            If Datei IsNot Nothing Then Return File.ReadAllLines(Datei.FullName)
+        Loop Until Now > Bis
+        Return {}
+    End Function
+
+    ''' <summary>A current account "GK 4711" at "Testbank" of customer 1 (a contract with its partner).</summary>
+    Private Shared Sub MitGirokonto()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Girokonto)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Girokonto",
+                                                      Sub(d)
+                                                          d.txt_Vertragsnummer.Text = "GK 4711"
+                                                          d.lbl_Vertragspartner.Text = "Testbank"
+                                                          d.txtwWertAktuell.Text = "1.234,56"
+                                                          d.but_ok.PerformClick()
+                                                      End Sub))
+        Meldungen.Abholen()
+    End Sub
+
+    <Fact>
+    Public Sub Vermoegensbilanz_Standard_und_Details_als_PDF()
+        Dim f As Form_Main = MitBargeld()
+        Dim Standard As String = Vorschau(Sub() Call New Class_VermVerb().Report_VermVerb(2, 3, False, 0, False, 1))
+        Assert.Contains("Vermögensbilanz", Standard)
+        Assert.Contains("ELRADOR-Vermögensbilanz  www.elrador.de", Standard)
+        Assert.Contains("Tresor", Standard)
+        Assert.Contains("500,00", Standard)
+        Dim Details As String = Vorschau(Sub() Call New Class_VVProdukte().Report_VermVerb(2, 3, False, 0, False))
+        Assert.Contains("Tresor", Details)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Vermoegensbilanz_nach_Excel()
+        Dim f As Form_Main = MitBargeld()
+        Dim Beginn As Date = Now.AddSeconds(-1)
+        Call New Class_VermVerb().Report_VermVerb_EXCEL(2, 3, False, 0, False)
+        Dim Zeilen As String() = Excelmappe(Beginn)
+        Assert.StartsWith("Kategorie;Bezeichnung;Vertragspartner", Zeilen(0))
+        Assert.Contains(Zeilen, Function(z) z.Contains("Tresor") AndAlso z.Contains("500"))
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Vertraege_Partner_und_Versicherungen_als_PDF()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        MitGirokonto()
+        Dim Vertraege As String = Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, 1))
+        Assert.Contains("Verträge nach Kategorie", Vertraege)
+        Assert.Contains("GK 4711", Vertraege)
+        Assert.Contains("GK 4711", Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, 2)))
+        Assert.Contains("Versicherungen", Vorschau(Sub() Call New Class_Vertraege().Report_Versicherungen(2, 0)))
+        Assert.Contains("Vertragspartner", Vorschau(Sub() Call New Class_Vertragspartner().Report_Vertragspartner(2)))
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Termine_mit_und_ohne_Details_als_PDF()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Using c = M_Prog.oDB.Conn.CreateCommand()
+            c.CommandText = "INSERT INTO Termine (ID, byt_PersNr, dat_Datum, ID__idKunde, ID__idVertrag, jn__erledigt, jn__intern, txt_Anlass, txt_Aktion, txt_sText) VALUES (?, 1, ?, ?, ?, False, False, 'Geburtstag', 'anrufen', 'Tante Erna')"
+            c.Parameters.AddWithValue("ID", Guid.NewGuid)
+            c.Parameters.AddWithValue("Datum", Today.AddDays(3))
+            c.Parameters.AddWithValue("Kunde", M_Prog.IDKunde)
+            c.Parameters.AddWithValue("Vertrag", Guid.Empty)
+            If M_Prog.oDB.Conn.State <> ConnectionState.Open Then M_Prog.oDB.Conn.Open()
+            c.ExecuteNonQuery()
+            M_Prog.oDB.Conn.Close()
+        End Using
+        ' the appointments as the view Form_Ereignisse loads and filters them (all persons, with done ones)
+        Dim oT As New Class_Termine(False)
+        oT.Termintabelle_Erstellen3(False)
+        oT.Termine_DataViewFilter(9999, 9999, 0, True, "", "", 0)
+        Dim Termine As String = Vorschau(Sub() oT.Report_Termine(2, 0, True, False))
+        Assert.Contains("Termine", Termine)
+        Assert.Contains("Tante Erna", Termine)
+        Assert.Contains("Tante Erna", Vorschau(Sub() oT.Report_Termine(2, 0, False, True)))
+        Meldungen.Abholen()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Kundenliste_aus_dem_Hauptfenster_als_PDF()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        ' an advisor with the rights of the chief sees every customer
+        M_Prog.ActiveBetreuer = True
+        M_Prog.ActiveChef = True
+        Dim Link As New DevExpress.XtraNavBar.NavBarItemLink(f.NavBarItem_Prof_Kunden)
+        Dim Liste As String = Vorschau(Sub() Hauptfenster.Aufrufen(f, "navBar_LinkClicked", f.NavBarControl1, New DevExpress.XtraNavBar.NavBarLinkEventArgs(Link)))
+        Assert.Contains("Kundenliste", Liste)
+        Assert.Contains("Eigene Daten", Liste)
+        M_Prog.ActiveBetreuer = False
+        M_Prog.ActiveChef = False
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Vermoegensentwicklung_Diagramm_Zahlen_Tabelle_als_PDF()
+        Dim f As Form_Main = MitBargeld()
+        Call New Class_Vermoegensentwicklung().Vermoegensentwicklung_Stand_speichern()
+        For Each Art As Byte In {2, 3, 4}
+            Dim Text As String = Vorschau(Sub() Call New Class_Vermoegensentwicklung().Report_VermEntwicklung(2, 3, 0, Art, Today.AddYears(-1), Today))
+            Assert.Contains("Vermögensentwicklung", Text)
+            Assert.Contains("500,00", Text)
+        Next
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Gesamtdokument_fuehrt_die_Reports_zusammen()
+        Dim f As Form_Main = MitBargeld()
+        MitGirokonto()
+        Dim Dokument As New Class_Report
+        Dokument.MyReports.Add(New Class_VermVerb().Report_VermVerb(3, 3, False, 0, False, 1))
+        Dokument.MyReports.Add(New Class_Vertraege().Report_Vertraege(3, 0, True, 1))
+        Dim Anzahl As Integer = 0
+        Dim Text As String = Vorschau(Sub() Anzahl = Dokument.ShowGesamtDokument(True, New ProgressBar, New Label))
+        Assert.Equal(2, Anzahl)
+        Assert.Contains("Tresor", Text)
+        Assert.Contains("GK 4711", Text)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+End Class
