@@ -66,4 +66,41 @@ Public Class Test_004_Festgeld
         Assert.False(CBool(Test_004_Formulare.Sql("SELECT jn__VermFord FROM VermVerb WHERE txt_Bezeichnung = 'Privatdarlehen Onkel' AND byt_Dialog = 10")))
     End Sub
 
+    <Fact>
+    Public Sub Festgeld_mit_ungueltigem_Startdatum_wird_abgewiesen()
+        Test_004_Formulare.Starten()
+        Dim Hinweise As Integer = 0, Stelle As String = ""
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each x As Form_Feldfehler In Application.OpenForms.OfType(Of Form_Feldfehler).Where(Function(y) y.Visible).ToArray
+                                     Hinweise += 1
+                                     x.but_OK.PerformClick()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Dim f As New Form_Festgeld
+        Dim Offen As String = Test_004_Formulare.Bedienen(Of Form_Festgeld)(Sub() f.AufrufNeu(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Festgeld"),
+                                                                       Sub(d)
+                                                                           d.txt_Vertragsnummer.Text = "FG 4712"
+                                                                           d.lbl_Vertragspartner.Text = "Testbank"
+                                                                           d.comiSicherheit.SelectedIndex = 1
+                                                                           d.txtwWertAktuell.Text = "10.000,00"
+                                                                           d.num_Monate.Value = 12
+                                                                           d.txtpHabenzinssatz.Text = "3,000"
+                                                                           d.TxtdStartdatum.Focus()
+                                                                           d.TxtdStartdatum.Text = "31.02.2026"
+                                                                           d.but_ok.Focus()
+                                                                           d.but_ok.PerformClick()
+                                                                           Stelle = d.ActiveControl.Name
+                                                                           d.but_abbrechen.PerformClick()
+                                                                       End Sub)
+        Uhr.Dispose()
+        f.Dispose()
+        Assert.Equal("", Offen)
+        ' the field's hint on leaving the field and again on OK, then the dialog's own check
+        Assert.Equal(2, Hinweise)
+        Assert.Equal("TxtdStartdatum", Stelle)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertrag WHERE byt_Dialog = 7")))
+    End Sub
+
 End Class

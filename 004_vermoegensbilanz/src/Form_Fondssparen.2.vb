@@ -21,8 +21,9 @@ Partial Public Class Form_Fondssparen
         oForm.ForSmallScreens(True)
     End Sub
 
-    Friend Sub Aufruf(ByVal ID_ As Guid, ByVal ID_Vertrag_ As Guid, ByVal AenderArt_ As eAenderArt, ByVal DialogSeite As Byte, ByVal Absender_ As eAbsender)
+    Friend Sub Aufruf(ByVal ID_ As Guid, ByVal ID_Vertrag_ As Guid, ByVal AenderArt_ As eAenderArt, ByVal DialogSeite As Byte, ByVal Absender_ As eAbsender, Optional ByVal sDepotID As String = "")
         ID_Vertrag = ID_Vertrag_
+        If sDepotID <> "" Then IDDepot = New Guid(sDepotID)
         AenderArt = AenderArt_
         Absender = Absender_
 

@@ -92,7 +92,7 @@ Partial Public Class Form_Sparbrief
             oSpBr.ZINS_Ertrag_Ermitteln(txtdStartdatum.Tag, txtdEnddatum.Tag, txtwNominalbetrag.Tag, txtpZinssatz1.Tag, CInt(comiIntervallAllMon.Tag), chk_verlZiSchein.Checked, txtdZinslaufAb.Tag, txtdAb.Tag, Gesamtzins, ZinsBisHeute)
             lblwGesamtZins.Tag = Gesamtzins : lblwGesamtZins.Text = FormatNumber(Gesamtzins)
             ' ohne Stückzins: der bezahlte Stückzins kommt mit dem ersten Zins zurück
-            lblwZinsGesamtoStZi.Tag = Gesamtzins - txtwStueckzins.Tag : lblwZinsGesamtoStZi.Text = FormatNumber(lblwZinsGesamtoStZi.Tag)
+            lblwZinsGesamtoStZi.Tag = Gesamtzins - IIf(txtwStueckzins.Tag = Double.MinValue, 0, txtwStueckzins.Tag) : lblwZinsGesamtoStZi.Text = FormatNumber(lblwZinsGesamtoStZi.Tag)
             lblwZinsBisHeute.Tag = ZinsBisHeute : lblwZinsBisHeute.Text = FormatNumber(ZinsBisHeute)
 
             ' Kursgewinn = Nominal - Kurswert beim Kauf

@@ -50,6 +50,8 @@ Partial Public Class Form_Vermoegenswerte
         Me.Absender = Absender_
         Me.StartValidierung()
         Me.ListenLaden()
+        ' the kind chosen in Form_Wahl
+        Me.comiArt1.Text = Art
 
         Dim tabseite As Byte ' Diese Seite wird angezeigt, wenn das Formular geöffnet wird.
         Vertragseigner_Voreinstellung(Me.comiEigentuemer)

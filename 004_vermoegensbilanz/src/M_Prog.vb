@@ -349,7 +349,9 @@ Partial Public Module M_Prog
                 If bErg = 0 Then Return eAenderArt.Abbruch
                 If ID_Vertrag <> Guid.Empty Then Dialogaufruf(eAbsender.Vertrag, 1, ID_Vertrag, eAenderArt.Aendern)
             Case 15
-                Dim f As New Form_Fondssparen : f.Aufruf(Guid.Empty, Guid.Empty, eAenderArt.Neu, 1, Absender) : f.Dispose()
+                ' from a list the customer's depot, from a depot that one
+                If sDepotID = "" Then sDepotID = AusDB(WertAusDB("SELECT ID FROM Vertrag WHERE lon_VArt = 702010001 AND jn__geloescht = False AND ID__idKunde = ?", IDKunde), 5).ToString
+                Dim f As New Form_Fondssparen : f.Aufruf(Guid.Empty, Guid.Empty, eAenderArt.Neu, 1, Absender, sDepotID) : f.Dispose()
             Case 16
                 Dim f As New Form_Sparkonto : f.AufrufNeu(Absender, Kat, Art) : f.Dispose()
             Case 19

@@ -1,0 +1,73 @@
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' 004's product dialogs (jobs C9–C14) created through the choice dialog as the lists' "neu" does it
+''' (M_Prog.Dialogaufruf_NEUANLAGE) and opened again through M_Prog.Dialogaufruf, behind the licence
+''' check. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Produkte
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    <Fact>
+    Public Sub Vermoegenswert_uebernimmt_die_gewaehlte_Art()
+        Test_004_Formulare.Starten()
+        Dim Art As String = ""
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Vermoegenswerte)(M_Prog.eAbsender.Vermoegen, "Vermögensgegenstände", "KFZ",
+                                                            Sub(d)
+                                                                Art = d.comiArt1.Text
+                                                                d.txt_Bezeichnung.Text = "Oldtimer"
+                                                                d.txtwStartwert.Text = "12.000,00"
+                                                                d.txtwWertaktuell.Text = "15.000,00"
+                                                                d.but_ok.PerformClick()
+                                                            End Sub))
+        Assert.Equal("KFZ", Art)
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(203030000L, CLng(Test_004_Formulare.Sql("SELECT lon_Art FROM VermVerb WHERE txt_Bezeichnung = 'Oldtimer' AND byt_Dialog = 5")))
+    End Sub
+
+    <Fact>
+    Public Sub Fondssparen_aus_der_Liste_findet_das_Depot()
+        Test_004_Formulare.Starten()
+        Test_004_Formulare.Depot_anlegen()
+        Dim Depot As String = ""
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Fondssparen)(M_Prog.eAbsender.Vermoegen, "Wertpapiere", "Fonds-Ansparen",
+                                                        Sub(d)
+                                                            Depot = d.LabelDepotNr.Text
+                                                            d.but_abbrechen.PerformClick()
+                                                        End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("4711 Testbank", Depot)
+    End Sub
+
+    <Fact>
+    Public Sub Sparbrief_rechnet_ohne_Stueckzins()
+        Test_004_Formulare.Starten()
+        Dim Zins As String = ""
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Sparbrief)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Sparbrief",
+                                                      Sub(d)
+                                                          d.txt_Bezeichnung.Text = "Sparbrief Test"
+                                                          d.chk_effStuecke.Checked = True
+                                                          d.txtpZinssatz1.Text = "3,00"
+                                                          d.txtdZinslaufAb.Text = "01.02.2024"
+                                                          d.txtdEnddatum.Text = "01.02.2029"
+                                                          d.txtdStartdatum.Text = "01.02.2024"
+                                                          d.txtwNominalbetrag.Text = "10.000,00"
+                                                          d.txtpZinssatz2.Text = "100,00"
+                                                          d.but_berechnen.PerformClick()
+                                                          Zins = d.lblwZinsGesamtoStZi.Text
+                                                          d.but_ok.PerformClick()
+                                                      End Sub))
+        ' five years of 3 % on 10.000, no accrued interest paid
+        Assert.Equal("1.500,00", Zins)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsbezeichnung = 'Sparbrief Test' AND byt_Dialog = 19")
+        Assert.IsType(Of Guid)(ID)
+
+    End Sub
+
+End Class
