@@ -70,4 +70,37 @@ Public Class Test_004_Produkte
 
     End Sub
 
+    ''' <summary>A Typ A bought in the depot: the values shown after "berechnen", the stored interest row and current value.</summary>
+    Private Function Bundesschatzbrief_Typ_A(ByVal Zinslauf As String) As String
+        Test_004_Formulare.Starten()
+        Dim IDDepot As Guid = Test_004_Formulare.Depot_anlegen()
+        Dim Werte As String = ""
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bundesschatzbrief)(M_Prog.eAbsender.Vermoegen, "Wertpapiere", "Bundesschatzbrief",
+                                                             Sub(d)
+                                                                 d.comiArt1.SelectedIndex = 0
+                                                                 d.comiDepot.SelectedValue = IDDepot.ToString
+                                                                 d.txtdZinslaufAb.Text = Zinslauf
+                                                                 d.txtdStartdatum.Text = Zinslauf
+                                                                 d.txtwNominalbetrag.Text = "5.000,00"
+                                                                 For Each t As TextBox In {d.TxtpZinssatz1, d.TxtpZinssatz2, d.TxtpZinssatz3, d.TxtpZinssatz4, d.TxtpZinssatz5, d.TxtpZinssatz6}
+                                                                     t.Text = "6,00"
+                                                                 Next
+                                                                 d.but_Berechnen.PerformClick()
+                                                                 Werte = d.txtwRueckkaufswert.Text & "|" & d.txtwBetrag.Text & "|" & d.txtwEndwert.Text
+                                                                 d.but_ok.PerformClick()
+                                                             End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Return Werte & "|" & Test_004_Formulare.Sql("SELECT wae_Betrag FROM EinAus WHERE byt_lfdNr = 1").ToString & "|" & Test_004_Formulare.Sql("SELECT wae_WertAktuell FROM VermVerb WHERE byt_Dialog = 11").ToString
+    End Function
+
+    <Fact>
+    Public Sub Bundesschatzbrief_Typ_A_zahlt_die_Zinsen_aus()
+        ' running: 6 % of 5.000 paid yearly, the value is nominal plus the interest accrued since the last payment
+        Dim Werte As String() = Bundesschatzbrief_Typ_A("01.03.2023").Split("|"c)
+        Assert.Equal("300,00|5.000,00|300", String.Join("|", Werte, 1, 3))
+        Assert.InRange(CDbl(Werte(0)), 5000, 5300)
+        ' matured in 2016: the value of the maturity date (nominal and the last year's interest), the yearly interest stored
+        Assert.Equal("5.300,00|300,00|5.000,00|300|5300", Bundesschatzbrief_Typ_A("01.03.2010"))
+    End Sub
+
 End Class

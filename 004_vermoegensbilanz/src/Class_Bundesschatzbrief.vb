@@ -610,7 +610,8 @@ Public Class class_Bundesschatzbrief
 
 
             ' Zahlungsplan berechnen ...
-            oZP.Do_Rueckkaufswert(Date.Today.Date)
+            ' after maturity the value stays at that of the maturity date
+            oZP.Do_Rueckkaufswert(IIf(Date.Today < Faelligkeit, Date.Today.Date, Faelligkeit))
             oZP.Zahlungsplan_berechnen()
 
         Catch ex As Exception

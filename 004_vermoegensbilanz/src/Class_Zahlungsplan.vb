@@ -1065,12 +1065,11 @@ Public Class Class_Zahlungsplan
             Next
 
             For i = 0 To dv.Count - 1
-                ' The first row after today with Art 23 or 10 in date order supplies the value.
-                ' The field is not reset here, so if no row qualifies it keeps the value from an
-                ' earlier calculation.
-                If dv(i)("Datum") > Today.Date And (dv(i)("Art") = 23 Or dv(i)("Art") = 10) Then 'Art muss erst bei Auszahlung festgelegt worden sein
+                ' The first row after today with Art 23 or 10 in date order supplies the value;
+                ' after maturity the last one does.
+                If dv(i)("Art") = 23 Or dv(i)("Art") = 10 Then 'Art muss erst bei Auszahlung festgelegt worden sein
                     naechsteZinszahlung = dv(i)("ZinszahlungBrutto")
-                    Exit For
+                    If dv(i)("Datum") > Today.Date Then Exit For
                 End If
             Next i
 
