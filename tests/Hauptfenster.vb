@@ -40,6 +40,7 @@ Public Module Hauptfenster
         Aufrufen(f, "InitializeComponent")
         M_Prog.Funktion = M_Prog.PrFunc.std
         M_Prog.MainForm = f
+        GetType(Form_Main).GetField("oForm", Alle).SetValue(f, New Class_Fenster(f))
         M_Prog.SetGradientToPanel(f.Panel6, Color.FromArgb(223, 236, 254), Color.FromArgb(147, 188, 230), 90)
         AddHandler f.NavBarControl1.LinkClicked, Sub(s, e) Aufrufen(f, "navBar_LinkClicked", s, e)
 

@@ -85,12 +85,30 @@ Public Class Class_Fenster
     End Sub
 
     ' Under Mono, ShowDialog gives the windows it disabled back only when the dialog closes, not when
-    ' it ends with Me.Hide() as the program's dialogs do; give them back then, as on Windows.
+    ' it ends with Me.Hide() as the program's dialogs do; give them back when it is hidden, as on
+    ' Windows. A form with a Class_Fenster has Dialog_verborgen from the start; every other dialog
+    ' shown modally gets it once the program waits in it (Application.Idle).
+    Private Shared ReadOnly Dialoge As Reflection.FieldInfo = GetType(Form).GetField("modal_dialogs", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+    Private Shared ReadOnly Gesperrt As Reflection.FieldInfo = GetType(Form).GetField("disabled_by_showdialog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+    Shared Sub New()
+        If Dialoge IsNot Nothing AndAlso Gesperrt IsNot Nothing Then AddHandler Application.Idle, AddressOf Dialoge_pruefen
+    End Sub
+
+    Private Shared Sub Dialoge_pruefen(sender As Object, e As EventArgs)
+        For Each Dialog As Form In CType(Dialoge.GetValue(Nothing), ArrayList).ToArray
+            RemoveHandler Dialog.VisibleChanged, AddressOf Dialog_verborgen
+            If Dialog.Visible Then
+                AddHandler Dialog.VisibleChanged, AddressOf Dialog_verborgen
+            Else
+                Dialog_verborgen(Dialog, e)
+            End If
+        Next
+    End Sub
+
     Private Shared Sub Dialog_verborgen(sender As Object, e As EventArgs)
         Dim Dialog As Form = CType(sender, Form)
-        If Dialog.Visible OrElse Not Dialog.Modal Then Return
-        Dim Gesperrt = GetType(Form).GetField("disabled_by_showdialog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        If Gesperrt Is Nothing Then Return
+        If Dialog.Visible Then Return
         For Each f As Form In CType(Gesperrt.GetValue(Dialog), ArrayList)
             f.Enabled = True
         Next

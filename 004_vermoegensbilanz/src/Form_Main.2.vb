@@ -16,6 +16,7 @@ Partial Public Class Form_Main
     Private boEnde As Boolean = False
 
     Private Panel1offen As Boolean = True
+    Private oForm As Class_Fenster
 
     Public Sub New()
 
@@ -24,6 +25,7 @@ Partial Public Class Form_Main
 
         M_Prog.Funktion = M_Prog.PrFunc.std
         M_Prog.MainForm = Me
+        oForm = New Class_Fenster(Me)
 
         M_Prog.SetGradientToPanel(Panel6, Color.FromArgb(223, 236, 254), Color.FromArgb(147, 188, 230), 90)
         AddHandler NavBarControl1.LinkClicked, AddressOf navBar_LinkClicked

@@ -183,6 +183,9 @@ Partial Public Module M_Prog
         For Each s As String In lPers
             com.Items.Add(s)
         Next
+        ' the person shown last (AnzeigeFuerPerson), within the list
+        If AnzeigeFuerPerson < 0 OrElse AnzeigeFuerPerson >= com.Items.Count Then AnzeigeFuerPerson = 0
+        com.SelectedIndex = AnzeigeFuerPerson
     End Sub
 
     ''' <summary>Name aller Personen des Kunden: das Paar, sonst Person 1.</summary>

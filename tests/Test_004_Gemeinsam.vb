@@ -1,0 +1,65 @@
+Imports DevExpress.XtraNavBar
+Imports vermoegensbilanz
+Imports Xunit
+
+''' <summary>
+''' Faults that lie under many jobs of 004 at once (person selector, dialogs that end with Hide, grid
+''' columns, the Jet stand-in), each tried from the main window behind the licence check. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Gemeinsam
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>Clicks the navigation bar's item of that name, as the user does.</summary>
+    Friend Shared Sub Klicken(ByVal f As Form_Main, ByVal Eintrag As String)
+        Dim Item As NavBarItem = f.NavBarControl1.Items.Cast(Of NavBarItem).Single(Function(i) i.Name = Eintrag)
+        Hauptfenster.Aufrufen(f, "navBar_LinkClicked", f.NavBarControl1, New NavBarLinkEventArgs(New NavBarItemLink(Item)))
+        Warten()
+    End Sub
+
+    ''' <summary>Lets the window work off what is queued, as the program does when it waits for the user.</summary>
+    Friend Shared Sub Warten()
+        For i As Integer = 1 To 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+    End Sub
+
+    ''' <summary>The view of type T that the main window shows in its panel.</summary>
+    Friend Shared Function Ansicht(Of T As Form)(ByVal f As Form_Main) As T
+        Return f.PanelF.Controls.OfType(Of T).Single
+    End Function
+
+    <Fact>
+    Public Sub Personenwahl_zeigt_die_zuletzt_gewaehlte_Person()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        M_Prog.AnzeigeFuerPerson = 1
+        Klicken(f, "NavBarItem_VV_VV")
+        Assert.Equal(1, Ansicht(Of Form_VVBilanz)(f).com_Pers.SelectedIndex)
+        ' a choice outside the list of persons falls back to "alle"
+        M_Prog.AnzeigeFuerPerson = 5
+        Klicken(f, "NavBarItem_EA_EinAus")
+        Assert.Equal(0, Ansicht(Of Form_EinnAusg)(f).com_Pers.SelectedIndex)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Dialog_der_mit_Hide_endet_gibt_das_Hauptfenster_frei()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        ' "Zugangspasswort setzen": OK ends the dialog with Hide and no DialogResult
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW2)(Sub() f.ZugangspasswortSetzenToolStripMenuItem.PerformClick(),
+                                                               Sub(d)
+                                                                   d.txt_PW1.Text = "geheim"
+                                                                   d.txt_PW2.Text = "geheim"
+                                                                   d.but_OK.PerformClick()
+                                                               End Sub))
+        Warten()
+        Assert.True(f.Enabled)
+        Assert.StartsWith("Sicherung gesetzt: Die Datenbank wurde pa", Meldungen.Abholen())
+        f.Dispose()
+    End Sub
+
+End Class
