@@ -62,4 +62,15 @@ Public Class Test_004_Gemeinsam
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Freistellungsauftraege_zeigen_ihre_Spalten()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Klicken(f, "NavBarItem_EA_Freistellungsauftraege")
+        Dim Liste As DataGridView = Ansicht(Of Form_Freistellungsauftraege)(f).DGV1
+        Assert.Equal("Betrag", Liste.Columns("wae_Freistellungsbetrag").HeaderText)
+        Assert.True(Liste.Columns("dat_gueltigBis").Visible)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Dispose()
+    End Sub
+
 End Class

@@ -116,9 +116,7 @@ Public Class Form_Devisenkurse_auto
                 Next
 
 
-                ' Grid column lookup by name ignores case, so "ISOnum" finds the "ISONum" column
-                ' from the query.
-                With .Columns("ISOnum")
+                With .Columns("ISONum")
                     .ReadOnly = True
                     .Visible = False
                 End With
@@ -173,7 +171,7 @@ Public Class Form_Devisenkurse_auto
                     column.Visible = False
                 Next
 
-                With .Columns("ISOnum")
+                With .Columns("ISONum")
                     .ReadOnly = True
                     .Visible = False
                 End With

@@ -38,7 +38,7 @@ Public Class Form_Devisenkurse_manuell
                 column.Visible = False
             Next
 
-            Dim dgridvcHerst As DataGridViewColumn = DataGridView1.Columns("ISOnum")
+            Dim dgridvcHerst As DataGridViewColumn = DataGridView1.Columns("ISONum")
             dgridvcHerst.ReadOnly = True
             dgridvcHerst.Visible = False
             dgridvcHerst = Nothing

@@ -120,7 +120,7 @@ Public Class Form_Freistellungsauftraege
                 .HeaderText = "Name"
             End With
 
-            With .Columns("wae_FreistellungsBetrag")
+            With .Columns("wae_Freistellungsbetrag")
                 .DisplayIndex = 2
                 .Visible = True
                 .Width = 100
@@ -139,7 +139,7 @@ Public Class Form_Freistellungsauftraege
                 .HeaderText = "an"
             End With
 
-            With .Columns("dat_GueltigAb")
+            With .Columns("dat_gueltigAb")
                 .DisplayIndex = 4
                 .Visible = True
                 .Width = 80
@@ -147,7 +147,7 @@ Public Class Form_Freistellungsauftraege
                 .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
                 .HeaderText = "gültig ab"
             End With
-            With .Columns("dat_GueltigBis")
+            With .Columns("dat_gueltigBis")
                 .DisplayIndex = 5
                 .Visible = True
                 .Width = 80

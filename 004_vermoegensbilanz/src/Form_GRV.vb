@@ -491,14 +491,12 @@ Public Class Form_GRV
             rowi = DGV_E.Rows.Add()    'Leere Zeile hinzugefügt
             Row = DGV_E.Rows.Item(rowi)
             Row.Cells("AB_E").Value = EA.Ab
-            ' DataGridView column lookup by name ignores case, so "Bis_E" finds the column named
-            ' BIS_E.
-            If EA.Bis = Nothing Then Row.Cells("Bis_E").Value = Nothing _
-            Else Row.Cells("Bis_E").Value = EA.Bis
-            Row.Cells("Betrag_E").Value = EA.Betrag
-            Row.Cells("Intervall_E").Value = EA.Get_IntervallAsString
-            Row.Cells("Bezeichnung_E").Value = EA.Bezeichnung
-            Row.Cells("Dyn_E").Value = EA.Get_DynProzAsString
+            If EA.Bis = Nothing Then Row.Cells("BIS_E").Value = Nothing _
+            Else Row.Cells("BIS_E").Value = EA.Bis
+            Row.Cells("BETRAG_E").Value = EA.Betrag
+            Row.Cells("INTERVALL_E").Value = EA.Get_IntervallAsString
+            Row.Cells("BEZEICHNUNG_E").Value = EA.Bezeichnung
+            Row.Cells("DYN_E").Value = EA.Get_DynProzAsString
             Row.Tag = EA
 
         Next

@@ -290,7 +290,7 @@ Partial Public Class Form_Girokonto
                 .Width = 0
             End With
 
-            With .Columns("dat_Datum")
+            With .Columns("Dat_Datum")
                 .DisplayIndex = 2
                 .Visible = True
                 .Width = 70
@@ -309,7 +309,7 @@ Partial Public Class Form_Girokonto
                 .DefaultCellStyle.Format = "dd.MM.yyyy"
             End With
 
-            With .Columns("dat_Valuta")
+            With .Columns("Dat_Valuta")
                 .DisplayIndex = 4
                 .Visible = True
                 .Width = 70
@@ -348,7 +348,7 @@ Partial Public Class Form_Girokonto
                 .HeaderText = "Betrag"
             End With
 
-            With .Columns("txt_Waehrung")
+            With .Columns("txt_waehrung")
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.NotSet
                 .DisplayIndex = 9
                 .Visible = True
@@ -377,7 +377,7 @@ Partial Public Class Form_Girokonto
 
             ' Column lookup by name ignores case, so txt_BLZ finds the txt_Blz selected in the
             ' query.
-            With .Columns("txt_BLZ")
+            With .Columns("txt_Blz")
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.NotSet
                 .DisplayIndex = 12
                 .Visible = False

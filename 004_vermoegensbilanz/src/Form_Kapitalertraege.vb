@@ -312,7 +312,7 @@ Public Class Form_Kapitalertraege
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             End With
 
-            With .Columns("dat_GueltigAb")
+            With .Columns("dat_gueltigAb")
                 .DisplayIndex = 2
                 .Visible = True
 
@@ -322,7 +322,7 @@ Public Class Form_Kapitalertraege
                 .HeaderText = "gültig ab"
 
             End With
-            With .Columns("dat_GueltigBis")
+            With .Columns("dat_gueltigBis")
                 .DisplayIndex = 3
                 .Visible = True
                 .Width = 80
@@ -330,7 +330,7 @@ Public Class Form_Kapitalertraege
                 .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .HeaderText = "gültig bis"
             End With
-            With .Columns("wae_FreistellungsBetrag")
+            With .Columns("wae_Freistellungsbetrag")
                 .DisplayIndex = 4
                 .Visible = True
 

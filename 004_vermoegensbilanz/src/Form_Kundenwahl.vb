@@ -231,7 +231,7 @@ Public Class Form_Kundenwahl
 
 
         If AenderArt = eAenderArt.Loeschen Then
-            Dim KundenNameVorname As String = DGV_KU.SelectedRows(0).Cells("txt_Name").Value.ToString
+            Dim KundenNameVorname As String = DGV_KU.SelectedRows(0).Cells("txt_name").Value.ToString
             ' Both confirmations default to No (Button2), so Enter alone never deletes.
             Dim antwortDialog As DialogResult = MessageBox.Show(KundenNameVorname & " komplett mit allen Daten, auch des Partners und aller Kinder löschen ?", "Kunde löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
             If antwortDialog = System.Windows.Forms.DialogResult.No Then Exit Sub
@@ -307,9 +307,7 @@ Public Class Form_Kundenwahl
 
             Dim C As DataGridViewColumn
             ' All columns are hidden first, and only those set below are shown. A name that the
-            ' query does not return yields Nothing here and fails on the next line. The lookups
-            ' rely on column names matching without regard to case, for example dat_lAenderung
-            ' against dat_LAenderung.
+            ' query does not return yields Nothing here and fails on the next line.
             For Each C In .Columns
                 C.Visible = False
             Next
@@ -319,7 +317,7 @@ Public Class Form_Kundenwahl
             c_ID.Width = 10
             c_ID = Nothing
 
-            Dim c_Name = .Columns("txt_Name")
+            Dim c_Name = .Columns("txt_name")
             c_Name.DisplayIndex = 1
             c_Name.Visible = True
             c_Name.Width = 150
@@ -354,7 +352,7 @@ Public Class Form_Kundenwahl
             c_betreuer = Nothing
 
 
-            Dim c_bKategorie = .Columns("byt_bKategorie")
+            Dim c_bKategorie = .Columns("byt_bkategorie")
             c_bKategorie.DisplayIndex = 5
             c_bKategorie.Visible = False
             c_bKategorie.Width = 10
@@ -362,7 +360,7 @@ Public Class Form_Kundenwahl
             c_bKategorie.HeaderText = ""
             c_bKategorie = Nothing
 
-            Dim c_lAenderung = .Columns("dat_lAenderung")
+            Dim c_lAenderung = .Columns("dat_LAenderung")
             c_lAenderung.DisplayIndex = 6
             c_lAenderung.Visible = True
             c_lAenderung.Width = 75
@@ -372,7 +370,7 @@ Public Class Form_Kundenwahl
             c_lAenderung = Nothing
 
 
-            Dim c_lUser = .Columns("txt_lUser")
+            Dim c_lUser = .Columns("txt_LUser")
             c_lUser.DisplayIndex = 7
             c_lUser.Visible = True
             c_lUser.Width = 90
@@ -399,7 +397,7 @@ Public Class Form_Kundenwahl
             c_lUserAnlage = Nothing
 
             ' Same order as DV.Sort, applied again after the column setup.
-            .Sort(.Columns("txt_Name"), System.ComponentModel.ListSortDirection.Ascending)
+            .Sort(.Columns("txt_name"), System.ComponentModel.ListSortDirection.Ascending)
         End With
     End Sub
 
@@ -523,7 +521,7 @@ Public Class Form_Kundenwahl
             c_Art.SortMode = DataGridViewColumnSortMode.NotSortable
             c_Art = Nothing
 
-            Dim c_name = .Columns("txt_name")
+            Dim c_name = .Columns("txt_Name")
             c_name.DisplayIndex = 3
             c_name.Visible = True
             c_name.Width = 125
@@ -532,7 +530,7 @@ Public Class Form_Kundenwahl
             c_name.SortMode = DataGridViewColumnSortMode.NotSortable
             c_name = Nothing
 
-            Dim c_vorname = .Columns("txt_vorname")
+            Dim c_vorname = .Columns("txt_Vorname")
             ' Fill lets the first-name column take the width left over by the fixed columns.
             c_vorname.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             c_vorname.DisplayIndex = 4
@@ -710,7 +708,7 @@ Public Class Form_Kundenwahl
         KundenID = oForm.DGV_GewaehlteZeile_ID(DGV_KU)
         If KundenID <> Guid.Empty Then
             ' The leading space is trimmed off again. CStr turns Nothing into an empty string.
-            ResultName = " " & CStr(DGV_KU.SelectedRows(0).Cells("txt_Name").Value)
+            ResultName = " " & CStr(DGV_KU.SelectedRows(0).Cells("txt_name").Value)
             ResultName = Trim(ResultName)
         Else : Exit Sub
         End If
@@ -743,7 +741,7 @@ Public Class Form_Kundenwahl
             For i = 0 To (DGV_KU.Rows.Count - 1)
                 ' The search only scrolls to the first name starting with the text, ignoring case.
                 ' It does not filter, and with no match the view stays put.
-                If (DGV_KU.Rows(i).Cells("txt_Name").Value.ToString.ToLower).StartsWith(Text_Suche.Text.ToLower) Then
+                If (DGV_KU.Rows(i).Cells("txt_name").Value.ToString.ToLower).StartsWith(Text_Suche.Text.ToLower) Then
                     DGV_KU.FirstDisplayedScrollingRowIndex = i
                     Exit For
                 End If

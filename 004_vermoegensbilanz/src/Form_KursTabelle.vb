@@ -291,7 +291,7 @@ Public Class Form_KursTabelle
             End With
 
             ' Endwert
-            With .Columns("wae_Wertaktuell")
+            With .Columns("wae_WertAktuell")
                 .DisplayIndex = 4
                 .Visible = True
                 .Width = 100
@@ -303,7 +303,7 @@ Public Class Form_KursTabelle
             End With
 
             ' Wertveränderung
-            With .Columns("wae_EndWert")
+            With .Columns("wae_Endwert")
                 .DisplayIndex = 5
                 .Visible = True
                 .Width = 100
@@ -333,8 +333,6 @@ Public Class Form_KursTabelle
     '''   Wenn Spalte wae_Endwert oder dbl_Rendite sind die negativen Zahlen rot, die positiven grün dargestellt.
     ''' </summary>
     Private Sub DGV_Depot_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGV_Depot.CellFormatting
-        ' Column names are matched without regard to case, so wae_Endwert finds the wae_EndWert
-        ' column set up in DGV_Depot_Einrichten.
         If e.ColumnIndex = DGV_Depot.Columns("wae_Endwert").Index OrElse e.ColumnIndex = DGV_Depot.Columns("dbl_Rendite").Index Then
             If Not e.Value Is DBNull.Value Then
                 ' negative Werte farblich hervorheben...

@@ -98,7 +98,7 @@ Public Class Form_Kurserfassung
                     .DisplayIndex = 3
                 End With
 
-                With .Columns("wae_Wertaktuell")
+                With .Columns("wae_WertAktuell")
                     .SortMode = DataGridViewColumnSortMode.NotSortable
                     .ReadOnly = True
                     .Width = 100

@@ -150,7 +150,7 @@ Public Class Form_TexteErfassen
 #End Region
 
 #Region "txt_User"
-            With .Columns("txt_User")
+            With .Columns("txt_user")
                 .DisplayIndex = 5
                 .Visible = True
                 .Width = 80
@@ -162,7 +162,7 @@ Public Class Form_TexteErfassen
 
             ' This sorts by number once at start. Every column is NotSortable, so users cannot
             ' change the order.
-            .Sort(.Columns("lon_LfdNr"), System.ComponentModel.ListSortDirection.Ascending)
+            .Sort(.Columns("lon_lfdNr"), System.ComponentModel.ListSortDirection.Ascending)
 
         End With
 
