@@ -102,4 +102,40 @@ Public Class Test_004_Konten
         Assert.Equal("Kindergeld", Bezeichnung)
     End Sub
 
+    <Fact>
+    Public Sub Tagesgeld_wird_angelegt()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Girokonto)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Tagesgeld",
+                                                      Sub(d)
+                                                          d.txt_Vertragsnummer.Text = "TG 4711"
+                                                          d.lbl_Vertragspartner.Text = "Testbank"
+                                                          d.comiSicherheit.SelectedIndex = 1
+                                                          d.txtwWertAktuell.Text = "5.000,00"
+                                                          d.txtpHabenzinssatz.Text = "2,000"
+                                                          d.but_ok.PerformClick()
+                                                      End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'TG 4711' AND lon_VArt = 102010200")
+        Assert.IsType(Of Guid)(ID)
+        Dim Typ As String = "", Bis As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                        Sub(d)
+                                                                            Typ = d.comiKontoTyp.Text
+                                                                            ' the call-money example: a duration of 12 months gives "Anlage bis"
+                                                                            Test_004_Formulare.Bedienen(Of Form_Tagesgeld_Berechnungsbeispiel)(Sub() d.but_Beispielberechnung.PerformClick(),
+                                                                                                                                              Sub(b)
+                                                                                                                                                  b.TxtiAnlagedauer.Focus()
+                                                                                                                                                  b.TxtiAnlagedauer.Text = "12"
+                                                                                                                                                  b.but_Berechnen.Focus()
+                                                                                                                                                  b.but_Berechnen.PerformClick()
+                                                                                                                                                  Bis = b.DTP_Anlagedatum.Value.ToShortDateString & "|" & b.txtdAnlageBis.Text
+                                                                                                                                                  b.but_schliessen.PerformClick()
+                                                                                                                                              End Sub)
+                                                                            d.but_abbrechen.PerformClick()
+                                                                        End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("Tagesgeld", Typ)
+        Assert.Equal(CDate(Bis.Split("|"c)(0)).AddMonths(12).ToShortDateString, Bis.Split("|"c)(1))
+    End Sub
+
 End Class

@@ -545,7 +545,7 @@ Partial Public Class Form_Girokonto
 
     Private Sub UeberschriftSetzen()
         ' The currency prefix, e.g. "USD-", appears only for a non-default currency.
-        Lbl_Uebs.Text = "  " + IIf(comzWaehrung.SelectedValue <> 0, Waehrung.ToString & "-", "") + comiKontoTyp.Text + "   " + txt_Vertragsnummer.Text + "   " + lbl_Vertragspartner.Text
+        Lbl_Uebs.Text = "  " + IIf(comzWaehrung.SelectedValue <> 0, Waehrung & "-", "") + comiKontoTyp.Text + "   " + txt_Vertragsnummer.Text + "   " + lbl_Vertragspartner.Text
         If chk_KontoAufgeloest.Checked = True Then
             Lbl_Uebs.Text &= "  | erloschen"
         End If
