@@ -138,4 +138,34 @@ Public Class Test_004_Konten
         Assert.Equal(CDate(Bis.Split("|"c)(0)).AddMonths(12).ToShortDateString, Bis.Split("|"c)(1))
     End Sub
 
+    <Fact>
+    Public Sub SparSoVerb_wird_angelegt_berechnet_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Dim Eingabe = Sub(d As Form_SparSoVerb, Stand As String)
+                          d.txt_Vertragsnummer.Text = "SV 4711"
+                          d.lbl_Vertragspartner.Text = "Testbank"
+                          d.comiSicherheit.SelectedIndex = 1
+                          d.txtpHabenzinssatz.Text = "2,00"
+                          d.txtwKontostand.Text = Stand
+                          d.but_ok.PerformClick()
+                      End Sub
+        ' without a balance the dialog's own check refuses
+        Assert.EndsWith("offen bei txtwKontostand", Test_004_Formulare.Neuanlage(Of Form_SparSoVerb)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Sparen mit Sonderverbindung", Sub(d) Eingabe(d, "")))
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_SparSoVerb)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Sparen mit Sonderverbindung", Sub(d) Eingabe(d, "10.000,00")))
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'SV 4711' AND lon_VArt = 102020402 AND byt_Dialog = 24")
+        Assert.IsType(Of Guid)(ID)
+        ' the balance of today, and 2 % of it as yearly interest
+        Assert.Equal(10000D, CDec(Test_004_Formulare.Sql("SELECT wae_WertAktuell FROM VermVerb WHERE byt_Dialog = 24")))
+        Assert.Equal(200D, CDec(Test_004_Formulare.Sql("SELECT wae_Betrag FROM EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+
+        Dim Gelesen As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_SparSoVerb)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                         Sub(d)
+                                                                             Gelesen = d.txt_Vertragsnummer.Text & "|" & d.txtwKontostand.Text & "|" & d.lblwWertaktuell.Text & "|" & d.txtpHabenzinssatz.Text
+                                                                             d.but_abbrechen.PerformClick()
+                                                                         End Sub))
+        Assert.Equal("SV 4711|10.000,00|10.000,00|2,000", Gelesen)
+    End Sub
+
 End Class

@@ -139,13 +139,49 @@ Partial Public Class Form_SparSoVerb
     End Sub
 
     Private Sub ListenLaden()
-
-
+        ' While this flag is set, comiVerwendung_SelectedIndexChanged returns at once.
+        bListenLaden = True
+        Dim oList As New cListen
+        oList.FuellenAusDB()
+        ComboFuellen_Personen(comiVertragseigner, False, False)
+        oList.ComboFuellen_Listen(comiVerwendung, "Anlagezweck", True)
+        oList.ComboFuellen_Listen(comiSicherheit, "Sicherheit", True)
+        bListenLaden = False
     End Sub
 
     Private Sub DatenLesen()
-
-
+        oSp.Projektdaten_Laden(AenderArt, ID_Vertrag, Guid.Empty)
+        If AenderArt = eAenderArt.Neu Then ID_Vertrag = oSp.ID_Vertrag : Exit Sub
+        Try
+            With oSp.oVertrag
+                comiVertragseigner.Tag = .Vertragseigner
+                txt_Vertragsnummer.Tag = .Vertragsnummer
+                NumlKuendfrist.Tag = .KuendigungsfristMon
+                txtdKuendAm.Tag = .gekuendigtAm
+                txtdKuendZum.Tag = .gekuendigtZum
+                txtsMemo.Tag = .Memo
+                chk_KontoAufgeloest.Tag = .geloescht
+                chk_KontoAufgeloest.Visible = .geloescht
+            End With
+            With oSp.oVermVerb
+                lblwWertaktuell.Tag = .WertAktuell
+                comiSicherheit.Tag = .Sicherheit
+                comiVerwendung.Tag = .Verwendung
+                Txt_VerwendungText.Tag = .VerwendungText
+            End With
+            lbl_Vertragspartner.Text = Strings.Left(oSp.oVP.Firma1, 30)
+            With oSp.oDetail
+                txtpHabenzinssatz.Tag = .Zinssatz
+                NumbKuendSperrfrist.Tag = .Kuendigungssperrfrist
+                chk_MonatFrei.Checked = .Monatfrei
+                txtwKuendBetrag.Tag = .gekuendigt
+                txtwKontostand.Tag = .Kontostand
+                dtp_DatumKtoStand.Tag = .DatumKontostand
+            End With
+            oForm.TagToSTE()
+        Catch ex As Exception
+            Class_Fehler.Fehler(ex, "Form SparSoVerb, DatenLesen")
+        End Try
     End Sub
 
     Private Sub UeberschriftSetzen()
@@ -271,9 +307,12 @@ Partial Public Class Form_SparSoVerb
 
     End Sub
 
+    ''' <summary>Yearly interest = current value × rate / 100, rounded to cents, as Class_Sparkonto reckons it.</summary>
     Private Sub HabenZinsRechnen()
-
-
+        Dim wKto As Double = 0, pRate As Double = 0
+        If IsNumeric(lblwWertaktuell.Text) Then wKto = CDbl(lblwWertaktuell.Text)
+        If IsNumeric(txtpHabenzinssatz.Text) Then pRate = CDbl(txtpHabenzinssatz.Text)
+        oSp.oEinAus.Betrag = IIf(wKto > 0 AndAlso pRate > 0, Class_KfmRechnen.KfmRunden(wKto * pRate / 100, 2), 0)
     End Sub
 
     Private Sub but_OK_Click(sender As Object, e As EventArgs) Handles but_ok.Click
@@ -282,11 +321,33 @@ Partial Public Class Form_SparSoVerb
     End Sub
 
     Private Sub but_KontoAufloesen_Click(sender As Object, e As EventArgs) Handles but_KontoAufloesen.Click
-
+        Dim dlgKa As New Form_Vertragsaufloesung(1)
+        ' The closure is saved as a change to the existing contract.
+        AenderArt = eAenderArt.Aendern
+        dlgKa.ShowDialog()
+        Dim aufloesungsdat As Date = dlgKa.dtp_aufloesungsdatum.Value
+        If dlgKa.result = eAenderArt.Abbruch Then dlgKa.Dispose() : Exit Sub
+        dlgKa.Dispose()
+        chk_KontoAufgeloest.Checked = True
+        oSp.oVertrag.Vertragsende = aufloesungsdat
+        Ende()
     End Sub
 
+    ''' <summary>
+    ''' For a deletion, calculation and validation are skipped. The form is hidden, not closed, so
+    ''' the caller can still read GetResult.
+    ''' </summary>
     Private Sub Ende()
-
+        If AenderArt <> eAenderArt.Loeschen Then
+            If Not KontoStand_berechnen() Then Exit Sub
+            HabenZinsRechnen()
+            oForm.STEtoTag()
+            If Not Validierung(False) Then Exit Sub
+        End If
+        DatenSpeichernInDB()
+        Result = AenderArt
+        oSp = Nothing
+        Me.Hide()
     End Sub
 
     Private Sub DatenSpeichernInDB()
@@ -298,17 +359,102 @@ Partial Public Class Form_SparSoVerb
 
     End Sub
 
+    ''' <summary>True only if every check passes; each Exit Function returns the default False.</summary>
     Private Function Validierung(fuerZahlungsplan As Boolean) As Boolean
-
+        Dim oVali As New Validierung1
+        oVali.TabCon = TabControl1
+        oVali.TabPageNr = 0
+        If oVali.Pruefe_Text(txt_Vertragsnummer, True, 1, 50) <> "" Then Exit Function
+        If lbl_Vertragspartner.Text = "" Then
+            TabControl1.SelectedIndex = 0
+            Class_Fehler.Validierungsfehler(lbl_Vertragspartner, 1, "Bank, Sparkasse", "Bitte Bank/Sparkasse wählen. Klicken Sie auf den Button [wahl|neu]") : Exit Function
+        End If
+        If oVali.Pruefe_comi(comiSicherheit, True) <> "" Then Exit Function
+        If oVali.Pruefe_comi(comiVerwendung, False) <> "" Then Exit Function
+        If oVali.Pruefe_Betrag(txtwKontostand, True, 2, 0, 0) <> "" Then Exit Function
+        If Not fuerZahlungsplan Then If oVali.Pruefe_Betrag(lblwWertaktuell, True, 1, 0, 0) <> "" Then Exit Function
+        If oVali.Pruefe_DoubleZahl(txtpHabenzinssatz, True, 2, 0.01, 99) <> "" Then Exit Function
+        If oVali.Pruefe_Betrag(txtwKuendBetrag, False, 2, 0, 0) <> "" Then Exit Function
+        ' A termination date is required only when a terminated amount above 0 is entered.
+        If oVali.Pruefe_Datum(txtdKuendAm, txtwKuendBetrag.Tag > 0, Nothing, Date.MaxValue) <> "" Then Exit Function
+        If oVali.Pruefe_Text(txtsMemo, False, 0, 30000) <> "" Then Exit Function
+        Return True
     End Function
 
+    ''' <summary>Sparen mit Sonderverbindung (Art 102020402): contract, asset, details and the interest as income.</summary>
     Private Sub DatenFromFormToObj()
-
-
+        Dim sBez As String = "Sparen mit Sonderverbindung"
+        Try
+            With oSp.oVertrag
+                .Vertragseigner = CByte(comiVertragseigner.Tag)
+                .VArt = 102020402
+                .Dialog = FormNr
+                .VKategorie = 1
+                .Vertragsbezeichnung = sBez
+                .Vertragsnummer = CStr(txt_Vertragsnummer.Tag)
+                ' Only an open account loses its end date; the closure date stays.
+                If Not chk_KontoAufgeloest.Checked Then .Vertragsende = Nothing
+                .KuendigungsfristMon = CByte(NumlKuendfrist.Value)
+                .gekuendigtAm = CDate(txtdKuendAm.Tag)
+                .gekuendigtZum = CDate(txtdKuendZum.Tag)
+                .Memo = CStr(txtsMemo.Tag)
+                .DialogSeite = 1
+                .geloescht = chk_KontoAufgeloest.Checked
+            End With
+            With oSp.oVermVerb
+                .Eigentuemer = CByte(comiVertragseigner.Tag)
+                .Art = 102020402
+                .Dialog = FormNr
+                .Bezeichnung = sBez
+                .VermFord = True
+                .Vermoegen = False
+                .Kategorie = "Bankguthaben"
+                .bKategorie = 2
+                .Wertdatum = Today
+                .WertAktuell = CDbl(lblwWertaktuell.Tag)
+                .Liquiditaet = M_Prog.eLiquiditaet.sehrgut
+                .Sicherheit = CByte(comiSicherheit.Tag)
+                .Rendite = CDbl(txtpHabenzinssatz.Tag)
+                .RenditeAktuell = CDbl(txtpHabenzinssatz.Tag)
+                .Verwendung = CByte(comiVerwendung.Tag)
+                .VerwendungText = IIf(Txt_VerwendungText.Visible, CStr(Txt_VerwendungText.Tag), "")
+                .DialogSeite = 1
+                .KontoNr = Strings.Left(CStr(txt_Vertragsnummer.Tag), 20)
+                .Zinssatz = CDbl(txtpHabenzinssatz.Tag)
+            End With
+            With oSp.oEinAus
+                If AenderArt = eAenderArt.Neu Then .idKunde = M_Prog.IDKunde
+                .EinAus = True
+                .Variabel = False
+                .Art = 1
+                .Bezeichnung = "Zins " & sBez
+                .bKat = 3
+                .Intervallallmon = 12
+                .Faellig = #12/30/2000#
+                .Zahlungsart = 2
+                .thesaurierend = False
+                .Dialogseite = 1
+                .ArtBerechnung = 0
+                .ZAST = True
+                .jahrBetrag = .JahrBetrag_setzen()
+            End With
+            With oSp.oDetail
+                .Zinssatz = CDbl(txtpHabenzinssatz.Tag)
+                .Kuendigungssperrfrist = CByte(NumbKuendSperrfrist.Tag)
+                .Monatfrei = chk_MonatFrei.Checked
+                .gekuendigt = CDbl(txtwKuendBetrag.Tag)
+                .Kontostand = CDbl(txtwKontostand.Tag)
+                .DatumKontostand = CDate(dtp_DatumKtoStand.Tag)
+            End With
+        Catch ex As Exception
+            Class_Fehler.Fehler(ex, "Form_SparSoVerb > DatenFromFormToObj")
+        End Try
     End Sub
 
     Private Sub but_Abbrechen_Click(sender As Object, e As EventArgs) Handles but_abbrechen.Click
-
+        Result = eAenderArt.Abbruch
+        oSp = Nothing
+        Me.Hide()
     End Sub
 
     Private Sub but_Loeschen_Click(sender As Object, e As EventArgs) Handles but_loeschen.Click
@@ -391,8 +537,13 @@ Partial Public Class Form_SparSoVerb
         fDiaZP.Aufruf(CZWahl, False, False, True)
     End Sub
 
+    ''' <summary>The plan runs from the balance and its date at the entered rate; the Tags must be filled first.</summary>
     Private Sub Zahlungsplan_berechnen_1(mitSteuer As Boolean)
-
+        Dim StFrei As Boolean, BezugKiSt As Boolean, KiSt As Double
+        M_Prog.oPersonen.SteuerZastKirche(CByte(comiVertragseigner.Tag), StFrei, BezugKiSt, KiSt)
+        oSp.oZP.Vorgaben_Setzen(mitSteuer, True, BezugKiSt, False, KiSt, 0, 2000, 0)
+        oSp.Zahlungsplan_Fuellen(CDbl(txtwKontostand.Tag), dtp_DatumKtoStand.Value, Date.MinValue, Date.MinValue,
+                                 CDbl(txtpHabenzinssatz.Tag), 12, DateSerial(2000, 12, 30), False, 0, 12, Date.MinValue, Date.MinValue)
     End Sub
 
     Private Sub TabPageZPChart_Leave(sender As Object, e As EventArgs) Handles TabPageZPChart.Leave
