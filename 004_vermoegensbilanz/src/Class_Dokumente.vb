@@ -147,7 +147,7 @@ Public Class Class_Dokumente
             If Entzippt > 0 Then
                 UnPfad_Datei = System.IO.Path.Combine(UnPfad, System.IO.Path.GetFileName(Pfaddatei))
                 If Not NichtAnzeigen Then
-                    System.Diagnostics.Process.Start(UnPfad_Datei)
+                    Class_InternetInfo.AmDesktopOeffnen(UnPfad_Datei)
                 End If
                 Return UnPfad_Datei
             Else

@@ -12,10 +12,20 @@ Module Class_InternetInfo
 
     Public Sub AufrufimStandardbrowser(ByVal Nr As Integer)
         Try
-            Process.Start(Get_wwwAdresse(Nr))
+            AmDesktopOeffnen(Get_wwwAdresse(Nr))
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Class_InternetInfo > AufrufimStandardbrowser")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Hands an address or a document to the desktop, as Process.Start does on Windows. Mono runs the
+    ''' name itself as a program (its turn to the desktop's xdg-open is never reached), so outside
+    ''' Windows xdg-open is started with it.
+    ''' </summary>
+    Public Function AmDesktopOeffnen(ByVal Adresse As String) As Process
+        If Environment.OSVersion.Platform <> PlatformID.Unix Then Return Process.Start(Adresse)
+        Return Process.Start(New ProcessStartInfo("xdg-open", """" & Adresse & """") With {.UseShellExecute = False})
+    End Function
 
 End Module

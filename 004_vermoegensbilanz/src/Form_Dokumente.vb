@@ -115,7 +115,7 @@ Public Class Form_Dokumente
             Try
                 ' The file opens in whatever program the shell associates with it. A failure, such
                 ' as no associated program, is shown rather than thrown.
-                aProzeß = System.Diagnostics.Process.Start(PfadDatei)
+                aProzeß = Class_InternetInfo.AmDesktopOeffnen(PfadDatei)
             Catch ex As Exception
                 MessageBox.Show(ex.Message & vbNewLine & vbNewLine & PfadDatei, "Anzeige ist nicht möglich", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

@@ -321,7 +321,7 @@ Partial Public Class Form_Einstellungen
         ok = False
         oVali = New Validierung1
         oVali.TabCon = Me.TabControl1
-        oVali.TabPageNr = 1
+        oVali.TabPageNr = 2
 
         If oVali.Pruefe_Betrag(Me.txtwStopPKurs, False, 1, 0.0, 0.0) <> "" Then Exit Function
         If oVali.Pruefe_DoubleZahl(Me.txtpStopPProzent, False, 1, 0.0, 0.0) <> "" Then Exit Function

@@ -35,7 +35,7 @@ Public Class Form_Internet
             If LinkLabel_Adresse.Text = M_Prog.HilfePfad Then
                 Help.ShowHelp(Me, M_Prog.HilfePfad)
             Else
-                Process.Start(LinkLabel_Adresse.Text)
+                Class_InternetInfo.AmDesktopOeffnen(LinkLabel_Adresse.Text)
             End If
         Catch ex As Exception
             MessageBox.Show("Möglicherweise ist kein Browser installiert.", "Aufruf nicht möglich", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -58,7 +58,7 @@ Public Class Form_Internet_Tab
         Try
             ' The shell opens the stored address with its default handler; any failure only shows
             ' the message.
-            Process.Start(Adresse)
+            Class_InternetInfo.AmDesktopOeffnen(Adresse)
         Catch ex As Exception
             MessageBox.Show("Möglicherweise ist kein Browser installiert.", "Aufruf nicht möglich", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -195,6 +195,9 @@ Public Class Form_Listen
         ' The new row is pending until EndEdit or CancelEdit. Every field gets a value so the
         ' bound text boxes show no DBNull and int_zahl starts at 0.
         drv = MyBindingSource.AddNew()
+        ' Mono's BindingSource.AddNew leaves the old row current; the text boxes edit the new row
+        ' only once it is current.
+        MyBindingSource.Position = MyBindingSource.IndexOf(drv)
         drv.Item("txt_Kategorie") = Kategorie
         drv.Item("int_zahl") = 0
         drv.Item("txt_text") = ""

@@ -181,9 +181,9 @@ Partial Public Class Form_Main
 
     Private Sub TSMI_Videos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMI_Videos.Click
         Try
-            ' Process.Start hands the address to the default browser through the shell. Errors are
+            ' AmDesktopOeffnen hands the address to the default browser. Errors are
             ' reported through Class_Fehler.
-            System.Diagnostics.Process.Start("https://www.youtube.com/user/wokalsoft/featured")
+            Class_InternetInfo.AmDesktopOeffnen("https://www.youtube.com/user/wokalsoft/featured")
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
         End Try

@@ -105,7 +105,7 @@ Public Class Form_UpdateWizard
         If File.Exists(Path.Combine(tmpPfad, "update.ini")) Then File.Delete(Path.Combine(tmpPfad, "update.ini"))
         Try
             Dim web_Get As New WebClient
-            web_Get.DownloadFile("http://www.dl.example/update.ini", Path.Combine(tmpPfad, "update.ini"))
+            web_Get.DownloadFile(My.Settings.UpdateURL, Path.Combine(tmpPfad, "update.ini"))
             web_Get.Dispose()
 
         Catch ex As Exception
@@ -352,7 +352,7 @@ Public Class Form_UpdateWizard
     Private Sub Installieren()
 
         Try
-            Process.Start(sDownloadFile, "")
+            Class_InternetInfo.AmDesktopOeffnen(sDownloadFile)
         Catch ex As Exception
             MessageBox.Show("Installation fehlgeschlagen")
             Exit Sub
@@ -398,6 +398,6 @@ Public Class Form_UpdateWizard
     End Function
 
     Private Sub but_WWWProduktseite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_WWWProduktseite.Click
-        Process.Start(sProduktSeitenURL)
+        Class_InternetInfo.AmDesktopOeffnen(sProduktSeitenURL)
     End Sub
 End Class

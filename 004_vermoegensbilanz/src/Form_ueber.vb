@@ -28,8 +28,8 @@ Public Class Form_ueber
 	End Sub
 	Private Sub LinkLabel_url_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel_url.LinkClicked
 		Try
-			System.Diagnostics.Process.Start("https://www.elrador.example")
-			' Marked visited only after Process.Start succeeded; a failure is passed to
+			Class_InternetInfo.AmDesktopOeffnen("https://www.elrador.example")
+			' Marked visited only after the hand-over succeeded; a failure is passed to
 			' Class_Fehler instead.
 			LinkLabel_url.LinkVisited = True
 		Catch ex As Exception
@@ -42,7 +42,7 @@ Public Class Form_ueber
 	End Sub
 	Private Sub LinkLabel_mail_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel_mail.LinkClicked
 		Try
-			System.Diagnostics.Process.Start("mailto:info@elrador.example")
+			Class_InternetInfo.AmDesktopOeffnen("mailto:info@elrador.example")
 			LinkLabel_mail.LinkVisited = True
 		Catch ex As Exception
 			Class_Fehler.Fehler(ex)

@@ -1489,6 +1489,10 @@ INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALU
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'Familienstand', 'getrennt lebend');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'Familienstand', 'geschieden');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (5, 5, 'Familienstand', 'verwitwet');
+-- Listen: the marital property regimes of German law; Form_Person requires one for a married or separated person
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 1, 'Gueterstand', 'Zugewinngemeinschaft');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 2, 'Gueterstand', 'Gütertrennung');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'Gueterstand', 'Gütergemeinschaft');
 
 -- Liste: the sectors a security is filed under (WP.lon_Branche = lon_lID; the user keeps this list in Form_Listen)
 INSERT INTO [Liste] ([int_Zahl], [txt_Kategorie], [txt_Text]) VALUES (0, 'Branche', 'sonstige');

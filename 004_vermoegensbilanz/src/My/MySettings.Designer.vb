@@ -343,6 +343,18 @@ Namespace My
                 Me("MyChartEAMain3D") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.dl.example/update.ini")>  _
+        Public Property UpdateURL() As String
+            Get
+                Return CType(Me("UpdateURL"),String)
+            End Get
+            Set
+                Me("UpdateURL") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

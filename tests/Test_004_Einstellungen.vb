@@ -1,0 +1,53 @@
+Imports vermoegensbilanz
+Imports Xunit
+
+''' <summary>
+''' 004's program settings (jobs M1–M5), worked from the main window behind the licence check:
+''' Einstellungen > Programmeinstellungen opens Form_Einstellungen inside the main window. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Einstellungen
+
+    Private Shared Function Einstellungen_oeffnen(ByVal f As Form_Main) As Form_Einstellungen
+        f.TSMI_Einstellungen.PerformClick()
+        Application.DoEvents()
+        Return f.PanelF.Controls.OfType(Of Form_Einstellungen).Single
+    End Function
+
+    <Fact>
+    Public Sub Falscher_Stop_Wert_fuehrt_auf_den_Tab_Daten()
+        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        e.TabControl1.SelectedTab = e.TabPageDaten
+        e.txtwStopPKurs.Text = "-5,00"
+        e.but_WPStops.PerformClick()
+        Assert.Same(e.TabPageDaten, e.TabControl1.SelectedTab)
+        Assert.IsType(Of DBNull)(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE txt_text = 'StopPKurs'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Neuer_Termin_Anlass_kommt_in_die_Liste()
+        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        e.TabControl1.SelectedTab = e.TabPageDaten
+        Dim Vorher As Integer = CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis'"))
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Listen)(Sub() e.but_AnlassEinstellungen.PerformClick(),
+                                                                     Sub(d)
+                                                                         d.but_Neu.PerformClick()
+                                                                         d.but_speichernNeuanlage.PerformClick()     ' empty: the new row stays pending
+                                                                         d.TextBox1.Text = "Jahresgespräch"     ' typed into the new row, not over the current one
+                                                                         d.but_speichernNeuanlage.Focus()
+                                                                         d.but_speichernNeuanlage.PerformClick()
+                                                                         d.but_Neu.PerformClick()
+                                                                         d.TextBox1.Text = "Jubiläum"
+                                                                         d.but_speichernNeuanlage.Focus()
+                                                                         d.but_speichernNeuanlage.PerformClick()
+                                                                         d.but_OK.PerformClick()
+                                                                     End Sub))
+        Assert.Equal(Vorher + 2, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis'")))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis' AND txt_Text = 'Jahresgespräch'")))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis' AND txt_Text = 'Geburtstag'")))
+        f.Close()
+    End Sub
+
+End Class
