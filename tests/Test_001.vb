@@ -35,33 +35,40 @@ Public Class Test_001
     End Function
 
     ''' <summary>
-    ''' Runs the backup while a timer answers each dialog: Form_PW2 gets Kennwort, the save dialog
-    ''' gets Zieldatei; the message boxes are left to the watcher of Meldungen.
+    ''' A running timer that works the dialogs of a backup or restore: Form_PW2 (001's or 004's) gets
+    ''' Kennwort, each file dialog the next of Dateien, or Cancel when none is left; the message boxes
+    ''' are left to the watcher of Meldungen.
     ''' </summary>
-    Private Shared Sub Sichern(ByVal Art As Byte, ByVal Quelle As String, ByVal Ziel As String, ByVal MitPW As Boolean, _
-                               Optional ByVal Kennwort As String = "", Optional ByVal Zieldatei As String = "")
-        Meldungen.Abholen()
+    Friend Shared Function Dialoge(ByVal Kennwort As String, ByVal ParamArray Dateien As String()) As Timer
+        Dim Rest As New Queue(Of String)(Dateien)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If Not f.Visible Then Continue For
-                                   If TypeOf f Is Form_PW2 Then
+                                   If f.Name = "Form_PW2" Then
                                        f.Controls("txt_PW1").Text = Kennwort
                                        f.Controls("txt_PW2").Text = Kennwort
                                        CType(f.Controls("but_OK"), Button).PerformClick()
                                    ElseIf Not f.GetType.Name.Contains("MessageBox") Then
-                                       Dim Speichern = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
-                                       If Speichern IsNot Nothing Then
-                                           Alle(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Zieldatei
-                                           Speichern.PerformClick()
-                                       End If
+                                       Dim Knoepfe = Alle(f).OfType(Of Button).GroupBy(Function(b) b.Text.Replace("&", "")).ToDictionary(Function(g) g.Key, Function(g) g.First)
+                                       If Not Knoepfe.ContainsKey("Cancel") Then Continue For
+                                       If Rest.Count = 0 Then Knoepfe("Cancel").PerformClick() : Continue For
+                                       Alle(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Rest.Dequeue
+                                       If Knoepfe.ContainsKey("Save") Then Knoepfe("Save").PerformClick() Else Knoepfe("Open").PerformClick()
                                    End If
                                Next
                            End Sub
         t.Start()
-        Dim Fortschritt As New TextBox
+        Return t
+    End Function
+
+    ''' <summary>Runs 001's backup while Dialoge works its dialogs.</summary>
+    Private Shared Sub Sichern(ByVal Art As Byte, ByVal Quelle As String, ByVal Ziel As String, ByVal MitPW As Boolean, _
+                               ByVal Kennwort As String, ByVal ParamArray Zieldateien As String())
+        Meldungen.Abholen()
+        Dim t As Timer = Dialoge(Kennwort, Zieldateien)
         Dim ZIP As New Class_Zip
-        ZIP.DatensicherungInZipDatei(Art, Quelle, Ziel, False, MitPW, Fortschritt, MitPW)
+        ZIP.DatensicherungInZipDatei(Art, Quelle, Ziel, False, MitPW, New TextBox, MitPW)
         t.Stop()
     End Sub
 
@@ -75,7 +82,7 @@ Public Class Test_001
     Public Sub Art2_sichert_den_Ordner_mit_Zeitstempel_in_den_Zielordner()
         Dim Quelle As String = Datenordner()
         Dim Ziel As String = Datenordner()
-        Sichern(2, Quelle, Ziel, False)
+        Sichern(2, Quelle, Ziel, False, "")
 
         Dim Zip As String = Directory.GetFiles(Ziel, "vermoegensbilanz-*.zip").Single
         Assert.Matches("^vermoegensbilanz-\d{4}-\d\d-\d\d-\d{4}\.zip$", Path.GetFileName(Zip))
@@ -87,11 +94,14 @@ Public Class Test_001
     End Sub
 
     <Fact>
-    Public Sub Art1_sichert_in_die_im_Dialog_gewaehlte_Datei()
+    Public Sub Art1_sichert_in_die_im_Dialog_gewaehlte_Datei_nicht_in_den_Datenordner()
+        ' 003 stores the data folder with a trailing "\"; the save dialog gives its folder without it.
         Dim Quelle As String = Datenordner()
         Dim Zieldatei As String = Path.Combine(Datenordner(), "gewaehlt.zip")
-        Sichern(1, Quelle, "", False, , Zieldatei)
+        Sichern(1, Quelle & "\", "", False, "", Path.Combine(Quelle, "gewaehlt.zip"), Zieldatei)
 
+        Assert.Contains("Datensicherung: Der gewählte Speicherort ist der Pfad für die aktiven Datenbanken.", Meldungen.Abholen())
+        Assert.Empty(Directory.GetFiles(Quelle, "*.zip"))
         Assert.Equal(4, Eintraege(Zieldatei).Count)
     End Sub
 
@@ -114,7 +124,7 @@ Public Class Test_001
     <Fact>
     Public Sub Art3_ohne_Ziel_wird_mit_Meldung_abgewiesen()
         Dim Quelle As String = Datenordner()
-        Sichern(3, Quelle, "", False)
+        Sichern(3, Quelle, "", False, "")
 
         Assert.Equal("Fehler: Kein Zielpfad angegeben -ohne Dialog-", Meldungen.Abholen())
         Assert.Empty(Directory.GetFiles(Quelle, "*.zip"))

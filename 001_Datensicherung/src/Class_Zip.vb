@@ -69,7 +69,7 @@ Public Class Class_Zip
                     SaveFileStat.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
                 End If
                 If SaveFileStat.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    If IO.Path.GetDirectoryName(SaveFileStat.FileName) = VonDBPfad Then
+                    If IO.Path.GetDirectoryName(SaveFileStat.FileName) = VonDBPfad.TrimEnd("\"c) Then
                         MessageBox.Show("Der gewählte Speicherort ist der Pfad für die aktiven Datenbanken." & vbNewLine & "Wählen Sie einen anderen Ordner für die Datensicherung!", "Datensicherung", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Else
                         Exit Do
@@ -167,7 +167,7 @@ Public Class Class_Zip
         If pw <> "" Then
             PWString = pw
         Else
-            PWString = "<DEFAULT_ZIP_PASSWORD>"
+            PWString = "<ZIP_PASSWORD>"
         End If
         Dim m As Integer = 1
         Dim k As Integer = 1

@@ -195,7 +195,7 @@ Public Class Form_DS
     Private Sub btnUnzip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUnzip.Click
         ' The fixed archive password is tried first. After a rejected check it is replaced by what
         ' the user types, and the accepted value is then used for the full restore.
-        Dim wokal As String = "<ARCHIVE_PASSWORD>"
+        Dim wokal As String = "<ZIP_PASSWORD>"
         Dim statusKenn As Byte
 
         But_Schliessen.Enabled = False
@@ -454,7 +454,7 @@ ReTry:
                 ' is removed by the deletes below.
                 If Not File.Exists(Path.Combine(Zielverzeichnis, "Error.log")) And _
                   File.Exists(Path.Combine(Zielverzeichnis, "save_Error.log")) Then
-                    File.Move(Path.Combine(Zielverzeichnis, "save_error.log"), _
+                    File.Move(Path.Combine(Zielverzeichnis, "save_Error.log"), _
                       Path.Combine(Zielverzeichnis, "Error.log"))
                 End If
 

@@ -150,26 +150,16 @@ Public Module M_sevZip40
     End Function
 
     ''' <summary>
-    ''' Prüft ein Archiv mit dem Kennwort. 0 = in Ordnung, 1 = falsches Kennwort,
-    ''' 2 = Datei nicht vorhanden, 3 = kein gültiges ZIP-Archiv, 4 = keine Dateien im Archiv.
+    ''' Prüft den Aufbau des Archivs: 0 = in Ordnung, 2 = Datei nicht vorhanden,
+    ''' 3 = kein gültiges ZIP-Archiv, 4 = keine Dateien im Archiv. Das Kennwort zeigt sich erst beim Entpacken.
     ''' </summary>
     Public Function sevZIP_CheckZipFile(ByVal ZipDatei As String, ByVal Passwort As String) As Integer
         If Not File.Exists(Pfad(ZipDatei)) Then Return 2
         Try
             Using zf As New ZipFile(Pfad(ZipDatei))
-                If Passwort <> "" Then zf.Password = Passwort
                 If zf.Count = 0 Then Return 4
-                For Each Eintrag As ZipEntry In zf
-                    If Eintrag.IsFile Then
-                        Using s As Stream = zf.GetInputStream(Eintrag)
-                            s.CopyTo(Stream.Null)
-                        End Using
-                    End If
-                Next
-                If Not zf.TestArchive(True) Then Return 3
+                If Not zf.TestArchive(False) Then Return 3
             End Using
-        Catch ex As ZipException When ex.Message.ToLower.Contains("password")
-            Return 1
         Catch ex As Exception
             Return 3
         End Try
