@@ -5,7 +5,7 @@ set -uo pipefail
 cd "$(dirname "$0")"
 bash build.sh || exit 1
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-export MONO_IOMAP=all PATH="$PWD/stubs/bin:$PWD/bin:$PATH" LD_LIBRARY_PATH="$PWD/tests/bin"
+export LC_ALL=de_DE.UTF-8 MONO_IOMAP=all PATH="$PWD/stubs/bin:$PWD/bin:$PATH" LD_LIBRARY_PATH="$PWD/tests/bin"
 out=$(mktemp)
 timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Tests.dll -noshadow -parallel none "$@" 2>&1 | tee "$out"
 summary=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -1)

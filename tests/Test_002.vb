@@ -3,9 +3,9 @@ Imports Systeminfo
 Imports Xunit
 
 ''' <summary>
-''' 002's report as Form_SI builds it when shown: this machine's processor, system, user, screen
-''' and drive, and the data folder that vermoegensbilanz.ini names (in a temporary settings
-''' folder, XDG_CONFIG_HOME). Needs DISPLAY.
+''' 002's report as Form_SI builds it when shown: this machine's processor, system, locale, user,
+''' screen and drive, and the data folder (db.ini, Error.log) that vermoegensbilanz.ini names (in a
+''' temporary settings folder, XDG_CONFIG_HOME). Needs DISPLAY.
 ''' </summary>
 Public Class Test_002
 
@@ -33,6 +33,7 @@ Public Class Test_002
         Dim Daten As String = Path.Combine(Path.GetTempPath, "Test_002_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Daten)
         File.WriteAllText(Path.Combine(Daten, "db.ini"), "[datensicherung]" & vbCrLf & "progstarts=7" & vbCrLf)
+        File.WriteAllText(Path.Combine(Daten, "Error.log"), "Fehler von 004" & vbCrLf) ' the name Class_Fehler writes
         MitEinstellungen(Daten, Sub(Anw)
                                     Dim f As New Form_SI
                                     f.Show()
@@ -42,13 +43,16 @@ Public Class Test_002
                                     Dim Modell As String = File.ReadAllLines("/proc/cpuinfo").First(Function(z) z.StartsWith("model name")).Split(":"c)(1).Trim
                                     Assert.Contains("  Name: " & Modell & vbNewLine, s)
                                     Assert.Contains(vbTab & New Microsoft.VisualBasic.Devices.ComputerInfo().OSFullName & vbNewLine, s)
+                                    Assert.Contains(vbTab & "Land:  de-DE" & vbNewLine & vbTab & "Währung: 1.234,12 €" & vbNewLine, s) ' the locale of test.sh
                                     Assert.Contains(vbTab & "Benutzer: " & Environment.UserName & vbNewLine, s)
                                     Assert.Contains("Benutzername: " & Environment.UserName & vbCrLf, s)
                                     Assert.Contains("Bildschirmauflösung: " & Screen.PrimaryScreen.Bounds.Width & " x " & Screen.PrimaryScreen.Bounds.Height & " Pixel", s)
                                     Assert.Contains("DB-Pfad:  " & Daten & vbNewLine, s)
                                     Assert.Contains("Laufwerk:" & vbTab & "Caption: /" & vbNewLine, s)
-                                    Assert.Contains("Dateien in " & Daten & vbNewLine & vbTab & "db.ini", s)
+                                    Assert.Contains("Dateien in " & Daten & vbNewLine, s)
+                                    Assert.Contains(vbNewLine & vbTab & "db.ini              ", s)
                                     Assert.Contains("DB.INI:" & vbNewLine & vbNewLine & "[datensicherung]" & vbCrLf & "progstarts=7", s)
+                                    Assert.Contains("ERROR.LOG: ===" & vbNewLine & vbNewLine & "Fehler von 004" & vbCrLf & "ENDE ERROR.LOG ===", s)
                                 End Sub)
     End Sub
 

@@ -156,9 +156,9 @@ Public Class Form_SI
         s = s & vbNewLine
 
 
-        If File.Exists(System.IO.Path.Combine(dbpfad, "error.log")) Then
+        If File.Exists(System.IO.Path.Combine(dbpfad, "Error.log")) Then
             s = s & vbNewLine & vbNewLine & "ERROR.LOG: ===" & vbNewLine & vbNewLine
-            s = s & My.Computer.FileSystem.ReadAllText(System.IO.Path.Combine(dbpfad, "error.log"))
+            s = s & My.Computer.FileSystem.ReadAllText(System.IO.Path.Combine(dbpfad, "Error.log"))
             s = s & "ENDE ERROR.LOG ===" & vbNewLine & vbNewLine
         End If
 
