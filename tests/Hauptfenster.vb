@@ -21,9 +21,15 @@ Public Module Hauptfenster
         Return GetType(Form_Main).GetMethod(Name, Alle).Invoke(f, Argumente)
     End Function
 
-    ''' <summary>Builds, shows and returns the main window with customer 1 loaded; the start assistant is closed.</summary>
+    ''' <summary>
+    ''' Builds, shows and returns the main window with customer 1 loaded, as a new start of the trial
+    ''' shows it whatever customer or licence state earlier tests left; the start assistant is closed.
+    ''' </summary>
     Public Function Oeffnen() As Form_Main
         Meldungen.Beobachten()
+        M_Prog.IDKunde = Guid.Empty
+        M_Prog.Testversion = True
+        M_Prog.IsSevlockRegistered = False
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         Dim Pfad As String = Path.Combine(Path.GetTempPath, "Test_004_Hauptfenster_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Pfad)

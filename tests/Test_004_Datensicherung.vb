@@ -16,14 +16,6 @@ Public Class Test_004_Datensicherung
 
     Private Const Abfrage As String = "SELECT txt_Text FROM Daten WHERE int_lfdNr=7"
 
-    ''' <summary>The main window as a new start of the trial shows it, whatever customer or licence state earlier tests left.</summary>
-    Private Shared Function Oeffnen() As Form_Main
-        M_Prog.IDKunde = Guid.Empty
-        M_Prog.Testversion = True
-        M_Prog.IsSevlockRegistered = False
-        Return Hauptfenster.Oeffnen()
-    End Function
-
     ''' <summary>A ZIP file name in a new folder outside the data folder.</summary>
     Private Shared Function Archiv() As String
         Dim Ordner As String = Path.Combine(Path.GetTempPath, "Test_004_Datensicherung_" & Guid.NewGuid.ToString("N"))
@@ -63,7 +55,7 @@ Public Class Test_004_Datensicherung
 
     <Fact>
     Public Sub Sicherung_aus_dem_Extras_Menue_wird_wiederhergestellt()
-        Dim f As Form_Main = Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Zip As String = Archiv()
         Dim t As Timer = Test_001.Dialoge("", Zip)
         f.TSMI_DS_sev.PerformClick()
@@ -75,7 +67,7 @@ Public Class Test_004_Datensicherung
 
     <Fact>
     Public Sub Sicherung_von_001_wird_wiederhergestellt_mit_Error_log()
-        Dim f As Form_Main = Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Daten As String = M_Prog.oDBank.DBPfad
         Dim Zip As String = Archiv()
         File.WriteAllText(Path.Combine(Daten, "Error.log"), "Fehler")
@@ -90,7 +82,7 @@ Public Class Test_004_Datensicherung
 
     <Fact>
     Public Sub Export_wird_erst_mit_seinem_Kennwort_wiederhergestellt()
-        Dim f As Form_Main = Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Zip As String = Archiv()
         Dim t As Timer = Test_001.Dialoge("geheim123", Zip)
         f.DatenbankExportierenToolStripMenuItem.PerformClick()
