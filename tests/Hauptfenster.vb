@@ -16,9 +16,9 @@ Public Module Hauptfenster
 
     Private Const Alle As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
-    ''' <summary>Runs a private method of the main window (a menu's or the navigation bar's handler).</summary>
-    Public Function Aufrufen(ByVal f As Form_Main, ByVal Name As String, ParamArray Argumente As Object()) As Object
-        Return GetType(Form_Main).GetMethod(Name, Alle).Invoke(f, Argumente)
+    ''' <summary>Runs a private method of the main window or a view (a menu's, a button's or the navigation bar's handler).</summary>
+    Public Function Aufrufen(ByVal f As Form, ByVal Name As String, ParamArray Argumente As Object()) As Object
+        Return f.GetType.GetMethod(Name, Alle).Invoke(f, Argumente)
     End Function
 
     ''' <summary>Builds, shows and returns the main window with customer 1 loaded; the start assistant is closed.</summary>
@@ -75,5 +75,12 @@ Public Module Hauptfenster
         Application.DoEvents()
         Return f
     End Function
+
+    ''' <summary>Disposes the main window without the program end of Form_Main_FormClosed (history question, backup).</summary>
+    Public Sub Schliessen(ByVal f As Form_Main)
+        Dim Ereignis As EventInfo = GetType(Form).GetEvent("FormClosed")
+        Ereignis.RemoveEventHandler(f, [Delegate].CreateDelegate(Ereignis.EventHandlerType, f, "Form_Main_FormClosed"))
+        f.Dispose()
+    End Sub
 
 End Module

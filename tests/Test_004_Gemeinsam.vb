@@ -43,7 +43,7 @@ Public Class Test_004_Gemeinsam
         Klicken(f, "NavBarItem_EA_EinAus")
         Assert.Equal(0, Ansicht(Of Form_EinnAusg)(f).com_Pers.SelectedIndex)
         Assert.Equal("", Meldungen.Abholen())
-        f.Dispose()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -59,7 +59,7 @@ Public Class Test_004_Gemeinsam
         Warten()
         Assert.True(f.Enabled)
         Assert.StartsWith("Sicherung gesetzt: Die Datenbank wurde pa", Meldungen.Abholen())
-        f.Dispose()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -70,7 +70,27 @@ Public Class Test_004_Gemeinsam
         Assert.Equal("Betrag", Liste.Columns("wae_Freistellungsbetrag").HeaderText)
         Assert.True(Liste.Columns("dat_gueltigBis").Visible)
         Assert.Equal("", Meldungen.Abholen())
-        f.Dispose()
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Benutzerverwaltung_zeigt_die_Benutzer_ohne_ihre_ID()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Zeilen As Integer, ID As Boolean = True
+        ' signed in as the template's administrator
+        M_Prog.ActiveAdmin = True
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_UserListe)(Sub() f.Benutzerverwaltung_TSMI.PerformClick(),
+                                                                        Sub(d)
+                                                                            Zeilen = d.DGV.Rows.Count
+                                                                            ID = d.DGV.Columns("ID").Visible
+                                                                            d.Close()
+                                                                        End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        ' the template's administrator
+        Assert.Equal(1, Zeilen)
+        Assert.False(ID)
+        M_Prog.ActiveAdmin = False
+        Hauptfenster.Schliessen(f)
     End Sub
 
 End Class

@@ -164,13 +164,11 @@ Public Class Form_Dokumente
             With .Columns("ID")
                 .DisplayIndex = 0
                 .Visible = False
-                .Width = 0
             End With
 
             With .Columns("ID__Vertrag")
                 .DisplayIndex = 1
                 .Visible = False
-                .Width = 0
             End With
 
             With .Columns("dat_Datum")
@@ -213,7 +211,6 @@ Public Class Form_Dokumente
             With .Columns("txt_Pfaddatei")
                 .DisplayIndex = 6
                 .Visible = False
-                .Width = 0
             End With
 
             ' Headers are not sortable by the user, so this call alone sets the date order.

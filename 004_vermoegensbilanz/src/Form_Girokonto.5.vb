@@ -287,7 +287,6 @@ Partial Public Class Form_Girokonto
                 ' ID stays hidden but bound, because deletion reads Zeile.Cells("ID").
                 .DisplayIndex = 0
                 .Visible = False
-                .Width = 0
             End With
 
             With .Columns("Dat_Datum")

@@ -54,7 +54,6 @@ Public Class Form_Historische_Zinsertraege
       With .Columns("ID")
         .DisplayIndex = 0
         .Visible = False
-        .Width = 0
         .HeaderText = "ID" 'Überschrift in der ersten Zeile
       End With
 

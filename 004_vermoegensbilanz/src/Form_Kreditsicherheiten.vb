@@ -111,7 +111,6 @@ Public Class Form_Kreditsicherheiten
             With .Columns("ID")
                 .DisplayIndex = 0
                 .Visible = False
-                .Width = 0
             End With
 
             With .Columns("txt_text")

@@ -105,7 +105,6 @@ Public Class Form_KursAktuVorlage
                 With .Columns.Item("ID")
                     .DisplayIndex = 0
                     .Visible = False
-                    .Width = 0
                     .HeaderText = "ID"
 
                 End With
@@ -152,7 +151,6 @@ Public Class Form_KursAktuVorlage
                 With .Columns.Item("txt_Importverzeichnis")
                     .DisplayIndex = 5
                     .Visible = False
-                    .Width = 0
                     .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
                     .HeaderText = "Internetadresse"
                     .SortMode = DataGridViewColumnSortMode.NotSortable
@@ -165,7 +163,6 @@ Public Class Form_KursAktuVorlage
                 With .Columns.Item("ID")
                     .DisplayIndex = 0
                     .Visible = False
-                    .Width = 0
                     .HeaderText = "ID"
 
                 End With

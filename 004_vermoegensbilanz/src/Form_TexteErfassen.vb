@@ -98,7 +98,6 @@ Public Class Form_TexteErfassen
             With .Columns("ID")
                 .DisplayIndex = 0
                 .Visible = False
-                .Width = 0
             End With
 #End Region
 

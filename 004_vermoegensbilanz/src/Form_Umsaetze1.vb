@@ -73,7 +73,6 @@ Public Class Form_Umsaetze1
             With .Columns("ID")
                 .DisplayIndex = 1
                 .Visible = False
-                .Width = 0
             End With
 
             With .Columns("dat_Datum")

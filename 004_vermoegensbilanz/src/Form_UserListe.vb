@@ -145,7 +145,6 @@ Public Class Form_UserListe
             With .Columns("ID")
                 .DisplayIndex = 0
                 .Visible = False
-                .Width = 0
             End With
 
 

@@ -99,7 +99,6 @@ Public Class Form_Vermoegensentwicklung
         With dgv.Columns("ID")
             .DisplayIndex = 0
             .Visible = False
-            .Width = 0
         End With
 
         With dgv.Columns("txt_Beschreibung")
