@@ -68,6 +68,19 @@ Public Class Test_004_Reports
         Return f
     End Function
 
+    ''' <summary>Runs an SQL command with its values as parameters.</summary>
+    Private Shared Sub Ausfuehren(ByVal Sql As String, ParamArray Werte As Object())
+        Using c = M_Prog.oDB.Conn.CreateCommand()
+            c.CommandText = Sql
+            For i As Integer = 0 To Werte.Length - 1
+                c.Parameters.AddWithValue("p" & i, Werte(i))
+            Next
+            If M_Prog.oDB.Conn.State <> ConnectionState.Open Then M_Prog.oDB.Conn.Open()
+            c.ExecuteNonQuery()
+            M_Prog.oDB.Conn.Close()
+        End Using
+    End Sub
+
     ''' <summary>The newest workbook the Excel stand-in wrote since Beginn, as lines.</summary>
     Private Shared Function Excelmappe(ByVal Beginn As Date) As String()
         Dim Bis As Date = Now.AddSeconds(10)
@@ -127,7 +140,29 @@ Public Class Test_004_Reports
         Assert.Contains("Verträge nach Kategorie", Vertraege)
         Assert.Contains("GK 4711", Vertraege)
         Assert.Contains("GK 4711", Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, 2)))
-        Assert.Contains("Versicherungen", Vorschau(Sub() Call New Class_Vertraege().Report_Versicherungen(2, 0)))
+        ' an insurance without deductible
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
+                                                         Sub(d)
+                                                             d.lbl_Vertragspartner.Text = "Testversicherung"
+                                                             d.txt_Vertragsnummer.Text = "HV 4711"
+                                                             d.txtdVertragsbeginn.Text = "01.01.2024"
+                                                             d.TabControl1.SelectedIndex = 2
+                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                             Sub(b)
+                                                                                                                                 b.txtwBetrag.Text = "12,50"
+                                                                                                                                 b.txtdAb.Text = "01.01.2024"
+                                                                                                                                 b.but_ok.PerformClick()
+                                                                                                                             End Sub))
+                                                             d.but_OK.PerformClick()
+                                                         End Sub))
+        Meldungen.Abholen()
+        ' its insurer, as the dialog's partner list links it
+        Dim Partner As Guid = Guid.NewGuid
+        Ausfuehren("INSERT INTO Vertragspartner (ID, txt_Firma1) VALUES (?, 'Testversicherung')", Partner)
+        Ausfuehren("UPDATE Vertrag SET ID__Vertragspartner = ? WHERE txt_Vertragsnummer = 'HV 4711'", Partner)
+        Dim Versicherungen As String = Vorschau(Sub() Call New Class_Vertraege().Report_Versicherungen(2, 0))
+        Assert.Contains("Versicherungen", Versicherungen)
+        Assert.Contains("HV 4711", Versicherungen)
         Assert.Contains("Vertragspartner", Vorschau(Sub() Call New Class_Vertragspartner().Report_Vertragspartner(2)))
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
@@ -136,16 +171,8 @@ Public Class Test_004_Reports
     <Fact>
     Public Sub Termine_mit_und_ohne_Details_als_PDF()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Using c = M_Prog.oDB.Conn.CreateCommand()
-            c.CommandText = "INSERT INTO Termine (ID, byt_PersNr, dat_Datum, ID__idKunde, ID__idVertrag, jn__erledigt, jn__intern, txt_Anlass, txt_Aktion, txt_sText) VALUES (?, 1, ?, ?, ?, False, False, 'Geburtstag', 'anrufen', 'Tante Erna')"
-            c.Parameters.AddWithValue("ID", Guid.NewGuid)
-            c.Parameters.AddWithValue("Datum", Today.AddDays(3))
-            c.Parameters.AddWithValue("Kunde", M_Prog.IDKunde)
-            c.Parameters.AddWithValue("Vertrag", Guid.Empty)
-            If M_Prog.oDB.Conn.State <> ConnectionState.Open Then M_Prog.oDB.Conn.Open()
-            c.ExecuteNonQuery()
-            M_Prog.oDB.Conn.Close()
-        End Using
+        Ausfuehren("INSERT INTO Termine (ID, byt_PersNr, dat_Datum, ID__idKunde, ID__idVertrag, jn__erledigt, jn__intern, txt_Anlass, txt_Aktion, txt_sText) VALUES (?, 1, ?, ?, ?, False, False, 'Geburtstag', 'anrufen', 'Tante Erna')",
+                   Guid.NewGuid, Today.AddDays(3), M_Prog.IDKunde, Guid.Empty)
         ' the appointments as the view Form_Ereignisse loads and filters them (all persons, with done ones)
         Dim oT As New Class_Termine(False)
         oT.Termintabelle_Erstellen3(False)
@@ -183,6 +210,18 @@ Public Class Test_004_Reports
             Assert.Contains("Vermögensentwicklung", Text)
             Assert.Contains("500,00", Text)
         Next
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Rentabilitaet_mit_Tachometer_und_Report()
+        Dim f As Form_Main = MitBargeld()
+        Hauptfenster.Aufrufen(f, "Form_VV_Rendite_Aufruf")
+        Dim v As Form_Rendite = f.PanelF.Controls.OfType(Of Form_Rendite).Single
+        Dim Text As String = Vorschau(Sub() v.but_Report_Rendite.PerformClick())
+        Assert.Contains("Rentabilität", Text)
+        Assert.Contains("Tresor", Text)
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub

@@ -286,7 +286,7 @@ Public Class Class_Vertraege
                     ' 0 means the beneficiary is free text in txt_Beguenstigter. Any other number
                     ' is a person resolved through oPersonen.
                     If dro("byt_bBeguenstigter") = 0 Then
-                        If dro("txt_Beguenstigter") = "" Then
+                        If dro("txt_Beguenstigter").ToString = "" Then
                             dro("MyBeguenstigter") = ""
                         Else
                             dro("myBeguenstigter") = "Begünstigt: " + dro("txt_Beguenstigter") ' Text
