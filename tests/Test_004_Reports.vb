@@ -13,6 +13,9 @@ Public Class Test_004_Reports
 
     Public Sub New()
         Meldungen.Beobachten()
+        ' the trial behind the check, as other tests may leave it changed (closing the main window of a
+        ' registered copy asks whether to save the asset history)
+        M_Prog.Testversion = True
     End Sub
 
     ''' <summary>Answers the next file dialog with Datei, as a user types the name and presses Save.</summary>
@@ -109,12 +112,14 @@ Public Class Test_004_Reports
     <Fact>
     Public Sub Vermoegensbilanz_Standard_und_Details_als_PDF()
         Dim f As Form_Main = MitBargeld()
-        Dim Standard As String = Vorschau(Sub() Call New Class_VermVerb().Report_VermVerb(2, 3, False, 0, False, 1))
+        Hauptfenster.Aufrufen(f, "Form_VV_Aufruf")
+        Dim v As Form_VVBilanz = f.PanelF.Controls.OfType(Of Form_VVBilanz).Single
+        Dim Standard As String = Vorschau(Sub() v.Standard_ToolStripMenuItem.PerformClick())
         Assert.Contains("Vermögensbilanz", Standard)
         Assert.Contains("ELRADOR-Vermögensbilanz  www.elrador.de", Standard)
         Assert.Contains("Tresor", Standard)
         Assert.Contains("500,00", Standard)
-        Dim Details As String = Vorschau(Sub() Call New Class_VVProdukte().Report_VermVerb(2, 3, False, 0, False))
+        Dim Details As String = Vorschau(Sub() v.Details_ToolStripMenuItem.PerformClick())
         Assert.Contains("Tresor", Details)
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
@@ -123,8 +128,9 @@ Public Class Test_004_Reports
     <Fact>
     Public Sub Vermoegensbilanz_nach_Excel()
         Dim f As Form_Main = MitBargeld()
+        Hauptfenster.Aufrufen(f, "Form_VV_Aufruf")
         Dim Beginn As Date = Now.AddSeconds(-1)
-        Call New Class_VermVerb().Report_VermVerb_EXCEL(2, 3, False, 0, False)
+        f.PanelF.Controls.OfType(Of Form_VVBilanz).Single.but_ExcelExport.PerformClick()
         Dim Zeilen As String() = Excelmappe(Beginn)
         Assert.StartsWith("Kategorie;Bezeichnung;Vertragspartner", Zeilen(0))
         Assert.Contains(Zeilen, Function(z) z.Contains("Tresor") AndAlso z.Contains("500"))
@@ -136,10 +142,12 @@ Public Class Test_004_Reports
     Public Sub Vertraege_Partner_und_Versicherungen_als_PDF()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         MitGirokonto()
-        Dim Vertraege As String = Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, 1))
+        ' what the contracts view's report button runs for each order (the view itself does not load yet)
+        Dim Sortiert As Func(Of Byte, String) = Function(Wahl) Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, Wahl))
+        Dim Vertraege As String = Sortiert(1)
         Assert.Contains("Verträge nach Kategorie", Vertraege)
         Assert.Contains("GK 4711", Vertraege)
-        Assert.Contains("GK 4711", Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, 2)))
+        Assert.Contains("GK 4711", Sortiert(2))
         ' an insurance without deductible
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
                                                          Sub(d)
@@ -163,7 +171,10 @@ Public Class Test_004_Reports
         Dim Versicherungen As String = Vorschau(Sub() Call New Class_Vertraege().Report_Versicherungen(2, 0))
         Assert.Contains("Versicherungen", Versicherungen)
         Assert.Contains("HV 4711", Versicherungen)
-        Assert.Contains("Vertragspartner", Vorschau(Sub() Call New Class_Vertragspartner().Report_Vertragspartner(2)))
+        Hauptfenster.Aufrufen(f, "Form_Vertragspartner_Aufruf")
+        Dim Partnerliste As String = Vorschau(Sub() f.PanelF.Controls.OfType(Of Form_Vertragspartner).Single.but_Repot.PerformClick())
+        Assert.Contains("Vertragspartner", Partnerliste)
+        Assert.Contains("Testversicherung", Partnerliste)
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub
@@ -173,14 +184,12 @@ Public Class Test_004_Reports
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Ausfuehren("INSERT INTO Termine (ID, byt_PersNr, dat_Datum, ID__idKunde, ID__idVertrag, jn__erledigt, jn__intern, txt_Anlass, txt_Aktion, txt_sText) VALUES (?, 1, ?, ?, ?, False, False, 'Geburtstag', 'anrufen', 'Tante Erna')",
                    Guid.NewGuid, Today.AddDays(3), M_Prog.IDKunde, Guid.Empty)
-        ' the appointments as the view Form_Ereignisse loads and filters them (all persons, with done ones)
-        Dim oT As New Class_Termine(False)
-        oT.Termintabelle_Erstellen3(False)
-        oT.Termine_DataViewFilter(9999, 9999, 0, True, "", "", 0)
-        Dim Termine As String = Vorschau(Sub() oT.Report_Termine(2, 0, True, False))
+        Hauptfenster.Aufrufen(f, "Form_AL_Ereignis_Aufruf")
+        Dim v As Form_Ereignisse = f.PanelF.Controls.OfType(Of Form_Ereignisse).Single
+        Dim Termine As String = Vorschau(Sub() v.but_Repot_intern.PerformClick())
         Assert.Contains("Termine", Termine)
         Assert.Contains("Tante Erna", Termine)
-        Assert.Contains("Tante Erna", Vorschau(Sub() oT.Report_Termine(2, 0, False, True)))
+        Assert.Contains("Tante Erna", Vorschau(Sub() v.but_Report_intern_Details.PerformClick()))
         Meldungen.Abholen()
         f.Close()
     End Sub
