@@ -236,6 +236,43 @@ Public Class Test_004_Reports
     End Sub
 
     <Fact>
+    Public Sub Tilgungsplan_eines_Darlehens_als_PDF()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Plan As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() Call New Form_ImmoAnnuDarlehen().AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "Immobiliendarlehen", "Annuitätendarlehen"),
+            Sub(d)
+                d.txt_Vertragsnummer.Text = "D 4711"
+                d.lbl_Vertragspartner.Text = "Testbank"
+                d.txtdVertragsbeginn.Text = "15.01.2020"
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
+                    Sub(b)
+                        b.txtwStartwert.Text = "100.000,00"
+                        b.txtpStartzinssatz.Text = "3,00"
+                        b.txtwStartAnnuitaet.Text = "500,00"
+                        b.txtdfaellig1.Text = "28.02.2020"
+                        b.but_OK.PerformClick()
+                    End Sub))
+                d.but_Speichern.PerformClick()
+                d.TabControl1.Focus()
+                d.TabControl1.SelectedTab = d.TabPage_Aenddaten
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Darlehensauszahlung)(Sub() d.but_NeuAuszahlung.PerformClick(),
+                    Sub(a)
+                        a.txtdDatum.Text = "15.01.2020"
+                        a.txtwBetrag.Text = "100.000,00"
+                        a.but_OK.PerformClick()
+                    End Sub))
+                d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
+                Plan = Vorschau(Sub() d.but_Report.PerformClick())
+                d.but_OK.PerformClick()
+            End Sub))
+        Assert.Contains("Tilgungsplan", Plan)
+        Assert.Contains("D 4711", Plan)
+        Assert.Contains("100.000,00", Plan)
+        Meldungen.Abholen()
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Gesamtdokument_fuehrt_die_Reports_zusammen()
         Dim f As Form_Main = MitBargeld()
         MitGirokonto()

@@ -303,15 +303,15 @@ Namespace DevExpress.XtraReports.UI
             Do
                 Dim pageLines As List(Of String()) = lines.Skip(first).Take(perPage).ToList()
                 Dim page As New Bitmap(794, 1123) With {.Tag = pageLines}
-                Using g As Graphics = Graphics.FromImage(page), f As New Font("Arial", 8), tf As New Font("Arial", 12, FontStyle.Bold)
+                Using g As Graphics = Graphics.FromImage(page), f As New Font("Arial", 8), hf As New Font("Arial", 8, FontStyle.Bold), tf As New Font("Arial", 12, FontStyle.Bold)
                     g.Clear(Color.White)
                     Dim y As Single = 40
                     For k As Integer = 0 To pageLines.Count - 1
                         Dim cells As String() = pageLines(k)
                         Dim width As Single = 714 / cells.Length
                         For c As Integer = 0 To cells.Length - 1
-                            Dim bold As Boolean = first + k = 0 AndAlso Title <> "" OrElse first + k = head AndAlso Fields.Length > 0
-                            g.DrawString(cells(c), If(bold, tf, f), Brushes.Black, New RectangleF(40 + c * width, y, width - 4, 16))
+                            Dim font As Font = If(first + k = 0 AndAlso Title <> "", tf, If(first + k = head AndAlso Fields.Length > 0, hf, f))
+                            g.DrawString(cells(c), font, Brushes.Black, New RectangleF(40 + c * width, y, width - 4, 16))
                         Next
                         y += If(first + k = 0, 22, 15)
                         If first + k = head - 1 OrElse head = 0 AndAlso k = 0 AndAlso first = 0 Then
