@@ -13,6 +13,9 @@ Public Class Test_004_Reports
 
     Public Sub New()
         Meldungen.Beobachten()
+        ' the trial behind the check, as other tests may leave it changed (closing the main window of a
+        ' registered copy asks whether to save the asset history)
+        M_Prog.Testversion = True
     End Sub
 
     ''' <summary>Answers the next file dialog with Datei, as a user types the name and presses Save.</summary>
@@ -68,6 +71,19 @@ Public Class Test_004_Reports
         Return f
     End Function
 
+    ''' <summary>Runs an SQL command with its values as parameters.</summary>
+    Private Shared Sub Ausfuehren(ByVal Sql As String, ParamArray Werte As Object())
+        Using c = M_Prog.oDB.Conn.CreateCommand()
+            c.CommandText = Sql
+            For i As Integer = 0 To Werte.Length - 1
+                c.Parameters.AddWithValue("p" & i, Werte(i))
+            Next
+            If M_Prog.oDB.Conn.State <> ConnectionState.Open Then M_Prog.oDB.Conn.Open()
+            c.ExecuteNonQuery()
+            M_Prog.oDB.Conn.Close()
+        End Using
+    End Sub
+
     ''' <summary>The newest workbook the Excel stand-in wrote since Beginn, as lines.</summary>
     Private Shared Function Excelmappe(ByVal Beginn As Date) As String()
         Dim Bis As Date = Now.AddSeconds(10)
@@ -96,12 +112,14 @@ Public Class Test_004_Reports
     <Fact>
     Public Sub Vermoegensbilanz_Standard_und_Details_als_PDF()
         Dim f As Form_Main = MitBargeld()
-        Dim Standard As String = Vorschau(Sub() Call New Class_VermVerb().Report_VermVerb(2, 3, False, 0, False, 1))
+        Hauptfenster.Aufrufen(f, "Form_VV_Aufruf")
+        Dim v As Form_VVBilanz = f.PanelF.Controls.OfType(Of Form_VVBilanz).Single
+        Dim Standard As String = Vorschau(Sub() v.Standard_ToolStripMenuItem.PerformClick())
         Assert.Contains("Vermögensbilanz", Standard)
         Assert.Contains("ELRADOR-Vermögensbilanz  www.elrador.de", Standard)
         Assert.Contains("Tresor", Standard)
         Assert.Contains("500,00", Standard)
-        Dim Details As String = Vorschau(Sub() Call New Class_VVProdukte().Report_VermVerb(2, 3, False, 0, False))
+        Dim Details As String = Vorschau(Sub() v.Details_ToolStripMenuItem.PerformClick())
         Assert.Contains("Tresor", Details)
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
@@ -110,8 +128,9 @@ Public Class Test_004_Reports
     <Fact>
     Public Sub Vermoegensbilanz_nach_Excel()
         Dim f As Form_Main = MitBargeld()
+        Hauptfenster.Aufrufen(f, "Form_VV_Aufruf")
         Dim Beginn As Date = Now.AddSeconds(-1)
-        Call New Class_VermVerb().Report_VermVerb_EXCEL(2, 3, False, 0, False)
+        f.PanelF.Controls.OfType(Of Form_VVBilanz).Single.but_ExcelExport.PerformClick()
         Dim Zeilen As String() = Excelmappe(Beginn)
         Assert.StartsWith("Kategorie;Bezeichnung;Vertragspartner", Zeilen(0))
         Assert.Contains(Zeilen, Function(z) z.Contains("Tresor") AndAlso z.Contains("500"))
@@ -123,12 +142,39 @@ Public Class Test_004_Reports
     Public Sub Vertraege_Partner_und_Versicherungen_als_PDF()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         MitGirokonto()
-        Dim Vertraege As String = Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, 1))
+        ' what the contracts view's report button runs for each order (the view itself does not load yet)
+        Dim Sortiert As Func(Of Byte, String) = Function(Wahl) Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, Wahl))
+        Dim Vertraege As String = Sortiert(1)
         Assert.Contains("Verträge nach Kategorie", Vertraege)
         Assert.Contains("GK 4711", Vertraege)
-        Assert.Contains("GK 4711", Vorschau(Sub() Call New Class_Vertraege().Report_Vertraege(2, 0, True, 2)))
-        Assert.Contains("Versicherungen", Vorschau(Sub() Call New Class_Vertraege().Report_Versicherungen(2, 0)))
-        Assert.Contains("Vertragspartner", Vorschau(Sub() Call New Class_Vertragspartner().Report_Vertragspartner(2)))
+        Assert.Contains("GK 4711", Sortiert(2))
+        ' an insurance without deductible
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
+                                                         Sub(d)
+                                                             d.lbl_Vertragspartner.Text = "Testversicherung"
+                                                             d.txt_Vertragsnummer.Text = "HV 4711"
+                                                             d.txtdVertragsbeginn.Text = "01.01.2024"
+                                                             d.TabControl1.SelectedIndex = 2
+                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                             Sub(b)
+                                                                                                                                 b.txtwBetrag.Text = "12,50"
+                                                                                                                                 b.txtdAb.Text = "01.01.2024"
+                                                                                                                                 b.but_ok.PerformClick()
+                                                                                                                             End Sub))
+                                                             d.but_OK.PerformClick()
+                                                         End Sub))
+        Meldungen.Abholen()
+        ' its insurer, as the dialog's partner list links it
+        Dim Partner As Guid = Guid.NewGuid
+        Ausfuehren("INSERT INTO Vertragspartner (ID, txt_Firma1) VALUES (?, 'Testversicherung')", Partner)
+        Ausfuehren("UPDATE Vertrag SET ID__Vertragspartner = ? WHERE txt_Vertragsnummer = 'HV 4711'", Partner)
+        Dim Versicherungen As String = Vorschau(Sub() Call New Class_Vertraege().Report_Versicherungen(2, 0))
+        Assert.Contains("Versicherungen", Versicherungen)
+        Assert.Contains("HV 4711", Versicherungen)
+        Hauptfenster.Aufrufen(f, "Form_Vertragspartner_Aufruf")
+        Dim Partnerliste As String = Vorschau(Sub() f.PanelF.Controls.OfType(Of Form_Vertragspartner).Single.but_Repot.PerformClick())
+        Assert.Contains("Vertragspartner", Partnerliste)
+        Assert.Contains("Testversicherung", Partnerliste)
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub
@@ -136,24 +182,14 @@ Public Class Test_004_Reports
     <Fact>
     Public Sub Termine_mit_und_ohne_Details_als_PDF()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Using c = M_Prog.oDB.Conn.CreateCommand()
-            c.CommandText = "INSERT INTO Termine (ID, byt_PersNr, dat_Datum, ID__idKunde, ID__idVertrag, jn__erledigt, jn__intern, txt_Anlass, txt_Aktion, txt_sText) VALUES (?, 1, ?, ?, ?, False, False, 'Geburtstag', 'anrufen', 'Tante Erna')"
-            c.Parameters.AddWithValue("ID", Guid.NewGuid)
-            c.Parameters.AddWithValue("Datum", Today.AddDays(3))
-            c.Parameters.AddWithValue("Kunde", M_Prog.IDKunde)
-            c.Parameters.AddWithValue("Vertrag", Guid.Empty)
-            If M_Prog.oDB.Conn.State <> ConnectionState.Open Then M_Prog.oDB.Conn.Open()
-            c.ExecuteNonQuery()
-            M_Prog.oDB.Conn.Close()
-        End Using
-        ' the appointments as the view Form_Ereignisse loads and filters them (all persons, with done ones)
-        Dim oT As New Class_Termine(False)
-        oT.Termintabelle_Erstellen3(False)
-        oT.Termine_DataViewFilter(9999, 9999, 0, True, "", "", 0)
-        Dim Termine As String = Vorschau(Sub() oT.Report_Termine(2, 0, True, False))
+        Ausfuehren("INSERT INTO Termine (ID, byt_PersNr, dat_Datum, ID__idKunde, ID__idVertrag, jn__erledigt, jn__intern, txt_Anlass, txt_Aktion, txt_sText) VALUES (?, 1, ?, ?, ?, False, False, 'Geburtstag', 'anrufen', 'Tante Erna')",
+                   Guid.NewGuid, Today.AddDays(3), M_Prog.IDKunde, Guid.Empty)
+        Hauptfenster.Aufrufen(f, "Form_AL_Ereignis_Aufruf")
+        Dim v As Form_Ereignisse = f.PanelF.Controls.OfType(Of Form_Ereignisse).Single
+        Dim Termine As String = Vorschau(Sub() v.but_Repot_intern.PerformClick())
         Assert.Contains("Termine", Termine)
         Assert.Contains("Tante Erna", Termine)
-        Assert.Contains("Tante Erna", Vorschau(Sub() oT.Report_Termine(2, 0, False, True)))
+        Assert.Contains("Tante Erna", Vorschau(Sub() v.but_Report_intern_Details.PerformClick()))
         Meldungen.Abholen()
         f.Close()
     End Sub
@@ -184,6 +220,55 @@ Public Class Test_004_Reports
             Assert.Contains("500,00", Text)
         Next
         Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Rentabilitaet_mit_Tachometer_und_Report()
+        Dim f As Form_Main = MitBargeld()
+        Hauptfenster.Aufrufen(f, "Form_VV_Rendite_Aufruf")
+        Dim v As Form_Rendite = f.PanelF.Controls.OfType(Of Form_Rendite).Single
+        Dim Text As String = Vorschau(Sub() v.but_Report_Rendite.PerformClick())
+        Assert.Contains("Rentabilität", Text)
+        Assert.Contains("Tresor", Text)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Tilgungsplan_eines_Darlehens_als_PDF()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Plan As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() Call New Form_ImmoAnnuDarlehen().AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "Immobiliendarlehen", "Annuitätendarlehen"),
+            Sub(d)
+                d.txt_Vertragsnummer.Text = "D 4711"
+                d.lbl_Vertragspartner.Text = "Testbank"
+                d.txtdVertragsbeginn.Text = "15.01.2020"
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
+                    Sub(b)
+                        b.txtwStartwert.Text = "100.000,00"
+                        b.txtpStartzinssatz.Text = "3,00"
+                        b.txtwStartAnnuitaet.Text = "500,00"
+                        b.txtdfaellig1.Text = "28.02.2020"
+                        b.but_OK.PerformClick()
+                    End Sub))
+                d.but_Speichern.PerformClick()
+                d.TabControl1.Focus()
+                d.TabControl1.SelectedTab = d.TabPage_Aenddaten
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Darlehensauszahlung)(Sub() d.but_NeuAuszahlung.PerformClick(),
+                    Sub(a)
+                        a.txtdDatum.Text = "15.01.2020"
+                        a.txtwBetrag.Text = "100.000,00"
+                        a.but_OK.PerformClick()
+                    End Sub))
+                d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
+                Plan = Vorschau(Sub() d.but_Report.PerformClick())
+                d.but_OK.PerformClick()
+            End Sub))
+        Assert.Contains("Tilgungsplan", Plan)
+        Assert.Contains("D 4711", Plan)
+        Assert.Contains("100.000,00", Plan)
+        Meldungen.Abholen()
         f.Close()
     End Sub
 
