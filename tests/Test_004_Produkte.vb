@@ -103,4 +103,27 @@ Public Class Test_004_Produkte
         Assert.Equal("5.300,00|300,00|5.000,00|300|5300", Bundesschatzbrief_Typ_A("01.03.2010"))
     End Sub
 
+    <Fact>
+    Public Sub Filter_zeigt_die_Vermoegenswerte_und_merkt_die_Auswahl()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
+                                                    Sub(d)
+                                                        d.txt_Art1.Text = "Tresor"
+                                                        d.txtwWertAktuell.Text = "500,00"
+                                                        d.but_ok.PerformClick()
+                                                    End Sub))
+        Dim Zeilen As Integer = -1
+        Dim f As New Form_Uebersicht_Nicht_Mitzaehlen
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Uebersicht_Nicht_Mitzaehlen)(Sub() f.ShowDialog(),
+                                                                                          Sub(d)
+                                                                                              Zeilen = d.DGV.Rows.Count
+                                                                                              d.DGV.Rows(0).Cells("JN__NichtMitzaehlen").Value = True
+                                                                                              d.but_OK.PerformClick()
+                                                                                          End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1, Zeilen)
+        ' the flagged item is left out of the counts
+        Assert.True(CBool(Test_004_Formulare.Sql("SELECT JN__NichtMitzaehlen FROM VermVerb WHERE byt_Dialog = 3")))
+    End Sub
+
 End Class

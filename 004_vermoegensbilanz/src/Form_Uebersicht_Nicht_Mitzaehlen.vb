@@ -53,7 +53,7 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
 
 
             ' Each name must exist in ovv.DV. Otherwise sp is Nothing and the next line throws.
-            sp = .Columns("jn__NichtMitzaehlen")
+            sp = .Columns("JN__NichtMitzaehlen")
             sp.DisplayIndex = 0
             sp.Visible = True
             sp.Width = 40
@@ -100,7 +100,7 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
             sp = Nothing
 
 
-            sp = .Columns("wae_Wertaktuell")
+            sp = .Columns("wae_WertAktuell")
             sp.DisplayIndex = 5
             sp.Visible = True
             sp.Width = 100
@@ -148,7 +148,7 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
         ' alle abwählen
 
         For i As Int32 = 0 To DGV.Rows.Count - 1
-            DGV.Rows(i).Cells("jn__NichtMitzaehlen").Value = False
+            DGV.Rows(i).Cells("JN__NichtMitzaehlen").Value = False
         Next
 
     End Sub
@@ -171,7 +171,7 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
             ' Every row is excluded first, then rows whose purpose is checked are included again.
             ' This overrides individual marks. Rows without a purpose stay excluded.
             For i As Int32 = 0 To DGV.Rows.Count - 1
-                DGV.Rows(i).Cells("jn__NichtMitzaehlen").Value = True
+                DGV.Rows(i).Cells("JN__NichtMitzaehlen").Value = True
             Next
             For Each sp As ListViewItem In LiV.Items
                 If sp.Checked Then
@@ -179,7 +179,7 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
                         If Not IsDBNull(DGV.Rows(i).Cells("byt_Verwendung").Value) Then
                             ' Example: the third list item (Index 2) includes the rows with
                             ' byt_Verwendung = 3.
-                            If (sp.Index + 1) = DGV.Rows(i).Cells("byt_Verwendung").Value Then DGV.Rows(i).Cells("jn__NichtMitzaehlen").Value = False
+                            If (sp.Index + 1) = DGV.Rows(i).Cells("byt_Verwendung").Value Then DGV.Rows(i).Cells("JN__NichtMitzaehlen").Value = False
                         End If
                     Next
                 End If
