@@ -104,8 +104,9 @@ Public Class Test_004_Konten
 
     <Fact>
     Public Sub Tagesgeld_wird_angelegt()
-        Test_004_Formulare.Starten()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Girokonto)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Tagesgeld",
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Test_004_Produkte.Bilanz(f)
+        Assert.Equal("", Test_004_Produkte.Liste_Neu(Of Form_Girokonto)(Liste, "Bankguthaben", "Tagesgeld",
                                                       Sub(d)
                                                           d.txt_Vertragsnummer.Text = "TG 4711"
                                                           d.lbl_Vertragspartner.Text = "Testbank"
@@ -136,11 +137,13 @@ Public Class Test_004_Konten
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal("Tagesgeld", Typ)
         Assert.Equal(CDate(Bis.Split("|"c)(0)).AddMonths(12).ToShortDateString, Bis.Split("|"c)(1))
+        f.Dispose()
     End Sub
 
     <Fact>
     Public Sub SparSoVerb_wird_angelegt_berechnet_und_wieder_gelesen()
-        Test_004_Formulare.Starten()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Test_004_Produkte.Bilanz(f)
         Dim Eingabe = Sub(d As Form_SparSoVerb, Stand As String)
                           d.txt_Vertragsnummer.Text = "SV 4711"
                           d.lbl_Vertragspartner.Text = "Testbank"
@@ -150,8 +153,8 @@ Public Class Test_004_Konten
                           d.but_ok.PerformClick()
                       End Sub
         ' without a balance the dialog's own check refuses
-        Assert.EndsWith("offen bei txtwKontostand", Test_004_Formulare.Neuanlage(Of Form_SparSoVerb)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Sparen mit Sonderverbindung", Sub(d) Eingabe(d, "")))
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_SparSoVerb)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Sparen mit Sonderverbindung", Sub(d) Eingabe(d, "10.000,00")))
+        Assert.EndsWith("offen bei txtwKontostand", Test_004_Produkte.Liste_Neu(Of Form_SparSoVerb)(Liste, "Bankguthaben", "Sparen mit Sonderverbindung", Sub(d) Eingabe(d, "")))
+        Assert.Equal("", Test_004_Produkte.Liste_Neu(Of Form_SparSoVerb)(Liste, "Bankguthaben", "Sparen mit Sonderverbindung", Sub(d) Eingabe(d, "10.000,00")))
         Assert.Equal("", Meldungen.Abholen())
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'SV 4711' AND lon_VArt = 102020402 AND byt_Dialog = 24")
         Assert.IsType(Of Guid)(ID)
@@ -165,7 +168,9 @@ Public Class Test_004_Konten
                                                                              Gelesen = d.txt_Vertragsnummer.Text & "|" & d.txtwKontostand.Text & "|" & d.lblwWertaktuell.Text & "|" & d.txtpHabenzinssatz.Text
                                                                              d.but_abbrechen.PerformClick()
                                                                          End Sub))
+        Assert.Equal("", Meldungen.Abholen())
         Assert.Equal("SV 4711|10.000,00|10.000,00|2,000", Gelesen)
+        f.Dispose()
     End Sub
 
 End Class

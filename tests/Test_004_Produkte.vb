@@ -13,11 +13,31 @@ Public Class Test_004_Produkte
         Meldungen.Beobachten()
     End Sub
 
+    ''' <summary>The balance view of the main window (navigation bar "Vermögen - Verbindlichk.").</summary>
+    Friend Shared Function Bilanz(ByVal f As Form_Main) As Form_VVBilanz
+        Test_004_Gemeinsam.Klicken(f, "NavBarItem_VV_VV")
+        Return Test_004_Gemeinsam.Ansicht(Of Form_VVBilanz)(f)
+    End Function
+
+    ''' <summary>The list's "neu" for assets, the category and kind chosen in Form_Wahl, then Eingabe works the dialog T.</summary>
+    Friend Shared Function Liste_Neu(Of T As Form)(ByVal Liste As Form_VVBilanz, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
+        Dim Wahl As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() Liste.but_NeuVerm.PerformClick(),
+                                                                                                                         Sub(w)
+                                                                                                                             w.LiB_Kategorie.SelectedItem = Kategorie
+                                                                                                                             If Art <> "" Then w.LiB_Art.SelectedItem = Art
+                                                                                                                             w.but_OK.PerformClick()
+                                                                                                                         End Sub),
+                                                                 Eingabe)
+        Return Wahl & Dialog
+    End Function
+
     <Fact>
     Public Sub Vermoegenswert_uebernimmt_die_gewaehlte_Art()
-        Test_004_Formulare.Starten()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
         Dim Art As String = ""
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Vermoegenswerte)(M_Prog.eAbsender.Vermoegen, "Vermögensgegenstände", "KFZ",
+        Assert.Equal("", Liste_Neu(Of Form_Vermoegenswerte)(Liste, "Vermögensgegenstände", "KFZ",
                                                             Sub(d)
                                                                 Art = d.comiArt1.Text
                                                                 d.txt_Bezeichnung.Text = "Oldtimer"
@@ -28,27 +48,31 @@ Public Class Test_004_Produkte
         Assert.Equal("KFZ", Art)
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal(203030000L, CLng(Test_004_Formulare.Sql("SELECT lon_Art FROM VermVerb WHERE txt_Bezeichnung = 'Oldtimer' AND byt_Dialog = 5")))
+        f.Dispose()
     End Sub
 
     <Fact>
     Public Sub Fondssparen_aus_der_Liste_findet_das_Depot()
-        Test_004_Formulare.Starten()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
         Test_004_Formulare.Depot_anlegen()
         Dim Depot As String = ""
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Fondssparen)(M_Prog.eAbsender.Vermoegen, "Wertpapiere", "Fonds-Ansparen",
+        Assert.Equal("", Liste_Neu(Of Form_Fondssparen)(Liste, "Wertpapiere", "Fonds-Ansparen",
                                                         Sub(d)
                                                             Depot = d.LabelDepotNr.Text
                                                             d.but_abbrechen.PerformClick()
                                                         End Sub))
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal("4711 Testbank", Depot)
+        f.Dispose()
     End Sub
 
     <Fact>
     Public Sub Sparbrief_rechnet_ohne_Stueckzins()
-        Test_004_Formulare.Starten()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
         Dim Zins As String = ""
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Sparbrief)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Sparbrief",
+        Assert.Equal("", Liste_Neu(Of Form_Sparbrief)(Liste, "Bankguthaben", "Sparbrief",
                                                       Sub(d)
                                                           d.txt_Bezeichnung.Text = "Sparbrief Test"
                                                           d.chk_effStuecke.Checked = True
@@ -68,14 +92,16 @@ Public Class Test_004_Produkte
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsbezeichnung = 'Sparbrief Test' AND byt_Dialog = 19")
         Assert.IsType(Of Guid)(ID)
 
+        f.Dispose()
     End Sub
 
     ''' <summary>A Typ A bought in the depot: the values shown after "berechnen", the stored interest row and current value.</summary>
     Private Function Bundesschatzbrief_Typ_A(ByVal Zinslauf As String) As String
-        Test_004_Formulare.Starten()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
         Dim IDDepot As Guid = Test_004_Formulare.Depot_anlegen()
         Dim Werte As String = ""
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bundesschatzbrief)(M_Prog.eAbsender.Vermoegen, "Wertpapiere", "Bundesschatzbrief",
+        Assert.Equal("", Liste_Neu(Of Form_Bundesschatzbrief)(Liste, "Wertpapiere", "Bundesschatzbrief",
                                                              Sub(d)
                                                                  d.comiArt1.SelectedIndex = 0
                                                                  d.comiDepot.SelectedValue = IDDepot.ToString
@@ -90,6 +116,7 @@ Public Class Test_004_Produkte
                                                                  d.but_ok.PerformClick()
                                                              End Sub))
         Assert.Equal("", Meldungen.Abholen())
+        f.Dispose()
         Return Werte & "|" & Test_004_Formulare.Sql("SELECT wae_Betrag FROM EinAus WHERE byt_lfdNr = 1").ToString & "|" & Test_004_Formulare.Sql("SELECT wae_WertAktuell FROM VermVerb WHERE byt_Dialog = 11").ToString
     End Function
 
@@ -105,16 +132,17 @@ Public Class Test_004_Produkte
 
     <Fact>
     Public Sub Filter_zeigt_die_Vermoegenswerte_und_merkt_die_Auswahl()
-        Test_004_Formulare.Starten()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
+        Assert.Equal("", Liste_Neu(Of Form_Bargeld)(Liste, "Bargeld", "",
                                                     Sub(d)
                                                         d.txt_Art1.Text = "Tresor"
                                                         d.txtwWertAktuell.Text = "500,00"
                                                         d.but_ok.PerformClick()
                                                     End Sub))
         Dim Zeilen As Integer = -1
-        Dim f As New Form_Uebersicht_Nicht_Mitzaehlen
-        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Uebersicht_Nicht_Mitzaehlen)(Sub() f.ShowDialog(),
+        Liste.chk_Filter.Checked = True
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Uebersicht_Nicht_Mitzaehlen)(Sub() Liste.but_EinstOhneKZ.PerformClick(),
                                                                                           Sub(d)
                                                                                               Zeilen = d.DGV.Rows.Count
                                                                                               d.DGV.Rows(0).Cells("JN__NichtMitzaehlen").Value = True
@@ -124,6 +152,7 @@ Public Class Test_004_Produkte
         Assert.Equal(1, Zeilen)
         ' the flagged item is left out of the counts
         Assert.True(CBool(Test_004_Formulare.Sql("SELECT JN__NichtMitzaehlen FROM VermVerb WHERE byt_Dialog = 3")))
+        f.Dispose()
     End Sub
 
 End Class

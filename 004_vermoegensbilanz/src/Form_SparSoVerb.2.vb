@@ -152,33 +152,36 @@ Partial Public Class Form_SparSoVerb
     Private Sub DatenLesen()
         oSp.Projektdaten_Laden(AenderArt, ID_Vertrag, Guid.Empty)
         If AenderArt = eAenderArt.Neu Then ID_Vertrag = oSp.ID_Vertrag : Exit Sub
+        ' Field by field: the form-wide TagToSTE would also reach the dialog's unnamed controls.
         Try
             With oSp.oVertrag
                 comiVertragseigner.Tag = .Vertragseigner
-                txt_Vertragsnummer.Tag = .Vertragsnummer
-                NumlKuendfrist.Tag = .KuendigungsfristMon
-                txtdKuendAm.Tag = .gekuendigtAm
-                txtdKuendZum.Tag = .gekuendigtZum
-                txtsMemo.Tag = .Memo
-                chk_KontoAufgeloest.Tag = .geloescht
+                txt_Vertragsnummer.Text = .Vertragsnummer
+                NumlKuendfrist.Value = .KuendigungsfristMon
+                If .gekuendigtAm > Date.MinValue Then txtdKuendAm.Text = .gekuendigtAm.ToShortDateString
+                If .gekuendigtZum > Date.MinValue Then txtdKuendZum.Text = .gekuendigtZum.ToShortDateString
+                txtsMemo.Text = .Memo
+                chk_KontoAufgeloest.Checked = .geloescht
                 chk_KontoAufgeloest.Visible = .geloescht
             End With
             With oSp.oVermVerb
-                lblwWertaktuell.Tag = .WertAktuell
+                lblwWertaktuell.Text = FormatNumber(.WertAktuell)
                 comiSicherheit.Tag = .Sicherheit
                 comiVerwendung.Tag = .Verwendung
-                Txt_VerwendungText.Tag = .VerwendungText
+                Txt_VerwendungText.Text = .VerwendungText
             End With
             lbl_Vertragspartner.Text = Strings.Left(oSp.oVP.Firma1, 30)
             With oSp.oDetail
-                txtpHabenzinssatz.Tag = .Zinssatz
-                NumbKuendSperrfrist.Tag = .Kuendigungssperrfrist
+                txtpHabenzinssatz.Text = FormatNumber(.Zinssatz, 3)
+                NumbKuendSperrfrist.Value = .Kuendigungssperrfrist
                 chk_MonatFrei.Checked = .Monatfrei
-                txtwKuendBetrag.Tag = .gekuendigt
-                txtwKontostand.Tag = .Kontostand
-                dtp_DatumKtoStand.Tag = .DatumKontostand
+                If .gekuendigt > 0 Then txtwKuendBetrag.Text = FormatNumber(.gekuendigt)
+                txtwKontostand.Text = FormatNumber(.Kontostand)
+                If .DatumKontostand > Date.MinValue Then dtp_DatumKtoStand.Value = .DatumKontostand
             End With
-            oForm.TagToSTE()
+            For Each c As ComboBox In {comiVertragseigner, comiSicherheit, comiVerwendung}
+                Class_Fenster.TagToSTE_Com(c)
+            Next
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form SparSoVerb, DatenLesen")
         End Try
