@@ -68,7 +68,7 @@ Public Class Test_004_Produkte
     End Sub
 
     <Fact>
-    Public Sub Sparbrief_rechnet_ohne_Stueckzins()
+    Public Sub Sparbrief_rechnet_ohne_Stueckzins_und_listet_seine_Dokumente()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Liste As Form_VVBilanz = Bilanz(f)
         Dim Zins As String = ""
@@ -92,6 +92,24 @@ Public Class Test_004_Produkte
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsbezeichnung = 'Sparbrief Test' AND byt_Dialog = 19")
         Assert.IsType(Of Guid)(ID)
 
+        ' a document attached to it is listed on the documents tab; OK then returns from the dialog
+        Test_004_Formulare.Sql("INSERT INTO Dokumente (ID, dat_Datum, ID__Vertrag, jn__anKunde, jn__Verknuepfung, txt_Art, txt_Bezeichnung, txt_Pfaddatei) VALUES ({Guid {" &
+                               Guid.NewGuid.ToString & "}}, #03/01/2024#, {Guid {" & ID.ToString & "}}, False, True, 'Vertrag', 'Zeichnungsschein', '/tmp/Zeichnungsschein.pdf')")
+        Dim Erledigt As Boolean = False, Dokumente As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Sparbrief)(Sub()
+                                                                           M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern)
+                                                                           Erledigt = True
+                                                                       End Sub,
+                                                                       Sub(d)
+                                                                           d.TabControl1.SelectedTab = d.TabPageDokumente
+                                                                           Application.DoEvents()
+                                                                           Dim Raster As DataGridView = d.TabPageDokumente.Controls.OfType(Of Form_Dokumente).Single.DGV
+                                                                           Dokumente = String.Join("|", Raster.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("txt_Bezeichnung").Value.ToString))
+                                                                           d.but_ok.PerformClick()
+                                                                       End Sub))
+        Assert.True(Erledigt)
+        Assert.Equal("Zeichnungsschein", Dokumente)
+        Assert.Equal("", Meldungen.Abholen())
         f.Dispose()
     End Sub
 
