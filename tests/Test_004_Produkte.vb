@@ -173,4 +173,29 @@ Public Class Test_004_Produkte
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Kontostaende_aus_der_Schnellerfassung_erreichen_die_Bilanz()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
+        Assert.Equal("", Liste_Neu(Of Form_Bargeld)(Liste, "Bargeld", "",
+                                                    Sub(d)
+                                                        d.txt_Art1.Text = "Tresor"
+                                                        d.txtwWertAktuell.Text = "500,00"
+                                                        d.but_ok.PerformClick()
+                                                    End Sub))
+        Dim Zeilen As Integer = -1
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurserfassung)(Sub() Liste.but_Schnellerfassung.PerformClick(),
+                                                                            Sub(d)
+                                                                                Zeilen = d.DataGridView1.Rows.Count
+                                                                                d.DataGridView1.Rows(0).Cells("NeuerWert").Value = 750
+                                                                                d.but_OK.PerformClick()
+                                                                            End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1, Zeilen)
+        Assert.Equal(750D, CDec(Test_004_Formulare.Sql("SELECT wae_WertAktuell FROM VermVerb WHERE byt_Dialog = 3")))
+        ' the list shows the new balance after the recalculation
+        Assert.Contains(Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem), Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(t) t.Text = "750,00"))
+        f.Dispose()
+    End Sub
+
 End Class
