@@ -118,7 +118,7 @@ Public Class Test_004_Konten
         Assert.Equal("", Meldungen.Abholen())
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'TG 4711' AND lon_VArt = 102010200")
         Assert.IsType(Of Guid)(ID)
-        Dim Typ As String = "", Bis As String = ""
+        Dim Typ As String = "", Bis As String = "", Ertrag As String = "x", Ertraege As Integer = -1
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
                                                                         Sub(d)
                                                                             Typ = d.comiKontoTyp.Text
@@ -132,9 +132,22 @@ Public Class Test_004_Konten
                                                                                                                                                   Bis = b.DTP_Anlagedatum.Value.ToShortDateString & "|" & b.txtdAnlageBis.Text
                                                                                                                                                   b.but_schliessen.PerformClick()
                                                                                                                                               End Sub)
+                                                                            ' interest income entered on its tab is listed there
+                                                                            d.TabControl1.SelectedTab = d.TabPage_Ertraege
+                                                                            Ertrag = Test_004_Formulare.Bedienen(Of Form_TG_Ertraege)(Sub() d.But_NeuErtraege.PerformClick(),
+                                                                                                                            Sub(t)
+                                                                                                                                t.txtdDatum.Text = "30.12.2025"
+                                                                                                                                t.txtwBrutto.Text = "100,00"
+                                                                                                                                t.txtwBetragNetto.Text = "73,63"
+                                                                                                                                t.but_ok.PerformClick()
+                                                                                                                            End Sub)
+                                                                            Ertraege = d.DGV_Ertraege.Rows.Count
                                                                             d.but_abbrechen.PerformClick()
                                                                         End Sub))
         Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("", Ertrag)
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAusEinzeln WHERE ID__idFremd = {Guid {" & ID.ToString & "}}")))
+        Assert.Equal(1, Ertraege)
         Assert.Equal("Tagesgeld", Typ)
         Assert.Equal(CDate(Bis.Split("|"c)(0)).AddMonths(12).ToShortDateString, Bis.Split("|"c)(1))
         f.Dispose()

@@ -35,8 +35,10 @@ Partial Public Class Form_Girokonto
             ' The list is refilled only when the dialog was not cancelled. It uses the same ot
             ' whose table EAsInDGVanzeigen bound to the grid.
             If [oF].Get_Result <> M_Prog.eAenderArt.Abbruch Then
-                ot.DT_aus_DB_fuellen("Select * From EinAusEinzeln WHERE ID__idFremd={Guid {" & Me.ID_Vertrag.ToString & "}}", False)
-                Me.DGV_Ertraege.ClearSelection()
+                ' bound anew: Mono's grid does not learn of rows refilled into the table it shows
+                Me.DGV_Ertraege.DataSource = Nothing
+                Me.DGV_Ertraege.AutoGenerateColumns = True
+                EAsInDGVanzeigen()
             End If
             ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here.
             [oF].Dispose()
