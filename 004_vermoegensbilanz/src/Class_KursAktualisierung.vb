@@ -598,7 +598,9 @@ Public Class Class_KursAktualisierung
         otWP.Get_DT.Columns.Add("NeuerKurs", GetType(Double))
 
         Dim f As New Form_KurseManuell(Kunde1_DB2, otWP)
-        f.ShowDialog()
+        ' Owned by the main window: the calling dialog hides itself meanwhile, and under Mono a
+        ' dialog owned by a hidden window is hidden with it.
+        f.ShowDialog(M_Prog.MainForm)
 
         ' Kursaktualisierung in Tabelle Kurse
         If f.Get_result = eAenderArt.OK Then

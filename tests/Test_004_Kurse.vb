@@ -1,0 +1,116 @@
+Imports System.Net
+Imports System.Threading
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' Price and currency-rate updates (D10–D12) from the main window behind the licence check:
+''' "Kontostände, Kurse > Wertpapier- u. Devisenkurse". Addresses point at a server on 127.0.0.1.
+''' Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Kurse
+
+    ''' <summary>D11: "manuell" shows the securities of the customer; a price typed in is stored with today's date.</summary>
+    <Fact>
+    Public Sub Kurse_manuell_werden_gespeichert()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Dim Auswahl As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_KurseManuell)(
+            Sub() Auswahl = Test_004_Formulare.Bedienen(Of Form_Kursaktualisierung1)(Sub() f.WertpapierkurseToolStripMenuItem.PerformClick(),
+                                                                                   Sub(k)
+                                                                                       k.but_Kurse_manuell.PerformClick()
+                                                                                       k.but_schliessen1.PerformClick()
+                                                                                   End Sub),
+            Sub(m)
+                Assert.Equal(2, m.DGV.Rows.Count)
+                m.DGV.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("txt_ISIN").Value) = "DE0005557508").Cells("NeuerKurs").Value = 55.5
+                m.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal("", Auswahl)
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(55.5, CDbl(Test_004_Formulare.Sql("SELECT dbl_aktKurs FROM WP WHERE txt_ISIN = 'DE0005557508'")))
+        Assert.Equal(Today, CDate(Test_004_Formulare.Sql("SELECT max(dat_Datum) FROM Kurse WHERE dbl_Schluss = 55.5")))
+        ' the value of the holding follows: 10 shares at 55,50
+        Assert.Equal(555.0, CDbl(Test_004_Formulare.Sql("SELECT wae_WertAktuell FROM VermVerb WHERE txt_Bezeichnung = 'Aktie: Test AG'")))
+    End Sub
+
+    ''' <summary>
+    ''' A server on 127.0.0.1 that answers each GET with Antwort(path); runs until disposed. The addresses
+    ''' it was asked for are kept in Gefragt.
+    ''' </summary>
+    Friend Class Server
+        Implements IDisposable
+        Private ReadOnly Listener As New HttpListener
+        Friend ReadOnly Gefragt As New List(Of String)
+
+        Friend Sub New(ByVal Antwort As Func(Of String, String))
+            Listener.Prefixes.Add("http://127.0.0.1:" & Test_004_Wertpapier.Port & "/")
+            Listener.Start()
+            Dim t As New Thread(Sub()
+                                    Try
+                                        Do
+                                            Dim c As HttpListenerContext = Listener.GetContext()
+                                            SyncLock Gefragt
+                                                Gefragt.Add(c.Request.Url.AbsolutePath)
+                                            End SyncLock
+                                            Dim b As Byte() = Text.Encoding.UTF8.GetBytes(Antwort(c.Request.Url.AbsolutePath))
+                                            c.Response.OutputStream.Write(b, 0, b.Length)
+                                            c.Response.Close()
+                                        Loop
+                                    Catch ex As Exception
+                                        ' the listener was stopped
+                                    End Try
+                                End Sub) With {.IsBackground = True}
+            t.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Listener.Close()
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' D10: "Internet" fetches each price through the security's own template (here a page on the local
+    ''' server with "Kurs:" before the price), stores it and shows the change.
+    ''' </summary>
+    <Fact>
+    Public Sub Kurse_aus_dem_Internet_werden_gespeichert()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        ' no ping: the connection check is switched off (Daten row 30), as the program reads it at start
+        Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl = 1 WHERE int_lfdNr = 30")
+        M_Prog.Internetverbindung_nicht_pruefen = True
+        Dim Tabelle As String = ""
+        Using s As New Server(Function(Pfad) "<html><body><p>Test</p><td>Kurs: </td><td>" & If(Pfad.EndsWith("DE0005557508"), "61,25", "1.033,10") & " EUR</td></body></html>")
+            ' the price table shows first while the prices are fetched, then as a dialog with the results
+            Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Uhr.Tick, Sub()
+                                     Dim t As Form_KursTabelle = Application.OpenForms.OfType(Of Form_KursTabelle).FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                                     If t Is Nothing Then Return
+                                     Uhr.Stop()
+                                     Tabelle = String.Join(";", t.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("txt_ISIN").Value & "=" & r.Cells("dbl_NKurs").FormattedValue))
+                                     t.but_schliessen.PerformClick()
+                                 End Sub
+            Uhr.Start()
+            Dim Datum As String = ""
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Datum_abfragen)(
+                Sub() Datum = Test_004_Formulare.Bedienen(Of Form_Kursaktualisierung1)(Sub() f.WertpapierkurseToolStripMenuItem.PerformClick(),
+                                                                                     Sub(k)
+                                                                                         k.but_Kurse_Internet.PerformClick()
+                                                                                         k.but_schliessen1.PerformClick()
+                                                                                     End Sub),
+                Sub(d) d.but_ok.PerformClick()))
+            Uhr.Dispose()
+            Assert.Equal("", Datum)
+            Assert.Equal({"/kurs/DE0005557508", "/kurs/DE0007164600"}, s.Gefragt.OrderBy(Function(x) x).ToArray)
+        End Using
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Contains("DE0005557508=61,25", Tabelle)
+        Assert.Equal(61.25, CDbl(Test_004_Formulare.Sql("SELECT dbl_aktKurs FROM WP WHERE txt_ISIN = 'DE0005557508'")))
+        Assert.Equal(1033.1, CDbl(Test_004_Formulare.Sql("SELECT dbl_aktKurs FROM WP WHERE txt_ISIN = 'DE0007164600'")))
+        Assert.Equal(Today, CDate(Test_004_Formulare.Sql("SELECT max(dat_Datum) FROM Kurse WHERE dbl_Schluss = 61.25")))
+    End Sub
+
+End Class
