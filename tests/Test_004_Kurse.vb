@@ -113,4 +113,46 @@ Public Class Test_004_Kurse
         Assert.Equal(Today, CDate(Test_004_Formulare.Sql("SELECT max(dat_Datum) FROM Kurse WHERE dbl_Schluss = 61.25")))
     End Sub
 
+    ''' <summary>
+    ''' D12: the currency list's "Kurse aktualisieren @" fetches the current rates through downloadenVb.exe
+    ''' (from the address of the setting URL_Devisenkurse, here the local server) and stores them; the
+    ''' price dialog's "manuell" for currencies shows its dialog, which stores a rate typed in.
+    ''' </summary>
+    <Fact>
+    Public Sub Devisenkurse_aus_dem_Internet_und_manuell_werden_gespeichert()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim Adresse As String = vermoegensbilanz.My.Settings.URL_Devisenkurse
+        Using s As New Server(Function(Pfad) "<?xml version=""1.0"" encoding=""UTF-8""?><gesmes:Envelope xmlns:gesmes=""http://www.gesmes.org/xml/2002-08-01"" xmlns=""http://www.ecb.int/vocabulary/2002-08-01/eurofxref"">" &
+                                             "<Cube><Cube time='" & Today.ToString("yyyy-MM-dd") & "'><Cube currency='USD' rate='1.0823'/><Cube currency='CHF' rate='0.9312'/></Cube></Cube></gesmes:Envelope>")
+            vermoegensbilanz.My.Settings.URL_Devisenkurse = "http://127.0.0.1:" & Test_004_Wertpapier.Port & "/eurofxref-daily.xml"
+            Try
+                f.WaehrungenToolStripMenuItem.PerformClick()
+                Dim Liste As Form_Devisenkurse_auto = f.PanelF.Controls.OfType(Of Form_Devisenkurse_auto).Single
+                Liste.but_KurseAktualisieren.PerformClick()
+            Finally
+                vermoegensbilanz.My.Settings.URL_Devisenkurse = Adresse
+            End Try
+            Assert.Equal("", Meldungen.Abholen())
+            Assert.Equal({"/eurofxref-daily.xml"}, s.Gefragt.ToArray)
+        End Using
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1.0823, CDbl(Test_004_Formulare.Sql("SELECT KursBrief FROM Laender WHERE Whrg = 'USD'")))
+        Assert.Equal(0.9312, CDbl(Test_004_Formulare.Sql("SELECT KursBrief FROM Laender WHERE Whrg = 'CHF'")))
+
+        Dim Auswahl As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Devisenkurse_manuell)(
+            Sub() Auswahl = Test_004_Formulare.Bedienen(Of Form_Kursaktualisierung1)(Sub() f.WertpapierkurseToolStripMenuItem.PerformClick(),
+                                                                                   Sub(k)
+                                                                                       k.but_Devisenkurse_manuell.PerformClick()
+                                                                                       k.but_schliessen1.PerformClick()
+                                                                                   End Sub),
+            Sub(m)
+                m.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("WHRG").Value) = "USD").Cells("KursBrief").Value = 1.1
+                m.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal("", Auswahl)
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1.1, CDbl(Test_004_Formulare.Sql("SELECT KursBrief FROM Laender WHERE Whrg = 'USD'")))
+    End Sub
+
 End Class

@@ -77,7 +77,7 @@ Public Class Class_Waehrungskurse
         Try
             If System.IO.File.Exists(strVerzeichnis) Then System.IO.File.Delete(strVerzeichnis)
             Dim wClient = New WebClient()
-            wClient.DownloadFile("https://www.ecb.europa.eu/stats/eurofxref/eurofxref-hist-90d.xml", strVerzeichnis)
+            wClient.DownloadFile(My.Settings.URL_Devisenkurse90Tage, strVerzeichnis)
             wClient.Dispose()
             Application.DoEvents()
         Catch exWebEx As WebException

@@ -141,7 +141,7 @@ Public Class Form_Devisenkurse_auto
                     .DisplayIndex = 1
                 End With
 
-                With .Columns("Whrg")
+                With .Columns("WHRG")
                     .Visible = True
                     .SortMode = DataGridViewColumnSortMode.Automatic
                     .ReadOnly = True
@@ -185,7 +185,7 @@ Public Class Form_Devisenkurse_auto
                     .DisplayIndex = 0
                 End With
 
-                With .Columns("Whrg")
+                With .Columns("WHRG")
                     .Visible = True
                     .SortMode = DataGridViewColumnSortMode.Automatic
                     .ReadOnly = True
@@ -265,7 +265,7 @@ Public Class Form_Devisenkurse_auto
             'upload_download ausführen mit Timeout Überwachung
             Dim prozess = New Process()
             prozess.StartInfo.FileName = My.Application.Info.DirectoryPath & "\downloadenVb.exe"
-            prozess.StartInfo.Arguments = ""
+            prozess.StartInfo.Arguments = My.Settings.URL_Devisenkurse
             prozess.Start()
             ' The helper gets at most 10 seconds and is then killed. Its exit code is not read,
             ' and only the presence of currency.xml decides success.
@@ -369,7 +369,7 @@ Public Class Form_Devisenkurse_auto
                 For Each item As DataRow In DtK.Rows
                     ' Codes are compared without regard to case, and only the first matching
                     ' downloaded row is used for each grid row.
-                    If dgvrow.Cells("Whrg").Value.ToString.ToUpper = item("Kuerzel").ToUpper Then
+                    If dgvrow.Cells("WHRG").Value.ToString.ToUpper = item("Kuerzel").ToUpper Then
                         dgvrow.Cells("NeuerKurs").Value = item("Kurs")
 
                         ' Kursdifferenzen berechnen

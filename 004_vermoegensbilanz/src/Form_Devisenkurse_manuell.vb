@@ -55,7 +55,7 @@ Public Class Form_Devisenkurse_manuell
             dgridvcLand = Nothing
 
 
-            Dim dgridvcISO As DataGridViewColumn = DataGridView1.Columns("Whrg")
+            Dim dgridvcISO As DataGridViewColumn = DataGridView1.Columns("WHRG")
             dgridvcISO.Visible = True
             dgridvcISO.SortMode = DataGridViewColumnSortMode.Automatic
             dgridvcISO.ReadOnly = True

@@ -343,6 +343,30 @@ Namespace My
                 Me("MyChartEAMain3D") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.ecb.europa.eu/stats/eurofxref/eurofxref-daily.xml")>  _
+        Public Property URL_Devisenkurse() As String
+            Get
+                Return CType(Me("URL_Devisenkurse"),String)
+            End Get
+            Set
+                Me("URL_Devisenkurse") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.ecb.europa.eu/stats/eurofxref/eurofxref-hist-90d.xml")>  _
+        Public Property URL_Devisenkurse90Tage() As String
+            Get
+                Return CType(Me("URL_Devisenkurse90Tage"),String)
+            End Get
+            Set
+                Me("URL_Devisenkurse90Tage") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
