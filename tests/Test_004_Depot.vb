@@ -112,4 +112,29 @@ Public Class Test_004_Depot
         Assert.True(Einnahme)
     End Sub
 
+    ''' <summary>
+    ''' D13: Einstellungen > Wertpapiere lists the securities; "Kursaktualisierung ändern" gives the selected
+    ''' one the price template chosen from the saved ones.
+    ''' </summary>
+    <Fact>
+    Public Sub Wertpapierliste_setzt_die_Kursvorlage()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Test_004_Formulare.Sql("INSERT INTO CSVEinstellungen (ID, txt_Art, txt_Bezeichnung, txt_Url, txt_Importverzeichnis, txt_Feldzuordnung, jn__DecimalKomma) VALUES ({Guid {" &
+                               Guid.NewGuid.ToString & "}}, 'textvorkurs', 'Börse lokal', 'http://127.0.0.1/kurs?isin=', '#isin#', 'Letzter Kurs', True)")
+        f.WertpapiereToolStripMenuItem.PerformClick()
+        Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
+        Assert.Equal({"Muster AG", "Test AG"}, l.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray)
+        l.DGV.ClearSelection()
+        l.DGV.Rows(1).Selected = True
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_KursAktuVorlage)(Sub() l.KursaktualiserungAedernToolStripMenuItem.PerformClick(),
+                                                                               Sub(v)
+                                                                                   v.DGV.Rows(0).Selected = True
+                                                                                   v.but_OK.PerformClick()
+                                                                               End Sub))
+        Assert.Contains("1 Wertpapiere geändert", Meldungen.Abholen())
+        Assert.Equal("http://127.0.0.1/kurs?isin=#isin#|Letzter Kurs|1", Test_004_Formulare.Sql("SELECT txt_KursAktu1 FROM WP WHERE txt_ISIN = 'DE0005557508'"))
+        Assert.Contains("/kurs/", CStr(Test_004_Formulare.Sql("SELECT txt_KursAktu1 FROM WP WHERE txt_ISIN = 'DE0007164600'")))
+    End Sub
+
 End Class
