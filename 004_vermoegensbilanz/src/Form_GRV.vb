@@ -106,6 +106,7 @@ Public Class Form_GRV
         AenderArt = eAenderArt.Neu
         Absender = Absender_
         VNr = VNr_
+        sArt = Art
         ' StartValidierung already ran in New; running it again is harmless because it only sets a
         ' fixed limit.
         Me.StartValidierung()
@@ -298,12 +299,43 @@ Public Class Form_GRV
     Private Function Validierung() As Boolean
         '.......................................................
         'Eingaben prüfen
-        Dim strArt1 As String
-        '.......................................................
-
-
+        Dim V As New Validierung1
+        V.TabCon = TabControl1
+        V.TabPageNr = 0
+        If V.Pruefe_comi(comiVertragseigner, True) <> "" Then Return False
+        If V.Pruefe_Text(txt_Vertragsnummer, False, 1, 50) <> "" Then Return False
+        If V.Pruefe_Datum(txtdRegelaltersgrenze, False, #1/1/1900#, #12/31/2200#) <> "" Then Return False
+        For Each t As TextBox In {txtwRI_RenteMitWE, txtwRI_RenteOhneWE, txtwRI_RenteErwMindg}
+            If V.Pruefe_Betrag(t, False, 1, 0, 0) <> "" Then Return False
+        Next
+        If V.Pruefe_Text(txt_VMerkmale, False, 0, 0) <> "" Then Return False
+        If V.Pruefe_Text(TxtsMemo, False, 0, 0) <> "" Then Return False
+        Return True
     End Function
+    ''' <summary>The statutory pension as Form_Versicherung stores an insurance: contract, detail and main insurance row.</summary>
     Private Sub DatenFromFormToObj()
+        With oVers.oVertrag
+            If AenderArt = eAenderArt.Neu Then .Vertragsbezeichnung = sArt
+            .Vertragseigner = CByte(comiVertragseigner.Tag)
+            .VArt = VNr
+            .Vertragsnummer = CStr(txt_Vertragsnummer.Tag)
+            .Memo = CStr(TxtsMemo.Tag)
+            .Dialog = 21
+            .DialogSeite = 1
+            .VKategorie = 6
+        End With
+        With oVers.oDetail
+            .RenteMitWE = CDbl(txtwRI_RenteMitWE.Tag)
+            .RenteOhneWE = CDbl(txtwRI_RenteOhneWE.Tag)
+            .RenteErwMindg = CDbl(txtwRI_RenteErwMindg.Tag)
+            .RegelAltersGrenze = CDate(txtdRegelaltersgrenze.Tag)
+        End With
+        With oVers.oVersicherung
+            .idVertrag = ID_Vertrag
+            .Versicherungsart = VNr
+            .Bemerkung = CStr(txt_VMerkmale.Tag)
+            .lfdNr = 1
+        End With
     End Sub
 
     ''' <summary>
@@ -317,10 +349,27 @@ Public Class Form_GRV
 
     'Unterfunktionen für DGV R
     Private Sub but_Neu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Neu.Click
-
+        ' A contribution, entered in Form_Beitraege as in Form_Versicherung; stored with the contract.
+        Dim Beitrag As New cEinAus
+        Dim FB As New Form_Beitraege
+        FB.Aufruf_Beitraege(eAenderArt.Neu, Beitrag, ID_Vertrag, Date.MinValue, Date.MinValue, 5, "")
+        If FB.Get_Result = eAenderArt.Neu Then oVers.EinAusNeuanlage(Beitrag)
+        EAsInDGVanzeigen()
+        FB.Dispose()
     End Sub
     Private Sub but_aendern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Aendern.Click
-
+        Dim EA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
+        If EA Is Nothing Then
+            Dim oToolT As New ToolTip
+            oToolT.ToolTipTitle = "Keine Zeile markiert"
+            oToolT.ToolTipIcon = ToolTipIcon.Warning
+            oToolT.Show(" ", but_Aendern, -300, 50, 1500)
+            Exit Sub
+        End If
+        Dim NewDialog As New Form_Beitraege()
+        NewDialog.Aufruf_Beitraege(eAenderArt.Aendern, EA, ID_Vertrag, Date.MinValue, Date.MinValue, 5, "")
+        EAsInDGVanzeigen()
+        NewDialog.Dispose()
     End Sub
     Private Sub but_LoeschenDGVR_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Loeschen_DGV.Click
         '.....................................................................................
@@ -415,6 +464,13 @@ Public Class Form_GRV
     End Sub
     'Unterfunktionen für DGV E
     Private Sub but_E_Neu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_E_Neu3.Click
+        ' A benefit (pension payment), entered in Form_Beitraege as in Form_Versicherung.
+        Dim Beitrag As New cEinAus
+        Dim FB As New Form_Beitraege
+        FB.Aufruf_Ertraege(eAenderArt.Neu, Beitrag, ID_Vertrag, Date.MinValue, Date.MinValue, 5)
+        If FB.Get_Result = eAenderArt.Neu Then oVers.EinAusNeuanlage(Beitrag)
+        EAsInDGV_E_anzeigen()
+        FB.Dispose()
     End Sub
     Private Sub but_E_aendern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_E_Aendern3.Click
         '.....................................................................................

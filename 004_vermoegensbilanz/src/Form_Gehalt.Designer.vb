@@ -89,7 +89,7 @@ Partial Class Form_Gehalt
         Me.TextBox2 = New System.Windows.Forms.TextBox
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
-        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.txtwBrutto = New System.Windows.Forms.TextBox
         Me.TabPageAbzuege = New System.Windows.Forms.TabPage
         Me.ListView1 = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
@@ -489,7 +489,7 @@ Partial Class Form_Gehalt
         Me.TabPage_EinAus.Controls.Add(Me.TextBox2)
         Me.TabPage_EinAus.Controls.Add(Me.Label3)
         Me.TabPage_EinAus.Controls.Add(Me.Label2)
-        Me.TabPage_EinAus.Controls.Add(Me.TextBox1)
+        Me.TabPage_EinAus.Controls.Add(Me.txtwBrutto)
         Me.TabPage_EinAus.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TabPage_EinAus.ImageIndex = 0
         Me.TabPage_EinAus.Location = New System.Drawing.Point(4, 26)
@@ -790,12 +790,12 @@ Partial Class Form_Gehalt
         Me.Label2.TabIndex = 1
         Me.Label2.Text = "Bruttogehalt"
         '
-        'TextBox1
+        'txtwBrutto
         '
-        Me.TextBox1.Location = New System.Drawing.Point(146, 206)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(100, 21)
-        Me.TextBox1.TabIndex = 0
+        Me.txtwBrutto.Location = New System.Drawing.Point(146, 206)
+        Me.txtwBrutto.Name = "txtwBrutto"
+        Me.txtwBrutto.Size = New System.Drawing.Size(100, 21)
+        Me.txtwBrutto.TabIndex = 0
         '
         'TabPageAbzuege
         '
@@ -1108,7 +1108,7 @@ Partial Class Form_Gehalt
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtwBrutto As System.Windows.Forms.TextBox
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader

@@ -233,7 +233,6 @@ Partial Class Form_Vertragspartner
         Me.but_Neu.TabIndex = 31
         Me.but_Neu.Text = "Neu anlegen"
         Me.but_Neu.UseVisualStyleBackColor = True
-        Me.but_Neu.Visible = False
         '
         'but_Aendern
         '
@@ -256,7 +255,6 @@ Partial Class Form_Vertragspartner
         Me.but_Loeschen.TabIndex = 29
         Me.but_Loeschen.Text = "Löschen"
         Me.but_Loeschen.UseVisualStyleBackColor = True
-        Me.but_Loeschen.Visible = False
         '
         'but_Anzeigen
         '

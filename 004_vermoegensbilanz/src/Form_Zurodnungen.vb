@@ -18,16 +18,13 @@ Public Class Form_Zurodnungen
         Art = 1
 
         ot1 = New Class_DBTabelle("VNR", M_Prog.oDB.Conn) 'Verbindung zur Tabelle in der Datenbank für Hauptversicherung
-        ' ot2 is created before DGV_Haupt gets a data source. Binding can raise SelectionChanged,
+        ' ot2 is filled before DGV_Haupt gets a data source. Binding can raise SelectionChanged,
         ' which reads ot2.DV.
         ot2 = New Class_DBTabelleZumAnzeigen("Zuordnungen", M_Prog.oDB.Conn) 'Datatable füllen für Zuordunung
         ot3 = New Class_DBTabelle("VNR", M_Prog.oDB.Conn) 'Verbindung zur Tabelle in der Datenbank für verfügbare Versicherungen
 
         ' Only VNR numbers that start with 6 and end in 000 count as main insurances in this mode.
         ot1.DT_aus_DB_fuellen("SELECT * FROM VNR WHERE CSTR(lon_VNr) like '6%000'", False)
-        DGV_Haupt.DataSource = ot1.Get_DT
-        DGV1_einrichten()
-
         '1. DGV Aktualisieren
         Dim x As String = " SELECT VNR.txt_VBezeichnung, " & _
                                  " Zuordnungen.ID," & _
@@ -43,6 +40,9 @@ Public Class Form_Zurodnungen
         ot2.DV.RowFilter = "lon_1=0"
         DGV_Zuo.DataSource = ot2.Get_DataView
         DGV2_einrichten()
+
+        DGV_Haupt.DataSource = ot1.Get_DT
+        DGV1_einrichten()
 
         '2. DGV Aktualisieren
         ot3.DT_aus_DB_fuellen("SELECT * FROM VNR WHERE CSTR(lon_VNr) like '6%' AND lon_VNr<>699990000", False)
@@ -71,9 +71,6 @@ Public Class Form_Zurodnungen
 
         ' In risk mode every VNR starting with 6 can take links, not only the ones ending in 000.
         ot1.DT_aus_DB_fuellen("SELECT * FROM VNR WHERE CSTR(lon_VNr) like '6%'", False)
-        DGV_Haupt.DataSource = ot1.Get_DT
-        DGV1_einrichten()
-
         '1. DGV Aktualisieren
         Dim x As String = " SELECT VersRisikoArt.txt_Bezeichnung," & _
                                  " Zuordnungen.ID," & _
@@ -87,6 +84,9 @@ Public Class Form_Zurodnungen
         ot2.DV.RowFilter = "lon_1=0"
         DGV_Zuo.DataSource = ot2.Get_DataView
         DGV2_einrichten()
+
+        DGV_Haupt.DataSource = ot1.Get_DT
+        DGV1_einrichten()
 
 
         '2. DGV Aktualisieren

@@ -272,7 +272,7 @@ Partial Public Module M_Prog
             Case 21
                 Dim f As New Form_GRV : f.Aufruf(ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
             Case 22
-                Dim f As Object = New Form_Gehalt : f.Aufruf(ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
+                Dim f As New Form_Gehalt : f.Aufruf(ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
             Case 23
                 Dim f As New Form_Versicherung : f.Aufruf(ID_Vertrag, AenderArt, DialogSeite, Absender) : f.Dispose()
             Case 24
@@ -359,7 +359,7 @@ Partial Public Module M_Prog
             Case 21
                 Dim f As New Form_GRV : f.AufrufNeu(Absender, Kat, Art, VNr) : f.Dispose()
             Case 22
-                Dim f As Object = New Form_Gehalt : f.AufrufNeu(Absender, Kat, Art, VNr) : f.Dispose()
+                Dim f As New Form_Gehalt : f.AufrufNeu(Absender, Kat, Art, VNr) : f.Dispose()
             Case 23
                 Dim f As New Form_Versicherung : f.AufrufNeu(Absender, Kat, Art, VNr) : f.Dispose()
             Case 24

@@ -1,0 +1,164 @@
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' 004's contracts from the main window behind the licence check (Hauptfenster): the salary and the
+''' statutory pension contracts through the dispatcher (Form_Wahl, then the dialog), the expense kinds
+''' of the template, the contract partners' list and the insurance assignments. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Vertraege
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>
+    ''' The main window as a fresh start of an unregistered copy finds it: no customer loaded before (else
+    ''' loading customer 1 first asks to save the previous one's history) and the trial's defaults.
+    ''' </summary>
+    Private Shared Function Oeffnen() As Form_Main
+        M_Prog.IDKunde = Guid.Empty
+        M_Prog.Testversion = True
+        Return Hauptfenster.Oeffnen()
+    End Function
+
+    ''' <summary>A contract partner of the given name; returns its ID.</summary>
+    Private Shared Function Partner_anlegen(ByVal Name As String) As Guid
+        Dim ID As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & ID.ToString & "}}, '" & Name & "', False)")
+        Return ID
+    End Function
+
+    ''' <summary>Chooses the first partner in the list that Knopf opens.</summary>
+    Private Shared Function Partner_waehlen(ByVal Knopf As Button) As String
+        Return Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Knopf.PerformClick(),
+                                                                          Sub(l)
+                                                                              l.LiV_Liste.Items(0).Selected = True
+                                                                              l.but_OK.PerformClick()
+                                                                          End Sub)
+    End Function
+
+    <Fact>
+    Public Sub Gehalt_wird_gespeichert_und_wieder_gelesen()
+        Oeffnen()
+        Partner_anlegen("Arbeitgeber GmbH")
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Gehalt)(M_Prog.eAbsender.Einnahme, "Lohn, Gehalt", "",
+                                                        Sub(d)
+                                                            Assert.Equal("", Partner_waehlen(d.but_WahlNeu))
+                                                            d.comiVKat.SelectedIndex = 1
+                                                            d.txtsVBezeichnung.Text = "Arbeitsvertrag Test"
+                                                            d.txtdVertragsbeginn.Text = "01.04.2020"
+                                                            d.txtwBrutto.Text = "3000"
+                                                            d.but_OK.PerformClick()
+                                                        End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsbezeichnung = 'Arbeitsvertrag Test' AND byt_Dialog = 22")
+        Assert.IsType(Of Guid)(ID)
+        ' the monthly gross salary as an income of the category "Lohn, Gehalt"
+        Assert.Equal(36000D, CDec(Test_004_Formulare.Sql("SELECT wae_jahrBetrag FROM EinAus WHERE JN__EINAUS = True AND byt_bKat = 1 AND ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+
+        Dim Brutto As String = "", Arbeitgeber As String = "", Beginn As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Gehalt)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                     Sub(d)
+                                                                         Brutto = d.txtwBrutto.Text
+                                                                         Arbeitgeber = d.lbl_Vertragspartner.Text
+                                                                         Beginn = d.txtdVertragsbeginn.Text
+                                                                         d.but_Abbrechen.PerformClick()
+                                                                     End Sub))
+        Assert.Equal("3.000,00", Brutto)
+        Assert.Equal("Arbeitgeber GmbH", Arbeitgeber)
+        Assert.Equal("01.04.2020", Beginn)
+    End Sub
+
+    <Fact>
+    Public Sub Sonstige_Ausgabe_einer_Kategorie_mit_Versicherungsarten_oeffnet_den_Vertrag_mit_Ausgabe()
+        Oeffnen()
+        Partner_anlegen("Telefonanbieter")
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_VEA)(M_Prog.eAbsender.Ausgabe, "Kommunikation", "sonstige Ausgabe",
+                                                     Sub(d)
+                                                         d.txtsEABezeichnung.Text = "Telefon"
+                                                         d.txtwBetrag.Text = "30,00"
+                                                         d.comiIntervallAllMon.Text = "vierteljährlich"
+                                                         d.comiZahlungsart.Text = "Barzahlung"
+                                                         d.TabControl1.SelectedIndex = 1
+                                                         Assert.Equal("", Partner_waehlen(d.but_WahlNeu))
+                                                         d.comiVKat.SelectedIndex = 1
+                                                         d.txtsVBezeichnung.Text = "Telefonvertrag"
+                                                         d.but_OK.PerformClick()
+                                                     End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertrag WHERE txt_Vertragsbezeichnung = 'Telefonvertrag' AND byt_Dialog = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub Gesetzliche_Rente_mit_Beitrag_und_Rente_wird_gespeichert_und_wieder_gelesen()
+        Oeffnen()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_GRV)(M_Prog.eAbsender.Einnahme, "sonstige Einkommen", "gesetzliche Rente",
+                                                     Sub(d)
+                                                         d.txt_Vertragsnummer.Text = "12 345678 A 123"
+                                                         d.txtwRI_RenteMitWE.Text = "1.500,00"
+                                                         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                         Sub(b)
+                                                                                                                             b.txt_AufwandBezeichnung.Text = "Rentenbeitrag"
+                                                                                                                             b.comiAufwandKategorie.Text = "Vorsorge, Sicherheit"
+                                                                                                                             b.txtwBetrag.Text = "400,00"
+                                                                                                                             b.txtdAb.Text = "01.01.2020"
+                                                                                                                             b.but_ok.PerformClick()
+                                                                                                                         End Sub))
+                                                         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_E_Neu3.PerformClick(),
+                                                                                                                         Sub(b)
+                                                                                                                             b.txt_AufwandBezeichnung.Text = "Altersrente"
+                                                                                                                             b.comiAufwandKategorie.Text = "Versicherung, Rente"
+                                                                                                                             b.txtwBetrag.Text = "1.200,00"
+                                                                                                                             b.txtdAb.Text = "01.01.2040"
+                                                                                                                             b.but_ok.PerformClick()
+                                                                                                                         End Sub))
+                                                         d.but_OK.PerformClick()
+                                                     End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = '12 345678 A 123' AND byt_Dialog = 21")
+        Assert.IsType(Of Guid)(ID)
+        Assert.Equal(2, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+
+        Dim Beitraege As Integer, Renten As Integer, Rente As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                  Sub(d)
+                                                                      Beitraege = d.DGV.Rows.Count
+                                                                      Renten = d.DGV_E.Rows.Count
+                                                                      Rente = d.txtwRI_RenteMitWE.Text
+                                                                      d.but_Abbrechen.PerformClick()
+                                                                  End Sub))
+        Assert.Equal(1, Beitraege)
+        Assert.Equal(1, Renten)
+        Assert.Equal("1.500,00", Rente)
+    End Sub
+
+    <Fact>
+    Public Sub Vertragspartner_zeigen_Neu_und_Loeschen_ohne_Kundenfilter()
+        Dim f As Form_Main = Oeffnen()
+        Hauptfenster.Aufrufen(f, "VertragspartnerToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim vp As Form_Vertragspartner = f.PanelF.Controls.OfType(Of Form_Vertragspartner).Single
+        Assert.False(vp.Chk_nurKunde.Checked)
+        Assert.True(vp.but_Neu.Visible)
+        Assert.True(vp.but_Loeschen.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Zuordnung_der_Zusatzversicherungen_zeigt_die_der_gewaehlten_Hauptversicherung()
+        Oeffnen()
+        Dim Haupt As String = "", Gezeigt As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zurodnungen)(Sub() Call New Form_Zurodnungen().Aufruf_Versicherungen(),
+                                                                          Sub(z)
+                                                                              z.DGV_Haupt.Rows(1).Selected = True
+                                                                              Haupt = CStr(z.DGV_Haupt.Rows(1).Cells("txt_VBezeichnung").Value)
+                                                                              Gezeigt = z.Label5.Text
+                                                                              z.Close()
+                                                                          End Sub))
+        Assert.Equal(Haupt, Gezeigt)
+        Assert.Equal("", Meldungen.Abholen())
+    End Sub
+
+End Class
