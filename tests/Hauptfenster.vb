@@ -24,6 +24,8 @@ Public Module Hauptfenster
     ''' <summary>Builds, shows and returns the main window with customer 1 loaded; the start assistant is closed.</summary>
     Public Function Oeffnen() As Form_Main
         Meldungen.Beobachten()
+        ' as at a program start no customer is loaded yet (else loading customer 1 first offers to save the one before)
+        M_Prog.IDKunde = Guid.Empty
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         Dim Pfad As String = Path.Combine(Path.GetTempPath, "Test_004_Hauptfenster_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Pfad)

@@ -88,4 +88,39 @@ Public Class Test_004_Versicherung
         Assert.Equal(1, Beitraege)
     End Sub
 
+    <Fact>
+    Public Sub Versicherungsliste_zeigt_die_neue_Versicherung()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__jnVersich, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Testversicherung', True, False)")
+        Hauptfenster.Aufrufen(f, "VersicherungenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim v As Form_Versicherungen = f.PanelF.Controls.OfType(Of Form_Versicherungen).Single
+        Dim Dialog As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(
+            Sub() Dialog = Test_004_Formulare.Bedienen(Of Form_Versicherung)(Sub() v.but_Neu.PerformClick(),
+                                                                              Sub(d)
+                                                                                  Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() d.but_WahlNeu.PerformClick(),
+                                                                                                                                                           Sub(l)
+                                                                                                                                                               l.LiV_Liste.Items(0).Selected = True
+                                                                                                                                                               l.but_OK.PerformClick()
+                                                                                                                                                           End Sub))
+                                                                                  d.txt_Vertragsnummer.Text = "PH 4711"
+                                                                                  d.TabControl1.SelectedIndex = 2
+                                                                                  Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                                                  Sub(b)
+                                                                                                                                                      b.txtwBetrag.Text = "10,00"
+                                                                                                                                                      b.txtdAb.Text = "01.01.2024"
+                                                                                                                                                      b.but_ok.PerformClick()
+                                                                                                                                                  End Sub))
+                                                                                  d.but_OK.PerformClick()
+                                                                              End Sub),
+            Sub(w)
+                w.LiB_Kategorie.SelectedItem = "Haftpflicht"
+                w.LiB_Art.SelectedItem = "Haftpflichtversicherung privat"
+                w.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal("", Dialog & Meldungen.Abholen())
+        Assert.Contains(v.LiV.Items.Cast(Of ListViewItem), Function(i) i.SubItems.Count > 8 AndAlso i.SubItems(8).Text = "Testversicherung")
+    End Sub
+
 End Class

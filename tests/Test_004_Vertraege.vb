@@ -13,16 +13,6 @@ Public Class Test_004_Vertraege
         Meldungen.Beobachten()
     End Sub
 
-    ''' <summary>
-    ''' The main window as a fresh start of an unregistered copy finds it: no customer loaded before (else
-    ''' loading customer 1 first asks to save the previous one's history) and the trial's defaults.
-    ''' </summary>
-    Private Shared Function Oeffnen() As Form_Main
-        M_Prog.IDKunde = Guid.Empty
-        M_Prog.Testversion = True
-        Return Hauptfenster.Oeffnen()
-    End Function
-
     ''' <summary>A contract partner of the given name; returns its ID.</summary>
     Private Shared Function Partner_anlegen(ByVal Name As String) As Guid
         Dim ID As Guid = Guid.NewGuid
@@ -41,7 +31,7 @@ Public Class Test_004_Vertraege
 
     <Fact>
     Public Sub Gehalt_wird_gespeichert_und_wieder_gelesen()
-        Oeffnen()
+        Hauptfenster.Oeffnen()
         Partner_anlegen("Arbeitgeber GmbH")
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Gehalt)(M_Prog.eAbsender.Einnahme, "Lohn, Gehalt", "",
                                                         Sub(d)
@@ -74,7 +64,7 @@ Public Class Test_004_Vertraege
 
     <Fact>
     Public Sub Sonstige_Ausgabe_einer_Kategorie_mit_Versicherungsarten_oeffnet_den_Vertrag_mit_Ausgabe()
-        Oeffnen()
+        Hauptfenster.Oeffnen()
         Partner_anlegen("Telefonanbieter")
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_VEA)(M_Prog.eAbsender.Ausgabe, "Kommunikation", "sonstige Ausgabe",
                                                      Sub(d)
@@ -94,7 +84,7 @@ Public Class Test_004_Vertraege
 
     <Fact>
     Public Sub Gesetzliche_Rente_mit_Beitrag_und_Rente_wird_gespeichert_und_wieder_gelesen()
-        Oeffnen()
+        Hauptfenster.Oeffnen()
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_GRV)(M_Prog.eAbsender.Einnahme, "sonstige Einkommen", "gesetzliche Rente",
                                                      Sub(d)
                                                          d.txt_Vertragsnummer.Text = "12 345678 A 123"
@@ -138,7 +128,7 @@ Public Class Test_004_Vertraege
 
     <Fact>
     Public Sub Vertragspartner_zeigen_Neu_und_Loeschen_ohne_Kundenfilter()
-        Dim f As Form_Main = Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Hauptfenster.Aufrufen(f, "VertragspartnerToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Dim vp As Form_Vertragspartner = f.PanelF.Controls.OfType(Of Form_Vertragspartner).Single
         Assert.False(vp.Chk_nurKunde.Checked)
@@ -148,7 +138,7 @@ Public Class Test_004_Vertraege
 
     <Fact>
     Public Sub Zuordnung_der_Zusatzversicherungen_zeigt_die_der_gewaehlten_Hauptversicherung()
-        Oeffnen()
+        Hauptfenster.Oeffnen()
         Dim Haupt As String = "", Gezeigt As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zurodnungen)(Sub() Call New Form_Zurodnungen().Aufruf_Versicherungen(),
                                                                           Sub(z)
