@@ -121,6 +121,7 @@ Public Class Test_004_Versicherung
             End Sub))
         Assert.Equal("", Dialog & Meldungen.Abholen())
         Assert.Contains(v.LiV.Items.Cast(Of ListViewItem), Function(i) i.SubItems.Count > 8 AndAlso i.SubItems(8).Text = "Testversicherung")
+        Hauptfenster.Schliessen(f)
     End Sub
 
 End Class

@@ -31,7 +31,7 @@ Public Class Test_004_Vertraege
 
     <Fact>
     Public Sub Gehalt_wird_gespeichert_und_wieder_gelesen()
-        Hauptfenster.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Partner_anlegen("Arbeitgeber GmbH")
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Gehalt)(M_Prog.eAbsender.Einnahme, "Lohn, Gehalt", "",
                                                         Sub(d)
@@ -60,11 +60,12 @@ Public Class Test_004_Vertraege
         Assert.Equal("3.000,00", Brutto)
         Assert.Equal("Arbeitgeber GmbH", Arbeitgeber)
         Assert.Equal("01.04.2020", Beginn)
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
     Public Sub Sonstige_Ausgabe_einer_Kategorie_mit_Versicherungsarten_oeffnet_den_Vertrag_mit_Ausgabe()
-        Hauptfenster.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Partner_anlegen("Telefonanbieter")
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_VEA)(M_Prog.eAbsender.Ausgabe, "Kommunikation", "sonstige Ausgabe",
                                                      Sub(d)
@@ -80,11 +81,12 @@ Public Class Test_004_Vertraege
                                                      End Sub))
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertrag WHERE txt_Vertragsbezeichnung = 'Telefonvertrag' AND byt_Dialog = 1")))
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
     Public Sub Gesetzliche_Rente_mit_Beitrag_und_Rente_wird_gespeichert_und_wieder_gelesen()
-        Hauptfenster.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_GRV)(M_Prog.eAbsender.Einnahme, "sonstige Einkommen", "gesetzliche Rente",
                                                      Sub(d)
                                                          d.txt_Vertragsnummer.Text = "12 345678 A 123"
@@ -124,6 +126,7 @@ Public Class Test_004_Vertraege
         Assert.Equal(1, Beitraege)
         Assert.Equal(1, Renten)
         Assert.Equal("1.500,00", Rente)
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -134,11 +137,12 @@ Public Class Test_004_Vertraege
         Assert.False(vp.Chk_nurKunde.Checked)
         Assert.True(vp.but_Neu.Visible)
         Assert.True(vp.but_Loeschen.Visible)
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
     Public Sub Zuordnung_der_Zusatzversicherungen_zeigt_die_der_gewaehlten_Hauptversicherung()
-        Hauptfenster.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Haupt As String = "", Gezeigt As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zurodnungen)(Sub() Call New Form_Zurodnungen().Aufruf_Versicherungen(),
                                                                           Sub(z)
@@ -149,6 +153,7 @@ Public Class Test_004_Vertraege
                                                                           End Sub))
         Assert.Equal(Haupt, Gezeigt)
         Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
     End Sub
 
 End Class
