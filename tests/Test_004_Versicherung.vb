@@ -89,13 +89,13 @@ Public Class Test_004_Versicherung
     End Sub
 
     <Fact>
-    Public Sub Versicherungsliste_zeigt_die_neue_Versicherung()
+    Public Sub Versicherungsliste_zeigt_die_neue_Versicherung_mit_Zusatzdeckung()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__jnVersich, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Testversicherung', True, False)")
         Hauptfenster.Aufrufen(f, "VersicherungenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Equal("", Meldungen.Abholen())
         Dim v As Form_Versicherungen = f.PanelF.Controls.OfType(Of Form_Versicherungen).Single
-        Dim Dialog As String = ""
+        Dim Dialog As String = "", Deckungen As Integer
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(
             Sub() Dialog = Test_004_Formulare.Bedienen(Of Form_Versicherung)(Sub() v.but_Neu.PerformClick(),
                                                                               Sub(d)
@@ -105,6 +105,15 @@ Public Class Test_004_Versicherung
                                                                                                                                                                l.but_OK.PerformClick()
                                                                                                                                                            End Sub))
                                                                                   d.txt_Vertragsnummer.Text = "PH 4711"
+                                                                                  ' an add-on coverage, stored by its dialog and listed in the coverage grid
+                                                                                  d.TabControl1.SelectedIndex = 1
+                                                                                  Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_VersDeckung)(Sub() d.but_Deckung_neu.PerformClick(),
+                                                                                                                                                    Sub(z)
+                                                                                                                                                        z.ComiVersArt.SelectedIndex = z.ComiVersArt.Items.Count - 1
+                                                                                                                                                        z.txt_Deckung.Text = "Zusatzdeckung"
+                                                                                                                                                        z.but_OK.PerformClick()
+                                                                                                                                                    End Sub))
+                                                                                  Deckungen = d.DGV_Deckung.Rows.Count
                                                                                   d.TabControl1.SelectedIndex = 2
                                                                                   Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
                                                                                                                                                   Sub(b)
@@ -121,6 +130,8 @@ Public Class Test_004_Versicherung
             End Sub))
         Assert.Equal("", Dialog & Meldungen.Abholen())
         Assert.Contains(v.LiV.Items.Cast(Of ListViewItem), Function(i) i.SubItems.Count > 8 AndAlso i.SubItems(8).Text = "Testversicherung")
+        Assert.Equal(1, Deckungen)
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Versicherung WHERE byt_lfdNr = 2 AND txt_Deckung = 'Zusatzdeckung'")))
         Hauptfenster.Schliessen(f)
     End Sub
 
