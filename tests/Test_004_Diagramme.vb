@@ -3,10 +3,11 @@ Imports vermoegensbilanz.DB
 Imports Xunit
 
 ''' <summary>
-''' 004's asset history (Vermögensentwicklung) from the main window behind the licence check: the
-''' chart view's "Datenbasis / manuell speichern" saves today's values and lists the saved day. Needs DISPLAY.
+''' 004's asset charts from the main window behind the licence check: the risk classes' list opens its
+''' asset; the asset history (Vermögensentwicklung) chart view's "Datenbasis / manuell speichern" saves
+''' today's values and lists the saved day. Needs DISPLAY.
 ''' </summary>
-Public Class Test_004_Vermoegensentwicklung
+Public Class Test_004_Diagramme
 
     Public Sub New()
         Meldungen.Beobachten()
@@ -38,6 +39,31 @@ Public Class Test_004_Vermoegensentwicklung
         Assert.Equal(500D, CDec(Test_004_Formulare.Sql("SELECT SUM(wae_Wert) FROM VermEntwicklung")))
         Assert.Equal(1, Tage)
         Assert.Equal(1, Zeilen)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Risikoklassen_zeigen_den_Vermoegenswert_und_oeffnen_ihn()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
+                                                    Sub(d)
+                                                        d.txt_Art1.Text = "Tresor"
+                                                        d.txtwWertAktuell.Text = "500,00"
+                                                        d.but_ok.PerformClick()
+                                                    End Sub))
+        Hauptfenster.Aufrufen(f, "SicherheitToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim c As Form_SLK_Chart2 = f.PanelF.Controls.OfType(Of Form_SLK_Chart2).Single
+        Dim Eintrag As ListViewItem = c.LiV.Items.Cast(Of ListViewItem).Single(Function(i) i.Tag IsNot Nothing AndAlso TypeOf i.Tag Is Guid)
+        Assert.Equal("500,00", Eintrag.SubItems(1).Text)
+        Eintrag.Selected = True
+        Dim Betrag As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bargeld)(Sub() c.AufrufenToolStripMenuItem.PerformClick(),
+                                                                      Sub(d)
+                                                                          Betrag = d.txtwWertAktuell.Text
+                                                                          d.but_abbrechen.PerformClick()
+                                                                      End Sub))
+        Assert.Equal("500,00", Betrag)
         Hauptfenster.Schliessen(f)
     End Sub
 
