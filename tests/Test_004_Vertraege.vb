@@ -156,4 +156,34 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Alle_Vertraege_zeigen_den_Vertrag_und_oeffnen_ihn()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Partner_anlegen("Arbeitgeber GmbH")
+        ' a salary contract, entered as a regular income
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Gehalt)(M_Prog.eAbsender.Einnahme, "Lohn, Gehalt", "",
+                                                        Sub(d)
+                                                            Assert.Equal("", Partner_waehlen(d.but_WahlNeu))
+                                                            d.comiVKat.SelectedIndex = 1
+                                                            d.txtsVBezeichnung.Text = "Arbeitsvertrag Liste"
+                                                            d.txtwBrutto.Text = "2000"
+                                                            d.but_OK.PerformClick()
+                                                        End Sub))
+        Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
+        Dim Eintrag As ListViewItem = v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Arbeitsvertrag Liste")
+        Assert.Equal("Arbeitgeber GmbH", Eintrag.SubItems(1).Text)
+
+        Eintrag.Selected = True
+        Dim Brutto As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Gehalt)(Sub() v.but_Aendern.PerformClick(),
+                                                                     Sub(d)
+                                                                         Brutto = d.txtwBrutto.Text
+                                                                         d.but_Abbrechen.PerformClick()
+                                                                     End Sub))
+        Assert.Equal("2.000,00", Brutto)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

@@ -181,6 +181,7 @@ Namespace Global.System.Data.OleDb
             Dim dt As DataTable = mSqlite.GetSchemaTable()
             For i As Integer = 0 To dt.Rows.Count - 1
                 Dim r As DataRow = dt.Rows(i)
+                r(SchemaTableColumn.ColumnName) = GetName(i)
                 r(SchemaTableColumn.DataType) = GetFieldType(i)
                 r(SchemaTableOptionalColumn.ProviderSpecificDataType) = GetFieldType(i)
                 ' Jet kennt keine Kataloge: Namen bleiben einteilig (CommandBuilder)
@@ -193,16 +194,17 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Function GetOrdinal(ByVal name As String) As Integer
             For i As Integer = 0 To FieldCount - 1
-                If mSqlite.GetName(i) = name Then Return i
+                If GetName(i) = name Then Return i
             Next
             For i As Integer = 0 To FieldCount - 1
-                If String.Equals(mSqlite.GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+                If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
             Next
             Throw New IndexOutOfRangeException(name)
         End Function
 
+        ''' <summary>The column's name as Jet gives it (SQLite numbers a name that a bracketed join holds twice: "ID:1").</summary>
         Public Overrides Function GetName(ByVal ordinal As Integer) As String
-            Return mSqlite.GetName(ordinal)
+            Return Text.RegularExpressions.Regex.Replace(mSqlite.GetName(ordinal), ":\d+$", "")
         End Function
 
         Public Overrides Function GetDataTypeName(ByVal ordinal As Integer) As String
