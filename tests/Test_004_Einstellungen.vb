@@ -47,6 +47,9 @@ Public Class Test_004_Einstellungen
         Assert.Equal(Vorher + 2, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis'")))
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis' AND txt_Text = 'Jahresgespräch'")))
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis' AND txt_Text = 'Geburtstag'")))
+        ' the main window is usable again after the dialog ended with Hide
+        Test_004_Gemeinsam.Warten()
+        Assert.True(f.Enabled)
         f.Close()
     End Sub
 

@@ -1,0 +1,94 @@
+Imports vermoegensbilanz
+Imports Xunit
+
+''' <summary>
+''' 004's customers and persons (jobs B1, B2), worked from the main window behind the licence check.
+''' The Professional parts run with M_Prog's flags as a registered Professional trial licence sets
+''' them. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Kunden
+    Implements IDisposable
+
+    ''' <summary>Leaves M_Prog as an unregistered copy has it, for the tests after this one.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        M_Prog.Funktion = M_Prog.PrFunc.std
+        M_Prog.IsSevlockRegistered = False
+        M_Prog.MaxKunden = 1
+        M_Prog.MaxUser = 0
+        M_Prog.ActiveAdmin = False
+        M_Prog.ActiveBenutzerID = Guid.Empty
+    End Sub
+
+    ''' <summary>The main window as a registered Professional licence (trial, 10 customers) sets it up.</summary>
+    Private Shared Function Professional_oeffnen(Optional ByVal Benutzer As Integer = 0) As Form_Main
+        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        M_Prog.Funktion = M_Prog.PrFunc.prof
+        M_Prog.IsSevlockRegistered = True
+        M_Prog.MaxKunden = 10
+        M_Prog.MaxUser = Benutzer
+        If Benutzer > 1 Then
+            ' the administrator of the template logged in (Form_PW_Userwahl)
+            M_Prog.ActiveBenutzerID = New Guid("5E3C1B0A-2F4D-4C6B-9A8E-7D1F0B2C3A41")
+            M_Prog.ActiveUserName = "admin"
+            M_Prog.ActiveAdmin = True
+        End If
+        Hauptfenster.Aufrufen(f, "Form_Main_Einrichten", False, False)
+        Return f
+    End Function
+
+    ''' <summary>Fills Form_Person with a married person; the first OK lacks the Güterstand.</summary>
+    Private Shared Function Verheiratet_eintragen(ByVal p As Form_Person, ByVal Vorname As String) As String
+        p.txt_Name.Text = "Muster"
+        p.txt_Vorname.Text = Vorname
+        p.txtdGebdat.Text = "01.02.1970"
+        p.com_Staatsangeh.SelectedIndex = p.com_Staatsangeh.FindStringExact("Deutschland")
+        p.com_FamStand.SelectedItem = "verheiratet"
+        p.but_OK.PerformClick()
+        Dim Vorher As Boolean = p.Visible
+        p.com_Gueterstand.SelectedItem = "Gütertrennung"
+        p.but_OK.PerformClick()
+        Return If(Vorher, "", "ohne Güterstand gespeichert")
+    End Function
+
+    <Fact>
+    Public Sub Kundenwahl_legt_einen_Kunden_an_und_laedt_ihn()
+        Dim f As Form_Main = Professional_oeffnen()
+        Assert.True(f.TSMI_OpenProfEdition.Available)
+        Dim Person As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kundenwahl)(Sub() f.TSMI_OpenProfEdition.PerformClick(),
+            Sub(k)
+                Person = Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuKunde.PerformClick(), Sub(p) Person = Verheiratet_eintragen(p, "Erika"))
+                Dim Zeile As DataGridViewRow = k.DGV_KU.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("txt_Name").Value.ToString.StartsWith("Muster"))
+                k.DGV_KU.CurrentCell = Zeile.Cells("txt_Name")
+                Zeile.Selected = True
+                k.but_Wahl.PerformClick()
+            End Sub))
+        Assert.Equal("", Person)
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID__idKunden FROM Personen WHERE txt_Vorname = 'Erika' AND txt_Gueterstand = 'Gütertrennung'")
+        Assert.IsType(Of Guid)(ID)
+        Assert.Equal(CType(ID, Guid), M_Prog.IDKunde)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Persoenliche_Daten_nehmen_den_Ehepartner_auf()
+        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        f.TSMI_PersDaten.PerformClick()
+        Test_004_Gemeinsam.Warten()
+        Dim k As Form_Kundenwahl = Test_004_Gemeinsam.Ansicht(Of Form_Kundenwahl)(f)
+        Dim Vorher As Integer = k.DGV_Pers.RowCount
+        Dim Partner As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuPartner.PerformClick(),
+                                                                     Sub(p)
+                                                                         p.com_PartnerArt.SelectedItem = "Ehegatte"
+                                                                         Partner = Verheiratet_eintragen(p, "Hans")
+                                                                     End Sub))
+        Assert.Equal("", Partner)
+        Assert.Equal(Vorher + 1, k.DGV_Pers.RowCount)
+        Assert.Equal(2, CInt(Test_004_Formulare.Sql("SELECT byt_PersNr FROM Personen WHERE txt_Vorname = 'Hans' AND txt_Gueterstand = 'Gütertrennung'")))
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+End Class
