@@ -62,6 +62,13 @@ Public Class Test_004_Hilfe
         Assert.Contains("Geöffnet: " & M_Prog.ProgrammURL, Gemeldet(M_Prog.ProgrammURL))
         f.TSMI_Videos.PerformClick()
         Assert.Contains("Geöffnet: https://www.youtube.com/", Gemeldet("youtube"))
+        ' the About box's mail link
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ueber)(Sub() f.ÜberToolStripMenuItem.PerformClick(),
+                                                                  Sub(u)
+                                                                      GetType(Form_ueber).GetMethod("LinkLabel_mail_LinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(u, {u.LinkLabel_mail, Nothing})
+                                                                      u.Close()
+                                                                  End Sub))
+        Assert.Contains("Geöffnet: mailto:info@elrador.example", Gemeldet("mailto"))
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub

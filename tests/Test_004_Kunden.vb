@@ -16,6 +16,7 @@ Public Class Test_004_Kunden
         M_Prog.MaxKunden = 1
         M_Prog.MaxUser = 0
         M_Prog.ActiveAdmin = False
+        M_Prog.ActiveBetreuer = False
         M_Prog.ActiveBenutzerID = Guid.Empty
     End Sub
 
@@ -30,7 +31,8 @@ Public Class Test_004_Kunden
             ' the administrator of the template logged in (Form_PW_Userwahl)
             M_Prog.ActiveBenutzerID = New Guid("5E3C1B0A-2F4D-4C6B-9A8E-7D1F0B2C3A41")
             M_Prog.ActiveUserName = "admin"
-            M_Prog.ActiveAdmin = True
+            M_Prog.ActiveAdmin = True     ' byt_Rechte 2: administrator and advisor
+            M_Prog.ActiveBetreuer = True
         End If
         Hauptfenster.Aufrufen(f, "Form_Main_Einrichten", False, False)
         Return f
