@@ -6,6 +6,11 @@ Imports Xunit
 ''' Einstellungen > Programmeinstellungen opens Form_Einstellungen inside the main window. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Einstellungen
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Test_004_Kunden.Unregistriert()
+    End Sub
 
     Private Shared Function Einstellungen_oeffnen(ByVal f As Form_Main) As Form_Einstellungen
         f.TSMI_Einstellungen.PerformClick()
@@ -50,6 +55,21 @@ Public Class Test_004_Einstellungen
         ' the main window is usable again after the dialog ended with Hide
         Test_004_Gemeinsam.Warten()
         Assert.True(f.Enabled)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Firmendaten_fuer_den_Report_werden_gespeichert()
+        Dim f As Form_Main = Test_004_Kunden.Professional_oeffnen(5)     ' the administrator sees the page
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        e.TabControl1.SelectedTab = e.TP_ProfFirma
+        Dim Firma As Form_EinstellungenProf = e.TP_ProfFirma.Controls.OfType(Of Form_EinstellungenProf).Single
+        Firma.txt_Firma.Text = "Muster Finanzberatung GmbH"
+        Firma.txt_PLZOrt.Text = "12345 Musterstadt"
+        Firma.but_OK.PerformClick()
+        Assert.Equal("Muster Finanzberatung GmbH", Test_004_Formulare.Sql("SELECT txt_Text FROM Daten WHERE int_lfdNr = 51"))
+        Assert.Equal("12345 Musterstadt", Test_004_Formulare.Sql("SELECT txt_Text FROM Daten WHERE int_lfdNr = 55"))
+        Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub
 

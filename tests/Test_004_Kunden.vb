@@ -11,6 +11,10 @@ Public Class Test_004_Kunden
 
     ''' <summary>Leaves M_Prog as an unregistered copy has it, for the tests after this one.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        Unregistriert()
+    End Sub
+
+    Friend Shared Sub Unregistriert()
         M_Prog.Funktion = M_Prog.PrFunc.std
         M_Prog.IsSevlockRegistered = False
         M_Prog.MaxKunden = 1
@@ -21,7 +25,7 @@ Public Class Test_004_Kunden
     End Sub
 
     ''' <summary>The main window as a registered Professional licence (trial, 10 customers) sets it up.</summary>
-    Private Shared Function Professional_oeffnen(Optional ByVal Benutzer As Integer = 0) As Form_Main
+    Friend Shared Function Professional_oeffnen(Optional ByVal Benutzer As Integer = 0) As Form_Main
         Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
         M_Prog.Funktion = M_Prog.PrFunc.prof
         M_Prog.IsSevlockRegistered = True
