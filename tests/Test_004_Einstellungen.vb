@@ -19,6 +19,22 @@ Public Class Test_004_Einstellungen
     End Function
 
     <Fact>
+    Public Sub Startassistent_wieder_zeigen_und_Internetpruefung_abschalten()
+        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl = 1 WHERE int_lfdNr = 28")
+        e.but_Startassistent.PerformClick()
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE int_lfdNr = 28")))
+        e.TabControl1.SelectedTab = e.TP_AllgEinstellungen
+        e.chk_Internetverbindung_nicht_pruefen.Checked = True
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE int_lfdNr = 30")))
+        Assert.True(M_Prog.Internetverbindung_nicht_pruefen)
+        e.chk_Internetverbindung_nicht_pruefen.Checked = False
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Falscher_Stop_Wert_fuehrt_auf_den_Tab_Daten()
         Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
         Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)

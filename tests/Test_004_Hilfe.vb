@@ -129,7 +129,7 @@ Public Class Test_004_Hilfe
         Try
             Dim f As Form_Main = Oeffnen()
             Dim Pruefung As String = "", Ziel As String = ""
-            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_UpdateWizard)(Sub() f.PruefungAufProgrammupdateTSMI.PerformClick(),
+            Dim Wizard As String = Test_004_Formulare.Bedienen(Of Form_UpdateWizard)(Sub() f.PruefungAufProgrammupdateTSMI.PerformClick(),
                 Sub(w)
                     Dim Weiter As Button = w.WizardControl1.Controls.OfType(Of FlowLayoutPanel).Single.Controls.OfType(Of Button).First(Function(b) b.Text = w.WizardControl1.NextText)
                     Weiter.PerformClick()
@@ -140,7 +140,10 @@ Public Class Test_004_Hilfe
                     w.but_DownloadStarten.PerformClick()
                     Ziel = w.Txt_DownloadZielPfadDatei.Text
                     w.Close()
-                End Sub))
+                End Sub)
+            ' given back before the main window closes and saves the settings
+            vermoegensbilanz.My.Settings.UpdateURL = Vorgabe
+            Assert.Equal("", Wizard)
             Assert.Equal("Ein neues kostenloses Update ist verfügbar.", Pruefung)
             Assert.Equal(Path.Combine(M_Prog.tmpPfad, "setup.exe"), Ziel)
             Assert.Equal(Installer, File.ReadAllBytes(Ziel))

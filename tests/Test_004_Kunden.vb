@@ -42,6 +42,28 @@ Public Class Test_004_Kunden
         Return f
     End Function
 
+    <Fact>
+    Public Sub Benutzerverwaltung_legt_einen_Benutzer_an()
+        Dim f As Form_Main = Professional_oeffnen(5)
+        Dim Neu As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_UserListe)(Sub() f.Benutzerverwaltung_TSMI.PerformClick(),
+            Sub(l)
+                Neu = Test_004_Formulare.Bedienen(Of Form_User)(Sub() l.but_Neu.PerformClick(),
+                                                                Sub(u)
+                                                                    u.but_OK.PerformClick()     ' no name: the dialog stays
+                                                                    Neu = If(u.Visible, "", "ohne Namen gespeichert")
+                                                                    u.txt_Name.Text = "Berater"
+                                                                    u.txt_Vorname.Text = "Bernd"
+                                                                    u.but_OK.PerformClick()
+                                                                End Sub) & Neu
+                l.but_schliessen.PerformClick()
+            End Sub))
+        Assert.Equal("", Neu)
+        Assert.IsType(Of Guid)(Test_004_Formulare.Sql("SELECT ID FROM Benutzer WHERE txt_Name = 'Berater' AND txt_Vorname = 'Bernd'"))
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
     ''' <summary>Fills Form_Person with a married person; the first OK lacks the Güterstand.</summary>
     Private Shared Function Verheiratet_eintragen(ByVal p As Form_Person, ByVal Vorname As String) As String
         p.txt_Name.Text = "Muster"
