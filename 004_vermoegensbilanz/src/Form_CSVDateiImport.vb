@@ -87,7 +87,7 @@ Public Class Form_CSVDateiImport
                 URL = oCSV.oCSVImportDaten.Url
             End If
 
-            Process.Start(URL)
+            Class_InternetInfo.AmDesktopOeffnen(URL)
         Catch ex As Exception
             ' Clipboard or browser failures are only reported and the dialog stays open.
             MessageBox.Show(ex.Message)

@@ -128,7 +128,7 @@ Public Class Form_DBExport
                 SelectFile(ZipPfadDatei)
             Else
                 If Directory.Exists(Path.GetDirectoryName(ZipPfadDatei)) = True Then
-                    Process.Start(Path.GetDirectoryName(ZipPfadDatei))
+                    Class_InternetInfo.AmDesktopOeffnen(Path.GetDirectoryName(ZipPfadDatei))
                 End If
             End If
 

@@ -350,7 +350,7 @@ Public Class Form_DBImport
             If File.Exists(ZipPfadDatei) Then
                 SelectFile(ZipPfadDatei)
             ElseIf Directory.Exists(Path.GetDirectoryName(ZipPfadDatei)) Then
-                System.Diagnostics.Process.Start(Path.GetDirectoryName(ZipPfadDatei))
+                Class_InternetInfo.AmDesktopOeffnen(Path.GetDirectoryName(ZipPfadDatei))
             End If
 
         Catch ex As Exception

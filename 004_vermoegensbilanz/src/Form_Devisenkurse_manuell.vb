@@ -231,7 +231,7 @@ Public Class Form_Devisenkurse_manuell
 
         'Startet den Browser mit der Kursseite
         Try
-            System.Diagnostics.Process.Start("https://www.kursinfo.example/infos/pb/paufruf/kurse.html")
+            Class_InternetInfo.AmDesktopOeffnen("https://www.kursinfo.example/infos/pb/paufruf/kurse.html")
         Catch ex As Exception
 
         End Try

@@ -395,7 +395,7 @@ Public Class Form_Dokument
             If AenderArt = eAenderArt.Neu OrElse chk_Verknuepfung.Checked = True Then
                 ' New entries and linked entries hold a full path here. Copied entries hold only a
                 ' name, which Dokument_aufrufen resolves.
-                System.Diagnostics.Process.Start(Pfad)
+                Class_InternetInfo.AmDesktopOeffnen(Pfad)
             Else
                 Dokument_aufrufen(Pfad, False)
             End If

@@ -354,7 +354,7 @@ Partial Public Class Form_Einstellungen
 
             ' No is the default, so the file opens only on an explicit Yes.
             If MessageBox.Show("Textdatei jetzt anzeigen?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
-                System.Diagnostics.Process.Start(SFD.FileName)
+                Class_InternetInfo.AmDesktopOeffnen(SFD.FileName)
             End If
         End If
 

@@ -27,7 +27,7 @@ Public Class Form_Homebanking
         End If
         If Not Adresse.StartsWith("http://") And Not Adresse.StartsWith("https://") Then Adresse = "https://" & Adresse
         Try
-            Process.Start(Adresse)
+            Class_InternetInfo.AmDesktopOeffnen(Adresse)
         Catch ex As Exception
             MessageBox.Show("Möglicherweise ist kein Browser installiert.", "Aufruf nicht möglich", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -231,7 +231,7 @@ Public Class Form_KurseManuell
             Try
                 ' Provide a URL as the argument to Start(),
                 ' the default browser will open and navigate to that site
-                myProcess = System.Diagnostics.Process.Start(URL)
+                myProcess = Class_InternetInfo.AmDesktopOeffnen(URL)
 
             Catch ex As Exception
                 Class_Fehler.Fehler(ex, "Form_KurseManuell > DGV_CellContentClick")

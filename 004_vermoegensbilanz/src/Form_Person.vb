@@ -308,7 +308,7 @@ Public Class Form_Person
         ' es wird ein E-Mail-Programm aufgerufen
         Try
             ' Any failure, such as no registered mail program, is ignored.
-            System.Diagnostics.Process.Start("mailto:" & Trim(txt_EMail.Text))
+            Class_InternetInfo.AmDesktopOeffnen("mailto:" & Trim(txt_EMail.Text))
 
         Catch ex As Exception
 

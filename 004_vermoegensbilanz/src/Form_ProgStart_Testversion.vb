@@ -103,18 +103,18 @@ Public Class Form_ProgStart_Testversion
     Try
       ' Errors from Process.Start are swallowed, so a failed launch leaves the dialog open without
       ' a message.
-      System.Diagnostics.Process.Start(ProgrammURL)
+      Class_InternetInfo.AmDesktopOeffnen(ProgrammURL)
     Catch ex As Exception 'Wenn keine Internetverbindung reagieren
     End Try
   End Sub
   Private Sub LiL_eMail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-    System.Diagnostics.Process.Start("mailto:info@elrador.example")
+    Class_InternetInfo.AmDesktopOeffnen("mailto:info@elrador.example")
   End Sub
   Private Sub Lil_www_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-    System.Diagnostics.Process.Start("https://www.elrador.example")
+    Class_InternetInfo.AmDesktopOeffnen("https://www.elrador.example")
   End Sub
   Private Sub Lil_Bestellung_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-    System.Diagnostics.Process.Start(ProgrammURL)
+    Class_InternetInfo.AmDesktopOeffnen(ProgrammURL)
   End Sub
 
 

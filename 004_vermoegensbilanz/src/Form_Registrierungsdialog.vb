@@ -379,7 +379,7 @@ Public Class Form_Registrierungsdialog
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_homepage.Click
         Try
-            Process.Start(ProgrammURL, "")
+            Class_InternetInfo.AmDesktopOeffnen(ProgrammURL)
 
         Catch ex As Exception
         End Try

@@ -193,13 +193,13 @@ Public Class Form_Vertragspartner_Dialog
     End Sub
 
     Private Sub but_eMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_eMail.Click
-        Process.Start("mailto:" & txt_eMail.Text)
+        Class_InternetInfo.AmDesktopOeffnen("mailto:" & txt_eMail.Text)
     End Sub
 
     Private Sub but_Url_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Url.Click
         ' A blank entry has nothing to open.
         If Trim(txt_Url.Text) = "" Then Exit Sub
-        Process.Start(txt_Url.Text)
+        Class_InternetInfo.AmDesktopOeffnen(txt_Url.Text)
     End Sub
 
     Private Sub txt_Url_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)

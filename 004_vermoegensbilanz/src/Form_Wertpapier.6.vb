@@ -472,7 +472,7 @@ Partial Public Class Form_Wertpapier
                 System.Windows.Forms.Application.DoEvents()
 
                 Try
-                    Dim oProc As System.Diagnostics.Process = System.Diagnostics.Process.Start(strIntAdr)
+                    Dim oProc As System.Diagnostics.Process = Class_InternetInfo.AmDesktopOeffnen(strIntAdr)
                     lIntHandle = CInt(oProc.MainWindowHandle)
                     ' Puts the browser window on top without moving or resizing it. In Win32, -1
                     ' is HWND_TOPMOST, 2 is SWP_NOMOVE and &H1 is SWP_NOSIZE, so the zero position

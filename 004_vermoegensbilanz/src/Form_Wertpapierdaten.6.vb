@@ -278,7 +278,7 @@ Partial Public Class Form_Wertpapierdaten
         Try
             ' The text is opened through the shell, so a URL opens in the default browser. Empty
             ' or invalid input ends up in the message box.
-            Process.Start(Txt_UrlKursAkt.Text)
+            Class_InternetInfo.AmDesktopOeffnen(Txt_UrlKursAkt.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Internet-Seite aufrufen", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -286,7 +286,7 @@ Partial Public Class Form_Wertpapierdaten
 
     Private Sub but_wwwElradorMusterAufruf_Click(sender As Object, e As EventArgs) Handles but_wwwWokalMuster.Click
         Try
-            Process.Start("https://www.elrador.example/infos/pb/paufruf/kursetext.html")
+            Class_InternetInfo.AmDesktopOeffnen("https://www.elrador.example/infos/pb/paufruf/kursetext.html")
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Internet-Seite aufrufen", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -294,7 +294,7 @@ Partial Public Class Form_Wertpapierdaten
 
     Private Sub but_wwwSeitenaufrufInfo_Click(sender As Object, e As EventArgs) Handles but_wwwSeitenaufrufInfo.Click
         Try
-            Process.Start(Txt_UrlWPInfo.Text)
+            Class_InternetInfo.AmDesktopOeffnen(Txt_UrlWPInfo.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Internet-Seite aufrufen", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
