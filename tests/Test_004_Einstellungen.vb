@@ -6,12 +6,33 @@ Imports Xunit
 ''' Einstellungen > Programmeinstellungen opens Form_Einstellungen inside the main window. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Einstellungen
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Test_004_Kunden.Unregistriert()
+    End Sub
 
     Private Shared Function Einstellungen_oeffnen(ByVal f As Form_Main) As Form_Einstellungen
         f.TSMI_Einstellungen.PerformClick()
         Application.DoEvents()
         Return f.PanelF.Controls.OfType(Of Form_Einstellungen).Single
     End Function
+
+    <Fact>
+    Public Sub Startassistent_wieder_zeigen_und_Internetpruefung_abschalten()
+        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl = 1 WHERE int_lfdNr = 28")
+        e.but_Startassistent.PerformClick()
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE int_lfdNr = 28")))
+        e.TabControl1.SelectedTab = e.TP_AllgEinstellungen
+        e.chk_Internetverbindung_nicht_pruefen.Checked = True
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE int_lfdNr = 30")))
+        Assert.True(M_Prog.Internetverbindung_nicht_pruefen)
+        e.chk_Internetverbindung_nicht_pruefen.Checked = False
+        Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
 
     <Fact>
     Public Sub Falscher_Stop_Wert_fuehrt_auf_den_Tab_Daten()
@@ -47,6 +68,24 @@ Public Class Test_004_Einstellungen
         Assert.Equal(Vorher + 2, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis'")))
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis' AND txt_Text = 'Jahresgespräch'")))
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis' AND txt_Text = 'Geburtstag'")))
+        ' the main window is usable again after the dialog ended with Hide
+        Test_004_Gemeinsam.Warten()
+        Assert.True(f.Enabled)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Firmendaten_fuer_den_Report_werden_gespeichert()
+        Dim f As Form_Main = Test_004_Kunden.Professional_oeffnen(5)     ' the administrator sees the page
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        e.TabControl1.SelectedTab = e.TP_ProfFirma
+        Dim Firma As Form_EinstellungenProf = e.TP_ProfFirma.Controls.OfType(Of Form_EinstellungenProf).Single
+        Firma.txt_Firma.Text = "Muster Finanzberatung GmbH"
+        Firma.txt_PLZOrt.Text = "12345 Musterstadt"
+        Firma.but_OK.PerformClick()
+        Assert.Equal("Muster Finanzberatung GmbH", Test_004_Formulare.Sql("SELECT txt_Text FROM Daten WHERE int_lfdNr = 51"))
+        Assert.Equal("12345 Musterstadt", Test_004_Formulare.Sql("SELECT txt_Text FROM Daten WHERE int_lfdNr = 55"))
+        Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub
 
