@@ -61,6 +61,20 @@ Public Class Test_004_Kunden
         Assert.Equal("", Neu)
         Assert.IsType(Of Guid)(Test_004_Formulare.Sql("SELECT ID FROM Benutzer WHERE txt_Name = 'Berater' AND txt_Vorname = 'Bernd'"))
         Assert.Equal("", Meldungen.Abholen())
+
+        ' the administrator changes his own password; the first try repeats it wrongly
+        Dim Vorher As String = CStr(Test_004_Formulare.Sql("SELECT txt_pw FROM Benutzer WHERE txt_Name = 'admin'"))
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW_User_Aendern)(Sub() f.BenutzerkennwortAendernTSMI.PerformClick(),
+            Sub(p)
+                p.txt_PW1.Text = "geheim"
+                p.txt_PW2.Text = "gehiem"
+                p.but_OK.PerformClick()
+                p.txt_PW1.Text = "geheim"
+                p.txt_PW2.Text = "geheim"
+                p.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal(": Erfasste Passwörter sind nicht identisch" & vbLf & ": Neues Passwort gespeichert", Meldungen.Abholen())
+        Assert.NotEqual(Vorher, CStr(Test_004_Formulare.Sql("SELECT txt_pw FROM Benutzer WHERE txt_Name = 'admin'")))
         f.Close()
     End Sub
 
