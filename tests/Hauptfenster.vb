@@ -78,9 +78,14 @@ Public Module Hauptfenster
 
     ''' <summary>Disposes the main window without the program end of Form_Main_FormClosed (history question, backup).</summary>
     Public Sub Schliessen(ByVal f As Form_Main)
+        Ohne_Programmende(f)
+        f.Dispose()
+    End Sub
+
+    ''' <summary>Leaves Form_Main_FormClosed out, so that a test sees a main window closed by a fault instead of the program end's questions.</summary>
+    Public Sub Ohne_Programmende(ByVal f As Form_Main)
         Dim Ereignis As EventInfo = GetType(Form).GetEvent("FormClosed")
         Ereignis.RemoveEventHandler(f, [Delegate].CreateDelegate(Ereignis.EventHandlerType, f, "Form_Main_FormClosed"))
-        f.Dispose()
     End Sub
 
 End Module

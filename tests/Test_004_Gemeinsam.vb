@@ -93,4 +93,37 @@ Public Class Test_004_Gemeinsam
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Listen_lesen_Namen_und_Typen_wie_Jet()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        ' asset classes: the fill adds no key of its own to the list of contract types
+        Klicken(f, "NavBarItem_VV_Assets")
+        Ansicht(Of Form_Assets)(f).Dispose()
+        ' the yearly overview reads the persons' Yes/No field, which Jet never leaves empty
+        Klicken(f, "NavBarItem_EA_Jahresübersicht")
+        Ansicht(Of Form_EinAusJahresuebersicht)(f).Dispose()
+        Assert.Equal("", Meldungen.Abholen())
+
+        ' a depot at a bank, with its asset entry: its ID comes back under its own name from the joined query
+        Dim IDDepot As Guid = Test_004_Formulare.Depot_anlegen(), IDVermVerb As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO VermVerb (ID, ID__idKunde, txt_Bezeichnung) VALUES ({Guid {" & IDVermVerb.ToString & "}}, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}, 'Depot')")
+        Test_004_Formulare.Sql("UPDATE Vertrag SET ID__VermVerb = {Guid {" & IDVermVerb.ToString & "}} WHERE ID = {Guid {" & IDDepot.ToString & "}}")
+        Klicken(f, "NavBarItem_VV_WP")
+        Assert.Equal({IDDepot}, CType(GetType(Form_Depot1).GetField("Depots", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Ansicht(Of Form_Depot1)(f)), Guid()))
+        Meldungen.Abholen()
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Fehler_beim_Laden_einer_Ansicht_laesst_das_Hauptfenster_offen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Hauptfenster.Ohne_Programmende(f)
+        ' a person number beyond the program's ten: the capital income view fails while it loads
+        Test_004_Formulare.Sql("INSERT INTO Personen (ID, byt_PersNr, ID__idKunden) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 12, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}})")
+        Klicken(f, "NavBarItem_EA_EinKapVerm")
+        Assert.False(f.IsDisposed)
+        Assert.StartsWith("Es ist ein Fehler aufgetreten: ", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

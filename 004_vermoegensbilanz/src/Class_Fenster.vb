@@ -93,6 +93,9 @@ Public Class Class_Fenster
 
     Shared Sub New()
         If Dialoge IsNot Nothing AndAlso Gesperrt IsNot Nothing Then AddHandler Application.Idle, AddressOf Dialoge_pruefen
+        ' Under Mono, outside an interactive Windows session, an error in a window's event (a view's
+        ' Load) ends the program (Application.Exit); report it and go on, as Windows' dialog offers.
+        AddHandler Application.ThreadException, Sub(sender As Object, e As Threading.ThreadExceptionEventArgs) Class_Fehler.Fehler(e.Exception)
     End Sub
 
     Private Shared Sub Dialoge_pruefen(sender As Object, e As EventArgs)

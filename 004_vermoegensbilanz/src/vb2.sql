@@ -810,8 +810,7 @@ CREATE TABLE [VNR] (
     [byt_DialogNr] BYTE,
     [lon_SGzuo1] LONG,
     [lon_SGzuo2] LONG,
-    [txt_VBezeichnung] TEXT(255),
-    CONSTRAINT [PK_VNR] PRIMARY KEY ([lon_VNr])
+    [txt_VBezeichnung] TEXT(255)
 );
 CREATE TABLE [WKurse] (
     [ID] COUNTER,

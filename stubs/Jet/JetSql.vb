@@ -2,7 +2,7 @@
 ' are and are translated here where SQLite differs: {Guid {…}} and #date# literals, "text" strings,
 ' TRUE/FALSE (-1/0), ? and @name parameters (bound by position), DISTINCTROW, TOP n, + between texts,
 ' DELETE * / DELETE t.* FROM …, UPDATE A, B SET …, Jet DDL types (text columns compare without case
-' as in Jet, COUNTER), ALTER COLUMN, DROP CONSTRAINT and CREATE INDEX … WITH PRIMARY (table rebuilt).
+' as in Jet, Yes/No columns hold No for Null, COUNTER), ALTER COLUMN, DROP CONSTRAINT and CREATE INDEX … WITH PRIMARY (table rebuilt).
 ' Jet's functions Year, Month, LCase and CStr are SQLite functions of the same names; Left, Mid and Chr
 ' become substr and char.
 Option Strict On
@@ -389,8 +389,9 @@ Namespace Global.System.Data.OleDb
             End If
         End Sub
 
-        ''' <summary>A text type (with its size) is followed by COLLATE NOCASE.</summary>
+        ''' <summary>A text type (with its size) is followed by COLLATE NOCASE; a Yes/No column holds No instead of Null, as in Jet.</summary>
         Private Sub Spaltentyp(ByVal l As List(Of Token), ByVal Typ As Integer)
+            If {"BIT", "YESNO", "LOGICAL", "LOGICAL1", "BOOLEAN"}.Contains(l(Typ).Gross) Then l(Typ) = New Token(l(Typ).Art, l(Typ).Text & " NOT NULL ON CONFLICT REPLACE DEFAULT 0")
             If Not TextTypen.Contains(l(Typ).Gross) Then Exit Sub
             Dim Ende As Integer = Typ
             Dim n As Integer = Naechstes(l, Typ, 1)

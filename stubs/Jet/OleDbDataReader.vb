@@ -142,13 +142,52 @@ Namespace Global.System.Data.OleDb
         Private mConnection As OleDbConnection
         Private mVerhalten As CommandBehavior
         Private mTypen As Type()
+        Private mAusdruecke As String()
 
-        Friend Sub New(ByVal rd As SqliteDataReader, ByVal Verbindung As OleDbConnection, ByVal Verhalten As CommandBehavior)
+        Friend Sub New(ByVal rd As SqliteDataReader, ByVal Verbindung As OleDbConnection, ByVal Verhalten As CommandBehavior, Optional ByVal SQL As String = Nothing)
             mSqlite = rd
             mConnection = Verbindung
             mVerhalten = Verhalten
+            mAusdruecke = Auswahlliste(SQL)
             Typen_lesen()
         End Sub
+
+        ''' <summary>The expressions of a SELECT's column list in order; Nothing for another statement or a list with *.</summary>
+        Private Shared Function Auswahlliste(ByVal SQL As String) As String()
+            If SQL Is Nothing Then Return Nothing
+            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(SQL, "^\s*SELECT\s+(DISTINCT\s+)?", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If Not m.Success Then Return Nothing
+            Dim Liste As New List(Of String)
+            Dim Anfang As Integer = m.Length, Tiefe As Integer = 0, ImText As Boolean = False
+            For i As Integer = m.Length To SQL.Length
+                If i = SQL.Length Then
+                    Liste.Add(SQL.Substring(Anfang))
+                    Exit For
+                End If
+                Dim c As Char = SQL(i)
+                If c = "'"c Then ImText = Not ImText
+                If ImText Then Continue For
+                If c = "("c Then Tiefe += 1
+                If c = ")"c Then Tiefe -= 1
+                If Tiefe <> 0 Then Continue For
+                If c = ","c Then
+                    Liste.Add(SQL.Substring(Anfang, i - Anfang))
+                    Anfang = i + 1
+                ElseIf Char.IsWhiteSpace(c) AndAlso i + 5 < SQL.Length AndAlso String.Compare(SQL, i + 1, "FROM", 0, 4, StringComparison.OrdinalIgnoreCase) = 0 AndAlso Char.IsWhiteSpace(SQL(i + 5)) Then
+                    Liste.Add(SQL.Substring(Anfang, i - Anfang))
+                    Exit For
+                End If
+            Next
+            If Liste.Exists(Function(a) a.Trim.EndsWith("*")) Then Return Nothing
+            Return Liste.ToArray
+        End Function
+
+        ''' <summary>A column computed from text (a text constant, texts joined, a part of a text): Jet types it as text also without a value.</summary>
+        Private Function Textausdruck(ByVal ordinal As Integer) As Boolean
+            If mAusdruecke Is Nothing OrElse ordinal >= mAusdruecke.Length Then Return False
+            Dim a As String = mAusdruecke(ordinal)
+            Return a.Contains("'") OrElse a.Contains("||") OrElse Text.RegularExpressions.Regex.IsMatch(a, "^\s*(substr|trim|ltrim|rtrim|upper|lower)\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        End Function
 
         Private Sub Typen_lesen()
             ReDim mTypen(mSqlite.FieldCount - 1)
@@ -172,6 +211,7 @@ Namespace Global.System.Data.OleDb
         Public Overrides Function GetFieldType(ByVal ordinal As Integer) As Type
             If mTypen(ordinal) IsNot Nothing Then Return mTypen(ordinal)
             Dim t As Type = mSqlite.GetFieldType(ordinal)
+            If (t Is GetType(Object) OrElse t Is GetType(DBNull)) AndAlso Textausdruck(ordinal) Then Return GetType(String)
             If t Is GetType(Long) Then Return GetType(Integer)
             If t Is GetType(String) AndAlso Datumstext.IsMatch(Convert.ToString(mSqlite.GetValue(ordinal))) Then Return GetType(Date)
             Return t
@@ -181,7 +221,10 @@ Namespace Global.System.Data.OleDb
             Dim dt As DataTable = mSqlite.GetSchemaTable()
             For i As Integer = 0 To dt.Rows.Count - 1
                 Dim r As DataRow = dt.Rows(i)
+                r(SchemaTableColumn.ColumnName) = GetName(i)
                 r(SchemaTableColumn.DataType) = GetFieldType(i)
+                ' a Yes/No column stores No for Null (JetSql): rows in memory may leave it empty
+                If GetFieldType(i) Is GetType(Boolean) Then r(SchemaTableColumn.AllowDBNull) = True
                 r(SchemaTableOptionalColumn.ProviderSpecificDataType) = GetFieldType(i)
                 ' Jet kennt keine Kataloge: Namen bleiben einteilig (CommandBuilder)
                 r(SchemaTableOptionalColumn.BaseCatalogName) = DBNull.Value
@@ -193,16 +236,17 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Function GetOrdinal(ByVal name As String) As Integer
             For i As Integer = 0 To FieldCount - 1
-                If mSqlite.GetName(i) = name Then Return i
+                If GetName(i) = name Then Return i
             Next
             For i As Integer = 0 To FieldCount - 1
-                If String.Equals(mSqlite.GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+                If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
             Next
             Throw New IndexOutOfRangeException(name)
         End Function
 
+        ''' <summary>The column's name as Jet gives it: without the ":1" SQLite appends to a name the result holds already.</summary>
         Public Overrides Function GetName(ByVal ordinal As Integer) As String
-            Return mSqlite.GetName(ordinal)
+            Return Text.RegularExpressions.Regex.Replace(mSqlite.GetName(ordinal), ":\d+$", "")
         End Function
 
         Public Overrides Function GetDataTypeName(ByVal ordinal As Integer) As String
