@@ -59,7 +59,24 @@ Public Class Test_004_Kunden
                 l.but_schliessen.PerformClick()
             End Sub))
         Assert.Equal("", Neu)
-        Assert.IsType(Of Guid)(Test_004_Formulare.Sql("SELECT ID FROM Benutzer WHERE txt_Name = 'Berater' AND txt_Vorname = 'Bernd'"))
+        Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM Benutzer WHERE txt_Name = 'Berater' AND txt_Vorname = 'Bernd'"), Guid)
+        Assert.Equal("", Meldungen.Abholen())
+
+        ' the new user becomes the administrator's deputy, and is taken off again
+        Dim Vertreter As New List(Of Integer)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_BenutzerVertreter)(Sub() f.VertreterAendern_TSMI.PerformClick(),
+            Sub(v)
+                v.ComGUser.SelectedValue = ID
+                v.but_Hinzufuegen.PerformClick()
+                Vertreter.Add(v.DGV.RowCount)
+                Vertreter.Add(CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Zuordnungen WHERE byt_Art = 3 AND ID__2 = {Guid {" & ID.ToString & "}}")))
+                v.DGV.Rows(0).Selected = True
+                v.but_Entfernen.PerformClick()
+                Vertreter.Add(v.DGV.RowCount)
+                v.but_Schliessen.PerformClick()
+            End Sub))
+        Assert.Equal({1, 1, 0}, Vertreter)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Zuordnungen WHERE byt_Art = 3")))
         Assert.Equal("", Meldungen.Abholen())
 
         ' the administrator changes his own password; the first try repeats it wrongly
