@@ -131,7 +131,7 @@ Public Class Test_004_Kunden
     End Sub
 
     <Fact>
-    Public Sub Persoenliche_Daten_nehmen_den_Ehepartner_auf()
+    Public Sub Persoenliche_Daten_nehmen_Ehepartner_und_Kind_auf()
         Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
         f.TSMI_PersDaten.PerformClick()
         Test_004_Gemeinsam.Warten()
@@ -146,6 +146,18 @@ Public Class Test_004_Kunden
         Assert.Equal("", Partner)
         Assert.Equal(Vorher + 1, k.DGV_Pers.RowCount)
         Assert.Equal(2, CInt(Test_004_Formulare.Sql("SELECT byt_PersNr FROM Personen WHERE txt_Vorname = 'Hans' AND txt_Gueterstand = 'Gütertrennung'")))
+        ' a child, single: no Güterstand asked for
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuKind.PerformClick(),
+                                                                     Sub(p)
+                                                                         p.txt_Name.Text = "Muster"
+                                                                         p.txt_Vorname.Text = "Lena"
+                                                                         p.txtdGebdat.Text = "03.04.2010"
+                                                                         p.com_Staatsangeh.SelectedIndex = p.com_Staatsangeh.FindStringExact("Deutschland")
+                                                                         p.com_FamStand.SelectedItem = "ledig"
+                                                                         p.but_OK.PerformClick()
+                                                                     End Sub))
+        Assert.Equal(Vorher + 2, k.DGV_Pers.RowCount)
+        Assert.Equal(4, CInt(Test_004_Formulare.Sql("SELECT byt_PersNr FROM Personen WHERE txt_Vorname = 'Lena'")))
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub
