@@ -126,4 +126,21 @@ Public Class Test_004_Gemeinsam
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Wertpapier_rechnet_bei_offenem_Dialog_neu()
+        ' the share of Test_004_Wertpapier, bought once
+        Dim IDVV As Guid = CType(GetType(Test_004_Wertpapier).GetMethod("Aktie_anlegen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing), Guid)
+        Dim Posten As Integer
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern),
+                                                                          Sub(d)
+                                                                              ' "Kaufspesen" switched off and on: the lots are computed anew while the list shows them
+                                                                              Hauptfenster.Aufrufen(d, "LabelKaufSpesen_MouseClick", Nothing, Nothing)
+                                                                              Hauptfenster.Aufrufen(d, "LabelKaufSpesen_MouseClick", Nothing, Nothing)
+                                                                              Posten = d.DGV.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+                                                                              d.but_abbrechen.PerformClick()
+                                                                          End Sub))
+        Assert.Equal(1, Posten)
+        Assert.Equal("", Meldungen.Abholen())
+    End Sub
+
 End Class

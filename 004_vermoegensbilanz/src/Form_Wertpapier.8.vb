@@ -181,6 +181,8 @@ Partial Public Class Form_Wertpapier
             If Not ohneEingabe Then Eingaben_einlesen()
             With oWertpapier
                 If AenderArt <> M_Prog.eAenderArt.Neu Then
+                    ' The lots are rebuilt row by row; the list shows them again once they are done.
+                    DGV.DataSource = Nothing
                     .WP_Daten_Berechnen_KVE_FIFO()
                     .WP_HeaderDaten_berechnen(True)
                 End If
