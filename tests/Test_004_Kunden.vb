@@ -59,8 +59,39 @@ Public Class Test_004_Kunden
                 l.but_schliessen.PerformClick()
             End Sub))
         Assert.Equal("", Neu)
-        Assert.IsType(Of Guid)(Test_004_Formulare.Sql("SELECT ID FROM Benutzer WHERE txt_Name = 'Berater' AND txt_Vorname = 'Bernd'"))
+        Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM Benutzer WHERE txt_Name = 'Berater' AND txt_Vorname = 'Bernd'"), Guid)
         Assert.Equal("", Meldungen.Abholen())
+
+        ' the new user becomes the administrator's deputy, and is taken off again
+        Dim Vertreter As New List(Of Integer)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_BenutzerVertreter)(Sub() f.VertreterAendern_TSMI.PerformClick(),
+            Sub(v)
+                v.ComGUser.SelectedValue = ID
+                v.but_Hinzufuegen.PerformClick()
+                Vertreter.Add(v.DGV.RowCount)
+                Vertreter.Add(CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Zuordnungen WHERE byt_Art = 3 AND ID__2 = {Guid {" & ID.ToString & "}}")))
+                v.DGV.Rows(0).Selected = True
+                v.but_Entfernen.PerformClick()
+                Vertreter.Add(v.DGV.RowCount)
+                v.but_Schliessen.PerformClick()
+            End Sub))
+        Assert.Equal({1, 1, 0}, Vertreter)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Zuordnungen WHERE byt_Art = 3")))
+        Assert.Equal("", Meldungen.Abholen())
+
+        ' the administrator changes his own password; the first try repeats it wrongly
+        Dim Vorher As String = CStr(Test_004_Formulare.Sql("SELECT txt_pw FROM Benutzer WHERE txt_Name = 'admin'"))
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW_User_Aendern)(Sub() f.BenutzerkennwortAendernTSMI.PerformClick(),
+            Sub(p)
+                p.txt_PW1.Text = "geheim"
+                p.txt_PW2.Text = "gehiem"
+                p.but_OK.PerformClick()
+                p.txt_PW1.Text = "geheim"
+                p.txt_PW2.Text = "geheim"
+                p.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal(": Erfasste Passwörter sind nicht identisch" & vbLf & ": Neues Passwort gespeichert", Meldungen.Abholen())
+        Assert.NotEqual(Vorher, CStr(Test_004_Formulare.Sql("SELECT txt_pw FROM Benutzer WHERE txt_Name = 'admin'")))
         f.Close()
     End Sub
 
@@ -100,7 +131,7 @@ Public Class Test_004_Kunden
     End Sub
 
     <Fact>
-    Public Sub Persoenliche_Daten_nehmen_den_Ehepartner_auf()
+    Public Sub Persoenliche_Daten_nehmen_Ehepartner_und_Kind_auf()
         Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
         f.TSMI_PersDaten.PerformClick()
         Test_004_Gemeinsam.Warten()
@@ -115,6 +146,18 @@ Public Class Test_004_Kunden
         Assert.Equal("", Partner)
         Assert.Equal(Vorher + 1, k.DGV_Pers.RowCount)
         Assert.Equal(2, CInt(Test_004_Formulare.Sql("SELECT byt_PersNr FROM Personen WHERE txt_Vorname = 'Hans' AND txt_Gueterstand = 'Gütertrennung'")))
+        ' a child, single: no Güterstand asked for
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuKind.PerformClick(),
+                                                                     Sub(p)
+                                                                         p.txt_Name.Text = "Muster"
+                                                                         p.txt_Vorname.Text = "Lena"
+                                                                         p.txtdGebdat.Text = "03.04.2010"
+                                                                         p.com_Staatsangeh.SelectedIndex = p.com_Staatsangeh.FindStringExact("Deutschland")
+                                                                         p.com_FamStand.SelectedItem = "ledig"
+                                                                         p.but_OK.PerformClick()
+                                                                     End Sub))
+        Assert.Equal(Vorher + 2, k.DGV_Pers.RowCount)
+        Assert.Equal(4, CInt(Test_004_Formulare.Sql("SELECT byt_PersNr FROM Personen WHERE txt_Vorname = 'Lena'")))
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub
