@@ -198,4 +198,50 @@ Public Class Test_004_Produkte
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Bausparvertrag_fuehrt_historische_Zinsertraege()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
+        Assert.Equal("", Liste_Neu(Of Form_Bausparvertrag)(Liste, "Bausparvertrag", "",
+                                                          Sub(d)
+                                                              d.txtsVertragsnummer.Text = "BV 4711"
+                                                              d.lbl_Vertragspartner.Text = "Bausparkasse"
+                                                              d.txt_Tarif.Text = "Classic"
+                                                              d.txtpMindestguthaben.Text = "40,00"
+                                                              d.txtlMindestsparzeit.Text = "84"
+                                                              d.txtwNominalbetrag.Text = "50.000,00"
+                                                              d.txtdVertragsbeginn.Text = "01.01.2020"
+                                                              d.txtpGuthabenzinssatz.Text = "0,50"
+                                                              d.txtwWertAktuell.Text = "5.000,00"
+                                                              d.txtdWertdatum.Text = "01.12.2026"
+                                                              d.but_ok.PerformClick()
+                                                          End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'BV 4711'")
+        Assert.IsType(Of Guid)(ID)
+
+        ' reopened: an interest income of a past year, entered on the tab of historical interest, is listed there
+        Dim Ertrag As String = "x", Zeilen As Integer = -1
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bausparvertrag)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                             Sub(d)
+                                                                                 d.TabControl1.SelectedTab = d.TabPageHistErtraege
+                                                                                 Application.DoEvents()
+                                                                                 Dim h As Form_Historische_Zinsertraege = d.TabPageHistErtraege.Controls.OfType(Of Form_Historische_Zinsertraege).Single
+                                                                                 Ertrag = Test_004_Formulare.Bedienen(Of Form_ErtragZins)(Sub() h.But_Neu.PerformClick(),
+                                                                                                                                         Sub(z)
+                                                                                                                                             z.txtdDatum.Text = "30.12.2025"
+                                                                                                                                             z.ComiErtragsart.SelectedIndex = 0
+                                                                                                                                             z.txtweBrutto.Text = "25,00"
+                                                                                                                                             z.txtwNetto.Text = "25,00"
+                                                                                                                                             z.but_OK.PerformClick()
+                                                                                                                                         End Sub)
+                                                                                 Zeilen = h.DGV_Ertraege.Rows.Count
+                                                                                 d.but_abbrechen.PerformClick()
+                                                                             End Sub))
+        Assert.Equal("", Ertrag)
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("1|1", Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAusEinzeln WHERE ID__idFremd = {Guid {" & ID.ToString & "}}").ToString & "|" & Zeilen)
+        f.Dispose()
+    End Sub
+
 End Class
