@@ -14,9 +14,9 @@ Public Class Test_004_Festgeld
 
     <Fact>
     Public Sub Festgeld_wird_gespeichert_und_wieder_gelesen()
-        Test_004_Formulare.Starten()
-        Dim f As New Form_Festgeld
-        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Festgeld)(Sub() f.AufrufNeu(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Festgeld"),
+        Dim Fenster As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Test_004_Produkte.Bilanz(Fenster)
+        Assert.Equal("", Test_004_Produkte.Liste_Neu(Of Form_Festgeld)(Liste, "Bankguthaben", "Festgeld",
                                                                        Sub(d)
                                                                            d.txt_Vertragsnummer.Text = "FG 4711"
                                                                            d.lbl_Vertragspartner.Text = "Testbank"
@@ -27,8 +27,6 @@ Public Class Test_004_Festgeld
                                                                            d.txtpHabenzinssatz.Text = "3,000"
                                                                            d.but_ok.PerformClick()
                                                                        End Sub))
-        Assert.Equal(M_Prog.eAenderArt.Neu, f.GetResult)
-        f.Dispose()
         Assert.Equal("", Meldungen.Abholen())
 
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'FG 4711' AND lon_VArt = 102020100 AND byt_Dialog = 7")
@@ -48,6 +46,7 @@ Public Class Test_004_Festgeld
         Assert.Equal("10.000,00", Betrag)
         Assert.Equal("01.03.2025", Ende)
         Assert.Equal("300,00", Zins)
+        Fenster.Dispose()
     End Sub
 
     <Fact>
