@@ -174,4 +174,48 @@ Public Class Test_004_Wertpapier
     ''' <summary>The port of the local server (Test_004_Kurse) that the securities' templates name.</summary>
     Friend Const Port As Integer = 18719
 
+    ''' <summary>
+    ''' D4: in the security dialog, buy 10 × 50 (fees 9,90) and 5 × 60 (fees 5), try to sell 20 (refused:
+    ''' more than in stock), sell 3 × 70 (fees 4,50); at a price of 72 the header reads 12 pieces at an
+    ''' entry price of 54,17, a value of 864,00, realised 52,53 and unrealised 864 − 650 = 214,00.
+    ''' </summary>
+    <Fact>
+    Public Sub Kauf_Verkauf_und_Kopfzahlen()
+        Dim f As Form_Main = Hauptfenster_oeffnen()
+        Dim IDVV As Guid = Depot_mit_zwei_Aktien()(1)
+        Sql("DELETE FROM KaufVerkauf WHERE ID__idVermVerb = " & G(IDVV))
+        Sql("UPDATE WP SET dbl_aktKurs = 72 WHERE txt_ISIN = 'DE0005557508'")
+        Dim Buchungen As New Queue(Of String())({({"300", "10", "50", "9,90"}), ({"200", "5", "60", "5,00"}), ({"100", "20", "70", "4,50"}), ({"100", "3", "70", "4,50"})})
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        Dim Letzte As Form = Nothing
+        AddHandler Uhr.Tick, Sub()
+                                 Dim k As Form_KaufVerkauf = Application.OpenForms.OfType(Of Form_KaufVerkauf).FirstOrDefault(Function(x) x.Visible)
+                                 If k Is Nothing OrElse k Is Letzte OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType.Name = "MessageBoxForm") Then Return
+                                 Letzte = k
+                                 Dim b As String() = Buchungen.Dequeue
+                                 k.txtdDatum.Text = Today.AddDays(-CInt(b(0))).ToString("dd.MM.yyyy")
+                                 k.txt5Stueck.Text = b(1)
+                                 k.txt5Kurs.Text = b(2)
+                                 k.txtwSpesen.Text = b(3)
+                                 k.but_OK.PerformClick()
+                                 If k.Visible Then k.but_Abbrechen.PerformClick()
+                             End Sub
+        Uhr.Start()
+        Dim Kopf As String = ""
+        Dialog_bedienen(IDVV, Sub(w)
+                                  w.TabControl1.SelectedTab = w.TabPage_KVE_Liste
+                                  Application.DoEvents()
+                                  w.but_KVKaufNeu.PerformClick()
+                                  w.but_KVKaufNeu.PerformClick()
+                                  w.but_KVVerkaufNeu.PerformClick()
+                                  Assert.Contains("nicht genügend Wertpapiere", Meldungen.Abholen())
+                                  w.but_KVVerkaufNeu.PerformClick()
+                                  Kopf = String.Join(" ", w.lbl_StueckBestand.Text, w.lbl_Einstandskurs.Text, w.label_stand1b.Text, w.lbl_GVrealisiert.Text, w.lbl_GV.Text)
+                              End Sub)
+        Uhr.Dispose()
+        Assert.Equal(0, Buchungen.Count)
+        Assert.Equal("12 54,17 864,00 52,53 214,00", Kopf)
+        Assert.Equal(3, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM KaufVerkauf WHERE ID__idVermVerb = " & G(IDVV))))
+    End Sub
+
 End Class

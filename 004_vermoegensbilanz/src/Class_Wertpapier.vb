@@ -1488,7 +1488,9 @@ Public Class Class_Wertpapier
             WaehrungsKurs_Veraenderung_Proz = 0
         End If
         '-----------------------------------------------------------------------------------
-        Dim KW_Einstand_Whrg As Decimal = Stueck_Bestand * Einstandskurs / oWP.KursProXNW
+        ' The entry value is the open lots' value itself: Einstandskurs is rounded to the cent per
+        ' piece for display, so pieces × Einstandskurs would be off by the rounding times the pieces.
+        Dim KW_Einstand_Whrg As Decimal = KW_Whrg_Bestand
         Dim KW_Akt_Whrg As Decimal = Stueck_Bestand * AktKurs / oWP.KursProXNW
         Dim KW_Akt_EinstWKurs As Decimal = 0
         Dim KW_Einstand_Euro As Decimal

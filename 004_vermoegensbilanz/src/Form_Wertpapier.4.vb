@@ -79,6 +79,9 @@ Partial Public Class Form_Wertpapier
             .RowTemplate.Height = 19
             .StandardTab = True
             .ReadOnly = True
+            ' Read only, also under Mono, which keeps the new-row line of a read-only grid: bound
+            ' to DV_FiFo it would add a row for each lot FIFO adds, without end.
+            .AllowUserToAddRows = False
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect
             .RowHeadersVisible = False
             .MultiSelect = False
