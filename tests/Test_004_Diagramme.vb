@@ -67,4 +67,22 @@ Public Class Test_004_Diagramme
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Gesamtdokument_fuegt_die_gewaehlten_Teile_zusammen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Testbank', False)")
+        Hauptfenster.Aufrufen(f, "Form_ReportAuswahl_Aufruf")
+        Dim g As Form_Gesamtdokument = f.PanelF.Controls.OfType(Of Form_Gesamtdokument).Single
+        For Each Teil As String In {"tt", "v_vertragspartner"}
+            g.TreeView1.Nodes.Find(Teil, True).Single.Checked = True
+        Next
+        g.rad_ThisWindow.Checked = True
+        g.but_OK.PerformClick()
+        Assert.Equal("", Meldungen.Abholen())
+        ' one document of both parts, embedded in the main window
+        Dim Vorschau As Form_Druckvorschau = f.PanelF.Controls.OfType(Of Form_Report_Einbettung).Single.Panel1.Controls.OfType(Of Form_Druckvorschau).Single
+        Assert.True(Vorschau.PrintControl1.PrintingSystem.Pages.Count >= 2)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
