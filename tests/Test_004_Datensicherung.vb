@@ -50,6 +50,7 @@ Public Class Test_004_Datensicherung
         t.Stop()
         Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
         Assert.Equal(Vorher, Test_004_Formulare.Sql(Abfrage))
+        Hauptfenster.Schliessen(f)
         Return Gefragt
     End Function
 
