@@ -141,7 +141,7 @@ Public Class Form_Devisenkurse_auto
                     .DisplayIndex = 1
                 End With
 
-                With .Columns("Whrg")
+                With .Columns("WHRG")
                     .Visible = True
                     .SortMode = DataGridViewColumnSortMode.Automatic
                     .ReadOnly = True
@@ -185,7 +185,7 @@ Public Class Form_Devisenkurse_auto
                     .DisplayIndex = 0
                 End With
 
-                With .Columns("Whrg")
+                With .Columns("WHRG")
                     .Visible = True
                     .SortMode = DataGridViewColumnSortMode.Automatic
                     .ReadOnly = True
@@ -369,7 +369,7 @@ Public Class Form_Devisenkurse_auto
                 For Each item As DataRow In DtK.Rows
                     ' Codes are compared without regard to case, and only the first matching
                     ' downloaded row is used for each grid row.
-                    If dgvrow.Cells("Whrg").Value.ToString.ToUpper = item("Kuerzel").ToUpper Then
+                    If dgvrow.Cells("WHRG").Value.ToString.ToUpper = item("Kuerzel").ToUpper Then
                         dgvrow.Cells("NeuerKurs").Value = item("Kurs")
 
                         ' Kursdifferenzen berechnen

@@ -234,7 +234,7 @@ Public Class Form_Kapitalertraege
                 .DefaultCellStyle.Format = "#0.00"
                 .HeaderText = " %"
             End With
-            With .Columns("SOLI")
+            With .Columns("Soli")
                 .DisplayIndex = 10
                 .Visible = True
                 .Width = 70

@@ -143,7 +143,7 @@ Public Class Form_Vertraege
             Spalte = Nothing
 
             '--------------
-            Spalte = .Columns("txt_text")
+            Spalte = .Columns("txt_Text")
             Spalte.DisplayIndex = 2
             Spalte.Visible = True
             Spalte.Width = 170
