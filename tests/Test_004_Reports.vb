@@ -13,8 +13,8 @@ Public Class Test_004_Reports
 
     Public Sub New()
         Meldungen.Beobachten()
-        ' the trial behind the check, as other tests may leave it changed (closing the main window of a
-        ' registered copy asks whether to save the asset history)
+        ' the trial behind the check, as other tests may leave it changed (a registered copy asks at the
+        ' customer's loading whether to save the asset history)
         M_Prog.Testversion = True
     End Sub
 
@@ -122,7 +122,7 @@ Public Class Test_004_Reports
         Dim Details As String = Vorschau(Sub() v.Details_ToolStripMenuItem.PerformClick())
         Assert.Contains("Tresor", Details)
         Assert.Equal("", Meldungen.Abholen())
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -135,7 +135,7 @@ Public Class Test_004_Reports
         Assert.StartsWith("Kategorie;Bezeichnung;Vertragspartner", Zeilen(0))
         Assert.Contains(Zeilen, Function(z) z.Contains("Tresor") AndAlso z.Contains("500"))
         Assert.Equal("", Meldungen.Abholen())
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -176,7 +176,7 @@ Public Class Test_004_Reports
         Assert.Contains("Vertragspartner", Partnerliste)
         Assert.Contains("Testversicherung", Partnerliste)
         Assert.Equal("", Meldungen.Abholen())
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -191,7 +191,7 @@ Public Class Test_004_Reports
         Assert.Contains("Tante Erna", Termine)
         Assert.Contains("Tante Erna", Vorschau(Sub() v.but_Report_intern_Details.PerformClick()))
         Meldungen.Abholen()
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -207,7 +207,7 @@ Public Class Test_004_Reports
         M_Prog.ActiveBetreuer = False
         M_Prog.ActiveChef = False
         Assert.Equal("", Meldungen.Abholen())
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -220,7 +220,7 @@ Public Class Test_004_Reports
             Assert.Contains("500,00", Text)
         Next
         Assert.Equal("", Meldungen.Abholen())
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -232,7 +232,7 @@ Public Class Test_004_Reports
         Assert.Contains("Rentabilität", Text)
         Assert.Contains("Tresor", Text)
         Assert.Equal("", Meldungen.Abholen())
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -269,7 +269,7 @@ Public Class Test_004_Reports
         Assert.Contains("D 4711", Plan)
         Assert.Contains("100.000,00", Plan)
         Meldungen.Abholen()
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -285,7 +285,7 @@ Public Class Test_004_Reports
         Assert.Contains("Tresor", Text)
         Assert.Contains("GK 4711", Text)
         Assert.Equal("", Meldungen.Abholen())
-        f.Close()
+        Hauptfenster.Schliessen(f)
     End Sub
 
 End Class
