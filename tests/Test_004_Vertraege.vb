@@ -186,4 +186,54 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>Answers the next open-file dialog with Datei, as a user types its name and presses Open.</summary>
+    Private Shared Function Datei_oeffnen(ByVal Datei As String) As System.Windows.Forms.Timer
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each d As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToArray
+                                     Dim Alle As New List(Of Control), i As Integer = 0
+                                     Alle.Add(d)
+                                     Do While i < Alle.Count
+                                         Alle.AddRange(Alle(i).Controls.Cast(Of Control))
+                                         i += 1
+                                     Loop
+                                     Dim Oeffnen As Button = Alle.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
+                                     If Oeffnen Is Nothing Then Continue For
+                                     Uhr.Stop()
+                                     Alle.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Datei
+                                     Oeffnen.PerformClick()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Return Uhr
+    End Function
+
+    <Fact>
+    Public Sub Dokument_wird_dem_Vertrag_angehaengt()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Partner_anlegen("Telefonanbieter")
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Vertrag_" & Guid.NewGuid.ToString("N") & ".txt")
+        IO.File.WriteAllText(Datei, "Vertragstext")
+        Dim Dokumente As Integer = -1
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_VEA)(M_Prog.eAbsender.Ausgabe, "Kommunikation", "sonstige Ausgabe",
+                                                     Sub(d)
+                                                         d.TabControl1.Focus()
+                                                         d.TabControl1.SelectedTab = d.TabPageDokumente
+                                                         Application.DoEvents()
+                                                         Dim l As Form_Dokumente = d.TabPageDokumente.Controls.OfType(Of Form_Dokumente).Single
+                                                         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Dokument)(Sub() l.but_Neu_Dok.PerformClick(),
+                                                                                                                        Sub(n)
+                                                                                                                            Dim Uhr As System.Windows.Forms.Timer = Datei_oeffnen(Datei)
+                                                                                                                            n.but_DateiWaehlen.PerformClick()
+                                                                                                                            Uhr.Dispose()
+                                                                                                                            n.but_OK.PerformClick()
+                                                                                                                        End Sub))
+                                                         Dokumente = l.DGV.Rows.Count
+                                                         d.but_Abbrechen.PerformClick()
+                                                     End Sub))
+        Assert.Equal(1, Dokumente)
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Dokumente")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
