@@ -85,4 +85,23 @@ Public Class Test_004_Diagramme
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Assetklassen_nennen_den_Vermoegenswert_ohne_Zuordnung()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
+                                                    Sub(d)
+                                                        d.txt_Art1.Text = "Tresor"
+                                                        d.txtwWertAktuell.Text = "500,00"
+                                                        d.but_ok.PerformClick()
+                                                    End Sub))
+        Hauptfenster.Aufrufen(f, "AssetklassengliederungToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.True(f.PanelF.Controls.OfType(Of Form_Assets).Single.LiV.Items.Count > 0)
+        ' cash has no asset class in the template: the view lists it among the assets not classified
+        Dim Liste As Form_ListeAnzeigen = Application.OpenForms.OfType(Of Form_ListeAnzeigen).Single
+        Assert.Equal({500.0}, CType(Liste.DGV.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("wae_Wertaktuell"))))
+        Liste.Close()
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

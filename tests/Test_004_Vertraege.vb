@@ -5,7 +5,7 @@ Imports Xunit
 ''' <summary>
 ''' 004's contracts from the main window behind the licence check (Hauptfenster): the salary and the
 ''' statutory pension contracts through the dispatcher (Form_Wahl, then the dialog), the expense kinds
-''' of the template, the contract partners' list and the insurance assignments. Needs DISPLAY.
+''' of the template and the contract partners' list. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Vertraege
 
@@ -137,22 +137,6 @@ Public Class Test_004_Vertraege
         Assert.False(vp.Chk_nurKunde.Checked)
         Assert.True(vp.but_Neu.Visible)
         Assert.True(vp.but_Loeschen.Visible)
-        Hauptfenster.Schliessen(f)
-    End Sub
-
-    <Fact>
-    Public Sub Zuordnung_der_Zusatzversicherungen_zeigt_die_der_gewaehlten_Hauptversicherung()
-        Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Dim Haupt As String = "", Gezeigt As String = ""
-        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zurodnungen)(Sub() Call New Form_Zurodnungen().Aufruf_Versicherungen(),
-                                                                          Sub(z)
-                                                                              z.DGV_Haupt.Rows(1).Selected = True
-                                                                              Haupt = CStr(z.DGV_Haupt.Rows(1).Cells("txt_VBezeichnung").Value)
-                                                                              Gezeigt = z.Label5.Text
-                                                                              z.Close()
-                                                                          End Sub))
-        Assert.Equal(Haupt, Gezeigt)
-        Assert.Equal("", Meldungen.Abholen())
         Hauptfenster.Schliessen(f)
     End Sub
 

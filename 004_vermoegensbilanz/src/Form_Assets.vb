@@ -133,7 +133,7 @@ Public Class Form_Assets
             co.HeaderText = "Bezeichnung"
             co = Nothing
 
-            co = .Columns("wae_WertAktuell")
+            co = .Columns("wae_Wertaktuell")
             co.DisplayIndex = 1
             co.Visible = True
             co.Width = 100
