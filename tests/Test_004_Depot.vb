@@ -137,4 +137,32 @@ Public Class Test_004_Depot
         Assert.Contains("/kurs/", CStr(Test_004_Formulare.Sql("SELECT txt_KursAktu1 FROM WP WHERE txt_ISIN = 'DE0007164600'")))
     End Sub
 
+    ''' <summary>
+    ''' D2: after the securities are saved, "Wertpapiere" shows the depot with each security and the values
+    ''' the security dialog computed; the depot dialog's Wertpapiere grid shows them too, in visible cells.
+    ''' </summary>
+    <Fact>
+    Public Sub Depotansicht_zeigt_die_Wertpapiere()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDs As Guid() = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Test_004_Wertpapier.Speichern(IDs(1))
+        Test_004_Wertpapier.Speichern(IDs(2))
+        f.TSMI_WP.PerformClick()
+        Dim d As Form_Depot1 = f.PanelF.Controls.OfType(Of Form_Depot1).Single
+        Dim Zeilen = Function(g As DataGridView) g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.OwningColumn.Visible AndAlso c.OwningColumn.Width > 0).Select(Function(c) CStr(c.FormattedValue)).Take(7))).ToArray
+        Assert.Equal({"Test AG Aktie 50,00 10 500,00 0,00 500,00", "Muster AG Aktie 30,00 20 600,00 0,00 600,00"}, Zeilen(d.DGV_WP))
+        Assert.Equal("", Meldungen.Abholen())
+        d.Close()
+
+        Dim Liste As String() = Nothing
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Depot1)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, IDs(0), M_Prog.eAenderArt.Aendern),
+                                                                     Sub(w)
+                                                                         w.TabControl1.SelectedTab = w.TabPageWP
+                                                                         Application.DoEvents()
+                                                                         Liste = Zeilen(w.DGV)
+                                                                         w.but_abbrechen.PerformClick()
+                                                                     End Sub))
+        Assert.Equal({"DE0005557508 Test AG 50,00 10,00 500,00", "DE0007164600 Muster AG 30,00 20,00 600,00"}, Liste)
+    End Sub
+
 End Class

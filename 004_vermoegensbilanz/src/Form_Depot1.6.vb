@@ -271,6 +271,10 @@ Partial Public Class Form_Depot1
 
         ' The second grid is bound to the same table, so it shows the same rows, including the
         ' renamed savings plans.
+        ' Under Mono a grid binds only once it has its window, which a page not yet shown lacks; it
+        ' would bind after the column setup below has turned off the columns it makes. Binding
+        ' now, as on Windows, needs the window first.
+        If Not DGV.IsHandleCreated Then DGV.Handle.ToString()
         Me.DGV.DataSource = oDepot.oWPTabelle.Get_DT
         If boStart = True Then
             DGV_WP_normal_Einstellen()

@@ -193,16 +193,17 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Function GetOrdinal(ByVal name As String) As Integer
             For i As Integer = 0 To FieldCount - 1
-                If mSqlite.GetName(i) = name Then Return i
+                If GetName(i) = name Then Return i
             Next
             For i As Integer = 0 To FieldCount - 1
-                If String.Equals(mSqlite.GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+                If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
             Next
             Throw New IndexOutOfRangeException(name)
         End Function
 
+        ' SQLite numbers a name that a bracketed join holds twice ("ID:1"); Jet gives the column's own name.
         Public Overrides Function GetName(ByVal ordinal As Integer) As String
-            Return mSqlite.GetName(ordinal)
+            Return System.Text.RegularExpressions.Regex.Replace(mSqlite.GetName(ordinal), ":\d+$", "")
         End Function
 
         Public Overrides Function GetDataTypeName(ByVal ordinal As Integer) As String
