@@ -23,11 +23,13 @@ Public Module Hauptfenster
 
     ''' <summary>
     ''' Builds, shows and returns the main window with customer 1 loaded, as a new start of the trial
-    ''' shows it whatever customer or licence state earlier tests left; the start assistant is closed.
+    ''' shows it whatever customer, licence state or main window earlier tests left; the start assistant is closed.
     ''' </summary>
     Public Function Oeffnen() As Form_Main
         Meldungen.Beobachten()
-        M_Prog.IDKunde = Guid.Empty
+        For Each Alt As Form_Main In Application.OpenForms.OfType(Of Form_Main).ToArray
+            Schliessen(Alt)
+        Next
         M_Prog.Testversion = True
         M_Prog.IsSevlockRegistered = False
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
@@ -70,6 +72,7 @@ Public Module Hauptfenster
         f.ToolStripStatusLabel_User.Text = ""
         ' as at a program start no customer is loaded yet (a test before may have left one)
         M_Prog.IDKunde = Guid.Empty
+        Meldungen.Abholen()
 
         f.Show()
         Dim Bis As Date = Now.AddSeconds(20)
