@@ -2,9 +2,11 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' Form_ImmoAnnuDarlehen behind the licence check, on a data folder made by DBank.ProgrammStart; the
-''' loan, its start data (Form_DarlehenBerechnen) and its payout (Form_Darlehensauszahlung) are entered
-''' in the modal dialogs as a user would. Needs DISPLAY.
+''' Loans from 004's main window behind the licence check: a new liability is chosen in
+''' the list of liabilities ("Verbindlichkeiten", Form_Verm → Form_Wahl) and entered in its dialog
+''' as a user would — the instalment loan (Form_Ratenkredit) with its effective rate and its
+''' collateral (Form_Kreditsicherheiten), the annuity loan (Form_ImmoAnnuDarlehen) with its start data
+''' (Form_DarlehenBerechnen) and its changes. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Darlehen
 
@@ -12,68 +14,219 @@ Public Class Test_004_Darlehen
         Meldungen.Beobachten()
     End Sub
 
-    <Fact>
-    Public Sub Annuitaetendarlehen_wird_gespeichert_und_zeigt_den_Tilgungsplan()
-        Test_004_Formulare.Starten()
-        Dim Gespeichert As String = "", Zeilen As Integer, Spalten As Integer, Heute As Date, Vorher As Date
-        Dim f As New Form_ImmoAnnuDarlehen
-        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() f.AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "Immobiliendarlehen", "Annuitätendarlehen"),
-            Sub(d)
-                d.txt_Vertragsnummer.Text = "D 4711"
-                d.lbl_Vertragspartner.Text = "Testbank"
-                d.txtdVertragsbeginn.Text = "15.01.2020"
-                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
-                    Sub(b)
-                        b.txtwStartwert.Text = "100.000,00"
-                        b.txtpStartzinssatz.Text = "3,00"
-                        b.txtwStartAnnuitaet.Text = "500,00"
-                        b.txtdfaellig1.Text = "28.02.2020"
-                        b.but_OK.PerformClick()
-                    End Sub))
-                ' a new loan is stored before its payout; the plan follows from the payout
-                d.but_Speichern.PerformClick()
-                Gespeichert = Meldungen.Abholen()
-                d.TabControl1.Focus()
-                d.TabControl1.SelectedTab = d.TabPage_Aenddaten
-                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Darlehensauszahlung)(Sub() d.but_NeuAuszahlung.PerformClick(),
-                    Sub(a)
-                        a.txtdDatum.Text = "15.01.2020"
-                        a.txtwBetrag.Text = "100.000,00"
-                        a.but_OK.PerformClick()
-                    End Sub))
-                d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
-                Zeilen = d.DGV_TP.Rows.Count
-                Spalten = d.DGV_TP.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.Visible)
-                d.But_heute.PerformClick()
-                Heute = CDate(d.DGV_TP.CurrentRow.Cells("Datum").Value)
-                Vorher = CDate(d.DGV_TP.Rows(d.DGV_TP.CurrentRow.Index - 1).Cells("Datum").Value)
-                d.but_OK.PerformClick()
-            End Sub))
-        Assert.Equal(M_Prog.eAenderArt.Aendern, f.GetResult)
-        f.Dispose()
-        Assert.Equal("", Gespeichert)
-        Assert.Equal("", Meldungen.Abholen())
-        ' monthly 500 on 100.000 at 3 %: about 23 years of rates, shown in the 7 columns of the plan
-        Assert.InRange(Zeilen, 270, 290)
-        Assert.Equal(7, Spalten)
-        Assert.True(Heute >= Date.Today AndAlso Vorher < Date.Today)
+    ''' <summary>The list of liabilities in the main window; "neu" there, the kind in Form_Wahl, then the dialog T.</summary>
+    Private Shared Function Neu(Of T As Form)(ByVal f As Form_Main, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
+        Hauptfenster.Aufrufen(f, "Form_Verb_Aufruf")
+        Dim v As Form_Verm = f.PanelF.Controls.OfType(Of Form_Verm).Single
+        Meldungen.Abholen()
+        Dim Wahl As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() v.NeuToolStripMenuItem.PerformClick(),
+                                                                           Sub(w)
+                                                                               w.LiB_Kategorie.SelectedItem = Kategorie
+                                                                               w.LiB_Art.SelectedItem = Art
+                                                                               w.but_OK.PerformClick()
+                                                                           End Sub),
+                                              Eingabe)
+        Return Wahl & Dialog
+    End Function
 
-        ' opened again as the program opens a stored contract
-        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'D 4711' AND byt_Dialog = 101")
-        Assert.IsType(Of Guid)(ID)
-        Dim Startwert As String = "", Rate As String = "", Plan As Integer
-        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
-            Sub(d)
-                Startwert = d.lblwStartwert.Text
-                Rate = d.lblwStartAnnuitaet.Text
-                d.TabControl1.Focus()
-                d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
-                Plan = d.DGV_TP.Rows.Count
-                d.but_Abbrechen.PerformClick()
-            End Sub))
-        Assert.Equal("100.000,00", Startwert)
-        Assert.Equal("500,00", Rate)
-        Assert.Equal(Zeilen, Plan)
+    ''' <summary>Runs Aufruf and answers its question box with "Ja" (the box's default is "Nein").</summary>
+    Private Shared Sub Ja(ByVal Aufruf As Action)
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each b As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm" AndAlso x.Visible).ToArray
+                                     ' the first of its buttons (Ja, Nein)
+                                     Dim Knopf As Button = CType(b.GetType.GetField("buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(b), Button())(0)
+                                     If Knopf IsNot Nothing Then Uhr.Stop() : Knopf.PerformClick()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Try
+            Aufruf()
+        Finally
+            Uhr.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Ratenkredit_zeigt_den_Effektivzins_und_fuehrt_Kreditsicherheiten()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Try
+            Dim Rendite As String = "", Liste As New List(Of String), Danach As Integer
+            Dim Offen As String = Neu(Of Form_Ratenkredit)(f, "sonstige Kredite und Darlehen", "Ratenkredit",
+                Sub(d)
+                    d.txtsVertragsnummer.Text = "RK 815"
+                    d.lbl_Vertragspartner.Text = "Testbank"
+                    d.txtdVertragsbeginn.Text = "01.01.2020"
+                    d.txtwStartwert.Text = "1.125,51"
+                    d.txtdStartdatum.Text = "01.01.2020"
+                    d.txtpZinssatz.Text = "12,00"
+                    d.txtdAb.Text = "01.02.2020"
+                    d.txtiRatenanzahl.Text = "12"
+                    d.comiIntervallAllMon.SelectedIndex = d.comiIntervallAllMon.FindStringExact("monatlich")
+                    d.txtwBetrag.Text = "100,00"
+                    d.comiEAKategorie.SelectedIndex = 1
+                    d.but_NeuBerechnen.PerformClick()
+                    Rendite = d.lblpRendite.Text
+                    d.But_Speichern.PerformClick()
+                    d.Activate()
+                    d.TabControl1.Focus()
+                    d.TabControl1.SelectedTab = d.TabPageKreditsicherheiten
+                    Application.DoEvents()
+                    Dim s As Form_Kreditsicherheiten = d.TabPageKreditsicherheiten.Controls.OfType(Of Form_Kreditsicherheiten).Single
+                    ' neither an asset nor a remark: refused by the dialog's own check
+                    Assert.Contains("offen bei", Test_004_Formulare.Bedienen(Of Form_Kreditsicherheit)(Sub() s.but_Neu_Dok.PerformClick(),
+                        Sub(k)
+                            k.comiSicherungsart.SelectedIndex = k.comiSicherungsart.FindStringExact("Verpfändung")
+                            k.but_ok.PerformClick()
+                        End Sub))
+                    For Each Paar As String() In {({"Verpfändung", "Sparbuch 4711", "3.000,00"}), ({"Abtretung still", "Lohnabtretung", "2.000,00"})}
+                        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kreditsicherheit)(Sub() s.but_Neu_Dok.PerformClick(),
+                            Sub(k)
+                                k.comiSicherungsart.SelectedIndex = k.comiSicherungsart.FindStringExact(Paar(0))
+                                k.txt_sText.Text = Paar(1)
+                                k.txtwBetrag.Text = Paar(2)
+                                k.txtdVertragsdatum.Text = "01.01.2020"
+                                k.but_ok.PerformClick()
+                            End Sub))
+                    Next
+                    Application.DoEvents()
+                    Liste.AddRange(s.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_text").Value) & ": " & CStr(r.Cells("Bezeichnung").Value)))
+                    s.DGV.ClearSelection()
+                    s.DGV.Rows(0).Selected = True
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kreditsicherheit)(Sub() s.but_Entfernen_Dok.PerformClick(), Sub(k) k.but_ok.PerformClick()))
+                    Application.DoEvents()
+                    Danach = s.DGV.Rows.Count
+                    d.TabControl1.SelectedIndex = 0
+                    d.but_OK.PerformClick()
+                End Sub)
+            Assert.True(Offen = "", Offen)
+            ' 12 monthly rates of 100 from a month after the payout repay 100 · (1 − 1,01^−12) / 0,01 = 1.125,51
+            ' at 1 % a month, so the effective annual rate (PAngV, months as twelfths) is 1,01^12 − 1 = 12,68 %
+            Assert.Equal("12,68", Rendite)
+            Assert.Equal(12.68, CDbl(Test_004_Formulare.Sql("SELECT VermVerb.dbl_Rendite FROM VermVerb INNER JOIN Vertrag ON Vertrag.ID__VermVerb = VermVerb.ID WHERE Vertrag.txt_Vertragsnummer = 'RK 815'")), 2)
+            Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Annuitaetendarlehen_rechnet_den_Tilgungsplan_und_fuehrt_Aenderungen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Try
+            Dim Gespeichert As String = "", Zeilen As Integer, Heute As Date, Vorher As Date
+            Dim Alt As Double, Zins As Double, Tilgung As Double, Neu_ As Double, Rate As Double
+            Dim Aenderungen As New List(Of String), NachLoeschen As Integer
+            Dim Offen As String = Neu(Of Form_ImmoAnnuDarlehen)(f, "Immobiliendarlehen", "Annuitätendarlehen",
+                Sub(d)
+                    d.txt_Vertragsnummer.Text = "D 4711"
+                    d.lbl_Vertragspartner.Text = "Testbank"
+                    d.txtdVertragsbeginn.Text = "15.01.2020"
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
+                        Sub(b)
+                            b.txtwStartwert.Text = "100.000,00"
+                            b.txtpStartzinssatz.Text = "3,00"
+                            b.txtwStartAnnuitaet.Text = "500,00"
+                            b.txtdfaellig1.Text = "28.02.2020"
+                            b.but_OK.PerformClick()
+                        End Sub))
+                    ' a new loan is stored before its payout; the plan follows from the payout
+                    d.but_Speichern.PerformClick()
+                    Gespeichert = Meldungen.Abholen()
+                    d.TabControl1.Focus()
+                    d.TabControl1.SelectedTab = d.TabPage_Aenddaten
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Darlehensauszahlung)(Sub() d.but_NeuAuszahlung.PerformClick(),
+                        Sub(a)
+                            a.txtdDatum.Text = "15.01.2020"
+                            a.txtwBetrag.Text = "100.000,00"
+                            a.but_OK.PerformClick()
+                        End Sub))
+                    d.TabControl1.SelectedTab = d.TabPage_Tilgungsplan
+                    Zeilen = d.DGV_TP.Rows.Count
+                    ' the 13th rate: a month's interest at 3 % on the balance before it, the rest of 500 repays
+                    Dim Raten As DataGridViewRow() = d.DGV_TP.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not IsDBNull(r.Cells("FaelligeRate").Value) AndAlso CDbl(r.Cells("FaelligeRate").Value) = 500).ToArray
+                    Alt = CDbl(d.DGV_TP.Rows(Raten(12).Index - 1).Cells("Kapital").Value)
+                    Zins = CDbl(Raten(12).Cells("bezZins").Value)
+                    Tilgung = CDbl(Raten(12).Cells("Tilgung").Value)
+                    Neu_ = CDbl(Raten(12).Cells("Kapital").Value)
+                    Rate = CDbl(Raten(12).Cells("FaelligeRate").Value)
+                    d.But_heute.PerformClick()
+                    Heute = CDate(d.DGV_TP.CurrentRow.Cells("Datum").Value)
+                    Vorher = CDate(d.DGV_TP.Rows(d.DGV_TP.CurrentRow.Index - 1).Cells("Datum").Value)
+
+                    ' changes: the chooser of the list's context menu, then changed and deleted
+                    d.TabControl1.SelectedTab = d.TabPage_Aenddaten
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zinssatzaenderung)(
+                        Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_AnnAendWahl)(Sub() d.NeuAnlegenTSMI.PerformClick(),
+                            Sub(w)
+                                w.rad_Zinssatz.Checked = True
+                                w.but_OK.PerformClick()
+                            End Sub)),
+                        Sub(z)
+                            z.txtdDatum.Text = "15.01.2025"
+                            z.txtpBetrag.Text = "4,00"
+                            z.RaB_NichtAnpassen.Checked = True
+                            z.but_OK.PerformClick()
+                        End Sub))
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Sondertilgung)(Sub() d.but_NeuSondertilgung.PerformClick(),
+                        Sub(t)
+                            t.txtdDatum.Focus()
+                            t.txtdDatum.Text = "30.06.2021"
+                            t.txtwBetrag.Focus()
+                            t.txtwBetrag.Text = "5.000,00"
+                            t.but_OK.PerformClick()
+                        End Sub))
+                    d.but_OK.PerformClick()
+                End Sub)
+            Assert.True(Offen = "", Offen)
+            Assert.Equal("", Gespeichert)
+            Assert.Equal("", Meldungen.Abholen())
+            ' monthly 500 on 100.000 at 3 %: about 23 years of rates
+            Assert.InRange(Zeilen, 270, 290)
+            Assert.Equal(500, Rate)
+            Assert.Equal(Math.Round(Alt * 0.03 / 12, 2), Zins, 2)
+            Assert.Equal(500 - Zins, Tilgung, 2)
+            Assert.Equal(Alt - Tilgung, Neu_, 2)
+            Assert.True(Heute >= Date.Today AndAlso Vorher < Date.Today)
+
+            ' opened again as the program opens a stored contract: a change is changed and one deleted
+            Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'D 4711' AND byt_Dialog = 101")
+            Assert.IsType(Of Guid)(ID)
+            Dim Startwert As String = "", Rate2 As String = ""
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                Sub(d)
+                    Startwert = d.lblwStartwert.Text
+                    Rate2 = d.lblwStartAnnuitaet.Text
+                    d.lbl_Vertragspartner.Text = "Testbank" ' the partner is entered as text above, not picked (job G5)
+                    d.TabControl1.Focus()
+                    d.TabControl1.SelectedTab = d.TabPage_Aenddaten
+                    Dim Zeile = Function(Anfang As String) d.DGV_Aend.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("txt_Art").Value).StartsWith(Anfang))
+                    d.DGV_Aend.ClearSelection()
+                    Zeile("Zinssatz").Selected = True
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zinssatzaenderung)(Sub() d.but_Aendern.PerformClick(),
+                        Sub(z)
+                            z.txtpBetrag.Text = "4,50"
+                            z.but_OK.PerformClick()
+                        End Sub))
+                    Aenderungen.AddRange(d.DGV_Aend.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Art").Value)))
+                    d.DGV_Aend.ClearSelection()
+                    Zeile("Sondertilgung").Selected = True
+                    Ja(Sub() d.but_Loeschen_DAenderg.PerformClick())
+                    NachLoeschen = d.DGV_Aend.Rows.Count
+                    Application.DoEvents()
+                    d.but_OK.PerformClick()
+                End Sub))
+            Assert.Equal("100.000,00", Startwert)
+            Assert.Equal("500,00", Rate2)
+            Assert.Contains(Aenderungen, Function(a) a.StartsWith("Zinssatzänderung: 4,500%"))
+            Assert.Contains(Aenderungen, Function(a) a.StartsWith("Sondertilgung: 5.000,00"))
+            Assert.Equal(Aenderungen.Count - 1, NachLoeschen)
+            Assert.Equal(4.5, CDbl(Test_004_Formulare.Sql("SELECT wae_Wert FROM Aenderungsdaten WHERE byt_Art = 3")), 2)
+            Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Aenderungsdaten WHERE byt_Art = 4")))
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
     End Sub
 
 End Class

@@ -239,7 +239,7 @@ Public Class Form_Ereignisse
             COL = Nothing
 
             If AlleKunden = True Then
-                COL = .Columns("txt_Kundenname")
+                COL = .Columns("txt_KundenName")
                 COL.DisplayIndex = 2
                 COL.SortMode = DataGridViewColumnSortMode.Automatic
                 COL.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft

@@ -17,10 +17,8 @@ Public Class Form_Kreditsicherheiten
         ' this conversion.
         AenderArt = CType(Aenderart1, M_Prog.eAenderArt)
 
-        ' Einlesen must run first: binding the data source creates the columns that
-        ' DGV_DoK_Einrichten then looks up by name.
+        ' Einlesen binds the data source and sets up the columns it creates.
         Call Einlesen()
-        Call DGV_DoK_Einrichten()
 
     End Sub
 
@@ -83,7 +81,10 @@ Public Class Form_Kreditsicherheiten
         oDB_VVR.Get_DT.Merge(oDB_Kredit.Get_DT)
 
         dt2 = oDB_VVR.Get_DT
+        ' Each new table gets its columns anew (Mono keeps none of the old ones), then their set-up.
+        DGV.AutoGenerateColumns = True
         DGV.DataSource = dt2
+        Call DGV_DoK_Einrichten()
 
         ' Change and remove need a selected row, so they are disabled while the merged table is
         ' empty.

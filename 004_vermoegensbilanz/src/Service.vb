@@ -10,7 +10,8 @@ Imports System.Globalization
 Module Service
 
     ''' <summary>
-    ''' Feldwert für einen Parameter: leere Werte werden DBNull ("Vor Null").
+    ''' Feldwert für einen Parameter: leere Werte werden DBNull ("Vor Null"). Eine Guid bleibt, wie
+    ''' sie ist: die Abfragen suchen nicht verknüpfte Sätze mit Guid.Empty.
     ''' </summary>
     Public Function VorN(ByVal Wert As Object) As Object
         If Wert Is Nothing OrElse IsDBNull(Wert) Then Return DBNull.Value
@@ -23,8 +24,6 @@ Module Service
                 If CDbl(Wert) = Double.MinValue Then Return DBNull.Value
             Case TypeOf Wert Is Byte
                 If CByte(Wert) = Byte.MaxValue Then Return DBNull.Value
-            Case TypeOf Wert Is Guid
-                If CType(Wert, Guid) = Guid.Empty Then Return DBNull.Value
             Case TypeOf Wert Is Long
                 If CLng(Wert) = Long.MinValue Then Return DBNull.Value
             Case TypeOf Wert Is Integer

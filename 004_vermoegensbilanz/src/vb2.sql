@@ -1443,11 +1443,21 @@ INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALU
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'Zahlungsart', 'Dauerauftrag');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (6, 6, 'Zahlungsart', 'Kreditkarte');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (8, 8, 'Zahlungsart', 'Gehaltsabzug');
+-- Zahlungsart 5 (eZahlungsart.Jahresersatzrate) and 7, a card as 6 (both left out of ZahlungsartoKarten):
+-- the household book's dialog lists nine entries and drops the ninth (8, Gehaltsabzug)
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (5, 5, 'Zahlungsart', 'Jahresersatzrate');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (7, 7, 'Zahlungsart', 'Kartenzahlung');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 1, 'ZahlungsartoKarten', 'Barzahlung');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 2, 'ZahlungsartoKarten', 'Überweisung');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'ZahlungsartoKarten', 'Lastschrift');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'ZahlungsartoKarten', 'Dauerauftrag');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (8, 8, 'ZahlungsartoKarten', 'Gehaltsabzug');
+-- Sicherheitenart: the kinds of loan collateral that Form_Kreditsicherheit's designer lists
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 1, 'Sicherheitenart', 'Abtretung still');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 2, 'Sicherheitenart', 'Abtretung offen');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'Sicherheitenart', 'Verpfändung');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'Sicherheitenart', 'Sicherungsübereignung mit Übergabe');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (5, 5, 'Sicherheitenart', 'Sicherungsübereignung ohne Übergabe');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 105020100, 'ArtAktien', 'Aktie');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 105020300, 'ArtAktien', 'Vorzugsaktie');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 105020500, 'ArtAktien', 'Immobilienaktie (REIT)');

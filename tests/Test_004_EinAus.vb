@@ -1,0 +1,206 @@
+Imports vermoegensbilanz
+Imports Xunit
+
+''' <summary>
+''' Income and expenses from 004's main window behind the licence check: regular entries and flat
+''' amounts (Form_EinnAusg), the annual overview, the account movements and the chronological
+''' list, the exemption orders, the household book and its evaluations. Needs
+''' DISPLAY.
+''' </summary>
+Public Class Test_004_EinAus
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>The main window with customer 1 and a bank among the contract partners.</summary>
+    Private Shared Function Hauptfenster_mit_Bank() As Form_Main
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__jnKI, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Testbank', True, False)")
+        Meldungen.Abholen()
+        Return f
+    End Function
+
+    ''' <summary>Opens the view of the main window that Aufruf shows and returns it.</summary>
+    Private Shared Function Ansicht(Of T As Form)(ByVal f As Form_Main, ByVal Aufruf As String) As T
+        Hauptfenster.Aufrufen(f, Aufruf)
+        Application.DoEvents()
+        Return f.PanelF.Controls.OfType(Of T).Single
+    End Function
+
+    ''' <summary>Chooses the bank in the partner list that Knopf opens.</summary>
+    Private Shared Function Bank(ByVal Knopf As Button) As String
+        Return Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Knopf.PerformClick(),
+            Sub(l)
+                l.LiV_Liste.Items(0).Selected = True
+                l.but_OK.PerformClick()
+            End Sub)
+    End Function
+
+    Private Shared Function Texte(ByVal l As ListView) As String()
+        Return l.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" | ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray
+    End Function
+
+    <Fact>
+    Public Sub Regelmaessige_und_pauschale_Betraege_erscheinen_in_Liste_Jahresuebersicht_und_Kontobewegungen()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
+            Dim Jahr As Integer = Today.Year
+            ' F1: a monthly income through Form_Wahl and the contract dialog; without its amount it is refused first
+            Dim Wahl As String = ""
+            Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_VEA)(
+                Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() e.but_NeuEin.PerformClick(),
+                    Sub(w)
+                        w.LiB_Kategorie.SelectedItem = "sonstige Einkommen"
+                        w.LiB_Art.SelectedItem = "sonstige Einnahme"
+                        w.but_OK.PerformClick()
+                    End Sub),
+                Sub(d)
+                    d.txtsEABezeichnung.Text = "Untermiete"
+                    d.comiIntervallAllMon.Text = "monatlich"
+                    d.comiZahlungsart.Text = "Barzahlung"
+                    d.txtdAb.Text = "01.01." & Jahr
+                    d.but_OK.PerformClick()
+                    Assert.True(d.Visible)
+                    d.TabControl1.SelectedIndex = 0
+                    d.txtwBetrag.Text = "750,00"
+                    d.TabControl1.SelectedIndex = 1
+                    Assert.Equal("", Bank(d.but_WahlNeu))
+                    d.comiVKat.SelectedIndex = 1
+                    d.txtsVBezeichnung.Text = "Untermietvertrag"
+                    d.but_OK.PerformClick()
+                End Sub)
+            Assert.Equal("", Wahl & Dialog)
+            Meldungen.Abholen()
+            Assert.Contains(Texte(e.LiV_Einnahmen), Function(t) t.Contains("Untermiete") AndAlso t.Contains("9.000,00"))
+
+            ' F2: a flat amount for food
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_EinAusPauschDialog)(Sub() e.but_NeuAusVar.PerformClick(),
+                Sub(p)
+                    p.comiKategorie.SelectedIndex = 1
+                    p.com_Bezeichnung.Text = "Lebensmittel"
+                    p.txtwMonBetrag.Text = "300,00"
+                    p.comiZahlungsart.Text = "Barzahlung"
+                    p.but_OK.PerformClick()
+                End Sub))
+            Assert.Contains(Texte(e.LiV_Ausgaben), Function(t) t.Contains("Lebensmittel") AndAlso t.Contains("3.600,00"))
+            Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus WHERE JN__EINAUS = False")))
+            Assert.Equal("", Meldungen.Abholen())
+
+            ' F3: the annual overview shows the income and the flat amount in every month
+            Dim j As Form_EinAusJahresuebersicht = Ansicht(Of Form_EinAusJahresuebersicht)(f, "Form_EA_Jahresuebersicht_Aufruf")
+            Assert.Equal(750, Math.Abs(j.ChartControlJahr.Series(0).Points(Today.Month - 1).Values(0)), 2)
+            Assert.Equal(300, Math.Abs(j.ChartControlJahr.Series(1).Points(Today.Month - 1).Values(0)), 2)
+
+            ' F4: the account movements and the chronological list show the income month by month
+            Dim k As Form_EinAus_Umsatzliste = Ansicht(Of Form_EinAus_Umsatzliste)(f, "Form_EA_Kontoumsaetze_Aufruf")
+            Assert.Equal(12, Texte(k.LiV_Umsaetze).Count(Function(t) t.Contains("Untermiete") AndAlso t.Contains("." & Jahr)))
+            Dim c As Form_EinAus_Umsatzliste2 = Ansicht(Of Form_EinAus_Umsatzliste2)(f, "Form_EA_chrono_Aufruf")
+            Assert.Equal(12, Texte(c.LiV_Umsaetze).Count(Function(t) t.Contains("Untermiete") AndAlso t.Contains("." & Jahr)))
+
+            Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Freistellungsauftrag_wird_gelistet_geaendert_und_geloescht()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim l As Form_Freistellungsauftraege = Ansicht(Of Form_Freistellungsauftraege)(f, "Form_EA_Freistellungsauftraege_Aufruf")
+            ' without an amount the dialog's own check refuses it
+            Assert.Contains("offen bei", Test_004_Formulare.Bedienen(Of Form_Freistellungsauftrag)(Sub() l.but_neu.PerformClick(),
+                Sub(d)
+                    Assert.Equal("", Bank(d.but_WahlNeu))
+                    d.but_OK.PerformClick()
+                End Sub))
+            Meldungen.Abholen()
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Freistellungsauftrag)(Sub() l.but_neu.PerformClick(),
+                Sub(d)
+                    Assert.Equal("", Bank(d.but_WahlNeu))
+                    d.txtwFreistellungsbetrag.Text = "801,00"
+                    d.txtdGueltigAb.Text = "01.01.2024"
+                    d.txtdErteiltAm.Text = "15.12.2023"
+                    d.but_OK.PerformClick()
+                End Sub))
+            Assert.Equal(1, l.DGV1.Rows.Count)
+            Assert.Equal("Testbank", CStr(l.DGV1.Rows(0).Cells("txt_Firma1").Value))
+            Assert.Equal(801, CDbl(l.DGV2.Rows(0).Cells("Summe").Value))
+
+            l.DGV1.Rows(0).Selected = True
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Freistellungsauftrag)(Sub() l.but_Aendern.PerformClick(),
+                Sub(d)
+                    d.txtwFreistellungsbetrag.Text = "500,00"
+                    d.but_OK.PerformClick()
+                End Sub))
+            Assert.Equal(500, CDbl(l.DGV2.Rows(0).Cells("Summe").Value))
+            l.DGV1.Rows(0).Selected = True
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Freistellungsauftrag)(Sub() l.but_Loeschen.PerformClick(), Sub(d) d.but_OK.PerformClick()))
+            Assert.Equal(0, l.DGV1.Rows.Count)
+            Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Freistellungsauftraege")))
+            Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Haushaltsbuch_erfasst_Ausgaben_und_Einnahmen_und_wertet_sie_aus()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim h As Form_HHEinAus = Ansicht(Of Form_HHEinAus)(f, "Form_HH_EinAus_Aufruf")
+            ' F7: two expenses with "OK und weiter", the first try without a category refused
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_HHEinAusDialog)(Sub() h.but_NeuAusgabe.PerformClick(),
+                Sub(d)
+                    Assert.Equal(8, d.com_Zahlungsart.Items.Count)
+                    d.txt_Bezeichnung.Text = "Wocheneinkauf"
+                    d.txtwBetrag.Text = "80,00"
+                    d.but_OK.PerformClick()
+                    Assert.True(d.Visible)
+                    Meldungen.Abholen()
+                    d.Lib_Kategorie.SelectedIndex = 0
+                    d.txt_Bezeichnung.Text = "Wocheneinkauf"
+                    d.txtwBetrag.Text = "80,00"
+                    d.but_OKundWeiter.PerformClick()
+                    d.txt_Bezeichnung.Text = "Markt"
+                    d.txtwBetrag.Text = "40,00"
+                    d.com_Zahlungsart.Text = "Kreditkarte"
+                    d.but_OK.PerformClick()
+                End Sub))
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_HHEinAusDialog)(Sub() h.but_neueEinnahmen.PerformClick(),
+                Sub(d)
+                    d.Lib_Kategorie.SelectedIndex = 0
+                    d.txt_Bezeichnung.Text = "Flohmarkt"
+                    d.txtwBetrag.Text = "25,00"
+                    d.but_OK.PerformClick()
+                End Sub))
+            Application.DoEvents()
+            Assert.Equal(2, CType(h.DGV_Ausgaben.DataSource, DataTable).Rows.Count)
+            Assert.Equal(1, CType(h.DGV_Einnahmen.DataSource, DataTable).Rows.Count)
+            Assert.Equal("Kreditkarte", CStr(Test_004_Formulare.Sql("SELECT txt_Zahlungsart FROM EinAusUnreg WHERE txt_Bezeichnung = 'Markt'")))
+            Assert.Equal("", Meldungen.Abholen())
+
+            ' F8: the evaluation per category, its transfer as a flat amount, and the expense filter
+            Dim a As Form_HHAuswertung = Ansicht(Of Form_HHAuswertung)(f, "Form_HH_Auswertung_Aufruf")
+            a.rad_Aus.Checked = True
+            Assert.Equal(1, a.LiV_KatEinAus.Items.Count)
+            Assert.Equal("120,00", a.LiV_KatEinAus.Items(0).SubItems(3).Text)
+            a.LiV_KatEinAus.Items(0).Selected = True
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_EinAusPauschDialog)(Sub() a.AlsPauschaleInRegelmEinnahmenAusgabenÜbertragenToolStripMenuItem.PerformClick(),
+                Sub(p)
+                    p.comiZahlungsart.Text = "Barzahlung"
+                    p.but_OK.PerformClick()
+                End Sub))
+            Assert.Contains("Pauschalbetrag wurde", Meldungen.Abholen())
+            Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus WHERE TXT_BEZEICHNUNG LIKE 'Pauschale: %'")))
+            Dim s As Form_HHAuswListe = Ansicht(Of Form_HHAuswListe)(f, "Form_HH_AHS_Aufruf")
+            Assert.Contains(s.DGV.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(z) TypeOf z.Value Is Double AndAlso CDbl(z.Value) = 120))
+            Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
+End Class
