@@ -32,6 +32,11 @@ Public Module Hauptfenster
         Next
         M_Prog.Testversion = True
         M_Prog.IsSevlockRegistered = False
+        M_Prog.MaxKunden = 1
+        M_Prog.MaxUser = 0
+        M_Prog.ActiveAdmin = False
+        M_Prog.ActiveBetreuer = False
+        M_Prog.ActiveBenutzerID = Guid.Empty
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         Dim Pfad As String = Path.Combine(Path.GetTempPath, "Test_004_Hauptfenster_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Pfad)

@@ -20,7 +20,7 @@ Public Class Test_004_Einstellungen
 
     <Fact>
     Public Sub Startassistent_wieder_zeigen_und_Internetpruefung_abschalten()
-        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
         Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl = 1 WHERE int_lfdNr = 28")
         e.but_Startassistent.PerformClick()
@@ -36,7 +36,7 @@ Public Class Test_004_Einstellungen
 
     <Fact>
     Public Sub Falscher_Stop_Wert_fuehrt_auf_den_Tab_Daten()
-        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
         e.TabControl1.SelectedTab = e.TabPageDaten
         e.txtwStopPKurs.Text = "-5,00"
@@ -48,7 +48,7 @@ Public Class Test_004_Einstellungen
 
     <Fact>
     Public Sub Neuer_Termin_Anlass_kommt_in_die_Liste()
-        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
         e.TabControl1.SelectedTab = e.TabPageDaten
         Dim Vorher As Integer = CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Liste WHERE txt_Kategorie = 'Termin Ereignis'"))

@@ -18,17 +18,6 @@ Public Class Test_004_Hilfe
         Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", Protokoll)
     End Sub
 
-    ''' <summary>The main window as an unregistered copy starts it, whatever earlier tests left in M_Prog.</summary>
-    Friend Shared Function Oeffnen() As Form_Main
-        M_Prog.IDKunde = Guid.Empty
-        M_Prog.Testversion = True
-        M_Prog.IsSevlockRegistered = False
-        M_Prog.MaxKunden = 1
-        M_Prog.MaxUser = 0
-        M_Prog.ActiveAdmin = False
-        Return Hauptfenster.Oeffnen()
-    End Function
-
     ''' <summary>The stand-ins' lines, once one holds Text (they run beside the program).</summary>
     Private Function Gemeldet(ByVal Text As String) As String
         Dim Bis As Date = Now.AddSeconds(10)
@@ -42,7 +31,7 @@ Public Class Test_004_Hilfe
 
     <Fact>
     Public Sub Hilfe_aufrufen_zeigt_die_Hilfedatei_im_Hilfeprogramm()
-        Dim f As Form_Main = Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         f.HilfeAufrufenToolStripMenuItem.PerformClick()
         Assert.Contains("Hilfe: " & M_Prog.HilfePfad, Gemeldet("Hilfe: "))
         ' the blank placeholder stands under HilfePfad's name in the program folder
@@ -53,7 +42,7 @@ Public Class Test_004_Hilfe
 
     <Fact>
     Public Sub Internetseiten_und_Videos_gehen_an_den_Browser()
-        Dim f As Form_Main = Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         f.SupportToolStripMenuItem.PerformClick()
         Dim Seite As Form_Internet = f.PanelF.Controls.OfType(Of Form_Internet).Single
         Assert.Equal("Support", Seite.lbl_Uebs.Text)
@@ -75,7 +64,7 @@ Public Class Test_004_Hilfe
 
     <Fact>
     Public Sub Rechner_startet()
-        Dim f As Form_Main = Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         f.RechnerToolStripMenuItem.PerformClick()
         Assert.Contains("Rechner gestartet", Gemeldet("Rechner"))
         Assert.Equal("", Meldungen.Abholen())
@@ -127,7 +116,7 @@ Public Class Test_004_Hilfe
         Dim Vorgabe As String = vermoegensbilanz.My.Settings.UpdateURL
         vermoegensbilanz.My.Settings.UpdateURL = Adresse & "update.ini"
         Try
-            Dim f As Form_Main = Oeffnen()
+            Dim f As Form_Main = Hauptfenster.Oeffnen()
             Dim Pruefung As String = "", Ziel As String = ""
             Dim Wizard As String = Test_004_Formulare.Bedienen(Of Form_UpdateWizard)(Sub() f.PruefungAufProgrammupdateTSMI.PerformClick(),
                 Sub(w)

@@ -26,7 +26,7 @@ Public Class Test_004_Kunden
 
     ''' <summary>The main window as a registered Professional licence (trial, 10 customers) sets it up.</summary>
     Friend Shared Function Professional_oeffnen(Optional ByVal Benutzer As Integer = 0) As Form_Main
-        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         M_Prog.Funktion = M_Prog.PrFunc.prof
         M_Prog.IsSevlockRegistered = True
         M_Prog.MaxKunden = 10
@@ -132,7 +132,7 @@ Public Class Test_004_Kunden
 
     <Fact>
     Public Sub Persoenliche_Daten_nehmen_Ehepartner_und_Kind_auf()
-        Dim f As Form_Main = Test_004_Hilfe.Oeffnen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
         f.TSMI_PersDaten.PerformClick()
         Test_004_Gemeinsam.Warten()
         Dim k As Form_Kundenwahl = Test_004_Gemeinsam.Ansicht(Of Form_Kundenwahl)(f)
