@@ -62,6 +62,8 @@ Public Module Hauptfenster
         M_Prog.WP_maxSteuerabzug = vermoegensbilanz.My.Settings.WP_maxSteuerabzug
         M_Prog.ZipArt = vermoegensbilanz.My.Settings.ZipVersion
         f.ToolStripStatusLabel_User.Text = ""
+        ' as at a program start: no customer loaded yet (Shown loads customer 1)
+        M_Prog.IDKunde = Guid.Empty
 
         f.Show()
         Dim Bis As Date = Now.AddSeconds(20)

@@ -143,4 +143,35 @@ Public Class Test_004_Gemeinsam
         Assert.Equal("", Meldungen.Abholen())
     End Sub
 
+    <Fact>
+    Public Sub Jeder_Eintrag_der_Navigation_oeffnet_seine_Ansicht()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Hauptfenster.Ohne_Programmende(f)
+        ' dialogs a link opens (customer choice, print preview, hints) are closed as a user would
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 500}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each d As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                     If d IsNot f AndAlso d.Visible AndAlso d.Modal AndAlso d.GetType.Name <> "MessageBoxForm" Then d.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Dim Fehler As New List(Of String)
+        For Each Item As NavBarItem In f.NavBarControl1.Items
+            ' Rentabilität waits for the gauges of the reports issue
+            If Item.Name = "NavBarItem_VV_Rendite" Then Continue For
+            Try
+                Klicken(f, Item.Name)
+            Catch ex As Exception
+                Fehler.Add(Item.Name & ": " & ex.GetBaseException.Message)
+            End Try
+            Dim Texte As String = Meldungen.Abholen()
+            If Texte <> "" Then Fehler.Add(Item.Name & ": " & Texte)
+            If f.IsDisposed OrElse Not f.Enabled Then Fehler.Add(Item.Name & ": Hauptfenster " & If(f.IsDisposed, "geschlossen", "gesperrt"))
+            If f.IsDisposed Then Exit For
+        Next
+        Uhr.Dispose()
+        Assert.Empty(Fehler)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
