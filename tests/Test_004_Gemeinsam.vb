@@ -102,6 +102,10 @@ Public Class Test_004_Gemeinsam
         ' the yearly overview reads the persons' Yes/No field, which Jet never leaves empty
         Klicken(f, "NavBarItem_EA_Jahresübersicht")
         Ansicht(Of Form_EinAusJahresuebersicht)(f).Dispose()
+        ' a loan's collateral tab, as the loan dialogs make it: the empty lists of text columns are merged
+        Using Sicherheiten As New Form_Kreditsicherheiten(Guid.NewGuid, CInt(M_Prog.eAenderArt.Aendern).ToString)
+            Assert.Equal(GetType(String), CType(Sicherheiten.DGV.DataSource, DataTable).Columns("txt_Firma1").DataType)
+        End Using
         Assert.Equal("", Meldungen.Abholen())
 
         ' a depot at a bank, with its asset entry: its ID comes back under its own name from the joined query
