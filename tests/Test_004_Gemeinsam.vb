@@ -102,6 +102,10 @@ Public Class Test_004_Gemeinsam
         ' the yearly overview reads the persons' Yes/No field, which Jet never leaves empty
         Klicken(f, "NavBarItem_EA_Jahresübersicht")
         Ansicht(Of Form_EinAusJahresuebersicht)(f).Dispose()
+        ' a loan's collateral tab, as the loan dialogs make it: the empty lists of text columns are merged
+        Using Sicherheiten As New Form_Kreditsicherheiten(Guid.NewGuid, CInt(M_Prog.eAenderArt.Aendern).ToString)
+            Assert.Equal(GetType(String), CType(Sicherheiten.DGV.DataSource, DataTable).Columns("txt_Firma1").DataType)
+        End Using
         Assert.Equal("", Meldungen.Abholen())
 
         ' a depot at a bank, with its asset entry: its ID comes back under its own name from the joined query
@@ -141,6 +145,37 @@ Public Class Test_004_Gemeinsam
                                                                           End Sub))
         Assert.Equal(1, Posten)
         Assert.Equal("", Meldungen.Abholen())
+    End Sub
+
+    <Fact>
+    Public Sub Jeder_Eintrag_der_Navigation_oeffnet_seine_Ansicht()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Hauptfenster.Ohne_Programmende(f)
+        ' dialogs a link opens (customer choice, print preview, hints) are closed as a user would
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 500}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each d As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                     If d IsNot f AndAlso d.Visible AndAlso d.Modal AndAlso d.GetType.Name <> "MessageBoxForm" Then d.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Dim Fehler As New List(Of String)
+        For Each Item As NavBarItem In f.NavBarControl1.Items
+            ' Rentabilität waits for the gauges of the reports issue
+            If Item.Name = "NavBarItem_VV_Rendite" Then Continue For
+            Try
+                Klicken(f, Item.Name)
+            Catch ex As Exception
+                Fehler.Add(Item.Name & ": " & ex.GetBaseException.Message)
+            End Try
+            Dim Texte As String = Meldungen.Abholen()
+            If Texte <> "" Then Fehler.Add(Item.Name & ": " & Texte)
+            If f.IsDisposed OrElse Not f.Enabled Then Fehler.Add(Item.Name & ": Hauptfenster " & If(f.IsDisposed, "geschlossen", "gesperrt"))
+            If f.IsDisposed Then Exit For
+        Next
+        Uhr.Dispose()
+        Assert.Empty(Fehler)
+        Hauptfenster.Schliessen(f)
     End Sub
 
 End Class
