@@ -238,6 +238,10 @@ Partial Public Class Form_Girokonto
         MySQL = MySQL & " ORDER BY dat_Datum "
 
         ot.DT_aus_DB_fuellen(MySQL)
+        ' Mono's grid binds anew when its window is made, dropping the columns laid out below, so
+        ' the window is made first; for a new table it makes columns only with AutoGenerateColumns
+        Dim Fenster As IntPtr = DGV_Umsaetze.Handle
+        DGV_Umsaetze.AutoGenerateColumns = True
         DGV_Umsaetze.DataSource = ot.Get_DT
         ' Runs after binding for the same reason: the column lookups by name need the columns the
         ' binding created.
@@ -291,7 +295,7 @@ Partial Public Class Form_Girokonto
                 .Visible = False
             End With
 
-            With .Columns("Dat_Datum")
+            With .Columns("dat_Datum")
                 .DisplayIndex = 2
                 .Visible = True
                 .Width = 70
@@ -310,7 +314,7 @@ Partial Public Class Form_Girokonto
                 .DefaultCellStyle.Format = "dd.MM.yyyy"
             End With
 
-            With .Columns("Dat_Valuta")
+            With .Columns("dat_Valuta")
                 .DisplayIndex = 4
                 .Visible = True
                 .Width = 70
@@ -376,9 +380,8 @@ Partial Public Class Form_Girokonto
                 .HeaderText = "Konto Nr."
             End With
 
-            ' Column lookup by name ignores case, so txt_BLZ finds the txt_Blz selected in the
-            ' query.
-            With .Columns("txt_Blz")
+            ' The lookups use the names the query gives (the table's), as Mono matches them with case.
+            With .Columns("txt_BLZ")
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.NotSet
                 .DisplayIndex = 12
                 .Visible = False
@@ -430,7 +433,7 @@ Partial Public Class Form_Girokonto
         '#########################################################
         'Textfarbe für Spalte ändern
         '#########################################################
-        If LCase(CStr(e.ColumnIndex)) = LCase(CStr(DGV_Umsaetze.Columns.Item("wae_saldo").Index)) Then
+        If LCase(CStr(e.ColumnIndex)) = LCase(CStr(DGV_Umsaetze.Columns.Item("wae_Saldo").Index)) Then
             ' Only byt_tmpKZ = 1 turns the balance blue. DBNull or any other value gives False.
             ' The column stays hidden but is still read here.
             Dim En As Boolean = CBool(If(DGV_Umsaetze.Rows(e.RowIndex).Cells("byt_tmpKZ").Value IsNot DBNull.Value, DGV_Umsaetze.Rows(e.RowIndex).Cells("byt_tmpKZ").Value = 1, 0))

@@ -166,7 +166,7 @@ Partial Public Class Form_Girokonto
         ' The date and balance cells may be empty; the guards leave those labels unchanged instead
         ' of failing on the conversion.
         If IsDate(cZeile.Cells("dat_Buchungsdatum").Value) Then oForm_GiroUms.lbl_Buchungsdatum.Text = CDate(cZeile.Cells("dat_Buchungsdatum").Value).ToShortDateString
-        If IsDate(cZeile.Cells("Dat_Valuta").Value) Then oForm_GiroUms.lbl_Valuta.Text = CDate(cZeile.Cells("Dat_Valuta").Value).ToShortDateString
+        If IsDate(cZeile.Cells("dat_Valuta").Value) Then oForm_GiroUms.lbl_Valuta.Text = CDate(cZeile.Cells("dat_Valuta").Value).ToShortDateString
         oForm_GiroUms.lbl_Betrag.Text = FormatNumber(cZeile.Cells("wae_Betrag").Value)
         If IsNumeric(cZeile.Cells("wae_Saldo").Value) Then oForm_GiroUms.lbl_Saldo.Text = FormatNumber(cZeile.Cells("wae_Saldo").Value)
         oForm_GiroUms.lbl_Waehrung.Text = cZeile.Cells("txt_waehrung").Value.ToString
@@ -175,7 +175,7 @@ Partial Public Class Form_Girokonto
         oForm_GiroUms.lbl_Sonstiges.Text = cZeile.Cells("txt_Sonstiges").Value.ToString
         oForm_GiroUms.lbl_Beguenstigter.Text = cZeile.Cells("txt_BeguenstigterAuftraggeber").Value.ToString
         oForm_GiroUms.lbl_Konto.Text = cZeile.Cells("txt_Konto").Value.ToString
-        oForm_GiroUms.lbl_BLZ.Text = cZeile.Cells("txt_Blz").Value.ToString
+        oForm_GiroUms.lbl_BLZ.Text = cZeile.Cells("txt_BLZ").Value.ToString
 
         cZeile = Nothing
 
