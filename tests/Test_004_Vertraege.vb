@@ -220,4 +220,30 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Versicherung_zuordnen_zeigt_und_speichert_die_Zuordnung()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Haupt As String = "", Zugeordnet As Integer = -1, Gespeichert As Integer = -1, VNr As Long = 0, Zusatz As Long = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zurodnungen)(Sub() Call New Form_Zurodnungen().Aufruf_Versicherungen(),
+                                                                          Sub(z)
+                                                                              z.DGV_Haupt.Rows(1).Selected = True
+                                                                              Haupt = z.Label5.Text
+                                                                              VNr = CLng(z.DGV_Haupt.Rows(1).Cells("lon_VNr").Value)
+                                                                              z.DGV_verfgb.ClearSelection()
+                                                                              z.DGV_verfgb.Rows(2).Selected = True
+                                                                              Zusatz = CLng(z.DGV_verfgb.Rows(2).Cells("lon_VNr").Value)
+                                                                              z.but_Zuordnen.PerformClick()
+                                                                              Zugeordnet = z.DGV_Zuo.Rows.Count
+                                                                              Gespeichert = CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Zuordnungen WHERE byt_Art=2 AND lon_1=" & VNr & " AND lon_2=" & Zusatz))
+                                                                              z.DGV_Zuo.Rows(0).Selected = True
+                                                                              z.but_Entfernen.PerformClick()
+                                                                              z.but_Schliessen.PerformClick()
+                                                                          End Sub))
+        Assert.Equal(CStr(Test_004_Formulare.Sql("SELECT txt_VBezeichnung FROM VNR WHERE lon_VNr=" & VNr)), Haupt)
+        Assert.Equal(1, Zugeordnet)
+        Assert.Equal(1, Gespeichert)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Zuordnungen")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

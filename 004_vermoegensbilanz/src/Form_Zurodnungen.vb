@@ -35,6 +35,9 @@ Public Class Form_Zurodnungen
                                  " WHERE (Zuordnungen.byt_Art=2)"
 
         ot2.DT_aus_DB_fuellen(x)
+        ' Under Mono a grid without its window makes its columns again once it gets one, after the
+        ' set-up below has hidden and ordered them; so the three grids get their windows first.
+        For Each g As DataGridView In {DGV_Zuo, DGV_Haupt, DGV_verfgb} : g.Handle.ToString() : Next
         ' Starts with the same empty view as when no main row is selected. SelectionChanged on
         ' DGV_Haupt sets the real filter.
         ot2.DV.RowFilter = "lon_1=0"
@@ -81,6 +84,7 @@ Public Class Form_Zurodnungen
                                  " WHERE (Zuordnungen.byt_Art=1)"
 
         ot2.DT_aus_DB_fuellen(x)
+        For Each g As DataGridView In {DGV_Zuo, DGV_Haupt, DGV_verfgb} : g.Handle.ToString() : Next
         ot2.DV.RowFilter = "lon_1=0"
         DGV_Zuo.DataSource = ot2.Get_DataView
         DGV2_einrichten()
