@@ -106,6 +106,71 @@ Public Class Test_004_EinAus
     End Sub
 
     <Fact>
+    Public Sub Regelmaessige_Ausgaben_oeffnen_den_Dialog_ihrer_Art_und_erscheinen_in_der_Liste()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
+            ' a plain kind opens Form_VEA; without its amount it is refused first
+            Dim Wahl As String = ""
+            Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_VEA)(
+                Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() e.but_NeuAus.PerformClick(),
+                    Sub(w)
+                        w.LiB_Kategorie.SelectedItem = "Kommunikation"
+                        w.LiB_Art.SelectedItem = "sonstige Ausgabe"
+                        w.but_OK.PerformClick()
+                    End Sub),
+                Sub(d)
+                    d.txtsEABezeichnung.Text = "Internet"
+                    d.comiIntervallAllMon.Text = "monatlich"
+                    d.comiZahlungsart.Text = "Barzahlung"
+                    d.txtdAb.Text = "01.01." & Today.Year
+                    d.but_OK.PerformClick()
+                    Assert.True(d.Visible)
+                    d.TabControl1.SelectedIndex = 0
+                    d.txtwBetrag.Text = "40,00"
+                    d.TabControl1.SelectedIndex = 1
+                    Assert.Equal("", Bank(d.but_WahlNeu))
+                    d.comiVKat.SelectedIndex = 1
+                    d.txtsVBezeichnung.Text = "Internetvertrag"
+                    d.but_OK.PerformClick()
+                End Sub)
+            Assert.Equal("", Wahl & Dialog)
+            Meldungen.Abholen()
+            Assert.Contains(Texte(e.LiV_Ausgaben), Function(t) t.Contains("Internet") AndAlso t.Contains("480,00"))
+            Assert.Equal(40D, CDec(Test_004_Formulare.Sql("SELECT e.WAE_BETRAG FROM EinAus e INNER JOIN Vertrag v ON e.ID__VERTRAG = v.ID WHERE e.JN__EINAUS = False AND e.TXT_BEZEICHNUNG = 'Internet' AND v.txt_Vertragsbezeichnung = 'Internetvertrag' AND v.byt_Dialog = 1")))
+            Assert.Equal("", Meldungen.Abholen())
+
+            ' a typed kind of insurance opens the insurance dialog (23) with its premium
+            Dialog = Test_004_Formulare.Bedienen(Of Form_Versicherung)(
+                Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() e.but_NeuAus.PerformClick(),
+                    Sub(w)
+                        w.LiB_Kategorie.SelectedItem = "Kommunikation"
+                        w.LiB_Art.SelectedItem = "Handy-Versicherung"
+                        w.but_OK.PerformClick()
+                    End Sub),
+                Sub(d)
+                    d.lbl_Vertragspartner.Text = "Testversicherung"
+                    d.txt_Vertragsnummer.Text = "HY 1"
+                    d.txtdVertragsbeginn.Text = "01.01." & Today.Year
+                    d.TabControl1.SelectedIndex = 2
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                        Sub(b)
+                            b.txtwBetrag.Text = "5,00"
+                            b.txtdAb.Text = "01.01." & Today.Year
+                            b.but_ok.PerformClick()
+                        End Sub))
+                    d.but_OK.PerformClick()
+                End Sub)
+            Assert.Equal("", Wahl & Dialog & Meldungen.Abholen())
+            Assert.Equal(5D, CDec(Test_004_Formulare.Sql("SELECT e.WAE_BETRAG FROM EinAus e INNER JOIN Vertrag v ON e.ID__VERTRAG = v.ID WHERE e.JN__EINAUS = False AND v.txt_Vertragsnummer = 'HY 1' AND v.lon_VArt = 604160000 AND v.byt_Dialog = 23")))
+            Assert.Contains(Texte(e.LiV_Ausgaben), Function(t) t.Contains("Handy-Versicherung") AndAlso t.Contains("60,00"))
+            Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Freistellungsauftrag_wird_gelistet_geaendert_und_geloescht()
         Dim f As Form_Main = Hauptfenster_mit_Bank()
         Try
