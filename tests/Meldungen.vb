@@ -8,6 +8,8 @@ Imports System.Threading
 Public Module Meldungen
 
     Public ReadOnly Texte As New List(Of String)
+    ''' <summary>While 0 or more: the button (by its place) to press instead of the default one.</summary>
+    Public Knopf As Integer = -1
     Private Waechter As Thread
 
     Public Sub Beobachten()
@@ -43,7 +45,7 @@ Public Module Meldungen
                                               Texte.Add(f.Text & ": " & CStr(Text.GetValue(f)))
                                           End SyncLock
                                           Dim Liste = CType(Knoepfe.GetValue(f), Button()).Where(Function(b) b IsNot Nothing).ToArray
-                                          Liste(Math.Min(CInt(Vorgabe.GetValue(f)) \ 256, Liste.Length - 1)).PerformClick()
+                                          Liste(If(Knopf >= 0, Knopf, Math.Min(CInt(Vorgabe.GetValue(f)) \ 256, Liste.Length - 1))).PerformClick()
                                       End Sub)
                     End If
                 Next

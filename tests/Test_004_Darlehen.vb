@@ -32,19 +32,12 @@ Public Class Test_004_Darlehen
 
     ''' <summary>Runs Aufruf and answers its question box with "Ja" (the box's default is "Nein").</summary>
     Private Shared Sub Ja(ByVal Aufruf As Action)
-        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each b As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm" AndAlso x.Visible).ToArray
-                                     ' the first of its buttons (Ja, Nein)
-                                     Dim Knopf As Button = CType(b.GetType.GetField("buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(b), Button())(0)
-                                     If Knopf IsNot Nothing Then Uhr.Stop() : Knopf.PerformClick()
-                                 Next
-                             End Sub
-        Uhr.Start()
+        ' the first of the box's buttons (Ja, Nein), pressed by the message-box watcher
+        Meldungen.Knopf = 0
         Try
             Aufruf()
         Finally
-            Uhr.Dispose()
+            Meldungen.Knopf = -1
         End Try
     End Sub
 
