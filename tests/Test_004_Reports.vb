@@ -288,4 +288,22 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Depotliste_der_Wertpapieransicht_als_PDF()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDs As Guid() = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Test_004_Wertpapier.Speichern(IDs(1))
+        Test_004_Wertpapier.Speichern(IDs(2))
+        f.TSMI_WP.PerformClick()
+        Dim d As Form_Depot1 = f.PanelF.Controls.OfType(Of Form_Depot1).Single
+        d.TabControl1.SelectedTab = d.TabPageWP_GV
+        ' the landscape layout with yields, the default answer
+        Dim Liste As String = Vorschau(Sub() d.But_ReportAktienliste.PerformClick())
+        Assert.Contains("Depotliste", Liste)
+        Assert.Contains("Test AG", Liste)
+        Assert.Contains("Muster AG", Liste)
+        Assert.Equal("Wahl: Querformat mit Rendite?", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
