@@ -242,8 +242,8 @@ Public Class Test_004_EinAus
                     d.but_OK.PerformClick()
                 End Sub))
             Application.DoEvents()
-            Assert.Equal(2, CType(h.DGV_Ausgaben.DataSource, DataTable).Rows.Count)
-            Assert.Equal(1, CType(h.DGV_Einnahmen.DataSource, DataTable).Rows.Count)
+            Assert.Equal(2, h.DGV_Ausgaben.Rows.Count)
+            Assert.Equal(1, h.DGV_Einnahmen.Rows.Count)
             Assert.Equal("Kreditkarte", CStr(Test_004_Formulare.Sql("SELECT txt_Zahlungsart FROM EinAusUnreg WHERE txt_Bezeichnung = 'Markt'")))
             Assert.Equal("", Meldungen.Abholen())
 

@@ -42,6 +42,8 @@ Public Class Form_HHEinAus
         DTs_aus_DB_fuellen(False)
         'Die Datagridview soll die DT anzeigen 
 
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below
+        For Each g As DataGridView In {DGV_Einnahmen, DGV_Ausgaben} : g.Handle.ToString() : Next
         DGV_Einnahmen.DataSource = oT_Ein.Get_DT
         DGV_Ausgaben.DataSource = oT_Aus.Get_DT
 
