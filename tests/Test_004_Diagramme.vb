@@ -25,7 +25,7 @@ Public Class Test_004_Diagramme
         Hauptfenster.Aufrufen(f, "VermögensentwicklungToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Meldungen.Abholen()
         Dim c As Form_VermEntw_Chart = f.PanelF.Controls.OfType(Of Form_VermEntw_Chart).Single
-        Dim Tage As Integer, Zeilen As Integer
+        Dim Tage As Integer, Zeilen As Integer, Spalten As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vermoegensentwicklung)(Sub() c.but_HVE.PerformClick(),
                                                                                     Sub(d)
                                                                                         ' "Stände in Historie speichern?" is answered with its default, Ja
@@ -33,12 +33,14 @@ Public Class Test_004_Diagramme
                                                                                         Tage = d.ListBox1.Items.Count
                                                                                         d.ListBox1.SelectedIndex = 0
                                                                                         Zeilen = d.DGV.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+                                                                                        Spalten = String.Join("|", d.DGV.Columns.Cast(Of DataGridViewColumn).Where(Function(s) s.Visible).Select(Function(s) s.HeaderText).OrderBy(Function(s) s))
                                                                                         d.Close()
                                                                                     End Sub))
         Assert.Contains("Stände in Historie speichern?", Meldungen.Abholen())
         Assert.Equal(500D, CDec(Test_004_Formulare.Sql("SELECT SUM(wae_Wert) FROM VermEntwicklung")))
         Assert.Equal(1, Tage)
         Assert.Equal(1, Zeilen)
+        Assert.Equal("Beschreibung|gesp. am|Inhaber|Wert/Stand", Spalten)
         Hauptfenster.Schliessen(f)
     End Sub
 

@@ -77,6 +77,8 @@ Public Class Form_Vermoegensentwicklung
                 ' but_ok_Click reverses this when saving.
                 If r("jn__VermFord") = False Then r("wae_Wert") = CDbl(r("wae_Wert")) * -1
             Next
+            ' Mono drops the set-up columns when the source is emptied above: they are made and set up anew
+            If DGV.Columns.Count = 0 Then dgv_eingerichtet = False : DGV.AutoGenerateColumns = True
             DGV.DataSource = DB.Get_DT
 
             ' The columns are set up only once, from the first table bound. Because
@@ -88,7 +90,7 @@ Public Class Form_Vermoegensentwicklung
     End Sub
 
     Private Sub DGV_Einrichten()
-        Dim dgv As DataGridView = DGV
+        Dim dgv As DataGridView = Me.DGV
         dgv_eingerichtet = True
         dgv.AutoGenerateColumns = False
         For Each c As DataGridViewColumn In dgv.Columns
