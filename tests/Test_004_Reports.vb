@@ -98,7 +98,7 @@ Public Class Test_004_Reports
     End Function
 
     ''' <summary>A current account "GK 4711" at "Testbank" of customer 1 (a contract with its partner).</summary>
-    Private Shared Sub MitGirokonto()
+    Friend Shared Sub MitGirokonto()
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Girokonto)(M_Prog.eAbsender.Vermoegen, "Bankguthaben", "Girokonto",
                                                       Sub(d)
                                                           d.txt_Vertragsnummer.Text = "GK 4711"

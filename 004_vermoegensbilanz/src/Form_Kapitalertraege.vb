@@ -68,6 +68,9 @@ Public Class Form_Kapitalertraege
         lbl_KiSt.Text = FormatNumber(lbl_KiSt.Tag)
         lbl_QuellenSt.Text = FormatNumber(lbl_QuellenSt.Tag)
 
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, and for a new
+        ' table (another year) makes columns only with AutoGenerateColumns
+        For Each g As DataGridView In {DGV_KE, DGV_FSTA} : g.Handle.ToString() : g.AutoGenerateColumns = True : Next
         DGV_KE.DataSource = dt
         DGV_FSTA.DataSource = dtFStA
 
