@@ -162,4 +162,54 @@ Public Class Test_004_Kunden
         f.Close()
     End Sub
 
+    ''' <summary>Answers Mono's InputBox (a plain form: label, text box, OK) with Text once it shows.</summary>
+    Private Shared Sub Eingabe_bestaetigen(ByVal Text As String)
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType Is GetType(Form) AndAlso
+                                     x.Controls.OfType(Of Label).Any AndAlso x.Controls.OfType(Of TextBox).Any)
+                                 If f Is Nothing Then Return
+                                 Uhr.Dispose()
+                                 f.Controls.OfType(Of TextBox).First.Text = Text
+                                 f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                             End Sub
+        Uhr.Start()
+    End Sub
+
+    <Fact>
+    Public Sub Kundenwahl_loescht_eine_Person_und_den_Kunden()
+        Dim f As Form_Main = Professional_oeffnen()
+        Dim Zeilen As New List(Of Integer)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kundenwahl)(Sub() f.TSMI_OpenProfEdition.PerformClick(),
+            Sub(k)
+                Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuKunde.PerformClick(), Sub(p) Verheiratet_eintragen(p, "Erika"))
+                Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuPartner.PerformClick(),
+                                                            Sub(p)
+                                                                p.com_PartnerArt.SelectedItem = "Ehegatte"
+                                                                Verheiratet_eintragen(p, "Hans")
+                                                            End Sub)
+                Zeilen.Add(k.DGV_Pers.RowCount)
+                Meldungen.Knopf = 0
+                k.DGV_Pers.Rows(1).Selected = True
+                k.but_PersLoeschen.PerformClick()
+                Zeilen.Add(k.DGV_Pers.RowCount)
+                Zeilen.Add(k.DGV_KU.RowCount)
+                k.DGV_KU.ClearSelection()
+                k.DGV_KU.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("txt_Name").Value.ToString.StartsWith("Muster")).Selected = True
+                Eingabe_bestaetigen("ja")
+                k.but_Loeschen.PerformClick()
+                Meldungen.Knopf = -1
+                Zeilen.Add(k.DGV_KU.RowCount)
+                k.but_schliessen.PerformClick()
+            End Sub))
+        Meldungen.Knopf = -1
+        Assert.Equal({2, 1, 2, 1}, Zeilen)
+        Dim Texte As String = Meldungen.Abholen()
+        Assert.Contains(" : Person wurde gelöscht.", Texte)
+        Assert.Contains(" : Kunde wurde gelöscht.", Texte)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Personen WHERE txt_Name = 'Muster'")))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Kunden")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

@@ -86,11 +86,9 @@ Public Class Form_Kundenwahl
     End Sub
 
     Private Sub Form_Kunden_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Daten_Einlesen binds DGV_KU and sets up its columns. In Aufruf2 mode DGV_KU is never
+        ' bound, so the setup is skipped.
         Daten_Einlesen()
-        ' The column setup indexes columns by name and needs a bound DataSource. In Aufruf2 mode
-        ' DGV_KU is never bound, so the setup is skipped.
-        If Not AktivenKundenVorbelegen Then _
-        DataGridView_KU_Einrichten()
         ' The adviser note only matters when more than one user is possible.
         Label3Prof.Visible = MaxUser > 1
         DataGridViewPers_Einrichten()
@@ -151,7 +149,10 @@ Public Class Form_Kundenwahl
             oKunden.DT_aus_DB_fuellen(sSQL)
             DV = oKunden.Get_DataView
             DV.Sort = "txt_Name"
+            ' Each new view gets its columns anew (Mono keeps none of the old ones), then their set-up.
+            DGV_KU.AutoGenerateColumns = True
             DGV_KU.DataSource = DV
+            DataGridView_KU_Einrichten()
 
             ' Fills the person table before any client is chosen. DataGridViewPers_Einrichten in
             ' Load indexes the ID, byt_PersNr, txt_name, txt_vorname and PersArt columns, so they
@@ -415,7 +416,8 @@ Public Class Form_Kundenwahl
     End Sub
 
     Private Sub DGV_Ku_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGV_KU.SelectionChanged
-        If Start Then Exit Sub
+        ' Mono's grid clears its selection while the form is disposed; nothing is read then.
+        If Start Or Disposing Then Exit Sub
         ' When the selection is cleared, as the search does, KundenID becomes empty.
         ' Personen_inDGV_einlesen then returns early and the previous persons stay listed.
         KundenID = DGV_GewaehlteZeile_IDx(DGV_KU)
