@@ -2,9 +2,9 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's customers and persons (jobs B1, B2), worked from the main window behind the licence check.
-''' The Professional parts run with M_Prog's flags as a registered Professional trial licence sets
-''' them. Needs DISPLAY.
+''' 004's customers and persons (jobs B1, B2), users and their login (B5, B6), worked from the main
+''' window behind the licence check. The Professional and multi-user parts run with M_Prog's flags as a
+''' registered licence sets them. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Kunden
     Implements IDisposable
@@ -209,6 +209,79 @@ Public Class Test_004_Kunden
         Assert.Contains(" : Kunde wurde gelöscht.", Texte)
         Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Personen WHERE txt_Name = 'Muster'")))
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Kunden")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Works the start's login (Form_Main.2.vb, MaxUser > 1) with a wrong and then the given password.</summary>
+    Private Shared Function Anmelden(ByVal Benutzer As String, ByVal Kennwort As String) As Form_PW_Userwahl
+        Dim w As New Form_PW_Userwahl
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW_Userwahl)(Sub() w.ShowDialog(),
+                                                                           Sub(d)
+                                                                               d.com_User.SelectedItem = Benutzer
+                                                                               d.txt_PW.Text = "falsch"
+                                                                               d.but_OK.PerformClick()
+                                                                               d.txt_PW.Text = Kennwort
+                                                                               d.but_OK.PerformClick()
+                                                                           End Sub))
+        Assert.Equal("Anmeldung: Das Kennwort ist falsch.", Meldungen.Abholen())
+        Assert.Equal(M_Prog.eAenderArt.OK, w.Result)
+        w.Dispose()
+        Return w
+    End Function
+
+    <Fact>
+    Public Sub Anmeldung_beim_Start_verlangt_ein_eigenes_Kennwort()
+        Dim f As Form_Main = Professional_oeffnen()
+        M_Prog.MaxUser = 5
+        ' the template's administrator with the start password; as the start does, he changes it at once
+        Dim w As Form_PW_Userwahl = Anmelden("admin admin", "user")
+        Assert.True(w.jnAdmin AndAlso w.jnBetreuer AndAlso w.jnstdpw)
+        M_Prog.ActiveBenutzerID = w.ID_User
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW_User_Aendern)(Sub()
+                                                                                   Using a As New Form_PW_User_Aendern
+                                                                                       a.ShowDialog()
+                                                                                   End Using
+                                                                               End Sub,
+                                                                               Sub(p)
+                                                                                   p.txt_PW1.Text = "Geheim"
+                                                                                   p.txt_PW2.Text = "Geheim"
+                                                                                   p.but_OK.PerformClick()
+                                                                               End Sub))
+        Assert.Equal(": Neues Passwort gespeichert", Meldungen.Abholen())
+        Assert.False(Anmelden("admin admin", "geheim").jnstdpw)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Benutzerverwaltung_setzt_ein_Kennwort_zurueck_und_loescht_den_Benutzer()
+        Dim f As Form_Main = Professional_oeffnen(5)
+        Dim ID As Guid = Guid.NewGuid
+        Dim Kennwort As String = New Class_StringSchluessel().verschluesseln("geheim", New Class_Benutzer().GetSparbuch)
+        Test_004_Formulare.Sql("INSERT INTO Benutzer (ID, jn__HerrFrau, txt_Name, txt_Vorname, jn__HauptUser, jn__Admin, byt_Rechte, txt_pw, jn__geloescht, jn__jnChef) " &
+                               "VALUES ({Guid {" & ID.ToString & "}}, TRUE, 'Berater', 'Bernd', FALSE, FALSE, 1, '" & Kennwort & "', FALSE, FALSE)")
+        Dim Waehlen = Sub(l As Form_UserListe, Name As String)
+                          l.DGV.ClearSelection()
+                          l.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Name").Value) = Name).Selected = True
+                      End Sub
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_UserListe)(Sub() f.Benutzerverwaltung_TSMI.PerformClick(),
+            Sub(l)
+                ' the master user is not deleted: the dialog opens for a change, and is left
+                Waehlen(l, "admin")
+                Test_004_Formulare.Bedienen(Of Form_User)(Sub() l.but_Loeschen.PerformClick(), Sub(u) u.but_Abbrechen.PerformClick())
+                Waehlen(l, "Berater")
+                Test_004_Formulare.Bedienen(Of Form_User)(Sub() l.but_Aendern.PerformClick(),
+                                                         Sub(u)
+                                                             u.but_Passwortzuruecksetzen.PerformClick()
+                                                             u.but_OK.PerformClick()
+                                                         End Sub)
+                Assert.Equal("user", New Class_StringSchluessel().entschluesseln(CStr(Test_004_Formulare.Sql("SELECT txt_pw FROM Benutzer WHERE txt_Name = 'Berater'")), New Class_Benutzer().GetSparbuch))
+                Waehlen(l, "Berater")
+                Test_004_Formulare.Bedienen(Of Form_User)(Sub() l.but_Loeschen.PerformClick(), Sub(u) u.but_OK.PerformClick())
+                l.but_schliessen.PerformClick()
+            End Sub))
+        Assert.Equal(": Master-User darf nicht gelöscht werden" & vbLf & ": Passwort wird auf 'user' zurückgesetzt, wenn Sie den Benutzer-Dialog mit OK beenden.", Meldungen.Abholen())
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Benutzer WHERE txt_Name = 'Berater'")))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Benutzer")))
         Hauptfenster.Schliessen(f)
     End Sub
 

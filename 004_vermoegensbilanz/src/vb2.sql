@@ -930,8 +930,9 @@ INSERT INTO [Daten] ([int_lfdNr], [lon_Zahl], [txt_Text], [Bemerkung]) VALUES (6
 INSERT INTO [Daten] ([int_lfdNr], [lon_Zahl], [txt_Text], [Bemerkung]) VALUES (70, 1600, '', 'Prof Fa Einstg Linie');
 INSERT INTO [Daten] ([int_lfdNr], [lon_Zahl], [txt_Text], [Bemerkung]) VALUES (71, -1, '', 'Prof Fa Einstg Logo autosize');
 
--- the main user (as the 9->10 step creates it, rights as 14->15 sets them for an admin)
-INSERT INTO [Benutzer] ([ID], [jn__HerrFrau], [txt_Name], [txt_Vorname], [jn__HauptUser], [jn__Admin], [byt_Rechte], [txt_pw], [jn__geloescht], [jn__jnChef]) VALUES ({guid {5E3C1B0A-2F4D-4C6B-9A8E-7D1F0B2C3A41}}, TRUE, 'admin', 'admin', TRUE, TRUE, 2, 'cvVuWbQw4FFPim3ljgpuziGQjU4Kdx4Gesh20lUpkkY=', FALSE, FALSE);
+-- the main user (as the 9->10 step creates it, rights as 14->15 sets them for an admin); txt_pw: the start
+-- password 'user' as Form_User writes it on a reset (Class_StringSchluessel with Class_Benutzer.GetSparbuch)
+INSERT INTO [Benutzer] ([ID], [jn__HerrFrau], [txt_Name], [txt_Vorname], [jn__HauptUser], [jn__Admin], [byt_Rechte], [txt_pw], [jn__geloescht], [jn__jnChef]) VALUES ({guid {5E3C1B0A-2F4D-4C6B-9A8E-7D1F0B2C3A41}}, TRUE, 'admin', 'admin', TRUE, TRUE, 2, '4a+ckO56nS0rIGjiT0qm/MH2EB8c0uioK+GPffCwTP0=', FALSE, FALSE);
 
 -- intern: the row int_lfdNr 1 (as 14->15 creates it)
 INSERT INTO [intern] ([ID], [int_lfdNr], [mem_mText]) VALUES ({guid {0F6A2D7E-1B3C-4E5F-8A9B-C0D1E2F3A4B5}}, 1, ' ');
