@@ -18,8 +18,9 @@ Public Class Test_004_Hilfe
         Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", Protokoll)
     End Sub
 
-    ''' <summary>The stand-ins' lines, once one holds Text (they run beside the program).</summary>
-    Private Function Gemeldet(ByVal Text As String) As String
+    ''' <summary>The stand-ins' lines in $STANDIN_PROTOKOLL, once one holds Text (they run beside the program).</summary>
+    Friend Shared Function Gemeldet(ByVal Text As String) As String
+        Dim Protokoll As String = Environment.GetEnvironmentVariable("STANDIN_PROTOKOLL")
         Dim Bis As Date = Now.AddSeconds(10)
         Do
             Dim Zeilen As String = If(File.Exists(Protokoll), File.ReadAllText(Protokoll), "")

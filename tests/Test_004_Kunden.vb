@@ -2,9 +2,10 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's customers and persons (jobs B1, B2), users and their login (B5, B6), worked from the main
-''' window behind the licence check. The Professional and multi-user parts run with M_Prog's flags as a
-''' registered licence sets them. Needs DISPLAY.
+''' 004's customers and persons (jobs B1, B2), users and their login (B5, B6), and the outside programs
+''' its dialogs start (write, notepad, Systeminfo), worked from the main window behind the licence check.
+''' The Professional and multi-user parts run with M_Prog's flags as a registered licence sets them.
+''' Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Kunden
     Implements IDisposable
@@ -282,6 +283,76 @@ Public Class Test_004_Kunden
         Assert.Equal(": Master-User darf nicht gelöscht werden" & vbLf & ": Passwort wird auf 'user' zurückgesetzt, wenn Sie den Benutzer-Dialog mit OK beenden.", Meldungen.Abholen())
         Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Benutzer WHERE txt_Name = 'Berater'")))
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Benutzer")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Textdokument_erstellen_startet_WordPad()
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", IO.Path.GetTempFileName)
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        f.Dokumente_TSMI.PerformClick()
+        Dim l As Form_Dokumente_alle = f.PanelF.Controls.OfType(Of Form_Dokumente_alle).Single
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Dokument)(Sub() l.but_NeuDocKunde.PerformClick(),
+                                                                       Sub(d)
+                                                                           d.but_TextdokumentAnlegen.PerformClick()
+                                                                           d.but_Abbrechen.PerformClick()
+                                                                       End Sub))
+        Assert.Contains("WordPad gestartet", Test_004_Hilfe.Gemeldet("WordPad"))
+        Assert.StartsWith("Dokumente: Neue Dokumente werden hier nicht mit einem bestimmten Vertrag verknüpft.", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Kontoumsatzimport_zeigt_die_Datei_im_Editor()
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", IO.Path.GetTempFileName)
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim ID As Guid = Test_004_Umsaetze.Girokonto(f)
+        Dim Einstellung As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO CSVEinstellungen (ID, txt_Art, txt_Bezeichnung) VALUES ({Guid {" & Einstellung.ToString & "}}, 'umsatz', 'Testbank')")
+        Assert.Equal(1, Class_DBCmd.db_ExecuteNonQuery("UPDATE DetailGirokonto SET id__idUmsatzImportEinstellung = {Guid {" & Einstellung.ToString & "}} WHERE ID IN (SELECT ID__Vertragsdetails FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}})", M_Prog.oDB.Conn))
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Umsaetze_" & Guid.NewGuid.ToString("N") & ".csv")
+        IO.File.WriteAllText(Datei, "Datum;Vorgang;Betrag" & vbCrLf & "01.02.2024;Miete;-500,00" & vbCrLf)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
+            Sub(d)
+                d.TabControl1.SelectedTab = d.TabPageKontoumsaetze
+                Application.DoEvents()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CSVDateiImport)(Sub() d.But_Kontoumsatzimport.PerformClick(),
+                                                                                     Sub(c)
+                                                                                         Dim Uhr As System.Windows.Forms.Timer = Test_004_Vertraege.Datei_oeffnen(Datei)
+                                                                                         c.but_DateiOeffnen.PerformClick()
+                                                                                         Uhr.Dispose()
+                                                                                         c.but_Schliessen.PerformClick()
+                                                                                     End Sub))
+                d.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.Contains("Editor: " & Datei, Test_004_Hilfe.Gemeldet("Editor"))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Hilfe > Systeminformationen starts 002 from 004's own folder (My.Application.Info.DirectoryPath).</summary>
+    <Fact>
+    Public Sub Systeminformationen_starten_Systeminfo_aus_dem_Programmordner()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Programm As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Form_Main).Assembly.Location), "Systeminfo.exe")
+        Dim Befehl = Function(p As Process) As String
+                         Try
+                             Return IO.File.ReadAllText("/proc/" & p.Id & "/cmdline")
+                         Catch ex As IO.IOException
+                             Return ""
+                         End Try
+                     End Function
+        Dim Vorher As Integer() = Process.GetProcesses.Select(Function(p) p.Id).ToArray
+        f.TSMI_TechProgInfo.PerformClick()
+        Dim Gestartet As Process = Nothing
+        Dim Bis As Date = Now.AddSeconds(10)
+        Do While Gestartet Is Nothing AndAlso Now < Bis
+            Threading.Thread.Sleep(100)
+            Gestartet = Process.GetProcesses.FirstOrDefault(Function(p) Not Vorher.Contains(p.Id) AndAlso Befehl(p).Contains(Programm))
+        Loop
+        Assert.NotNull(Gestartet)
+        Gestartet.Kill()
+        Assert.Equal("", Meldungen.Abholen())
         Hauptfenster.Schliessen(f)
     End Sub
 

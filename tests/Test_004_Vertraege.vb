@@ -171,7 +171,7 @@ Public Class Test_004_Vertraege
     End Sub
 
     ''' <summary>Answers the next open-file dialog with Datei, as a user types its name and presses Open.</summary>
-    Private Shared Function Datei_oeffnen(ByVal Datei As String) As System.Windows.Forms.Timer
+    Friend Shared Function Datei_oeffnen(ByVal Datei As String) As System.Windows.Forms.Timer
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  For Each d As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToArray
