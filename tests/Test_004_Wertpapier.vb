@@ -37,6 +37,7 @@ Public Class Test_004_Wertpapier
         Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
         M_Prog.IDKunde = IDKunde1
         M_Prog.oPersonen.Kunde_laden(IDKunde1, False)
+        Meldungen.Abholen()
 
         Dim IDBank As Guid = Guid.NewGuid, IDDepot As Guid = Guid.NewGuid, IDWP As Guid = Guid.NewGuid
         Dim IDVV As Guid = Guid.NewGuid, IDDetail As Guid = Guid.NewGuid, IDVertrag As Guid = Guid.NewGuid
