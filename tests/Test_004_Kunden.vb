@@ -2,9 +2,10 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's customers and persons (jobs B1, B2), worked from the main window behind the licence check.
-''' The Professional parts run with M_Prog's flags as a registered Professional trial licence sets
-''' them. Needs DISPLAY.
+''' 004's customers and persons (jobs B1, B2), users and their login (B5, B6), and the outside programs
+''' its dialogs start (write, notepad, Systeminfo), worked from the main window behind the licence check.
+''' The Professional and multi-user parts run with M_Prog's flags as a registered licence sets them.
+''' Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Kunden
     Implements IDisposable
@@ -160,6 +161,199 @@ Public Class Test_004_Kunden
         Assert.Equal(4, CInt(Test_004_Formulare.Sql("SELECT byt_PersNr FROM Personen WHERE txt_Vorname = 'Lena'")))
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
+    End Sub
+
+    ''' <summary>Answers Mono's InputBox (a plain form: label, text box, OK) with Text once it shows.</summary>
+    Private Shared Sub Eingabe_bestaetigen(ByVal Text As String)
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType Is GetType(Form) AndAlso
+                                     x.Controls.OfType(Of Label).Any AndAlso x.Controls.OfType(Of TextBox).Any)
+                                 If f Is Nothing Then Return
+                                 Uhr.Dispose()
+                                 f.Controls.OfType(Of TextBox).First.Text = Text
+                                 f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                             End Sub
+        Uhr.Start()
+    End Sub
+
+    <Fact>
+    Public Sub Kundenwahl_loescht_eine_Person_und_den_Kunden()
+        Dim f As Form_Main = Professional_oeffnen()
+        Dim Zeilen As New List(Of Integer)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kundenwahl)(Sub() f.TSMI_OpenProfEdition.PerformClick(),
+            Sub(k)
+                Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuKunde.PerformClick(), Sub(p) Verheiratet_eintragen(p, "Erika"))
+                Test_004_Formulare.Bedienen(Of Form_Person)(Sub() k.but_NeuPartner.PerformClick(),
+                                                            Sub(p)
+                                                                p.com_PartnerArt.SelectedItem = "Ehegatte"
+                                                                Verheiratet_eintragen(p, "Hans")
+                                                            End Sub)
+                Zeilen.Add(k.DGV_Pers.RowCount)
+                Meldungen.Knopf = 0
+                k.DGV_Pers.Rows(1).Selected = True
+                k.but_PersLoeschen.PerformClick()
+                Zeilen.Add(k.DGV_Pers.RowCount)
+                Zeilen.Add(k.DGV_KU.RowCount)
+                k.DGV_KU.ClearSelection()
+                k.DGV_KU.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("txt_Name").Value.ToString.StartsWith("Muster")).Selected = True
+                Eingabe_bestaetigen("ja")
+                k.but_Loeschen.PerformClick()
+                Meldungen.Knopf = -1
+                Zeilen.Add(k.DGV_KU.RowCount)
+                k.but_schliessen.PerformClick()
+            End Sub))
+        Meldungen.Knopf = -1
+        Assert.Equal({2, 1, 2, 1}, Zeilen)
+        Dim Texte As String = Meldungen.Abholen()
+        Assert.Contains(" : Person wurde gelöscht.", Texte)
+        Assert.Contains(" : Kunde wurde gelöscht.", Texte)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Personen WHERE txt_Name = 'Muster'")))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Kunden")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Works the start's login (Form_Main.2.vb, MaxUser > 1) with a wrong and then the given password.</summary>
+    Private Shared Function Anmelden(ByVal Benutzer As String, ByVal Kennwort As String) As Form_PW_Userwahl
+        Dim w As New Form_PW_Userwahl
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW_Userwahl)(Sub() w.ShowDialog(),
+                                                                           Sub(d)
+                                                                               d.com_User.SelectedItem = Benutzer
+                                                                               d.txt_PW.Text = "falsch"
+                                                                               d.but_OK.PerformClick()
+                                                                               d.txt_PW.Text = Kennwort
+                                                                               d.but_OK.PerformClick()
+                                                                           End Sub))
+        Assert.Equal("Anmeldung: Das Kennwort ist falsch.", Meldungen.Abholen())
+        Assert.Equal(M_Prog.eAenderArt.OK, w.Result)
+        w.Dispose()
+        Return w
+    End Function
+
+    <Fact>
+    Public Sub Anmeldung_beim_Start_verlangt_ein_eigenes_Kennwort()
+        Dim f As Form_Main = Professional_oeffnen()
+        M_Prog.MaxUser = 5
+        ' the template's administrator with the start password; as the start does, he changes it at once
+        Dim w As Form_PW_Userwahl = Anmelden("admin admin", "user")
+        Assert.True(w.jnAdmin AndAlso w.jnBetreuer AndAlso w.jnstdpw)
+        M_Prog.ActiveBenutzerID = w.ID_User
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW_User_Aendern)(Sub()
+                                                                                   Using a As New Form_PW_User_Aendern
+                                                                                       a.ShowDialog()
+                                                                                   End Using
+                                                                               End Sub,
+                                                                               Sub(p)
+                                                                                   p.txt_PW1.Text = "Geheim"
+                                                                                   p.txt_PW2.Text = "Geheim"
+                                                                                   p.but_OK.PerformClick()
+                                                                               End Sub))
+        Assert.Equal(": Neues Passwort gespeichert", Meldungen.Abholen())
+        Assert.False(Anmelden("admin admin", "geheim").jnstdpw)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Benutzerverwaltung_setzt_ein_Kennwort_zurueck_und_loescht_den_Benutzer()
+        Dim f As Form_Main = Professional_oeffnen(5)
+        Dim ID As Guid = Guid.NewGuid
+        Dim Kennwort As String = New Class_StringSchluessel().verschluesseln("geheim", New Class_Benutzer().GetSparbuch)
+        Test_004_Formulare.Sql("INSERT INTO Benutzer (ID, jn__HerrFrau, txt_Name, txt_Vorname, jn__HauptUser, jn__Admin, byt_Rechte, txt_pw, jn__geloescht, jn__jnChef) " &
+                               "VALUES ({Guid {" & ID.ToString & "}}, TRUE, 'Berater', 'Bernd', FALSE, FALSE, 1, '" & Kennwort & "', FALSE, FALSE)")
+        Dim Waehlen = Sub(l As Form_UserListe, Name As String)
+                          l.DGV.ClearSelection()
+                          l.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Name").Value) = Name).Selected = True
+                      End Sub
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_UserListe)(Sub() f.Benutzerverwaltung_TSMI.PerformClick(),
+            Sub(l)
+                ' the master user is not deleted: the dialog opens for a change, and is left
+                Waehlen(l, "admin")
+                Test_004_Formulare.Bedienen(Of Form_User)(Sub() l.but_Loeschen.PerformClick(), Sub(u) u.but_Abbrechen.PerformClick())
+                Waehlen(l, "Berater")
+                Test_004_Formulare.Bedienen(Of Form_User)(Sub() l.but_Aendern.PerformClick(),
+                                                         Sub(u)
+                                                             u.but_Passwortzuruecksetzen.PerformClick()
+                                                             u.but_OK.PerformClick()
+                                                         End Sub)
+                Assert.Equal("user", New Class_StringSchluessel().entschluesseln(CStr(Test_004_Formulare.Sql("SELECT txt_pw FROM Benutzer WHERE txt_Name = 'Berater'")), New Class_Benutzer().GetSparbuch))
+                Waehlen(l, "Berater")
+                Test_004_Formulare.Bedienen(Of Form_User)(Sub() l.but_Loeschen.PerformClick(), Sub(u) u.but_OK.PerformClick())
+                l.but_schliessen.PerformClick()
+            End Sub))
+        Assert.Equal(": Master-User darf nicht gelöscht werden" & vbLf & ": Passwort wird auf 'user' zurückgesetzt, wenn Sie den Benutzer-Dialog mit OK beenden.", Meldungen.Abholen())
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Benutzer WHERE txt_Name = 'Berater'")))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Benutzer")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Textdokument_erstellen_startet_WordPad()
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", IO.Path.GetTempFileName)
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        f.Dokumente_TSMI.PerformClick()
+        Dim l As Form_Dokumente_alle = f.PanelF.Controls.OfType(Of Form_Dokumente_alle).Single
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Dokument)(Sub() l.but_NeuDocKunde.PerformClick(),
+                                                                       Sub(d)
+                                                                           d.but_TextdokumentAnlegen.PerformClick()
+                                                                           d.but_Abbrechen.PerformClick()
+                                                                       End Sub))
+        Assert.Contains("WordPad gestartet", Test_004_Hilfe.Gemeldet("WordPad"))
+        Assert.StartsWith("Dokumente: Neue Dokumente werden hier nicht mit einem bestimmten Vertrag verknüpft.", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Kontoumsatzimport_zeigt_die_Datei_im_Editor()
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", IO.Path.GetTempFileName)
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim ID As Guid = Test_004_Umsaetze.Girokonto(f)
+        Dim Einstellung As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO CSVEinstellungen (ID, txt_Art, txt_Bezeichnung) VALUES ({Guid {" & Einstellung.ToString & "}}, 'umsatz', 'Testbank')")
+        Assert.Equal(1, Class_DBCmd.db_ExecuteNonQuery("UPDATE DetailGirokonto SET id__idUmsatzImportEinstellung = {Guid {" & Einstellung.ToString & "}} WHERE ID IN (SELECT ID__Vertragsdetails FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}})", M_Prog.oDB.Conn))
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Umsaetze_" & Guid.NewGuid.ToString("N") & ".csv")
+        IO.File.WriteAllText(Datei, "Datum;Vorgang;Betrag" & vbCrLf & "01.02.2024;Miete;-500,00" & vbCrLf)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
+            Sub(d)
+                d.TabControl1.SelectedTab = d.TabPageKontoumsaetze
+                Application.DoEvents()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CSVDateiImport)(Sub() d.But_Kontoumsatzimport.PerformClick(),
+                                                                                     Sub(c)
+                                                                                         Dim Uhr As System.Windows.Forms.Timer = Test_004_Vertraege.Datei_oeffnen(Datei)
+                                                                                         c.but_DateiOeffnen.PerformClick()
+                                                                                         Uhr.Dispose()
+                                                                                         c.but_Schliessen.PerformClick()
+                                                                                     End Sub))
+                d.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.Contains("Editor: " & Datei, Test_004_Hilfe.Gemeldet("Editor"))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Hilfe > Systeminformationen starts 002 from 004's own folder (My.Application.Info.DirectoryPath).</summary>
+    <Fact>
+    Public Sub Systeminformationen_starten_Systeminfo_aus_dem_Programmordner()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Programm As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Form_Main).Assembly.Location), "Systeminfo.exe")
+        Dim Befehl = Function(p As Process) As String
+                         Try
+                             Return IO.File.ReadAllText("/proc/" & p.Id & "/cmdline")
+                         Catch ex As IO.IOException
+                             Return ""
+                         End Try
+                     End Function
+        Dim Vorher As Integer() = Process.GetProcesses.Select(Function(p) p.Id).ToArray
+        f.TSMI_TechProgInfo.PerformClick()
+        Dim Gestartet As Process = Nothing
+        Dim Bis As Date = Now.AddSeconds(10)
+        Do While Gestartet Is Nothing AndAlso Now < Bis
+            Threading.Thread.Sleep(100)
+            Gestartet = Process.GetProcesses.FirstOrDefault(Function(p) Not Vorher.Contains(p.Id) AndAlso Befehl(p).Contains(Programm))
+        Loop
+        Assert.NotNull(Gestartet)
+        Gestartet.Kill()
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
     End Sub
 
 End Class
