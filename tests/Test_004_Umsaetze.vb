@@ -13,7 +13,7 @@ Public Class Test_004_Umsaetze
     End Sub
 
     ''' <summary>A Girokonto made through the balance list's "neu"; returns its ID.</summary>
-    Private Shared Function Girokonto(ByVal f As Form_Main) As Guid
+    Friend Shared Function Girokonto(ByVal f As Form_Main) As Guid
         Assert.Equal("", Test_004_Produkte.Liste_Neu(Of Form_Girokonto)(Test_004_Produkte.Bilanz(f), "Bankguthaben", "Girokonto",
                                                       Sub(d)
                                                           d.txt_Vertragsnummer.Text = "GK 0815"
