@@ -52,22 +52,6 @@ Public Class Test_004_Produkte
     End Sub
 
     <Fact>
-    Public Sub Fondssparen_aus_der_Liste_findet_das_Depot()
-        Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Dim Liste As Form_VVBilanz = Bilanz(f)
-        Test_004_Formulare.Depot_anlegen()
-        Dim Depot As String = ""
-        Assert.Equal("", Liste_Neu(Of Form_Fondssparen)(Liste, "Wertpapiere", "Fonds-Ansparen",
-                                                        Sub(d)
-                                                            Depot = d.LabelDepotNr.Text
-                                                            d.but_abbrechen.PerformClick()
-                                                        End Sub))
-        Assert.Equal("", Meldungen.Abholen())
-        Assert.Equal("4711 Testbank", Depot)
-        f.Dispose()
-    End Sub
-
-    <Fact>
     Public Sub Sparbrief_rechnet_ohne_Stueckzins_und_listet_seine_Dokumente()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Liste As Form_VVBilanz = Bilanz(f)

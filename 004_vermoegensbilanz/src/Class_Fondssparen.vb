@@ -208,8 +208,8 @@ Public Class Class_Fondssparen
             ' VermVerb before the contract that stores both IDs.
             If AenderArt = eAenderArt.Neu Then
                 If WPbeiNeuVorhanden Then
-                    ' A security that already existed is not inserted again.
-                    oWP.DatenSpeichernInDB(eAenderArt.OhneAenderung, myT)
+                    ' A security that already existed is not inserted again, only updated (as Class_Fonds does).
+                    oWP.DatenSpeichernInDB(eAenderArt.Aendern, myT)
                 Else
                     oWP.DatenSpeichernInDB(AenderArt, myT)
                 End If

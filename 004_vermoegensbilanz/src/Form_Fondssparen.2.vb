@@ -24,6 +24,8 @@ Partial Public Class Form_Fondssparen
     Friend Sub Aufruf(ByVal ID_ As Guid, ByVal ID_Vertrag_ As Guid, ByVal AenderArt_ As eAenderArt, ByVal DialogSeite As Byte, ByVal Absender_ As eAbsender, Optional ByVal sDepotID As String = "")
         ID_Vertrag = ID_Vertrag_
         If sDepotID <> "" Then IDDepot = New Guid(sDepotID)
+        ' bei Neuanlage ist ID_ der im Depot gewählte Fonds (Form_WPNeu), den der Sparplan übernimmt
+        If AenderArt_ = eAenderArt.Neu AndAlso ID_ <> Guid.Empty Then ActionTODO = 1
         AenderArt = AenderArt_
         Absender = Absender_
 
@@ -33,7 +35,7 @@ Partial Public Class Form_Fondssparen
         Listenladen()
         ' Contract data must be read before the purpose check below, which depends on
         ' oFS.oVermVerb.
-        Daten_lesen(ID_Vertrag, Guid.Empty)
+        Daten_lesen(ID_Vertrag, ID_)
         DepotDatenLesen()
 
         ' The details button is shown only for this purpose, and the combo shrinks from 240 to 190

@@ -265,7 +265,7 @@ Partial Public Class Form_Fondssparen
     Private Sub but_KontoAufloesen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_KontoAufloesen.Click
         Dim AufloesDat As Date
         ' This refreshes the Tag of the units field that the check below reads.
-        oForm.ValiInteger(txt5Nominalbetrag)
+        oForm.Vali5NK(txt5Nominalbetrag)
         'Stück Bestand überprüfen:
         If txt5Nominalbetrag.Tag > 0 Then
             MessageBox.Show("Dieses Wertpapier kann nicht ausgebucht werden, da Sie noch " & txt5Nominalbetrag.Tag.ToString & " Stück im Bestand haben." & vbNewLine & _

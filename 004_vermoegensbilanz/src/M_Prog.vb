@@ -201,7 +201,7 @@ Partial Public Module M_Prog
     ' 1 Form_VEA, 2 Form_Girokonto, 3 Form_Bargeld, 4 Form_Immobilie, 5 Form_Vermoegenswerte,
     ' 6 Form_gesetzlAE, 7 Form_Festgeld, 8 Form_Bausparvertrag (eDialog), 9 Form_Depot1,
     ' 10 und 17 Form_Sonstiges, 11 Form_Bundesschatzbrief, 12 Form_Finanzierungsschatz,
-    ' 13/14/18 Form_Wertpapier (Neuanlage über Form_WPNeu), 15 Form_Fondssparen, 16 Form_Sparkonto,
+    ' 13/14/18 Form_Wertpapier und 15 Form_Fondssparen (Neuanlage über Form_WPNeu), 16 Form_Sparkonto,
     ' 19 Form_Sparbrief, 20 Form_Lebensversicherung, 21 Form_GRV, 22 Form_Gehalt,
     ' 23 Form_Versicherung, 24 Form_SparSoVerb, 101 Form_ImmoAnnuDarlehen, 110 Form_Ratenkredit.
 
@@ -354,7 +354,10 @@ Partial Public Module M_Prog
             Case 15
                 ' from a list the customer's depot, from a depot that one
                 If sDepotID = "" Then sDepotID = AusDB(WertAusDB("SELECT ID FROM Vertrag WHERE lon_VArt = 702010001 AND jn__geloescht = False AND ID__idKunde = ?", IDKunde), 5).ToString
-                Dim f As New Form_Fondssparen : f.Aufruf(Guid.Empty, Guid.Empty, eAenderArt.Neu, 1, Absender, sDepotID) : f.Dispose()
+                ' der Fonds des Sparplans per ISIN im Depot (Form_WPNeu, Art "Fonds-Ansparen"), dann der Sparplan darauf
+                Dim w As New Form_WPNeu : w.Aufruf(Absender, Kat, Art, Nr, sDepotID) : w.Dispose()
+                If w.byteResult < 1 OrElse w.byteResult > 3 Then Return eAenderArt.Abbruch
+                Dim f As New Form_Fondssparen : f.Aufruf(w.ID_WP, Guid.Empty, eAenderArt.Neu, 1, Absender, w.ID_Depot.ToString) : f.Dispose()
             Case 16
                 Dim f As New Form_Sparkonto : f.AufrufNeu(Absender, Kat, Art) : f.Dispose()
             Case 19
