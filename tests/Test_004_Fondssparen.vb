@@ -4,7 +4,7 @@ Imports Xunit
 
 ''' <summary>
 ''' A fund savings plan (job C13) from the balance list behind the licence check: the fund chosen by its
-''' ISIN in the depot, instalments, a sale, saving, book-out and deletion. Needs DISPLAY.
+''' ISIN in the depot, instalments, a sale, saving, the recalculation after a new price, book-out and deletion. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Fondssparen
 
@@ -82,6 +82,21 @@ Public Class Test_004_Fondssparen
         Assert.Equal("Verkauf Testfonds Global|300", Test_004_Formulare.Sql("SELECT txt_Bezeichnung FROM EinAusEinzeln WHERE ID__idFremd = {Guid {" & ID.ToString & "}}").ToString & "|" &
                      CDec(Test_004_Formulare.Sql("SELECT wae_Netto FROM EinAusEinzeln WHERE ID__idFremd = {Guid {" & ID.ToString & "}}")))
 
+        ' a new price of 55,00 taken in by the recalculation of all securities (Einstellungen: value with selling costs):
+        ' 40 × 55,00 = 2.200,00 worth, 2.200,00 − 900,00 = 1.300,00 gained
+        Test_004_Formulare.Sql("UPDATE WP SET dbl_aktKurs = 55 WHERE txt_ISIN = '" & ISIN & "'")
+        f.TSMI_Einstellungen.PerformClick()
+        Application.DoEvents()
+        Meldungen.Knopf = 0
+        Try
+            f.PanelF.Controls.OfType(Of Form_Einstellungen).Single.rad_WPVerm_KWVerkGeb.Checked = True
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Assert.StartsWith("ACHTUNG: Achtung, diese Umstellung ist sehr rechenintensiv.", Meldungen.Abholen())
+        Assert.Equal(2200D, CDec(Wert(ID, "VermVerb", "wae_WertAktuell")))
+        Assert.Equal(1300D, CDec(Wert(ID, "DetailWertpapier", "wae_GewinnVerlust")))
+
         ' opened again from the list: instalment and sale are listed and counted
         Dim Gelesen As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Fondssparen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
@@ -89,7 +104,7 @@ Public Class Test_004_Fondssparen
                                                                              Gelesen = d.DGV.Rows.Count & "|" & d.DGV_V.Rows.Count & "|" & d.lblwEinbezahlt.Text & "|" & d.lblwErloes.Text & "|" & d.lblwErtragGesamt.Text
                                                                              d.but_abbrechen.PerformClick()
                                                                          End Sub))
-        Assert.Equal("1|1|1.200,00|300,00|1.100,00", Gelesen)
+        Assert.Equal("1|1|1.200,00|300,00|1.300,00", Gelesen)
         Assert.Equal("", Meldungen.Abholen())
         Hauptfenster.Schliessen(f)
     End Sub

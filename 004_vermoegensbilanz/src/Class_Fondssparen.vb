@@ -262,7 +262,7 @@ Public Class Class_Fondssparen
                     oTermine.idVertrag = Guid.Empty
                     oTermine.intern = True
                     oTermine.erledigt = True
-                    oTermine.DatenSpeichernInDB(eAenderArt.OhneAenderung, myT)
+                    oTermine.DatenSpeichernInDB(eAenderArt.Aendern, myT)
                 End If
 
                 Dim ea As cEinAus
@@ -693,9 +693,9 @@ Public Class Class_Fondssparen
             End With
 
             'Speicherung in DB
-            oVermVerb.DatenSpeichernInDB(eAenderArt.OhneAenderung)
-            oDetail.DatenSpeichernInDB(eAenderArt.OhneAenderung)
-            oEinAus_Ertraege.DatenSpeichernInDB_EinAus(eAenderArt.OhneAenderung)
+            oVermVerb.DatenSpeichernInDB(eAenderArt.Aendern)
+            oDetail.DatenSpeichernInDB(eAenderArt.Aendern)
+            oEinAus_Ertraege.DatenSpeichernInDB_EinAus(eAenderArt.Aendern)
 
         Catch ex As Exception
             Fehler(ex, "Class_Fondssparen > Kurs_Aktualisiert " & vbNewLine & oVermVerb.Bezeichnung & " " & oWP.ISIN.ToString)
