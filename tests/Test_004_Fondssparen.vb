@@ -97,15 +97,30 @@ Public Class Test_004_Fondssparen
         Assert.Equal(2200D, CDec(Wert(ID, "VermVerb", "wae_WertAktuell")))
         Assert.Equal(1300D, CDec(Wert(ID, "DetailWertpapier", "wae_GewinnVerlust")))
 
-        ' opened again from the list: instalment and sale are listed and counted
-        Dim Gelesen As String = ""
+        ' opened again from the list: instalment and sale are listed and counted; the instalment raised to 120,00,
+        ' the sale deleted: 12 × 120,00 = 1.440,00 invested, 2.200,00 − 1.440,00 = 760,00 gained
+        Dim Gelesen As String = "", Geaendert As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Fondssparen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
-                                                                         Sub(d)
-                                                                             Gelesen = d.DGV.Rows.Count & "|" & d.DGV_V.Rows.Count & "|" & d.lblwEinbezahlt.Text & "|" & d.lblwErloes.Text & "|" & d.lblwErtragGesamt.Text
-                                                                             d.but_abbrechen.PerformClick()
-                                                                         End Sub))
+            Sub(d)
+                Gelesen = d.DGV.Rows.Count & "|" & d.DGV_V.Rows.Count & "|" & d.lblwEinbezahlt.Text & "|" & d.lblwErloes.Text & "|" & d.lblwErtragGesamt.Text
+                d.DGV.Rows(0).Selected = True
+                Geaendert = Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_aendern.PerformClick(),
+                                                                          Sub(b)
+                                                                              b.txtwBetrag.Text = "120,00"
+                                                                              b.but_ok.PerformClick()
+                                                                          End Sub)
+                d.DGV_V.Rows(0).Selected = True
+                Geaendert &= Test_004_Formulare.Bedienen(Of Form_Datum_Betrag)(Sub() d.but_LoeschenDGVRV.PerformClick(), Sub(v) v.but_OK.PerformClick())
+                Geaendert &= d.DGV.Rows(0).Cells("Betrag").FormattedValue & "|" & d.DGV_V.Rows.Count & "|" & d.lblwEinbezahlt.Text & "|" & d.lblwErloes.Text
+                d.but_ok.PerformClick()
+            End Sub))
         Assert.Equal("1|1|1.200,00|300,00|1.300,00", Gelesen)
+        Assert.Equal("120,00|0|1.440,00|0,00", Geaendert)
         Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(120D, CDec(Test_004_Formulare.Sql("SELECT WAE_BETRAG FROM EinAus WHERE JN__EINAUS = False AND LON_ART = 186 AND ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAusEinzeln WHERE ID__idFremd = {Guid {" & ID.ToString & "}}")))
+        Assert.Equal(1440D, CDec(Wert(ID, "DetailWertpapier", "wae_investiert")))
+        Assert.Equal(760D, CDec(Wert(ID, "DetailWertpapier", "wae_GewinnVerlust")))
         Hauptfenster.Schliessen(f)
     End Sub
 

@@ -60,7 +60,9 @@ Partial Public Class Form_Fondssparen
         EAsInDGVanzeigen()
 
         ' Sales are bound before the grid is set up and before the totals, yield and return are
-        ' calculated from them.
+        ' calculated from them. The grid gets its window first: Mono builds the columns anew when
+        ' the window is made, and the set-up (and the ID column read by change/delete) would be lost.
+        Dim Fenster As IntPtr = DGV_V.Handle
         DGV_V.DataSource = oFS.oTVerkaeufe.Get_DT
         DGV_V_einrichten()
         GesamtbetragRechnen()
