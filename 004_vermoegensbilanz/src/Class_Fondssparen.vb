@@ -208,8 +208,8 @@ Public Class Class_Fondssparen
             ' VermVerb before the contract that stores both IDs.
             If AenderArt = eAenderArt.Neu Then
                 If WPbeiNeuVorhanden Then
-                    ' A security that already existed is not inserted again.
-                    oWP.DatenSpeichernInDB(eAenderArt.OhneAenderung, myT)
+                    ' A security that already existed is not inserted again, only updated (as Class_Fonds does).
+                    oWP.DatenSpeichernInDB(eAenderArt.Aendern, myT)
                 Else
                     oWP.DatenSpeichernInDB(AenderArt, myT)
                 End If
@@ -262,7 +262,7 @@ Public Class Class_Fondssparen
                     oTermine.idVertrag = Guid.Empty
                     oTermine.intern = True
                     oTermine.erledigt = True
-                    oTermine.DatenSpeichernInDB(eAenderArt.OhneAenderung, myT)
+                    oTermine.DatenSpeichernInDB(eAenderArt.Aendern, myT)
                 End If
 
                 Dim ea As cEinAus
@@ -693,9 +693,9 @@ Public Class Class_Fondssparen
             End With
 
             'Speicherung in DB
-            oVermVerb.DatenSpeichernInDB(eAenderArt.OhneAenderung)
-            oDetail.DatenSpeichernInDB(eAenderArt.OhneAenderung)
-            oEinAus_Ertraege.DatenSpeichernInDB_EinAus(eAenderArt.OhneAenderung)
+            oVermVerb.DatenSpeichernInDB(eAenderArt.Aendern)
+            oDetail.DatenSpeichernInDB(eAenderArt.Aendern)
+            oEinAus_Ertraege.DatenSpeichernInDB_EinAus(eAenderArt.Aendern)
 
         Catch ex As Exception
             Fehler(ex, "Class_Fondssparen > Kurs_Aktualisiert " & vbNewLine & oVermVerb.Bezeichnung & " " & oWP.ISIN.ToString)
