@@ -37,6 +37,9 @@ Public Class Test_004_Hilfe
         Assert.Contains("Hilfe: " & M_Prog.HilfePfad, Gemeldet("Hilfe: "))
         ' the blank placeholder stands under HilfePfad's name in the program folder
         Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(GetType(Form_Main).Assembly.Location), Path.GetFileName(M_Prog.HilfePfad))))
+        ' a topic (the forms' help buttons): the viewer gets file and topic
+        f.ToolStripMenuItem_Erfassungshilfe.PerformClick()
+        Assert.Contains("Hilfe: " & M_Prog.HilfePfad & "::/bedienung.htm", Gemeldet("bedienung.htm"))
         Assert.Equal("", Meldungen.Abholen())
         f.Close()
     End Sub

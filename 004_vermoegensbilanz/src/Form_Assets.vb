@@ -632,7 +632,7 @@ Public Class Form_Assets
 #End Region
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Call System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "Assetklassen.htm")
+        Call System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, "Assetklassen.htm")
     End Sub
    
     Private Sub Rad_ListeChart_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rad_ListeOnly.CheckedChanged, Rad_ListeChart.CheckedChanged, Rad_ChartOnly.CheckedChanged

@@ -27,7 +27,7 @@ Partial Public Class Form_Bausparvertrag
 
 #Region "Hilfe"
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "bv.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "bv.htm")
     End Sub
 #End Region
 

@@ -315,7 +315,7 @@ Partial Public Class Form_Bundesschatzbrief
 
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "busch.htm")
+        Help.ShowHelp(Me, HilfePfad, "busch.htm")
     End Sub
 
 

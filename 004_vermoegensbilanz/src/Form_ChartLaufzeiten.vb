@@ -808,7 +808,7 @@ Public Class Form_ChartLaufzeiten
     End Sub
     '-----------------------------------------------------------------------------------------------------------------------------
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "anlagediagramm.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "anlagediagramm.htm")
     End Sub
     '-----------------------------------------------------------------------------------------------------------------------------
     Private Sub but_EinstOhneKZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_EinstOhneKZ.Click

@@ -270,7 +270,7 @@ Partial Public Class Form_Depot1
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, _
                                 ByVal e As System.EventArgs) Handles but_Hilfe.Click
 
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "depot.htm")
+        Help.ShowHelp(Me, HilfePfad, "depot.htm")
 
     End Sub
     Private Sub TabPageCashkonto_Enter(ByVal sender As Object, ByVal e As System.EventArgs) _

@@ -416,6 +416,6 @@ Public Class Form_Dokumente_alle
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "dokumentenliste.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "dokumentenliste.htm")
     End Sub
 End Class

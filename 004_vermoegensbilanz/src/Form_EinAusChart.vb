@@ -513,6 +513,6 @@ Public Class Form_EinAusChart
         chk_Filter.Checked = Not (chk_Filter.Checked)
     End Sub
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "eadiagramme.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "eadiagramme.htm")
     End Sub
 End Class

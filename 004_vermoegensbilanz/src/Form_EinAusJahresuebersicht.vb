@@ -370,7 +370,7 @@ Public Class Form_EinAusJahresuebersicht
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         ' Same topic as the F1 keyword set on the HelpProvider in the designer; change both
         ' together.
-        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "jahresuebersicht.htm")
+        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, "jahresuebersicht.htm")
     End Sub
 
     ''' <summary>

@@ -414,6 +414,6 @@ Public Class Form_EinAus_Umsatzliste
 #End Region
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "umsaetze.htm")
+        Help.ShowHelp(Me, HilfePfad, "umsaetze.htm")
     End Sub
 End Class

@@ -259,7 +259,7 @@ Public Class Form_EinAus_Umsatzliste2
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "umsaetze2.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "umsaetze2.htm")
     End Sub
 
     Private Sub but_Report_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Report.Click

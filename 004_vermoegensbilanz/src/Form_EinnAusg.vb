@@ -1095,7 +1095,7 @@ Public Class Form_EinnAusg
         ' 19.12.07
         '******************************************************************
 
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "einaus.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "einaus.htm")
         '**** "einaus.htm" wird dem Key innerhalb der HilfeDatei zugeordnet, siehe im HTMLHelp-Workshop
 
     End Sub

@@ -362,7 +362,7 @@ Partial Public Class Form_Einstellungen
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "programmeinstellungen.htm")
+        Help.ShowHelp(Me, HilfePfad, "programmeinstellungen.htm")
         Exit Sub
     End Sub
 #End Region

@@ -405,7 +405,7 @@ Public Class Form_Ereignis
     End Sub
 
     Private Sub but_Hilfe_Click(sender As System.Object, e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "termin.htm")
+        Help.ShowHelp(Me, HilfePfad, "termin.htm")
     End Sub
 
 End Class

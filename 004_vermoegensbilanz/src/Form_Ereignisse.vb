@@ -653,9 +653,9 @@ Public Class Form_Ereignisse
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         If AlleKunden = True Then
-            Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "termineallekunden.htm") 'ansonsten termine.htm
+            Help.ShowHelp(Me, M_Prog.HilfePfad, "termineallekunden.htm") 'ansonsten termine.htm
         Else
-            Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "termine.htm")
+            Help.ShowHelp(Me, M_Prog.HilfePfad, "termine.htm")
         End If
 
 

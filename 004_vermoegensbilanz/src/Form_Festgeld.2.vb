@@ -342,7 +342,7 @@ Partial Public Class Form_Festgeld
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "festgeld.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "festgeld.htm")
     End Sub
 #End Region
 

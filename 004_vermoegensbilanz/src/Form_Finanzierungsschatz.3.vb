@@ -583,7 +583,7 @@ Ende:
 
 #Region "Hilfe über ''F1''"
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "finschatz.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "finschatz.htm")
     End Sub
 #End Region
 

@@ -605,7 +605,7 @@ Partial Public Class Form_Fondssparen
         Return Format(o, "n")
     End Function
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "fondssparen.htm")
+        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, "fondssparen.htm")
     End Sub
 
 End Class

@@ -314,7 +314,7 @@ Public Class Form_Freistellungsauftraege
 
     Private Sub But_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         ' Opens the same topic as the form's F1 help keyword.
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "fsta.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "fsta.htm")
     End Sub
 
 

@@ -663,7 +663,7 @@ Public Class Form_GRV
     Private Sub But_Hilfe_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles But_Hilfe.Click
         '..................................................................................
         'Online_Hilfe
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "versicherung.htm")
+        Help.ShowHelp(Me, HilfePfad, "versicherung.htm")
     End Sub
 
     Private Sub Form_Versicherung_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

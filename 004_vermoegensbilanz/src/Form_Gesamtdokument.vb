@@ -353,7 +353,7 @@ Public Class Form_Gesamtdokument
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         '##################################### Hilfe #####################################
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "gesamtdokument.htm")
+        Help.ShowHelp(Me, HilfePfad, "gesamtdokument.htm")
         '##################################### Hilfe #####################################
     End Sub
 

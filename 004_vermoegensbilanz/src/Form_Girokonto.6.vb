@@ -495,7 +495,7 @@ Partial Public Class Form_Girokonto
 
 #Region "Hilfe"
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "girokonto.htm")
+        Help.ShowHelp(Me, HilfePfad, "girokonto.htm")
     End Sub
 #End Region
 

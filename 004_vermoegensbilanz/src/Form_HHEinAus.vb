@@ -370,7 +370,7 @@ Public Class Form_HHEinAus
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         ' Opens the same help topic that HelpProvider1 gives the form.
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "hheinaus.htm")
+        Help.ShowHelp(Me, HilfePfad, "hheinaus.htm")
     End Sub
 
 End Class

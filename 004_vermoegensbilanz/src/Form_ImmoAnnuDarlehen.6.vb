@@ -358,7 +358,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, Windows.Forms.HelpNavigator.Topic, "hd.htm")
+        Help.ShowHelp(Me, HilfePfad, "hd.htm")
     End Sub
 
     Private Sub but_ExcelExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_ExcelExport_TP.Click

@@ -368,7 +368,7 @@ Partial Public Class Form_Immobilie
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         ' Opens the topic immobilie.htm in the help file found at M_Prog.HilfePfad.
-        Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "immobilie.htm")
+        Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, "immobilie.htm")
     End Sub
 
 #End Region ' Buttons

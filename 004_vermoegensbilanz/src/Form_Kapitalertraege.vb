@@ -365,7 +365,7 @@ Public Class Form_Kapitalertraege
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "einkapverm.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "einkapverm.htm")
 
     End Sub
     Private Sub BalkenDiagramm(ByVal dsFstA As DataSet, ByVal YneuScalieren As Boolean)

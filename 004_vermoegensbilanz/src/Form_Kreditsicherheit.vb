@@ -442,7 +442,7 @@ Public Class Form_Kreditsicherheit
     End Property
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        System.Windows.Forms.Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "kreditsicherheit.htm")
+        System.Windows.Forms.Help.ShowHelp(Me, HilfePfad, "kreditsicherheit.htm")
     End Sub
 
 

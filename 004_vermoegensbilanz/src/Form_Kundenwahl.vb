@@ -758,7 +758,7 @@ Public Class Form_Kundenwahl
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "kundenwahl.htm")
+        Help.ShowHelp(Me, HilfePfad, "kundenwahl.htm")
     End Sub
     Private Sub but_Report_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Report.Click
         Dim oKundenListe As New Class_Kunden

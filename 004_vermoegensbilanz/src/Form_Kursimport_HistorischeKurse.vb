@@ -152,7 +152,7 @@ Public Class Form_Kursimport_HistorischeKurse
   Private Sub but_InfoZuSplits_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_InfoZuSplits.Click
 
     ' The help file is expected in the application directory.
-    Help.ShowHelp(Me, System.IO.Path.Combine(My.Application.Info.DirectoryPath, "wkdepot.chm"), HelpNavigator.Topic, "split.htm")
+    Help.ShowHelp(Me, System.IO.Path.Combine(My.Application.Info.DirectoryPath, "wkdepot.chm"), "split.htm")
 
 
   End Sub

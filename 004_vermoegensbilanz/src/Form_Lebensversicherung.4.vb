@@ -405,7 +405,7 @@ Partial Public Class Form_Lebensversicherung
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "lv.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "lv.htm")
     End Sub
 
 #End Region

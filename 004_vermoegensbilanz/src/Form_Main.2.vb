@@ -51,7 +51,7 @@ Partial Public Class Form_Main
                             "Wir empfehlen, die Auflösung auf 96 dpi abzuändern." & ControlChars.NewLine & ControlChars.NewLine & _
                              "Soll die Hilfedatei zur Änderung der Einstellungen angezeigt werden?", "DPI-Einstellung zu hoch", MessageBoxButtons.YesNo)
             If dlgErg = DialogResult.Yes Then
-                Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "dpi.htm")
+                Help.ShowHelp(Me, M_Prog.HilfePfad, "dpi.htm")
             End If
         End If
 

@@ -376,7 +376,7 @@ Partial Public Class Form_Main
         Try
             ' Opens the help directly at the data entry topic. Errors are ignored as in the
             ' general help call.
-            Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "bedienung.htm")
+            Help.ShowHelp(Me, M_Prog.HilfePfad, "bedienung.htm")
         Catch ex As Exception
 
         End Try

@@ -196,7 +196,7 @@ Partial Public Class Form_Main
     Private Sub HinweiseZuNeuenProgrammversionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HinweiseZuNeuenProgrammversionToolStripMenuItem.Click
         ' The topic is looked up inside the help file at M_Prog.HilfePfad. A missing file or topic
         ' is handled by the Help class, not by this code.
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "neueversion.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "neueversion.htm")
     End Sub
 
     Private Sub TSMI_TechProgInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMI_TechProgInfo.Click

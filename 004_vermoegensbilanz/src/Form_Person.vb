@@ -290,7 +290,7 @@ Public Class Form_Person
     End Sub
 
     Private Sub but_Info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "persdaten.htm")
+        Help.ShowHelp(Me, HilfePfad, "persdaten.htm")
     End Sub
 
     Private Sub txtdGebdat_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdGebdat.Validated

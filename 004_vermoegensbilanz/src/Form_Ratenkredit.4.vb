@@ -60,6 +60,6 @@ Partial Public Class Form_Ratenkredit
         End Select
     End Sub
     Private Sub but_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Help.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "ratenkredit.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "ratenkredit.htm")
     End Sub
 End Class

@@ -337,7 +337,7 @@ Public Class Form_Rendite
     End Sub
 
     Private Sub but_Hilfe_Click(sender As Object, e As EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "gesamtrendite.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "gesamtrendite.htm")
     End Sub
 
     Private Sub but_Report_Rendite_Click(sender As Object, e As EventArgs) Handles but_Report_Rendite.Click

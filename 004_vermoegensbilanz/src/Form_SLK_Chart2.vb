@@ -597,11 +597,11 @@ Public Class Form_SLK_Chart2
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         Select Case KlassiArt
             Case 3
-                Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "verwendungszweck.htm")
+                Help.ShowHelp(Me, M_Prog.HilfePfad, "verwendungszweck.htm")
             Case 2
-                Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "liquiditaet.htm")
+                Help.ShowHelp(Me, M_Prog.HilfePfad, "liquiditaet.htm")
             Case 1
-                Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "risikoklasse.htm")
+                Help.ShowHelp(Me, M_Prog.HilfePfad, "risikoklasse.htm")
             Case Else
         End Select
 

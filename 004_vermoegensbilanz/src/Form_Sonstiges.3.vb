@@ -164,7 +164,7 @@ Partial Class Form_Sonstiges
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "sonstiges.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "sonstiges.htm")
     End Sub
 #End Region
 

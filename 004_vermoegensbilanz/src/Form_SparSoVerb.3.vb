@@ -170,7 +170,7 @@ Partial Public Class Form_SparSoVerb
     End Function
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "sparkonto.htm")
+        Help.ShowHelp(Me, HilfePfad, "sparkonto.htm")
     End Sub
 
     Private Sub Label18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label18.Click

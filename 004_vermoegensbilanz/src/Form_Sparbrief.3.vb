@@ -663,7 +663,7 @@ Partial Public Class Form_Sparbrief
 
     End Sub
     Private Sub but_Hilfe_Click(sender As Object, e As EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "anleihe.htm")
+        Help.ShowHelp(Me, HilfePfad, "anleihe.htm")
     End Sub
 
 End Class

@@ -250,7 +250,7 @@ Partial Public Class Form_Sparkonto
     End Function
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Call Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "sparkonto.htm")
+        Call Help.ShowHelp(Me, M_Prog.HilfePfad, "sparkonto.htm")
     End Sub
 
     Private Sub Label18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label18.Click

@@ -523,6 +523,6 @@ Public Class Form_User
    ''' <param name="e"></param>
    ''' <remarks></remarks>
    Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-      Call Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "benutzerverwaltung.htm")
+      Call Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, "benutzerverwaltung.htm")
    End Sub
 End Class

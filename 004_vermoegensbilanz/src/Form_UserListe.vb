@@ -243,6 +243,6 @@ Public Class Form_UserListe
     End Sub
 
     Private Sub but_Hilfe_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "benutzerverwaltung.htm")
+        Help.ShowHelp(Me, HilfePfad, "benutzerverwaltung.htm")
     End Sub
 End Class

@@ -410,7 +410,7 @@ Partial Public Class Form_VEA
 #End Region
 
     Private Sub But_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "einausvertrag.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "einausvertrag.htm")
     End Sub
 
     Private Sub TabPage_EinAus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage_EinAus.Click

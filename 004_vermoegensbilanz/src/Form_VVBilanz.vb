@@ -604,7 +604,7 @@ Public Class Form_VVBilanz
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
         ' The topic matches the HelpProvider keyword, so F1 and the button open the same page.
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "vermverb.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "vermverb.htm")
     End Sub
 
     Private Sub but_EinstOhneKZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_EinstOhneKZ.Click

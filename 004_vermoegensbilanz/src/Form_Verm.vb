@@ -645,7 +645,7 @@ Public Class Form_Verm
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "verm.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "verm.htm")
     End Sub
 
     Private Sub but_WPKurse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_WPKurse.Click

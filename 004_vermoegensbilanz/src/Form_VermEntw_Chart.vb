@@ -353,7 +353,7 @@ Public Class Form_VermEntw_Chart
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "vermentw.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "vermentw.htm")
     End Sub
     Private Sub But_DGV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_DGV.Click
         Dim DV_Chart As DataView

@@ -621,7 +621,7 @@ Public Class Form_VermVerbChart
 
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "vvdiagramme.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "vvdiagramme.htm")
     End Sub
 #End Region
 

@@ -73,7 +73,7 @@ Partial Public Class Form_Vermoegenswerte
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "vgegenstand.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "vgegenstand.htm")
     End Sub
 
 End Class

@@ -562,7 +562,7 @@ Partial Public Class Form_Versicherung
 
 #Region "Hilfe"
     Private Sub But_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles But_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "versicherung.htm")
+        Help.ShowHelp(Me, HilfePfad, "versicherung.htm")
     End Sub
 
 #End Region

@@ -379,7 +379,7 @@ Public Class Form_Versicherungen
 
 #Region "Button Click"
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "versicherungen1.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "versicherungen1.htm")
     End Sub
 
     Private Sub but_Report_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Repot.Click

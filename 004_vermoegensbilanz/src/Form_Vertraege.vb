@@ -777,7 +777,7 @@ WiederAnzeigen:
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "vertraege.htm")
+        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, "vertraege.htm")
     End Sub
 
     Private Sub but_ExcelExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_ExcelExport.Click

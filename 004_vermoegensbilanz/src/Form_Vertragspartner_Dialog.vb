@@ -399,7 +399,7 @@ Public Class Form_Vertragspartner_Dialog
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "vpdialog.htm")
+        Help.ShowHelp(Me, HilfePfad, "vpdialog.htm")
     End Sub
 
     Private Sub Chk_Versich_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_Versich.CheckedChanged

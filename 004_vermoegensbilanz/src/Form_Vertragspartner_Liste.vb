@@ -429,7 +429,7 @@ Public Class Form_Vertragspartner_Liste
     ' Hilfebutton
     ' ----------
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "vpwahl.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "vpwahl.htm")
     End Sub
 
 

@@ -479,7 +479,7 @@ Public Class Form_WPDatenContainer
 
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "IDH_Topic860.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "IDH_Topic860.htm")
 
     End Sub
 

@@ -433,7 +433,7 @@ Partial Public Class Form_Wertpapier
 #Region "Hilfe Events"
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "aktie.htm")
+        Help.ShowHelp(Me, HilfePfad, "aktie.htm")
     End Sub
 
 #End Region

@@ -301,10 +301,10 @@ Partial Public Class Form_Wertpapierdaten
     End Sub
 
     Private Sub but_HilfeTextVorKurs_Click(sender As Object, e As EventArgs) Handles but_HilfeTextVorKurs.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "kursaktueinstellung.htm")
+        Help.ShowHelp(Me, HilfePfad, "kursaktueinstellung.htm")
     End Sub
 
     Private Sub but_HilfeInfoSeite_Click(sender As Object, e As EventArgs) Handles but_HilfeInfoSeite.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "wpinfoeinstellung.htm")
+        Help.ShowHelp(Me, HilfePfad, "wpinfoeinstellung.htm")
     End Sub
 End Class

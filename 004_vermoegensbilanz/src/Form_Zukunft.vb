@@ -239,7 +239,7 @@ Public Class Form_Zukunft
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "gesamtrendite.htm")
+        Help.ShowHelp(Me, HilfePfad, "gesamtrendite.htm")
     End Sub
 
 

@@ -744,6 +744,6 @@ Public Class Form_gesetzlAE
         End If
     End Sub
     Private Sub But_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_Hilfe.Click
-        System.Windows.Forms.Help.ShowHelp(Me, HilfePfad, HelpNavigator.Topic, "einausgesetzlich.htm")
+        System.Windows.Forms.Help.ShowHelp(Me, HilfePfad, "einausgesetzlich.htm")
     End Sub
 End Class

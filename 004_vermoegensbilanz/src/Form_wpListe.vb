@@ -445,7 +445,7 @@ Public Class Form_WPListe
     End Function
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click
-        Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "wpliste.htm")
+        Help.ShowHelp(Me, M_Prog.HilfePfad, "wpliste.htm")
     End Sub
 
     Private Sub but_Aendern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Aendern.Click

@@ -274,7 +274,7 @@ Partial Public Class z_Muster_Form_Chart
 #Region "Schalter aussen"
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, HelpNavigator.Topic, "vermentw.htm")
+        System.Windows.Forms.Help.ShowHelp(Me, M_Prog.HilfePfad, "vermentw.htm")
     End Sub
 
 
