@@ -395,6 +395,8 @@ Partial Public Class Form_Wertpapier
 
     Private Sub DatenSpeichernInDB()
         If AenderArt <> M_Prog.eAenderArt.Loeschen Then DatenFromFormToObj()
+        ' Ein neues Wertpapier wird mit seinen (leeren) Kopfzahlen gespeichert, die die Depotansicht liest.
+        If AenderArt = M_Prog.eAenderArt.Neu Then oWertpapier.WP_Daten_Berechnen_KVE_FIFO() : oWertpapier.WP_HeaderDaten_berechnen(False)
         oWertpapier.Projektdaten_Speichern(AenderArt)
     End Sub
 #End Region

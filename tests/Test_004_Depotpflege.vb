@@ -1,0 +1,111 @@
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' Keeping a depot from the depot view (menu "Wertpapiere", Form_Depot1) behind the licence check:
+''' a new security, transfer, book-out and old data, master data, the cash account and the securities
+''' list's CSV export, each through the program's own buttons. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Depotpflege
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>The main window with the depot of Test_004_Wertpapier.Depot_mit_zwei_Aktien (both shares saved) and its view open.</summary>
+    Private Shared Function Depotansicht(ByRef f As Form_Main, ByRef IDs As Guid()) As Form_Depot1
+        f = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        IDs = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Test_004_Wertpapier.Speichern(IDs(1))
+        Test_004_Wertpapier.Speichern(IDs(2))
+        f.TSMI_WP.PerformClick()
+        Return f.PanelF.Controls.OfType(Of Form_Depot1).Single
+    End Function
+
+    ''' <summary>
+    ''' D3: "+ Wertpapier hinzufügen" → Aktien → Form_WPNeu: the name search in the reference data
+    ''' (vbdaten.mdb) fills the ISIN; a security not yet kept opens Form_Wertpapier as a new entry,
+    ''' which stores it in the depot.
+    ''' </summary>
+    <Fact>
+    Public Sub Neues_Wertpapier_ueber_die_Suche()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Dim DBDaten As New Class_DB_Access
+        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
+        DBDaten.Conn.Open()
+        Dim cmd = DBDaten.Conn.CreateCommand()
+        cmd.CommandText = "INSERT INTO WP (Bezeichnung, ISIN, WKN, Kuerzel) VALUES ('Beispiel AG', 'DE000BSP0018', 'BSP001', 'BSP')"
+        cmd.ExecuteNonQuery()
+        DBDaten.Conn.Close()
+
+        Dim ISIN As String = "", Neu As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_Wertpapier)(
+            Sub() Neu = Test_004_Formulare.Bedienen(Of Form_WPNeu)(
+                Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() d.But_WP_Neu.PerformClick(),
+                                                                                   Sub(w)
+                                                                                       w.LiB_Art.SelectedItem = "Aktien"
+                                                                                       w.but_OK.PerformClick()
+                                                                                   End Sub)),
+                Sub(n)
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WPSuche)(Sub() n.but_SuchenBezeichnung.PerformClick(),
+                                                                                    Sub(s)
+                                                                                        s.txt_Bezeichnung.Text = "Beisp"
+                                                                                        s.but_EinfachSuchen.PerformClick()
+                                                                                        s.DataGridView1.Rows(0).Selected = True
+                                                                                        s.but_uebernehmen.PerformClick()
+                                                                                    End Sub))
+                    ISIN = n.txt_ISIN.Text
+                    n.but_ok.PerformClick()
+                End Sub),
+            Sub(w)
+                Dim Daten As Form_Wertpapierdaten = w.TabPageWP1.Controls.OfType(Of Form_Wertpapierdaten).First
+                Daten.txt_Bezeichnung.Text = "Beispiel AG"
+                Daten.chk_KursAktualisierung.Checked = False
+                Daten.comzLand.SelectedIndex = 0
+                Daten.ComzBranche.SelectedIndex = 0
+                Daten.comzWaehrung.SelectedIndex = 0
+                w.but_ok.PerformClick()
+            End Sub)
+        Assert.Equal("", Neu & Dialog)
+        Assert.Equal("DE000BSP0018", ISIN)
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Bezeichnung FROM WP WHERE txt_ISIN = 'DE000BSP0018'"))
+        Assert.Contains("Beispiel AG", d.DGV_WP.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Selects the security's row in the depot view's list.</summary>
+    Private Shared Sub Waehlen(ByVal d As Form_Depot1, ByVal Bezeichnung As String)
+        d.DGV_WP.ClearSelection()
+        d.DGV_WP.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Bezeichnung").Value) = Bezeichnung).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' D5: "In anderes Depot übertragen" moves the selected share into the depot chosen in
+    ''' Form_Depotwahl; it takes that depot's bank and leaves the view.
+    ''' </summary>
+    <Fact>
+    Public Sub Wertpapier_in_anderes_Depot_uebertragen()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Dim IDBank2 As Guid = Guid.NewGuid, IDDepot2 As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & IDBank2.ToString & "}}, 'Zweitbank', False)")
+        Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__Depotbank, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES ({Guid {" &
+                               IDDepot2.ToString & "}}, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}, {Guid {" & IDBank2.ToString & "}}, {Guid {" & Guid.Empty.ToString & "}}, 702010001, 9, '0815', 1, False)")
+        Waehlen(d, "Test AG")
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Depotwahl)(Sub() d.TSMI_Depotuebertrag.PerformClick(),
+                                                                          Sub(w)
+                                                                              w.ListView1.Items(0).Selected = True
+                                                                              w.but_OK.PerformClick()
+                                                                          End Sub))
+        Dim M As String = Meldungen.Abholen() : Console.WriteLine("DBG " & M)
+        Assert.Contains("wurde in das Depot 0815 Zweitbank", M)
+        Assert.Equal(IDDepot2, Test_004_Formulare.Sql("SELECT ID__idDepot FROM VermVerb WHERE ID = {Guid {" & IDs(1).ToString & "}}"))
+        Assert.Equal(IDBank2, Test_004_Formulare.Sql("SELECT ID__Depotbank FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(1).ToString & "}}"))
+        Assert.Equal({"Muster AG"}, d.DGV_WP.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+End Class
