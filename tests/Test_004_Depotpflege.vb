@@ -13,12 +13,21 @@ Public Class Test_004_Depotpflege
         Meldungen.Beobachten()
     End Sub
 
-    ''' <summary>The main window with the depot of Test_004_Wertpapier.Depot_mit_zwei_Aktien (both shares saved) and its view open.</summary>
+    ''' <summary>
+    ''' The main window with the depot of Test_004_Wertpapier.Depot_mit_zwei_Aktien and its view open. The
+    ''' shares get what the program stores with each (a dividend date, the two reminders), so that OK in
+    ''' their dialog saves them, as Speichern does here.
+    ''' </summary>
     Private Shared Function Depotansicht(ByRef f As Form_Main, ByRef IDs As Guid()) As Form_Depot1
         f = Test_004_Wertpapier.Hauptfenster_oeffnen()
         IDs = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
-        Test_004_Wertpapier.Speichern(IDs(1))
-        Test_004_Wertpapier.Speichern(IDs(2))
+        Test_004_Formulare.Sql("UPDATE WP SET dat_Ertragsdatum = " & Service.DatumInSQL(New Date(Today.Year, 5, 15)))
+        For Each ID As Guid In IDs.Skip(1)
+            For lfdNr As Integer = 1 To 2
+                Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) SELECT {Guid {" & Guid.NewGuid.ToString & "}}, ID, " & lfdNr & " FROM Vertrag WHERE ID__VermVerb = {Guid {" & ID.ToString & "}}")
+            Next
+            Test_004_Wertpapier.Speichern(ID)
+        Next
         f.TSMI_WP.PerformClick()
         Return f.PanelF.Controls.OfType(Of Form_Depot1).Single
     End Function
@@ -100,11 +109,48 @@ Public Class Test_004_Depotpflege
                                                                               w.ListView1.Items(0).Selected = True
                                                                               w.but_OK.PerformClick()
                                                                           End Sub))
-        Dim M As String = Meldungen.Abholen() : Console.WriteLine("DBG " & M)
-        Assert.Contains("wurde in das Depot 0815 Zweitbank", M)
+        Assert.Contains("wurde in das Depot 0815 Zweitbank", Meldungen.Abholen())
         Assert.Equal(IDDepot2, Test_004_Formulare.Sql("SELECT ID__idDepot FROM VermVerb WHERE ID = {Guid {" & IDs(1).ToString & "}}"))
         Assert.Equal(IDBank2, Test_004_Formulare.Sql("SELECT ID__Depotbank FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(1).ToString & "}}"))
         Assert.Equal({"Muster AG"}, d.DGV_WP.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' D5: "Wertpapier ausbuchen" books out both shares once nothing is left in stock (Form_Wertpapier
+    ''' asks with Form_Vertragsaufloesung); "Alte Daten" lists them, puts one back into the depot and
+    ''' deletes the other for good.
+    ''' </summary>
+    <Fact>
+    Public Sub Ausbuchen_und_alte_Daten()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Test_004_Formulare.Sql("DELETE FROM KaufVerkauf")
+        For Each Name As String In {"Test AG", "Muster AG"}
+            Waehlen(d, Name)
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragsaufloesung)(Sub() d.WertpapierAusbuchenToolStripMenuItem.PerformClick(), Sub(a) a.but_OK.PerformClick()))
+        Next
+        Assert.Equal(0, d.DGV_WP.Rows.Count)
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim Liste As String() = Nothing
+        Meldungen.Knopf = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_AlteDaten)(Sub() d.but_AlteDaten.PerformClick(),
+                                                                          Sub(a)
+                                                                              Liste = a.DGV_Uebersicht.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).OrderBy(Function(s) s).ToArray
+                                                                              For Each r As DataGridViewRow In a.DGV_Uebersicht.Rows
+                                                                                  r.Selected = CStr(r.Cells("txt_Bezeichnung").Value) = "Muster AG"
+                                                                              Next
+                                                                              a.but_loeschen.PerformClick()
+                                                                              a.DGV_Uebersicht.Rows(0).Selected = True
+                                                                              a.but_zurueckInsDepot.PerformClick()
+                                                                              a.but_schliessen.PerformClick()
+                                                                          End Sub))
+        Meldungen.Knopf = -1
+        Assert.Equal({"Muster AG", "Test AG"}, Liste)
+        Assert.Contains("endgültig gelöscht", Meldungen.Abholen())
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(2).ToString & "}}")))
+        Assert.Equal({"Test AG"}, d.DGV_WP.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray)
         Hauptfenster.Schliessen(f)
     End Sub
 

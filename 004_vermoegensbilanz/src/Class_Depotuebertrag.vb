@@ -107,14 +107,14 @@ Public Class Class_Depotuebertrag
         ' Daten des Zieldepot abholen:
         '--------------------------------
         SQL = "" & _
-                       " SELECT id__Depotbank, byt_Vertragseigner " & _
+                       " SELECT ID__Vertragspartner AS ID__Depotbank, byt_Vertragseigner " & _
                        " FROM   Vertrag " & _
                        " WHERE  Vertrag.ID = {Guid {" & IDZielDepot.ToString & "}}"
         cmdZiel = New OleDbCommand(SQL, oDB.Conn)
         Try
             If oDB.Conn.State <> ConnectionState.Open Then oDB.Conn.Open()
 
-            ' Bank and owner read here are copied into the moved contract in case 1.
+            ' A depot keeps its bank as Vertragspartner; bank and owner are copied into the moved contract in case 1.
             reZiel = cmdZiel.ExecuteReader(CommandBehavior.SingleRow)
             Using reZiel
                 reZiel.Read()
