@@ -154,4 +154,66 @@ Public Class Test_004_Depotpflege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' D6: Einstellungen > Wertpapiere, "Wertpapierdetails" of a share (Form_WPDatenContainer with
+    ''' Form_Wertpapierdaten): a new ISIN with a wrong check digit is refused, a right one taken; the
+    ''' name changed through its input box; a sector added in its list (Form_Listen) and chosen, the
+    ''' type changed; OK stores them in WP.
+    ''' </summary>
+    <Fact>
+    Public Sub Stammdaten_aendern()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Depotansicht(f, IDs)
+        f.WertpapiereToolStripMenuItem.PerformClick()
+        Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
+        l.DGV.ClearSelection()
+        l.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Bezeichnung").Value) = "Test AG").Selected = True
+        ' the name's input box (the question before it has the same title)
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim e As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.Text = "Bezeichnung ändern" AndAlso x.Controls.OfType(Of TextBox).Any)
+                                 If e Is Nothing Then Return
+                                 Uhr.Stop()
+                                 e.Controls.OfType(Of TextBox).First.Text = "Beispiel AG"
+                                 e.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                             End Sub
+        Meldungen.Knopf = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WPDatenContainer)(Sub() l.WertpapierdetailsAnzeigenÄndernToolStripMenuItem.PerformClick(),
+            Sub(c)
+                Dim w As Form_Wertpapierdaten = c.Panel1.Controls.OfType(Of Form_Wertpapierdaten).Single
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ISIN)(Sub() w.but_ISIN_aendern.PerformClick(),
+                                                                             Sub(i)
+                                                                                 i.TxtsISIN.Text = "DE0005557509"
+                                                                                 i.but_OK.PerformClick()
+                                                                                 Assert.True(i.Visible)
+                                                                                 i.TxtsISIN.Text = "DE000BSP0018"
+                                                                                 i.but_OK.PerformClick()
+                                                                             End Sub))
+                Uhr.Start()
+                w.but_WPBezeichnung_aendern.PerformClick()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Listen)(Sub() w.but_BrancheEinstellungen.PerformClick(),
+                                                                               Sub(b)
+                                                                                   b.but_Neu.PerformClick()
+                                                                                   b.TextBox1.Text = "Chemie"
+                                                                                   b.but_speichernNeuanlage.Focus()
+                                                                                   b.but_speichernNeuanlage.PerformClick()
+                                                                                   b.but_OK.PerformClick()
+                                                                               End Sub))
+                w.ComzBranche.Text = "Chemie"
+                w.comiWPArt.Text = "Vorzugsaktie"
+                c.but_OK.PerformClick()
+            End Sub))
+        Meldungen.Knopf = -1
+        Uhr.Dispose()
+        Dim Texte As String = Meldungen.Abholen()
+        Assert.Contains("wurde geändert in DE000BSP0018", Texte)
+        Assert.Contains("wurde geändert in Beispiel AG", Texte)
+        Dim WP As String = "FROM WP WHERE txt_ISIN = 'DE000BSP0018'"
+        Assert.Equal("Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Bezeichnung " & WP))
+        Assert.Equal("Chemie", Test_004_Formulare.Sql("SELECT txt_Text FROM Liste WHERE lon_lID = (SELECT lon_Branche " & WP & ")"))
+        Assert.Equal(105020300, CInt(Test_004_Formulare.Sql("SELECT lon_WPArt2 " & WP)))
+        Assert.Equal("Vorzugsaktie: Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Vertragsbezeichnung FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(1).ToString & "}}"))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

@@ -287,6 +287,8 @@ Public Class Form_WPListe
 
                 'WP neu laden und neu anzeigen
                 oWP = New Class_Wertpapiere
+                ' Mono drops the columns on a new data source and makes them anew only with AutoGenerateColumns.
+                DGV.AutoGenerateColumns = True
                 DGV.DataSource = oWP.DV_Wertpapiere
                 DataGridView_einrichten()
                 DGV.ClearSelection()
