@@ -216,4 +216,70 @@ Public Class Test_004_Depotpflege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>Enters one booking in Form_CashUmsatz, opened by Aufruf: Soll or Haben (the other one empty) and the text.</summary>
+    Private Shared Sub Buchen(ByVal Aufruf As Action, ByVal Soll As String, ByVal Haben As String, ByVal Text As String)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CashUmsatz)(Aufruf,
+                                                                           Sub(u)
+                                                                               u.txtdDatum.Text = Today.AddDays(-5).ToString("dd.MM.yyyy")
+                                                                               u.txtwSoll.Text = Soll
+                                                                               u.txtwHaben.Text = Haben
+                                                                               u.ComsSText.Text = Text
+                                                                               u.but_OK.PerformClick()
+                                                                           End Sub))
+    End Sub
+
+    ''' <summary>
+    ''' D9: the depot view's tab "Cashkonto" (Form_Cash): a deposit and a fee are booked, the fee
+    ''' changed and then deleted; the balance follows each step and the bookings are stored in Cash.
+    ''' </summary>
+    <Fact>
+    Public Sub Cashkonto_buchen_aendern_loeschen()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        d.TabControl1.SelectedTab = d.TabPageCashkonto
+        Application.DoEvents()
+        Dim c As Form_Cash = d.TabPageCashkonto.Controls.OfType(Of Form_Cash).Single
+        Dim Waehlen = Sub(Text As String)
+                          c.DGV.ClearSelection()
+                          c.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Text").Value) = Text).Selected = True
+                      End Sub
+        Buchen(Sub() c.but_Neu.PerformClick(), "", "1.000,00", "Einzahlung")
+        Buchen(Sub() c.but_Neu.PerformClick(), "200,00", "", "Gebühr")
+        Assert.Equal("800,00", c.labelKontostand.Text)
+        Waehlen("Gebühr")
+        Buchen(Sub() c.AndernToolStripMenuItem.PerformClick(), "250,00", "", "Gebühr")
+        Assert.Equal("750,00", c.labelKontostand.Text)
+        Waehlen("Gebühr")
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CashUmsatz)(Sub() c.LoeschenToolStripMenuItem.PerformClick(), Sub(u) u.but_OK.PerformClick()))
+        Assert.Equal("1.000,00", c.labelKontostand.Text)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim Depot As String = " FROM Cash WHERE ID__idDepot = {Guid {" & IDs(0).ToString & "}}"
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT count(*)" & Depot)))
+        Assert.Equal(1000.0, CDbl(Test_004_Formulare.Sql("SELECT wae_Haben" & Depot)))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' D13: Einstellungen > Wertpapiere, "CSV Liste exportieren" writes the shares as a CSV import
+    ''' list into the file chosen in the save dialog. (The list's "ändern" button has no code in the
+    ''' first commit.)
+    ''' </summary>
+    <Fact>
+    Public Sub Wertpapierliste_als_CSV_exportieren()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        f.WertpapiereToolStripMenuItem.PerformClick()
+        Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Test_004_Depotpflege_" & Guid.NewGuid.ToString("N") & ".csv")
+        Test_004_Reports.SpeichernAls(Datei)
+        l.but_CsvListeSpk.PerformClick()
+        Assert.Equal("", Meldungen.Abholen())
+        Dim Zeilen As String() = IO.File.ReadAllLines(Datei)
+        Assert.Equal("Musterdepot:MD1", Zeilen(0))
+        ' one row a share: quantity 1, name, …, WKN (KennNr), …, ISIN
+        Assert.Equal({"Test AG 557508 DE0005557508", "Muster AG 164600 DE0007164600"},
+                     Zeilen.Where(Function(z) z.StartsWith("1,")).Select(Function(z) String.Join(" ", z.Split(","c)(1), z.Split(","c)(15), z.Split(","c).Last)).ToArray)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

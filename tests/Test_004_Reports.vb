@@ -19,7 +19,7 @@ Public Class Test_004_Reports
     End Sub
 
     ''' <summary>Answers the next file dialog with Datei, as a user types the name and presses Save.</summary>
-    Private Shared Sub SpeichernAls(ByVal Datei As String)
+    Friend Shared Sub SpeichernAls(ByVal Datei As String)
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.FullName = "System.Windows.Forms.CommonDialog+DialogForm")
