@@ -81,14 +81,19 @@ Public Class Test_004_Depotpflege
         Assert.Equal("DE000BSP0018", ISIN)
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal("Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Bezeichnung FROM WP WHERE txt_ISIN = 'DE000BSP0018'"))
-        Assert.Contains("Beispiel AG", d.DGV_WP.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)))
+        Assert.Contains("Beispiel AG", Namen(d.DGV_WP))
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>Selects the security's row in the depot view's list.</summary>
-    Private Shared Sub Waehlen(ByVal d As Form_Depot1, ByVal Bezeichnung As String)
-        d.DGV_WP.ClearSelection()
-        d.DGV_WP.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Bezeichnung").Value) = Bezeichnung).Selected = True
+    ''' <summary>The names (txt_Bezeichnung) in a list of securities.</summary>
+    Private Shared Function Namen(ByVal Liste As DataGridView) As String()
+        Return Liste.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray
+    End Function
+
+    ''' <summary>Selects the security's row, and only that, in a list of securities.</summary>
+    Private Shared Sub Waehlen(ByVal Liste As DataGridView, ByVal Bezeichnung As String)
+        Liste.ClearSelection()
+        Liste.Rows(Array.IndexOf(Namen(Liste), Bezeichnung)).Selected = True
     End Sub
 
     ''' <summary>
@@ -103,7 +108,7 @@ Public Class Test_004_Depotpflege
         Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & IDBank2.ToString & "}}, 'Zweitbank', False)")
         Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__Depotbank, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES ({Guid {" &
                                IDDepot2.ToString & "}}, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}, {Guid {" & IDBank2.ToString & "}}, {Guid {" & Guid.Empty.ToString & "}}, 702010001, 9, '0815', 1, False)")
-        Waehlen(d, "Test AG")
+        Waehlen(d.DGV_WP, "Test AG")
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Depotwahl)(Sub() d.TSMI_Depotuebertrag.PerformClick(),
                                                                           Sub(w)
                                                                               w.ListView1.Items(0).Selected = True
@@ -112,7 +117,7 @@ Public Class Test_004_Depotpflege
         Assert.Contains("wurde in das Depot 0815 Zweitbank", Meldungen.Abholen())
         Assert.Equal(IDDepot2, Test_004_Formulare.Sql("SELECT ID__idDepot FROM VermVerb WHERE ID = {Guid {" & IDs(1).ToString & "}}"))
         Assert.Equal(IDBank2, Test_004_Formulare.Sql("SELECT ID__Depotbank FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(1).ToString & "}}"))
-        Assert.Equal({"Muster AG"}, d.DGV_WP.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray)
+        Assert.Equal({"Muster AG"}, Namen(d.DGV_WP))
         Hauptfenster.Schliessen(f)
     End Sub
 
@@ -127,7 +132,7 @@ Public Class Test_004_Depotpflege
         Dim d As Form_Depot1 = Depotansicht(f, IDs)
         Test_004_Formulare.Sql("DELETE FROM KaufVerkauf")
         For Each Name As String In {"Test AG", "Muster AG"}
-            Waehlen(d, Name)
+            Waehlen(d.DGV_WP, Name)
             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragsaufloesung)(Sub() d.WertpapierAusbuchenToolStripMenuItem.PerformClick(), Sub(a) a.but_OK.PerformClick()))
         Next
         Assert.Equal(0, d.DGV_WP.Rows.Count)
@@ -137,10 +142,8 @@ Public Class Test_004_Depotpflege
         Meldungen.Knopf = 0
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_AlteDaten)(Sub() d.but_AlteDaten.PerformClick(),
                                                                           Sub(a)
-                                                                              Liste = a.DGV_Uebersicht.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).OrderBy(Function(s) s).ToArray
-                                                                              For Each r As DataGridViewRow In a.DGV_Uebersicht.Rows
-                                                                                  r.Selected = CStr(r.Cells("txt_Bezeichnung").Value) = "Muster AG"
-                                                                              Next
+                                                                              Liste = Namen(a.DGV_Uebersicht).OrderBy(Function(s) s).ToArray
+                                                                              Waehlen(a.DGV_Uebersicht, "Muster AG")
                                                                               a.but_loeschen.PerformClick()
                                                                               a.DGV_Uebersicht.Rows(0).Selected = True
                                                                               a.but_zurueckInsDepot.PerformClick()
@@ -150,7 +153,7 @@ Public Class Test_004_Depotpflege
         Assert.Equal({"Muster AG", "Test AG"}, Liste)
         Assert.Contains("endgültig gelöscht", Meldungen.Abholen())
         Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(2).ToString & "}}")))
-        Assert.Equal({"Test AG"}, d.DGV_WP.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray)
+        Assert.Equal({"Test AG"}, Namen(d.DGV_WP))
         Hauptfenster.Schliessen(f)
     End Sub
 
@@ -166,8 +169,7 @@ Public Class Test_004_Depotpflege
         Depotansicht(f, IDs)
         f.WertpapiereToolStripMenuItem.PerformClick()
         Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
-        l.DGV.ClearSelection()
-        l.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Bezeichnung").Value) = "Test AG").Selected = True
+        Waehlen(l.DGV, "Test AG")
         ' the name's input box (the question before it has the same title)
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
@@ -239,17 +241,17 @@ Public Class Test_004_Depotpflege
         d.TabControl1.SelectedTab = d.TabPageCashkonto
         Application.DoEvents()
         Dim c As Form_Cash = d.TabPageCashkonto.Controls.OfType(Of Form_Cash).Single
-        Dim Waehlen = Sub(Text As String)
-                          c.DGV.ClearSelection()
-                          c.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Text").Value) = Text).Selected = True
-                      End Sub
+        Dim Buchung_waehlen = Sub(Text As String)
+                                      c.DGV.ClearSelection()
+                                      c.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Text").Value) = Text).Selected = True
+                                  End Sub
         Buchen(Sub() c.but_Neu.PerformClick(), "", "1.000,00", "Einzahlung")
         Buchen(Sub() c.but_Neu.PerformClick(), "200,00", "", "Gebühr")
         Assert.Equal("800,00", c.labelKontostand.Text)
-        Waehlen("Gebühr")
+        Buchung_waehlen("Gebühr")
         Buchen(Sub() c.AndernToolStripMenuItem.PerformClick(), "250,00", "", "Gebühr")
         Assert.Equal("750,00", c.labelKontostand.Text)
-        Waehlen("Gebühr")
+        Buchung_waehlen("Gebühr")
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CashUmsatz)(Sub() c.LoeschenToolStripMenuItem.PerformClick(), Sub(u) u.but_OK.PerformClick()))
         Assert.Equal("1.000,00", c.labelKontostand.Text)
         Assert.Equal("", Meldungen.Abholen())
