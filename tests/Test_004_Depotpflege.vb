@@ -85,6 +85,51 @@ Public Class Test_004_Depotpflege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>A second depot '0815' of customer 1 at the bank IDBank (made here), as Form_Depot1 stores it; returns its ID.</summary>
+    Private Shared Function Zweites_Depot(ByVal IDBank As Guid) As Guid
+        Dim IDDepot As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & IDBank.ToString & "}}, 'Zweitbank', False)")
+        Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__Depotbank, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES ({Guid {" &
+                               IDDepot.ToString & "}}, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}, {Guid {" & IDBank.ToString & "}}, {Guid {" & Guid.Empty.ToString & "}}, 702010001, 9, '0815', 1, False)")
+        Return IDDepot
+    End Function
+
+    ''' <summary>
+    ''' D3: a security already kept (Test AG) is added to the second depot chosen in Form_WPNeu by its
+    ''' ISIN; Form_WpWahl lists it and "übernehmen" opens Form_Wertpapier with it, which stores it in
+    ''' that depot without a second WP row.
+    ''' </summary>
+    <Fact>
+    Public Sub Vorhandenes_Wertpapier_in_zweites_Depot()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Dim IDDepot2 As Guid = Zweites_Depot(Guid.NewGuid)
+        Dim Liste As String() = Nothing, Neu As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_Wertpapier)(
+            Sub() Neu = Test_004_Formulare.Bedienen(Of Form_WPNeu)(
+                Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() d.But_WP_Neu.PerformClick(),
+                                                                                   Sub(w)
+                                                                                       w.LiB_Art.SelectedItem = "Aktien"
+                                                                                       w.but_OK.PerformClick()
+                                                                                   End Sub)),
+                Sub(n)
+                    n.comiDepot.SelectedValue = IDDepot2.ToString
+                    n.txt_ISIN.Text = "DE0005557508"
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WpWahl)(Sub() n.but_ok.PerformClick(),
+                                                                                   Sub(x)
+                                                                                       Liste = Namen(x.DataGridView1)
+                                                                                       x.DataGridView1.Rows(0).Selected = True
+                                                                                       x.but_WP_Uebernahme.PerformClick()
+                                                                                   End Sub))
+                End Sub),
+            Sub(w) w.but_ok.PerformClick())
+        Assert.Equal("", Neu & Dialog & Meldungen.Abholen())
+        Assert.Equal({"Test AG"}, Liste)
+        Assert.Equal(2, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WP")))
+        Assert.Equal("Test AG", Test_004_Formulare.Sql("SELECT WP.txt_Bezeichnung FROM VermVerb INNER JOIN WP ON VermVerb.ID__idWP = WP.ID WHERE VermVerb.ID__idDepot = {Guid {" & IDDepot2.ToString & "}}"))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     ''' <summary>The names (txt_Bezeichnung) in a list of securities.</summary>
     Private Shared Function Namen(ByVal Liste As DataGridView) As String()
         Return Liste.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray
@@ -104,10 +149,7 @@ Public Class Test_004_Depotpflege
     Public Sub Wertpapier_in_anderes_Depot_uebertragen()
         Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
         Dim d As Form_Depot1 = Depotansicht(f, IDs)
-        Dim IDBank2 As Guid = Guid.NewGuid, IDDepot2 As Guid = Guid.NewGuid
-        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & IDBank2.ToString & "}}, 'Zweitbank', False)")
-        Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__Depotbank, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES ({Guid {" &
-                               IDDepot2.ToString & "}}, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}, {Guid {" & IDBank2.ToString & "}}, {Guid {" & Guid.Empty.ToString & "}}, 702010001, 9, '0815', 1, False)")
+        Dim IDBank2 As Guid = Guid.NewGuid, IDDepot2 As Guid = Zweites_Depot(IDBank2)
         Waehlen(d.DGV_WP, "Test AG")
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Depotwahl)(Sub() d.TSMI_Depotuebertrag.PerformClick(),
                                                                           Sub(w)

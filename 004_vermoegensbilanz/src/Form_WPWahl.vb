@@ -45,6 +45,9 @@ Public Class Form_WpWahl
     Public Sub Aufruf(ByVal DT1 As DataTable)
 
         dt = DT1
+        ' Mono's grid binds anew when its window is made, dropping the columns laid out below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DataGridView1.Handle
         DataGridView1.DataSource = dt
 
         ' Runs after binding because the columns generated from the table must exist to be looked
