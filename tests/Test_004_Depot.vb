@@ -133,6 +133,7 @@ Public Class Test_004_Depot
                                                                                    v.but_OK.PerformClick()
                                                                                End Sub))
         Assert.Contains("1 Wertpapiere geändert", Meldungen.Abholen())
+        Assert.Equal({"Muster AG", "Test AG"}, l.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray)
         Assert.Equal("http://127.0.0.1/kurs?isin=#isin#|Letzter Kurs|1", Test_004_Formulare.Sql("SELECT txt_KursAktu1 FROM WP WHERE txt_ISIN = 'DE0005557508'"))
         Assert.Contains("/kurs/", CStr(Test_004_Formulare.Sql("SELECT txt_KursAktu1 FROM WP WHERE txt_ISIN = 'DE0007164600'")))
     End Sub

@@ -345,7 +345,10 @@ Public Class Form_WPListe
         ' The list is reloaded and rebound only when at least one row changed.
         If SzpID > 0 Then
             oWP.Daten_Laden()
+            ' as after the details: Mono makes the columns anew, which are then laid out again
+            DGV.AutoGenerateColumns = True
             DGV.DataSource = oWP.DV_Wertpapiere
+            DataGridView_einrichten()
         End If
         MessageBox.Show(SzpID.ToString & " Wertpapiere geändert", "Kursaktualisierung geändert", _
                         MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
@@ -412,7 +415,10 @@ Public Class Form_WPListe
 
         If SzpID > 0 Then
             oWP.Daten_Laden()
+            ' as after the details: Mono makes the columns anew, which are then laid out again
+            DGV.AutoGenerateColumns = True
             DGV.DataSource = oWP.DV_Wertpapiere
+            DataGridView_einrichten()
         End If
         MessageBox.Show(SzpID.ToString & " Wertpapiere geändert", "URL WP-Info", _
                         MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
