@@ -1,0 +1,329 @@
+Imports vermoegensbilanz
+Imports vermoegensbilanz.DB
+Imports Xunit
+
+''' <summary>
+''' Keeping a depot from the depot view (menu "Wertpapiere", Form_Depot1) behind the licence check:
+''' a new security, transfer, book-out and old data, master data, the cash account and the securities
+''' list's CSV export, each through the program's own buttons. Needs DISPLAY.
+''' </summary>
+Public Class Test_004_Depotpflege
+
+    Public Sub New()
+        Meldungen.Beobachten()
+    End Sub
+
+    ''' <summary>
+    ''' The main window with the depot of Test_004_Wertpapier.Depot_mit_zwei_Aktien and its view open. The
+    ''' shares get what the program stores with each (a dividend date, the two reminders), so that OK in
+    ''' their dialog saves them, as Speichern does here.
+    ''' </summary>
+    Private Shared Function Depotansicht(ByRef f As Form_Main, ByRef IDs As Guid()) As Form_Depot1
+        f = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        IDs = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Test_004_Formulare.Sql("UPDATE WP SET dat_Ertragsdatum = " & Service.DatumInSQL(New Date(Today.Year, 5, 15)))
+        For Each ID As Guid In IDs.Skip(1)
+            For lfdNr As Integer = 1 To 2
+                Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) SELECT {Guid {" & Guid.NewGuid.ToString & "}}, ID, " & lfdNr & " FROM Vertrag WHERE ID__VermVerb = {Guid {" & ID.ToString & "}}")
+            Next
+            Test_004_Wertpapier.Speichern(ID)
+        Next
+        f.TSMI_WP.PerformClick()
+        Return f.PanelF.Controls.OfType(Of Form_Depot1).Single
+    End Function
+
+    ''' <summary>
+    ''' D3: "+ Wertpapier hinzufügen" → Aktien → Form_WPNeu: the name search in the reference data
+    ''' (vbdaten.mdb) fills the ISIN; a security not yet kept opens Form_Wertpapier as a new entry,
+    ''' which stores it in the depot.
+    ''' </summary>
+    <Fact>
+    Public Sub Neues_Wertpapier_ueber_die_Suche()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Dim DBDaten As New Class_DB_Access
+        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
+        DBDaten.Conn.Open()
+        Dim cmd = DBDaten.Conn.CreateCommand()
+        cmd.CommandText = "INSERT INTO WP (Bezeichnung, ISIN, WKN, Kuerzel) VALUES ('Beispiel AG', 'DE000BSP0018', 'BSP001', 'BSP')"
+        cmd.ExecuteNonQuery()
+        DBDaten.Conn.Close()
+
+        Dim ISIN As String = "", Neu As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_Wertpapier)(
+            Sub() Neu = Test_004_Formulare.Bedienen(Of Form_WPNeu)(
+                Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() d.But_WP_Neu.PerformClick(),
+                                                                                   Sub(w)
+                                                                                       w.LiB_Art.SelectedItem = "Aktien"
+                                                                                       w.but_OK.PerformClick()
+                                                                                   End Sub)),
+                Sub(n)
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WPSuche)(Sub() n.but_SuchenBezeichnung.PerformClick(),
+                                                                                    Sub(s)
+                                                                                        s.txt_Bezeichnung.Text = "Beisp"
+                                                                                        s.but_EinfachSuchen.PerformClick()
+                                                                                        s.DataGridView1.Rows(0).Selected = True
+                                                                                        s.but_uebernehmen.PerformClick()
+                                                                                    End Sub))
+                    ISIN = n.txt_ISIN.Text
+                    n.but_ok.PerformClick()
+                End Sub),
+            Sub(w)
+                Dim Daten As Form_Wertpapierdaten = w.TabPageWP1.Controls.OfType(Of Form_Wertpapierdaten).First
+                Daten.txt_Bezeichnung.Text = "Beispiel AG"
+                Daten.chk_KursAktualisierung.Checked = False
+                Daten.comzLand.SelectedIndex = 0
+                Daten.ComzBranche.SelectedIndex = 0
+                Daten.comzWaehrung.SelectedIndex = 0
+                w.but_ok.PerformClick()
+            End Sub)
+        Assert.Equal("", Neu & Dialog)
+        Assert.Equal("DE000BSP0018", ISIN)
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Bezeichnung FROM WP WHERE txt_ISIN = 'DE000BSP0018'"))
+        Assert.Contains("Beispiel AG", Namen(d.DGV_WP))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>A second depot '0815' of customer 1 at the bank IDBank (made here), as Form_Depot1 stores it; returns its ID.</summary>
+    Private Shared Function Zweites_Depot(ByVal IDBank As Guid) As Guid
+        Dim IDDepot As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & IDBank.ToString & "}}, 'Zweitbank', False)")
+        Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__Depotbank, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES ({Guid {" &
+                               IDDepot.ToString & "}}, {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}, {Guid {" & IDBank.ToString & "}}, {Guid {" & Guid.Empty.ToString & "}}, 702010001, 9, '0815', 1, False)")
+        Return IDDepot
+    End Function
+
+    ''' <summary>
+    ''' D3: a security already kept (Test AG) is added to the second depot chosen in Form_WPNeu by its
+    ''' ISIN; Form_WpWahl lists it and "übernehmen" opens Form_Wertpapier with it, which stores it in
+    ''' that depot without a second WP row.
+    ''' </summary>
+    <Fact>
+    Public Sub Vorhandenes_Wertpapier_in_zweites_Depot()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Dim IDDepot2 As Guid = Zweites_Depot(Guid.NewGuid)
+        Dim Liste As String() = Nothing, Neu As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_Wertpapier)(
+            Sub() Neu = Test_004_Formulare.Bedienen(Of Form_WPNeu)(
+                Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() d.But_WP_Neu.PerformClick(),
+                                                                                   Sub(w)
+                                                                                       w.LiB_Art.SelectedItem = "Aktien"
+                                                                                       w.but_OK.PerformClick()
+                                                                                   End Sub)),
+                Sub(n)
+                    n.comiDepot.SelectedValue = IDDepot2.ToString
+                    n.txt_ISIN.Text = "DE0005557508"
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WpWahl)(Sub() n.but_ok.PerformClick(),
+                                                                                   Sub(x)
+                                                                                       Liste = Namen(x.DataGridView1)
+                                                                                       x.DataGridView1.Rows(0).Selected = True
+                                                                                       x.but_WP_Uebernahme.PerformClick()
+                                                                                   End Sub))
+                End Sub),
+            Sub(w) w.but_ok.PerformClick())
+        Assert.Equal("", Neu & Dialog & Meldungen.Abholen())
+        Assert.Equal({"Test AG"}, Liste)
+        Assert.Equal(2, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WP")))
+        Assert.Equal("Test AG", Test_004_Formulare.Sql("SELECT WP.txt_Bezeichnung FROM VermVerb INNER JOIN WP ON VermVerb.ID__idWP = WP.ID WHERE VermVerb.ID__idDepot = {Guid {" & IDDepot2.ToString & "}}"))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>The names (txt_Bezeichnung) in a list of securities.</summary>
+    Private Shared Function Namen(ByVal Liste As DataGridView) As String()
+        Return Liste.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)).ToArray
+    End Function
+
+    ''' <summary>Selects the security's row, and only that, in a list of securities.</summary>
+    Private Shared Sub Waehlen(ByVal Liste As DataGridView, ByVal Bezeichnung As String)
+        Liste.ClearSelection()
+        Liste.Rows(Array.IndexOf(Namen(Liste), Bezeichnung)).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' D5: "In anderes Depot übertragen" moves the selected share into the depot chosen in
+    ''' Form_Depotwahl; it takes that depot's bank and leaves the view.
+    ''' </summary>
+    <Fact>
+    Public Sub Wertpapier_in_anderes_Depot_uebertragen()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Dim IDBank2 As Guid = Guid.NewGuid, IDDepot2 As Guid = Zweites_Depot(IDBank2)
+        Waehlen(d.DGV_WP, "Test AG")
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Depotwahl)(Sub() d.TSMI_Depotuebertrag.PerformClick(),
+                                                                          Sub(w)
+                                                                              w.ListView1.Items(0).Selected = True
+                                                                              w.but_OK.PerformClick()
+                                                                          End Sub))
+        Assert.Contains("wurde in das Depot 0815 Zweitbank", Meldungen.Abholen())
+        Assert.Equal(IDDepot2, Test_004_Formulare.Sql("SELECT ID__idDepot FROM VermVerb WHERE ID = {Guid {" & IDs(1).ToString & "}}"))
+        Assert.Equal(IDBank2, Test_004_Formulare.Sql("SELECT ID__Depotbank FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(1).ToString & "}}"))
+        Assert.Equal({"Muster AG"}, Namen(d.DGV_WP))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' D5: "Wertpapier ausbuchen" books out both shares once nothing is left in stock (Form_Wertpapier
+    ''' asks with Form_Vertragsaufloesung); "Alte Daten" lists them, puts one back into the depot and
+    ''' deletes the other for good.
+    ''' </summary>
+    <Fact>
+    Public Sub Ausbuchen_und_alte_Daten()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Test_004_Formulare.Sql("DELETE FROM KaufVerkauf")
+        For Each Name As String In {"Test AG", "Muster AG"}
+            Waehlen(d.DGV_WP, Name)
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragsaufloesung)(Sub() d.WertpapierAusbuchenToolStripMenuItem.PerformClick(), Sub(a) a.but_OK.PerformClick()))
+        Next
+        Assert.Equal(0, d.DGV_WP.Rows.Count)
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim Liste As String() = Nothing
+        Meldungen.Knopf = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_AlteDaten)(Sub() d.but_AlteDaten.PerformClick(),
+                                                                          Sub(a)
+                                                                              Liste = Namen(a.DGV_Uebersicht).OrderBy(Function(s) s).ToArray
+                                                                              Waehlen(a.DGV_Uebersicht, "Muster AG")
+                                                                              a.but_loeschen.PerformClick()
+                                                                              a.DGV_Uebersicht.Rows(0).Selected = True
+                                                                              a.but_zurueckInsDepot.PerformClick()
+                                                                              a.but_schliessen.PerformClick()
+                                                                          End Sub))
+        Meldungen.Knopf = -1
+        Assert.Equal({"Muster AG", "Test AG"}, Liste)
+        Assert.Contains("endgültig gelöscht", Meldungen.Abholen())
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(2).ToString & "}}")))
+        Assert.Equal({"Test AG"}, Namen(d.DGV_WP))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' D6: Einstellungen > Wertpapiere, "Wertpapierdetails" of a share (Form_WPDatenContainer with
+    ''' Form_Wertpapierdaten): a new ISIN with a wrong check digit is refused, a right one taken; the
+    ''' name changed through its input box; a sector added in its list (Form_Listen) and chosen, the
+    ''' type changed; OK stores them in WP.
+    ''' </summary>
+    <Fact>
+    Public Sub Stammdaten_aendern()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Depotansicht(f, IDs)
+        f.WertpapiereToolStripMenuItem.PerformClick()
+        Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
+        Waehlen(l.DGV, "Test AG")
+        ' the name's input box (the question before it has the same title)
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim e As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.Text = "Bezeichnung ändern" AndAlso x.Controls.OfType(Of TextBox).Any)
+                                 If e Is Nothing Then Return
+                                 Uhr.Stop()
+                                 e.Controls.OfType(Of TextBox).First.Text = "Beispiel AG"
+                                 e.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                             End Sub
+        Meldungen.Knopf = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WPDatenContainer)(Sub() l.WertpapierdetailsAnzeigenÄndernToolStripMenuItem.PerformClick(),
+            Sub(c)
+                Dim w As Form_Wertpapierdaten = c.Panel1.Controls.OfType(Of Form_Wertpapierdaten).Single
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ISIN)(Sub() w.but_ISIN_aendern.PerformClick(),
+                                                                             Sub(i)
+                                                                                 i.TxtsISIN.Text = "DE0005557509"
+                                                                                 i.but_OK.PerformClick()
+                                                                                 Assert.True(i.Visible)
+                                                                                 i.TxtsISIN.Text = "DE000BSP0018"
+                                                                                 i.but_OK.PerformClick()
+                                                                             End Sub))
+                Uhr.Start()
+                w.but_WPBezeichnung_aendern.PerformClick()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Listen)(Sub() w.but_BrancheEinstellungen.PerformClick(),
+                                                                               Sub(b)
+                                                                                   b.but_Neu.PerformClick()
+                                                                                   b.TextBox1.Text = "Chemie"
+                                                                                   b.but_speichernNeuanlage.Focus()
+                                                                                   b.but_speichernNeuanlage.PerformClick()
+                                                                                   b.but_OK.PerformClick()
+                                                                               End Sub))
+                w.ComzBranche.Text = "Chemie"
+                w.comiWPArt.Text = "Vorzugsaktie"
+                c.but_OK.PerformClick()
+            End Sub))
+        Meldungen.Knopf = -1
+        Uhr.Dispose()
+        Dim Texte As String = Meldungen.Abholen()
+        Assert.Contains("wurde geändert in DE000BSP0018", Texte)
+        Assert.Contains("wurde geändert in Beispiel AG", Texte)
+        Dim WP As String = "FROM WP WHERE txt_ISIN = 'DE000BSP0018'"
+        Assert.Equal("Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Bezeichnung " & WP))
+        Assert.Equal("Chemie", Test_004_Formulare.Sql("SELECT txt_Text FROM Liste WHERE lon_lID = (SELECT lon_Branche " & WP & ")"))
+        Assert.Equal(105020300, CInt(Test_004_Formulare.Sql("SELECT lon_WPArt2 " & WP)))
+        Assert.Equal("Vorzugsaktie: Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Vertragsbezeichnung FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDs(1).ToString & "}}"))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Enters one booking in Form_CashUmsatz, opened by Aufruf: Soll or Haben (the other one empty) and the text.</summary>
+    Private Shared Sub Buchen(ByVal Aufruf As Action, ByVal Soll As String, ByVal Haben As String, ByVal Text As String)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CashUmsatz)(Aufruf,
+                                                                           Sub(u)
+                                                                               u.txtdDatum.Text = Today.AddDays(-5).ToString("dd.MM.yyyy")
+                                                                               u.txtwSoll.Text = Soll
+                                                                               u.txtwHaben.Text = Haben
+                                                                               u.ComsSText.Text = Text
+                                                                               u.but_OK.PerformClick()
+                                                                           End Sub))
+    End Sub
+
+    ''' <summary>
+    ''' D9: the depot view's tab "Cashkonto" (Form_Cash): a deposit and a fee are booked, the fee
+    ''' changed and then deleted; the balance follows each step and the bookings are stored in Cash.
+    ''' </summary>
+    <Fact>
+    Public Sub Cashkonto_buchen_aendern_loeschen()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        d.TabControl1.SelectedTab = d.TabPageCashkonto
+        Application.DoEvents()
+        Dim c As Form_Cash = d.TabPageCashkonto.Controls.OfType(Of Form_Cash).Single
+        Dim Buchung_waehlen = Sub(Text As String)
+                                      c.DGV.ClearSelection()
+                                      c.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Text").Value) = Text).Selected = True
+                                  End Sub
+        Buchen(Sub() c.but_Neu.PerformClick(), "", "1.000,00", "Einzahlung")
+        Buchen(Sub() c.but_Neu.PerformClick(), "200,00", "", "Gebühr")
+        Assert.Equal("800,00", c.labelKontostand.Text)
+        Buchung_waehlen("Gebühr")
+        Buchen(Sub() c.AndernToolStripMenuItem.PerformClick(), "250,00", "", "Gebühr")
+        Assert.Equal("750,00", c.labelKontostand.Text)
+        Buchung_waehlen("Gebühr")
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CashUmsatz)(Sub() c.LoeschenToolStripMenuItem.PerformClick(), Sub(u) u.but_OK.PerformClick()))
+        Assert.Equal("1.000,00", c.labelKontostand.Text)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim Depot As String = " FROM Cash WHERE ID__idDepot = {Guid {" & IDs(0).ToString & "}}"
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT count(*)" & Depot)))
+        Assert.Equal(1000.0, CDbl(Test_004_Formulare.Sql("SELECT wae_Haben" & Depot)))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' D13: Einstellungen > Wertpapiere, "CSV Liste exportieren" writes the shares as a CSV import
+    ''' list into the file chosen in the save dialog. (The list's "ändern" button has no code in the
+    ''' first commit.)
+    ''' </summary>
+    <Fact>
+    Public Sub Wertpapierliste_als_CSV_exportieren()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        f.WertpapiereToolStripMenuItem.PerformClick()
+        Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Test_004_Depotpflege_" & Guid.NewGuid.ToString("N") & ".csv")
+        Test_004_Reports.SpeichernAls(Datei)
+        l.but_CsvListeSpk.PerformClick()
+        Assert.Equal("", Meldungen.Abholen())
+        Dim Zeilen As String() = IO.File.ReadAllLines(Datei)
+        Assert.Equal("Musterdepot:MD1", Zeilen(0))
+        ' one row a share: quantity 1, name, …, WKN (KennNr), …, ISIN
+        Assert.Equal({"Test AG 557508 DE0005557508", "Muster AG 164600 DE0007164600"},
+                     Zeilen.Where(Function(z) z.StartsWith("1,")).Select(Function(z) String.Join(" ", z.Split(","c)(1), z.Split(","c)(15), z.Split(","c).Last)).ToArray)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+End Class
