@@ -155,4 +155,64 @@ Public Class Test_004_Kurse
         Assert.Equal(1.1, CDbl(Test_004_Formulare.Sql("SELECT KursBrief FROM Laender WHERE Whrg = 'USD'")))
     End Sub
 
+    ''' <summary>
+    ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
+    ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse.
+    ''' </summary>
+    <Fact>
+    Public Sub Devisenkurse_des_Wertpapiers_und_90_Tage()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
+        Test_004_Formulare.Sql("UPDATE WP SET wae_Ertrag = 0")
+        ' the reminders a new security gets
+        For lfdNr As Integer = 1 To 2
+            Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) SELECT {Guid {" & Guid.NewGuid.ToString & "}}, ID, " & lfdNr & " FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDVV.ToString & "}}")
+        Next
+        Dim Oeffnen As Action = Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Oeffnen,
+            Sub(w)
+                Dim Daten As Form_Wertpapierdaten = w.TabPageWP1.Controls.OfType(Of Form_Wertpapierdaten).First
+                Daten.comzLand.SelectedIndex = 0
+                Daten.ComzBranche.SelectedIndex = 0
+                Daten.comzWaehrung.SelectedItem = Daten.comzWaehrung.Items.Cast(Of DataRowView).First(Function(r) CStr(r("WHRG")) = "USD")
+                w.but_ok.PerformClick()
+            End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(840, CInt(Test_004_Formulare.Sql("SELECT lon_wahrung FROM WP WHERE txt_ISIN = 'DE0005557508'")))
+        Dim Whrg As String = "", Liste As Integer = -1
+        Dim Adresse As String = vermoegensbilanz.My.Settings.URL_Devisenkurse90Tage
+        Using s As New Server(Function(Pfad) "<?xml version=""1.0"" encoding=""UTF-8""?><gesmes:Envelope xmlns:gesmes=""http://www.gesmes.org/xml/2002-08-01"" xmlns=""http://www.ecb.int/vocabulary/2002-08-01/eurofxref""><Cube>" &
+                                             "<Cube time=""" & Today.AddDays(-1).ToString("yyyy-MM-dd") & """><Cube currency=""USD"" rate=""1.0823""/><Cube currency=""CHF"" rate=""0.9312""/></Cube>" &
+                                             "<Cube time=""" & Today.AddDays(-2).ToString("yyyy-MM-dd") & """><Cube currency=""USD"" rate=""1.0791""/><Cube currency=""CHF"" rate=""0.9305""/></Cube></Cube></gesmes:Envelope>")
+            vermoegensbilanz.My.Settings.URL_Devisenkurse90Tage = "http://127.0.0.1:" & Test_004_Wertpapier.Port & "/eurofxref-hist-90d.xml"
+            Try
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Oeffnen,
+                    Sub(w)
+                        w.TabControl1.SelectedTab = w.TabPageKurse
+                        Application.DoEvents()
+                        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WKurs)(Sub() w.but_WKursNeu.PerformClick(),
+                            Sub(k)
+                                Whrg = k.LabelWHRG.Text
+                                k.dtp_KursDatum.Value = Today.AddDays(-10)
+                                k.txtpKurs.Text = "1,1"
+                                k.but_OK.PerformClick()
+                            End Sub))
+                        w.but_HistWKursimport.PerformClick()
+                        Liste = w.DGV_WKurse.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+                        w.but_abbrechen.PerformClick()
+                    End Sub))
+            Finally
+                vermoegensbilanz.My.Settings.URL_Devisenkurse90Tage = Adresse
+            End Try
+            Assert.Equal({"/eurofxref-hist-90d.xml"}, s.Gefragt.ToArray)
+        End Using
+        Assert.Equal("Devisenkurse aktualisieren: Die Kurse der letzten 90 Tage wurden aktualisiert.", Meldungen.Abholen())
+        Assert.Equal("USD", Whrg)
+        Assert.Equal(3, Liste)
+        Assert.Equal(1.1, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-10)))))
+        Assert.Equal(1.0791, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-2)))))
+        Assert.Equal(3, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WKurse")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

@@ -10,12 +10,13 @@ Partial Public Class Form_Wertpapierdaten
     Private Sub comzWaehrung_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comzWaehrung.SelectedIndexChanged
         Try
             ' Without a selected row the first cast yields Nothing and indexing throws. The
-            ' handler then ends with oWP unchanged.
-            oWP.waehrungskurs = CType(CType(comzWaehrung.SelectedItem, DataRowView)("KursBrief"), Double)
+            ' handler then ends with oWP unchanged. A currency whose rate was never fetched keeps
+            ' the old rate, but takes its code.
             oWP.waehrungskuerzel = CType(comzWaehrung.SelectedItem, DataRowView)("whrg").ToString
             LabelW3.Text = CType(comzWaehrung.SelectedItem, DataRowView)("whrg").ToString
             ' event feuern
             RaiseEvent Waehrung_Changed(CType(comzWaehrung.SelectedItem, DataRowView)("whrg").ToString)
+            oWP.waehrungskurs = CType(CType(comzWaehrung.SelectedItem, DataRowView)("KursBrief"), Double)
             ' Dividende in Euro umrechnen und Anzeigen
             If Not Start Then DividendeRechnen()
         Catch ex As Exception
