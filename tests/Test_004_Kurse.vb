@@ -215,4 +215,123 @@ Public Class Test_004_Kurse
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>Selects the row of the price list dated Datum.</summary>
+    Private Shared Sub Kurs_markieren(ByVal w As Form_Wertpapier, ByVal Datum As Date)
+        w.DGV_Kurse.ClearSelection()
+        w.DGV_Kurse.Rows.Cast(Of DataGridViewRow).First(Function(r) Not r.IsNewRow AndAlso CDate(r.Cells("dat_Datum").Value) = Datum).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' D7: in the price list of a share (bought 10 at 50, price 50 a month ago) a price is added, changed and
+    ''' deleted (Form_Kurs), a range deleted (Form_WahlVonBis); the newest price becomes the current one. A split
+    ''' 1 : 2 (Form_Split) halves the earlier prices and doubles the pieces bought.
+    ''' </summary>
+    <Fact>
+    Public Sub Kurshistorie_und_Split()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
+        Dim Kurs As Func(Of Date, String, Action(Of Form_Kurs)) = Function(Datum, Schluss) Sub(k)
+                                                                                          k.dtp_KursDatum.Value = Datum
+                                                                                          k.txtpSchluss.Text = Schluss
+                                                                                          k.but_OK.PerformClick()
+                                                                                      End Sub
+        Dim Aktuell As String = "", Splits As Integer = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern),
+            Sub(w)
+                w.TabControl1.SelectedTab = w.TabPageKurse
+                Application.DoEvents()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Sub() w.but_KursNeu.PerformClick(), Kurs(Today.AddDays(-5), "52,00")))
+                Assert.Equal("", Test_004_Formulare.Bedienen(Sub() w.but_KursNeu.PerformClick(), Kurs(Today.AddDays(-10), "51,00")))
+                Kurs_markieren(w, Today.AddDays(-5))
+                Assert.Equal("", Test_004_Formulare.Bedienen(Sub() w.but_KursAendern.PerformClick(), Kurs(Today.AddDays(-5), "53,00")))
+                Kurs_markieren(w, Today.AddDays(-10))
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurs)(Sub() w.but_KursLoeschen.PerformClick(), Sub(k) k.but_OK.PerformClick()))
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WahlVonBis)(Sub() w.but_KurseLoeschen.PerformClick(),
+                    Sub(v)
+                        v.rad_ZeitraumLoeschen.Checked = True
+                        v.dtp_von.Value = Today.AddDays(-40)
+                        v.dtp_bis.Value = Today.AddDays(-25)
+                        v.but_OK.PerformClick()
+                    End Sub))
+                Aktuell = w.lbldKursdatum.Text & " " & w.lblpAktKurs.Text
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Split)(Sub() w.but_Split.PerformClick(),
+                    Sub(sp)
+                        sp.Nud_V1.Value = 1
+                        sp.Nud_V2.Value = 2
+                        sp.txtdDatum.Text = Today.ToString("dd.MM.yyyy")
+                        sp.but_OK.PerformClick()
+                    End Sub))
+                Splits = w.DGV_Splits.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+                w.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.Equal(": 1 Kurse gelöscht." & vbLf & "Aktiensplit: Split durchgeführt und gespeichert.", Meldungen.Abholen())
+        Assert.Equal(Today.AddDays(-5).ToString("dd.MM.yyyy") & " 53,000", Aktuell)
+        Assert.Equal(1, Splits)
+        Assert.Equal(26.5, CDbl(Test_004_Formulare.Sql("SELECT dbl_Schluss FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-5)))))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM Kurse WHERE dbl_Schluss < 30")))
+        Assert.Equal(20 * 25.0, CDbl(Test_004_Formulare.Sql("SELECT dbl_Stueck * dbl_Kurs FROM KaufVerkauf WHERE dbl_Stueck = 20 AND ID__idVermVerb = {Guid {" & IDVV.ToString & "}}")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' D8: the import settings for historical prices are made by hand (date in column 1, closing price in 2,
+    ''' volume in 3, a heading line, decimal comma), then "hist. Kursimport" reads a CSV file chosen in the file
+    ''' dialog: one day new, one day already stored is updated; the newest price becomes the current one.
+    ''' </summary>
+    <Fact>
+    Public Sub Historische_Kurse_aus_CSV()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Kurse_" & Guid.NewGuid.ToString("N") & ".csv")
+        IO.File.WriteAllText(Datei, "Datum;Schluss;Volumen" & vbLf & Today.AddDays(-30).ToString("dd.MM.yyyy") & ";49,50;1.200" & vbLf &
+                                    Today.AddDays(-3).ToString("dd.MM.yyyy") & ";1.052,25;1300" & vbLf)
+        Dim Aktuell As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern),
+            Sub(w)
+                w.TabControl1.SelectedTab = w.TabPageKurse
+                Application.DoEvents()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CSVImportEinstellungen)(Sub() w.but_HistKurs_ImportEinstellungen.PerformClick(),
+                    Sub(e)
+                        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CSVImportEinstUmsManuell)(Sub() e.but_NeuManuell.PerformClick(),
+                            Sub(m)
+                                m.txt_Bezeichnung.Text = "Kurse Testbank"
+                                m.rad_Dec_Komma.Checked = True
+                                m.rad_Semicolon.Checked = True
+                                m.rad_txtkein.Checked = True
+                                m.chk_FeldbezIn1Zeile.Checked = True
+                                m.Com_Encoding.Text = "UTF-8"
+                                m.NumiBuchungsdatum.Value = 1
+                                m.NumiWaehrung.Value = 2
+                                m.NumiSonstiges.Value = 3
+                                m.but_OK.PerformClick()
+                            End Sub))
+                        e.but_schliessen.PerformClick()
+                    End Sub))
+                ' the file dialog is answered with the file, as a user types its name and presses Open
+                Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+                AddHandler Uhr.Tick, Sub()
+                                         Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.FullName = "System.Windows.Forms.CommonDialog+DialogForm")
+                                         If d Is Nothing Then Return
+                                         Uhr.Dispose()
+                                         Dim Alle As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                                         Dim Dialog As Object = d.GetType.GetField("owner", Alle).GetValue(d)
+                                         CType(GetType(FileDialog).GetField("fileNameComboBox", Alle).GetValue(Dialog), ComboBox).Text = Datei
+                                         CType(GetType(FileDialog).GetField("openSaveButton", Alle).GetValue(Dialog), Button).PerformClick()
+                                     End Sub
+                Uhr.Start()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CSVDateiImport)(Sub() w.but_HistKursimport.PerformClick(),
+                    Sub(d)
+                        d.Com_Einst.SelectedIndex = 0
+                        d.but_DateiWaehlen.PerformClick()
+                    End Sub))
+                Aktuell = w.lbldKursdatum.Text & " " & w.lblpAktKurs.Text
+                w.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.Equal("Kursimport: Kurse wurden importiert." & vbCrLf & vbCrLf & "1 neu angelegt" & vbCrLf & "1 aktualisiert", Meldungen.Abholen())
+        Assert.Equal(Today.AddDays(-3).ToString("dd.MM.yyyy") & " 1052,250", Aktuell)
+        Assert.Equal(49.5, CDbl(Test_004_Formulare.Sql("SELECT dbl_Schluss FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-30)) & " AND lon_Anzahl = 1200")))
+        Assert.Equal(1052.25, CDbl(Test_004_Formulare.Sql("SELECT dbl_Schluss FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-3)) & " AND lon_Anzahl = 1300")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
