@@ -156,18 +156,26 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
+    ''' Share 1 of Test_004_Wertpapier.Depot_mit_zwei_Aktien with the two reminders a new security gets and no
+    ''' dividend (which would ask for its date), so that OK saves it; returns its VermVerb ID.
+    ''' </summary>
+    Private Shared Function Aktie_zum_Speichern() As Guid
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
+        Test_004_Formulare.Sql("UPDATE WP SET wae_Ertrag = 0")
+        For lfdNr As Integer = 1 To 2
+            Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) SELECT {Guid {" & Guid.NewGuid.ToString & "}}, ID, " & lfdNr & " FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDVV.ToString & "}}")
+        Next
+        Return IDVV
+    End Function
+
+    ''' <summary>
     ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
     ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse.
     ''' </summary>
     <Fact>
     Public Sub Devisenkurse_des_Wertpapiers_und_90_Tage()
         Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
-        Test_004_Formulare.Sql("UPDATE WP SET wae_Ertrag = 0")
-        ' the reminders a new security gets
-        For lfdNr As Integer = 1 To 2
-            Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) SELECT {Guid {" & Guid.NewGuid.ToString & "}}, ID, " & lfdNr & " FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDVV.ToString & "}}")
-        Next
+        Dim IDVV As Guid = Aktie_zum_Speichern()
         Dim Oeffnen As Action = Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern)
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Oeffnen,
             Sub(w)
@@ -331,6 +339,84 @@ Public Class Test_004_Kurse
         Assert.Equal(Today.AddDays(-3).ToString("dd.MM.yyyy") & " 1052,250", Aktuell)
         Assert.Equal(49.5, CDbl(Test_004_Formulare.Sql("SELECT dbl_Schluss FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-30)) & " AND lon_Anzahl = 1200")))
         Assert.Equal(1052.25, CDbl(Test_004_Formulare.Sql("SELECT dbl_Schluss FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-3)) & " AND lon_Anzahl = 1300")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' D7: the chart page of a share: the price chart's styles, turnover bars, buy markers and marker points; the
+    ''' value, gain/loss and pieces charts with the second series; the Y base; "aktualisieren"; a new price through
+    ''' "neuer Kurs"; print/export as PDF; "löschen" refused; a lock date (GesperrtBis) saved with its reminder.
+    ''' </summary>
+    <Fact>
+    Public Sub Chart_und_Sperrfrist()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDVV As Guid = Aktie_zum_Speichern()
+        Dim Stand As New List(Of String), Seiten As Integer = 0
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern),
+            Sub(w)
+                Dim c As DevExpress.XtraCharts.ChartControl = w.ChartControl1
+                Dim Merken As Action = Sub() Stand.Add(c.Titles(0).Text & ":" & String.Join(",", c.Series.Cast(Of DevExpress.XtraCharts.Series).Where(Function(x) x.Visible).Select(Function(x) x.Name)))
+                w.TabControl1.SelectedTab = w.TabPageChart
+                Application.DoEvents()
+                For Each r As RadioButton In {w.rad_AStock, w.rad_ACandle, w.rad_ARangeBar, w.rad_ALinie}
+                    r.Checked = True
+                    Merken()
+                Next
+                w.chk_UmsatzAnzeige.Checked = Not w.chk_UmsatzAnzeige.Checked
+                Merken()
+                w.chk_KaufVerkaufAnzeige.Checked = True
+                Stand.Add(CType(c.Diagram, DevExpress.XtraCharts.XYDiagram).AxisX.ConstantLines.Count.ToString)
+                w.MarkerPunkteAnzeigenTSMI.PerformClick()
+                Stand.Add(CType(c.Series("Series 1").View, DevExpress.XtraCharts.LineSeriesView).LineMarkerOptions.Visible.ToString)
+                For Each r As RadioButton In {w.rad_ChartWert, w.rad_Chart_GV, w.Rad_ChartStueck}
+                    r.Checked = True
+                    If w.chk_2Series.Visible Then w.chk_2Series.Checked = True
+                    Merken()
+                Next
+                w.Rad_Basis_automatisch.Checked = True
+                Stand.Add(CType(c.Diagram, DevExpress.XtraCharts.XYDiagram).AxisY.Range.AlwaysShowZeroLevel.ToString)
+                w.rad_ChartKurse.Checked = True
+                w.but_aktualisieren.PerformClick()
+                Merken()
+                ' the print preview shows the chart as its page
+                Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+                AddHandler Uhr.Tick, Sub()
+                                         Dim v As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.Text = "Preview")
+                                         If v Is Nothing Then Return
+                                         Uhr.Dispose()
+                                         Seiten = v.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl).Single.Controls.Count
+                                         v.Close()
+                                     End Sub
+                Uhr.Start()
+                w.but_DruckExport.PerformClick()
+                ' "neuer Kurs" on the overview
+                w.TabControl1.SelectedIndex = 0
+                Application.DoEvents()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurs)(Sub() w.but_Kurs_aendern.PerformClick(),
+                    Sub(k)
+                        k.dtp_KursDatum.Value = Today
+                        k.txtpSchluss.Text = "55,00"
+                        k.but_OK.PerformClick()
+                    End Sub))
+                Stand.Add(w.lblpAktKurs.Text)
+                w.but_loeschen.PerformClick()
+                Stand.Add(Meldungen.Abholen())
+                w.TabControl1.SelectedTab = w.TabPageWP2
+                Application.DoEvents()
+                w.txtdGesperrtBis.Text = Today.AddMonths(6).ToString("dd.MM.yyyy")
+                Dim Daten As Form_Wertpapierdaten = w.TabPageWP1.Controls.OfType(Of Form_Wertpapierdaten).First
+                Daten.comzLand.SelectedIndex = 0
+                Daten.ComzBranche.SelectedIndex = 0
+                w.but_ok.PerformClick()
+            End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal({"Kursentwicklung:Series 2", "Kursentwicklung:Series 3", "Kursentwicklung:Series 4", "Kursentwicklung:Series 1", "Kursentwicklung:Series 1,Umsatz", "1", "False",
+                      "Wertentwicklung:Series 1,Linie2", "Gewinn / Verlust:Series 1,Linie2", "Entwicklung Stückzahl:Series 1", "False", "Kursentwicklung:Series 1,Umsatz", "55,000",
+                      "Löschen: Dieses Wertpapier mit allen Käufen, Verkäufen und Erträgen unwiderrufbar löschen?"}, Stand.Select(Function(x) x.Split(vbCr)(0)).ToArray)
+        Assert.Equal(1, Seiten)
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WP WHERE txt_ISIN = 'DE0005557508'")))
+        Assert.Equal(Today.AddMonths(6), CDate(Test_004_Formulare.Sql("SELECT dat_gesperrt_bis FROM DetailWertpapier INNER JOIN Vertrag ON DetailWertpapier.ID = Vertrag.ID__Vertragsdetails WHERE Vertrag.ID__VermVerb = {Guid {" & IDVV.ToString & "}}")))
+        Assert.StartsWith("Ende der Sperrfrist: Test AG", CStr(Test_004_Formulare.Sql("SELECT txt_sText FROM Termine WHERE dat_Datum = " & Service.DatumInSQL(Today.AddMonths(6)))))
         Hauptfenster.Schliessen(f)
     End Sub
 
