@@ -170,7 +170,8 @@ Public Class Test_004_Kurse
 
     ''' <summary>
     ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
-    ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse.
+    ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse, for USD and
+    ''' then for all currencies ("alle Währungen laden"); the chart shows the USD rates.
     ''' </summary>
     <Fact>
     Public Sub Devisenkurse_des_Wertpapiers_und_90_Tage()
@@ -187,7 +188,7 @@ Public Class Test_004_Kurse
             End Sub))
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal(840, CInt(Test_004_Formulare.Sql("SELECT lon_wahrung FROM WP WHERE txt_ISIN = 'DE0005557508'")))
-        Dim Whrg As String = "", Liste As Integer = -1
+        Dim Whrg As String = "", Liste As Integer = -1, Titel As String = ""
         Dim Adresse As String = vermoegensbilanz.My.Settings.URL_Devisenkurse90Tage
         Using s As New Server(Function(Pfad) "<?xml version=""1.0"" encoding=""UTF-8""?><gesmes:Envelope xmlns:gesmes=""http://www.gesmes.org/xml/2002-08-01"" xmlns=""http://www.ecb.int/vocabulary/2002-08-01/eurofxref""><Cube>" &
                                              "<Cube time=""" & Today.AddDays(-1).ToString("yyyy-MM-dd") & """><Cube currency=""USD"" rate=""1.0823""/><Cube currency=""CHF"" rate=""0.9312""/></Cube>" &
@@ -207,19 +208,26 @@ Public Class Test_004_Kurse
                             End Sub))
                         w.but_HistWKursimport.PerformClick()
                         Liste = w.DGV_WKurse.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+                        w.Button2.PerformClick()
+                        w.TabControl1.SelectedTab = w.TabPageChart
+                        Application.DoEvents()
+                        w.rad_ChartWaehrung.Checked = True
+                        Titel = w.ChartControl1.Titles(0).Text & " " & w.ChartControl1.Series("Series 1").Points.Count
                         w.but_abbrechen.PerformClick()
                     End Sub))
             Finally
                 vermoegensbilanz.My.Settings.URL_Devisenkurse90Tage = Adresse
             End Try
-            Assert.Equal({"/eurofxref-hist-90d.xml"}, s.Gefragt.ToArray)
+            Assert.Equal({"/eurofxref-hist-90d.xml", "/eurofxref-hist-90d.xml"}, s.Gefragt.ToArray)
         End Using
-        Assert.Equal("Devisenkurse aktualisieren: Die Kurse der letzten 90 Tage wurden aktualisiert.", Meldungen.Abholen())
+        Assert.Equal("Devisenkurse aktualisieren: Die Kurse der letzten 90 Tage wurden aktualisiert." & vbLf & "Devisenkurse aktualisieren: Alle Kurse der letzten 90 Tage wurden aktualisiert.", Meldungen.Abholen())
         Assert.Equal("USD", Whrg)
         Assert.Equal(3, Liste)
+        Assert.Equal("Kursentwicklung (USD)   1 Euro = 3", Titel)
         Assert.Equal(1.1, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-10)))))
         Assert.Equal(1.0791, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-2)))))
-        Assert.Equal(3, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WKurse")))
+        Assert.Equal(0.9305, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 756 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-2)))))
+        Assert.Equal(5, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WKurse")))
         Hauptfenster.Schliessen(f)
     End Sub
 

@@ -93,8 +93,11 @@ Public Class Class_Waehrungskurse
         End Try
 
 
-        CType(DGV.DataSource, DataTable).Rows.Clear()
-        DGV.Refresh()
+        ' without a grid (all currencies) there is nothing to clear
+        If DGV IsNot Nothing Then
+            CType(DGV.DataSource, DataTable).Rows.Clear()
+            DGV.Refresh()
+        End If
         zeile = 0
         ''''''''''''''''''''''''''''''''''''''''
         Dim WerteinZeile As Boolean = False
