@@ -6,7 +6,8 @@ Imports Xunit
 
 ''' <summary>
 ''' Price and currency-rate updates (D10–D12) from the main window behind the licence check:
-''' "Kontostände, Kurse > Wertpapier- u. Devisenkurse". Addresses point at a server on 127.0.0.1.
+''' "Kontostände, Kurse > Wertpapier- u. Devisenkurse"; a security's price and rate history, split, chart
+''' and CSV price import (D7, D8) in its dialog. Addresses point at a server on 127.0.0.1.
 ''' Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Kurse
@@ -171,7 +172,7 @@ Public Class Test_004_Kurse
     ''' <summary>
     ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
     ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse, for USD and
-    ''' then for all currencies ("alle Währungen laden"); the chart shows the USD rates.
+    ''' then for all currencies ("alle Währungen laden"); a rate is changed and one deleted; the chart shows the USD rates.
     ''' </summary>
     <Fact>
     Public Sub Devisenkurse_des_Wertpapiers_und_90_Tage()
@@ -209,6 +210,16 @@ Public Class Test_004_Kurse
                         w.but_HistWKursimport.PerformClick()
                         Liste = w.DGV_WKurse.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
                         w.Button2.PerformClick()
+                        ' the rate typed in is changed, the one of two days ago deleted
+                        Dim Markieren As Action(Of Integer) = Sub(Tage) w.DGV_WKurse.Rows.Cast(Of DataGridViewRow).First(Function(r) Not r.IsNewRow AndAlso CDate(r.Cells("dat_Datum").Value) = Today.AddDays(-Tage)).Selected = True
+                        Markieren(10)
+                        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WKurs)(Sub() w.but_WKursAendern.PerformClick(),
+                            Sub(k)
+                                k.txtpKurs.Text = "1,2"
+                                k.but_OK.PerformClick()
+                            End Sub))
+                        Markieren(2)
+                        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_WKurs)(Sub() w.but_WKursLoeschen.PerformClick(), Sub(k) k.but_OK.PerformClick()))
                         w.TabControl1.SelectedTab = w.TabPageChart
                         Application.DoEvents()
                         w.rad_ChartWaehrung.Checked = True
@@ -223,11 +234,12 @@ Public Class Test_004_Kurse
         Assert.Equal("Devisenkurse aktualisieren: Die Kurse der letzten 90 Tage wurden aktualisiert." & vbLf & "Devisenkurse aktualisieren: Alle Kurse der letzten 90 Tage wurden aktualisiert.", Meldungen.Abholen())
         Assert.Equal("USD", Whrg)
         Assert.Equal(3, Liste)
-        Assert.Equal("Kursentwicklung (USD)   1 Euro = 3", Titel)
-        Assert.Equal(1.1, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-10)))))
-        Assert.Equal(1.0791, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-2)))))
+        Assert.Equal("Kursentwicklung (USD)   1 Euro = 2", Titel)
+        Assert.Equal(1.2, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-10)))))
+        Assert.Equal(1.0823, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-1)))))
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WKurse WHERE int_waehrung = 840 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-2)))))
         Assert.Equal(0.9305, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 756 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-2)))))
-        Assert.Equal(5, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WKurse")))
+        Assert.Equal(4, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WKurse")))
         Hauptfenster.Schliessen(f)
     End Sub
 
