@@ -101,21 +101,22 @@ Public Class Class_Fenster
     Private Shared Sub Dialoge_pruefen(sender As Object, e As EventArgs)
         For Each Dialog As Form In CType(Dialoge.GetValue(Nothing), ArrayList).ToArray
             RemoveHandler Dialog.VisibleChanged, AddressOf Dialog_verborgen
-            If Dialog.Visible Then
-                AddHandler Dialog.VisibleChanged, AddressOf Dialog_verborgen
-            Else
-                Dialog_verborgen(Dialog, e)
-            End If
+            If Dialog.Visible Then AddHandler Dialog.VisibleChanged, AddressOf Dialog_verborgen
+            Dialog_verborgen(Dialog, e)
         Next
     End Sub
 
+    ' Mono's ShowDialog disables every open form, the dialog itself (when it was shown before) and the
+    ' forms shown inside it too: a shown dialog takes those back, a hidden one gives back all.
     Private Shared Sub Dialog_verborgen(sender As Object, e As EventArgs)
         Dim Dialog As Form = CType(sender, Form)
-        If Dialog.Visible Then Return
-        For Each f As Form In CType(Gesperrt.GetValue(Dialog), ArrayList)
-            f.Enabled = True
+        Dim Liste As ArrayList = CType(Gesperrt.GetValue(Dialog), ArrayList)
+        For Each f As Form In Liste.ToArray
+            If Not Dialog.Visible OrElse f Is Dialog OrElse Dialog.Contains(f) Then
+                Liste.Remove(f)
+                f.Enabled = True
+            End If
         Next
-        CType(Gesperrt.GetValue(Dialog), ArrayList).Clear()
     End Sub
 
 

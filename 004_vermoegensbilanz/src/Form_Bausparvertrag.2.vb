@@ -127,8 +127,6 @@ Partial Public Class Form_Bausparvertrag
     End Sub
 
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        ' Mono's ShowDialog also disables the forms shown before it, the embedded interest list among them.
-        formHistErtraege.Enabled = True
 
         ' Runs after Aufruf has set SelectedIndex from DialogSeite, so page numbers passed in
         ' count this tab even when it is removed here.

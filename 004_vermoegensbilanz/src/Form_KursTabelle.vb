@@ -404,12 +404,6 @@ Public Class Form_KursTabelle
     End Sub
 
 
-    ' Under Mono ShowDialog disables every window shown before, this one too when it was shown
-    ' before as the progress window; the dialog takes itself back when it shows.
-    Private Sub Form_KursTabelle_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        If Visible AndAlso Modal Then Enabled = True
-    End Sub
-
     ' Schliessen
     '======================================
     Private Sub but_schliessen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_schliessen.Click
