@@ -19,15 +19,7 @@ Public Class Test_004_Darlehen
         Hauptfenster.Aufrufen(f, "Form_Verb_Aufruf")
         Dim v As Form_Verm = f.PanelF.Controls.OfType(Of Form_Verm).Single
         Meldungen.Abholen()
-        Dim Wahl As String = ""
-        Dim Dialog As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() v.NeuToolStripMenuItem.PerformClick(),
-                                                                           Sub(w)
-                                                                               w.LiB_Kategorie.SelectedItem = Kategorie
-                                                                               w.LiB_Art.SelectedItem = Art
-                                                                               w.but_OK.PerformClick()
-                                                                           End Sub),
-                                              Eingabe)
-        Return Wahl & Dialog
+        Return Test_004_Formulare.Gewaehlt(Of T)(Sub() v.NeuToolStripMenuItem.PerformClick(), Kategorie, Art, Eingabe)
     End Function
 
     ''' <summary>Runs Aufruf and answers its question box with "Ja" (the box's default is "Nein").</summary>

@@ -37,6 +37,26 @@ Public Class Test_004_EinAus
             End Sub)
     End Function
 
+    ''' <summary>
+    ''' Fills the regular entry dialog with a monthly cash amount from January of Jahr; OK without the
+    ''' amount is refused first. The contract's partner is the bank.
+    ''' </summary>
+    Private Shared Sub Monatlich(ByVal d As Form_VEA, ByVal Bezeichnung As String, ByVal Jahr As Integer, ByVal Betrag As String, ByVal Vertrag As String)
+        d.txtsEABezeichnung.Text = Bezeichnung
+        d.comiIntervallAllMon.Text = "monatlich"
+        d.comiZahlungsart.Text = "Barzahlung"
+        d.txtdAb.Text = "01.01." & Jahr
+        d.but_OK.PerformClick()
+        Assert.True(d.Visible)
+        d.TabControl1.SelectedIndex = 0
+        d.txtwBetrag.Text = Betrag
+        d.TabControl1.SelectedIndex = 1
+        Assert.Equal("", Bank(d.but_WahlNeu))
+        d.comiVKat.SelectedIndex = 1
+        d.txtsVBezeichnung.Text = Vertrag
+        d.but_OK.PerformClick()
+    End Sub
+
     Private Shared Function Texte(ByVal l As ListView) As String()
         Return l.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" | ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray
     End Function
@@ -48,30 +68,7 @@ Public Class Test_004_EinAus
             Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
             Dim Jahr As Integer = Today.Year
             ' F1: a monthly income through Form_Wahl and the contract dialog; without its amount it is refused first
-            Dim Wahl As String = ""
-            Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_VEA)(
-                Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() e.but_NeuEin.PerformClick(),
-                    Sub(w)
-                        w.LiB_Kategorie.SelectedItem = "sonstige Einkommen"
-                        w.LiB_Art.SelectedItem = "sonstige Einnahme"
-                        w.but_OK.PerformClick()
-                    End Sub),
-                Sub(d)
-                    d.txtsEABezeichnung.Text = "Untermiete"
-                    d.comiIntervallAllMon.Text = "monatlich"
-                    d.comiZahlungsart.Text = "Barzahlung"
-                    d.txtdAb.Text = "01.01." & Jahr
-                    d.but_OK.PerformClick()
-                    Assert.True(d.Visible)
-                    d.TabControl1.SelectedIndex = 0
-                    d.txtwBetrag.Text = "750,00"
-                    d.TabControl1.SelectedIndex = 1
-                    Assert.Equal("", Bank(d.but_WahlNeu))
-                    d.comiVKat.SelectedIndex = 1
-                    d.txtsVBezeichnung.Text = "Untermietvertrag"
-                    d.but_OK.PerformClick()
-                End Sub)
-            Assert.Equal("", Wahl & Dialog)
+            Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_VEA)(Sub() e.but_NeuEin.PerformClick(), "sonstige Einkommen", "sonstige Einnahme", Sub(d) Monatlich(d, "Untermiete", Jahr, "750,00", "Untermietvertrag")))
             Meldungen.Abholen()
             Assert.Contains(Texte(e.LiV_Einnahmen), Function(t) t.Contains("Untermiete") AndAlso t.Contains("9.000,00"))
 
@@ -111,43 +108,14 @@ Public Class Test_004_EinAus
         Try
             Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
             ' a plain kind opens Form_VEA; without its amount it is refused first
-            Dim Wahl As String = ""
-            Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_VEA)(
-                Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() e.but_NeuAus.PerformClick(),
-                    Sub(w)
-                        w.LiB_Kategorie.SelectedItem = "Kommunikation"
-                        w.LiB_Art.SelectedItem = "sonstige Ausgabe"
-                        w.but_OK.PerformClick()
-                    End Sub),
-                Sub(d)
-                    d.txtsEABezeichnung.Text = "Internet"
-                    d.comiIntervallAllMon.Text = "monatlich"
-                    d.comiZahlungsart.Text = "Barzahlung"
-                    d.txtdAb.Text = "01.01." & Today.Year
-                    d.but_OK.PerformClick()
-                    Assert.True(d.Visible)
-                    d.TabControl1.SelectedIndex = 0
-                    d.txtwBetrag.Text = "40,00"
-                    d.TabControl1.SelectedIndex = 1
-                    Assert.Equal("", Bank(d.but_WahlNeu))
-                    d.comiVKat.SelectedIndex = 1
-                    d.txtsVBezeichnung.Text = "Internetvertrag"
-                    d.but_OK.PerformClick()
-                End Sub)
-            Assert.Equal("", Wahl & Dialog)
+            Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_VEA)(Sub() e.but_NeuAus.PerformClick(), "Kommunikation", "sonstige Ausgabe", Sub(d) Monatlich(d, "Internet", Today.Year, "40,00", "Internetvertrag")))
             Meldungen.Abholen()
             Assert.Contains(Texte(e.LiV_Ausgaben), Function(t) t.Contains("Internet") AndAlso t.Contains("480,00"))
             Assert.Equal(40D, CDec(Test_004_Formulare.Sql("SELECT e.WAE_BETRAG FROM EinAus e INNER JOIN Vertrag v ON e.ID__VERTRAG = v.ID WHERE e.JN__EINAUS = False AND e.TXT_BEZEICHNUNG = 'Internet' AND v.txt_Vertragsbezeichnung = 'Internetvertrag' AND v.byt_Dialog = 1")))
             Assert.Equal("", Meldungen.Abholen())
 
             ' a typed kind of insurance opens the insurance dialog (23) with its premium
-            Dialog = Test_004_Formulare.Bedienen(Of Form_Versicherung)(
-                Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() e.but_NeuAus.PerformClick(),
-                    Sub(w)
-                        w.LiB_Kategorie.SelectedItem = "Kommunikation"
-                        w.LiB_Art.SelectedItem = "Handy-Versicherung"
-                        w.but_OK.PerformClick()
-                    End Sub),
+            Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_Versicherung)(Sub() e.but_NeuAus.PerformClick(), "Kommunikation", "Handy-Versicherung",
                 Sub(d)
                     d.lbl_Vertragspartner.Text = "Testversicherung"
                     d.txt_Vertragsnummer.Text = "HY 1"
@@ -160,8 +128,7 @@ Public Class Test_004_EinAus
                             b.but_ok.PerformClick()
                         End Sub))
                     d.but_OK.PerformClick()
-                End Sub)
-            Assert.Equal("", Wahl & Dialog & Meldungen.Abholen())
+                End Sub) & Meldungen.Abholen())
             Assert.Equal(5D, CDec(Test_004_Formulare.Sql("SELECT e.WAE_BETRAG FROM EinAus e INNER JOIN Vertrag v ON e.ID__VERTRAG = v.ID WHERE e.JN__EINAUS = False AND v.txt_Vertragsnummer = 'HY 1' AND v.lon_VArt = 604160000 AND v.byt_Dialog = 23")))
             Assert.Contains(Texte(e.LiV_Ausgaben), Function(t) t.Contains("Handy-Versicherung") AndAlso t.Contains("60,00"))
             Assert.Equal("", Meldungen.Abholen())

@@ -74,8 +74,13 @@ Public Class Test_004_Formulare
 
     ''' <summary>New entry of the given category and type as chosen in Form_Wahl; Eingabe works the dialog T that opens then.</summary>
     Friend Shared Function Neuanlage(Of T As Form)(ByVal Absender As M_Prog.eAbsender, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
+        Return Gewaehlt(Of T)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(Absender, ""), Kategorie, Art, Eingabe)
+    End Function
+
+    ''' <summary>Aufruf opens Form_Wahl, where the category and type (if any) are chosen; Eingabe works the dialog T that opens then.</summary>
+    Friend Shared Function Gewaehlt(Of T As Form)(ByVal Aufruf As Action, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
         Dim Wahl As String = ""
-        Dim Dialog As String = Bedienen(Of T)(Sub() Wahl = Bedienen(Of Form_Wahl)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(Absender, ""),
+        Dim Dialog As String = Bedienen(Of T)(Sub() Wahl = Bedienen(Of Form_Wahl)(Aufruf,
                                                                            Sub(w)
                                                                                w.LiB_Kategorie.SelectedItem = Kategorie
                                                                                If Art <> "" Then w.LiB_Art.SelectedItem = Art

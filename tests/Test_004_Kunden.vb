@@ -163,20 +163,6 @@ Public Class Test_004_Kunden
         f.Close()
     End Sub
 
-    ''' <summary>Answers Mono's InputBox (a plain form: label, text box, OK) with Text once it shows.</summary>
-    Private Shared Sub Eingabe_bestaetigen(ByVal Text As String)
-        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler Uhr.Tick, Sub()
-                                 Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType Is GetType(Form) AndAlso
-                                     x.Controls.OfType(Of Label).Any AndAlso x.Controls.OfType(Of TextBox).Any)
-                                 If f Is Nothing Then Return
-                                 Uhr.Dispose()
-                                 f.Controls.OfType(Of TextBox).First.Text = Text
-                                 f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                             End Sub
-        Uhr.Start()
-    End Sub
-
     <Fact>
     Public Sub Kundenwahl_loescht_eine_Person_und_den_Kunden()
         Dim f As Form_Main = Professional_oeffnen()
@@ -197,7 +183,7 @@ Public Class Test_004_Kunden
                 Zeilen.Add(k.DGV_KU.RowCount)
                 k.DGV_KU.ClearSelection()
                 k.DGV_KU.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("txt_Name").Value.ToString.StartsWith("Muster")).Selected = True
-                Eingabe_bestaetigen("ja")
+                Test_004_Umsaetze.Eingeben(Nothing, "ja")
                 k.but_Loeschen.PerformClick()
                 Meldungen.Knopf = -1
                 Zeilen.Add(k.DGV_KU.RowCount)

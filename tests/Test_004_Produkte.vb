@@ -21,15 +21,7 @@ Public Class Test_004_Produkte
 
     ''' <summary>The list's "neu" for assets, the category and kind chosen in Form_Wahl, then Eingabe works the dialog T.</summary>
     Friend Shared Function Liste_Neu(Of T As Form)(ByVal Liste As Form_VVBilanz, ByVal Kategorie As String, ByVal Art As String, ByVal Eingabe As Action(Of T)) As String
-        Dim Wahl As String = ""
-        Dim Dialog As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() Liste.but_NeuVerm.PerformClick(),
-                                                                                                                         Sub(w)
-                                                                                                                             w.LiB_Kategorie.SelectedItem = Kategorie
-                                                                                                                             If Art <> "" Then w.LiB_Art.SelectedItem = Art
-                                                                                                                             w.but_OK.PerformClick()
-                                                                                                                         End Sub),
-                                                                 Eingabe)
-        Return Wahl & Dialog
+        Return Test_004_Formulare.Gewaehlt(Of T)(Sub() Liste.but_NeuVerm.PerformClick(), Kategorie, Art, Eingabe)
     End Function
 
     <Fact>

@@ -24,11 +24,15 @@ Public Class Test_004_Umsaetze
         Return CType(Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'GK 0815'"), Guid)
     End Function
 
-    ''' <summary>Answers the next input box (Interaction.InputBox) titled Titel with Text and its OK button.</summary>
-    Private Shared Sub Eingeben(ByVal Titel As String, ByVal Text As String)
+    ''' <summary>
+    ''' Answers the next input box (Interaction.InputBox) titled Titel with Text and its OK button; with
+    ''' Titel Nothing, the next of Mono's input boxes (a plain form: label, text box, OK).
+    ''' </summary>
+    Friend Shared Sub Eingeben(ByVal Titel As String, ByVal Text As String)
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
-                                 Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.Text = Titel)
+                                 Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso If(Titel Is Nothing, x.GetType Is GetType(Form) AndAlso
+                                     x.Controls.OfType(Of Label).Any AndAlso x.Controls.OfType(Of TextBox).Any, x.Text = Titel))
                                  If f Is Nothing Then Return
                                  Uhr.Dispose()
                                  f.Controls.OfType(Of TextBox).First.Text = Text
