@@ -16,12 +16,7 @@ Public Class Test_004_Diagramme
     <Fact>
     Public Sub Staende_werden_in_die_Historie_gespeichert_und_gezeigt()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
-                                                    Sub(d)
-                                                        d.txt_Art1.Text = "Tresor"
-                                                        d.txtwWertAktuell.Text = "500,00"
-                                                        d.but_ok.PerformClick()
-                                                    End Sub))
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
         Hauptfenster.Aufrufen(f, "VermögensentwicklungToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Meldungen.Abholen()
         Dim c As Form_VermEntw_Chart = f.PanelF.Controls.OfType(Of Form_VermEntw_Chart).Single
@@ -47,12 +42,7 @@ Public Class Test_004_Diagramme
     <Fact>
     Public Sub Risikoklassen_zeigen_den_Vermoegenswert_und_oeffnen_ihn()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
-                                                    Sub(d)
-                                                        d.txt_Art1.Text = "Tresor"
-                                                        d.txtwWertAktuell.Text = "500,00"
-                                                        d.but_ok.PerformClick()
-                                                    End Sub))
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
         Hauptfenster.Aufrufen(f, "SicherheitToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Equal("", Meldungen.Abholen())
         Dim c As Form_SLK_Chart2 = f.PanelF.Controls.OfType(Of Form_SLK_Chart2).Single
@@ -90,12 +80,7 @@ Public Class Test_004_Diagramme
     <Fact>
     Public Sub Assetklassen_nennen_den_Vermoegenswert_ohne_Zuordnung()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
-                                                    Sub(d)
-                                                        d.txt_Art1.Text = "Tresor"
-                                                        d.txtwWertAktuell.Text = "500,00"
-                                                        d.but_ok.PerformClick()
-                                                    End Sub))
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
         Hauptfenster.Aufrufen(f, "AssetklassengliederungToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Equal("", Meldungen.Abholen())
         Assert.True(f.PanelF.Controls.OfType(Of Form_Assets).Single.LiV.Items.Count > 0)

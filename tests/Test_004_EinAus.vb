@@ -121,12 +121,7 @@ Public Class Test_004_EinAus
                     d.txt_Vertragsnummer.Text = "HY 1"
                     d.txtdVertragsbeginn.Text = "01.01." & Today.Year
                     d.TabControl1.SelectedIndex = 2
-                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
-                        Sub(b)
-                            b.txtwBetrag.Text = "5,00"
-                            b.txtdAb.Text = "01.01." & Today.Year
-                            b.but_ok.PerformClick()
-                        End Sub))
+                    Assert.Equal("", Test_004_Versicherung.Beitrag(d.but_Neu, "5,00", "01.01." & Today.Year))
                     d.but_OK.PerformClick()
                 End Sub) & Meldungen.Abholen())
             Assert.Equal(5D, CDec(Test_004_Formulare.Sql("SELECT e.WAE_BETRAG FROM EinAus e INNER JOIN Vertrag v ON e.ID__VERTRAG = v.ID WHERE e.JN__EINAUS = False AND v.txt_Vertragsnummer = 'HY 1' AND v.lon_VArt = 604160000 AND v.byt_Dialog = 23")))

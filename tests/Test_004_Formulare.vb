@@ -90,6 +90,13 @@ Public Class Test_004_Formulare
         Return Wahl & Dialog
     End Function
 
+    ''' <summary>Fills the cash dialog: "Tresor" with 500,00.</summary>
+    Friend Shared Sub Tresor(ByVal d As Form_Bargeld)
+        d.txt_Art1.Text = "Tresor"
+        d.txtwWertAktuell.Text = "500,00"
+        d.but_ok.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub Sparbrief_wird_gespeichert_und_wieder_gelesen()
         Starten()

@@ -50,12 +50,7 @@ Public Class Test_004_Konten
     <Fact>
     Public Sub Bargeld_wird_angelegt_und_wieder_gelesen()
         Test_004_Formulare.Starten()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
-                                                    Sub(d)
-                                                        d.txt_Art1.Text = "Tresor"
-                                                        d.txtwWertAktuell.Text = "500,00"
-                                                        d.but_ok.PerformClick()
-                                                    End Sub))
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
         Assert.Equal("", Meldungen.Abholen())
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM VermVerb WHERE byt_Dialog = 3")
         Assert.IsType(Of Guid)(ID)

@@ -128,12 +128,7 @@ Public Class Test_004_Produkte
     Public Sub Filter_zeigt_die_Vermoegenswerte_und_merkt_die_Auswahl()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Liste As Form_VVBilanz = Bilanz(f)
-        Assert.Equal("", Liste_Neu(Of Form_Bargeld)(Liste, "Bargeld", "",
-                                                    Sub(d)
-                                                        d.txt_Art1.Text = "Tresor"
-                                                        d.txtwWertAktuell.Text = "500,00"
-                                                        d.but_ok.PerformClick()
-                                                    End Sub))
+        Assert.Equal("", Liste_Neu(Of Form_Bargeld)(Liste, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
         Dim Zeilen As Integer = -1
         Liste.chk_Filter.Checked = True
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Uebersicht_Nicht_Mitzaehlen)(Sub() Liste.but_EinstOhneKZ.PerformClick(),
@@ -153,12 +148,7 @@ Public Class Test_004_Produkte
     Public Sub Kontostaende_aus_der_Schnellerfassung_erreichen_die_Bilanz()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim Liste As Form_VVBilanz = Bilanz(f)
-        Assert.Equal("", Liste_Neu(Of Form_Bargeld)(Liste, "Bargeld", "",
-                                                    Sub(d)
-                                                        d.txt_Art1.Text = "Tresor"
-                                                        d.txtwWertAktuell.Text = "500,00"
-                                                        d.but_ok.PerformClick()
-                                                    End Sub))
+        Assert.Equal("", Liste_Neu(Of Form_Bargeld)(Liste, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
         Dim Zeilen As Integer = -1
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurserfassung)(Sub() Liste.but_Schnellerfassung.PerformClick(),
                                                                             Sub(d)

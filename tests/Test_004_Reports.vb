@@ -61,12 +61,7 @@ Public Class Test_004_Reports
     ''' <summary>The main window with one cash asset ("Tresor", 500,00) of customer 1.</summary>
     Private Shared Function MitBargeld() As Form_Main
         Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "",
-                                                    Sub(d)
-                                                        d.txt_Art1.Text = "Tresor"
-                                                        d.txtwWertAktuell.Text = "500,00"
-                                                        d.but_ok.PerformClick()
-                                                    End Sub))
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
         Meldungen.Abholen()
         Return f
     End Function
@@ -149,20 +144,7 @@ Public Class Test_004_Reports
         Assert.Contains("GK 4711", Vertraege)
         Assert.Contains("GK 4711", Sortiert(2))
         ' an insurance without deductible
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
-                                                         Sub(d)
-                                                             d.lbl_Vertragspartner.Text = "Testversicherung"
-                                                             d.txt_Vertragsnummer.Text = "HV 4711"
-                                                             d.txtdVertragsbeginn.Text = "01.01.2024"
-                                                             d.TabControl1.SelectedIndex = 2
-                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
-                                                                                                                             Sub(b)
-                                                                                                                                 b.txtwBetrag.Text = "12,50"
-                                                                                                                                 b.txtdAb.Text = "01.01.2024"
-                                                                                                                                 b.but_ok.PerformClick()
-                                                                                                                             End Sub))
-                                                             d.but_OK.PerformClick()
-                                                         End Sub))
+        Assert.Equal("", Test_004_Versicherung.Haftpflicht_anlegen())
         Meldungen.Abholen()
         ' its insurer, as the dialog's partner list links it
         Dim Partner As Guid = Guid.NewGuid

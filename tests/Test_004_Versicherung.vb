@@ -13,24 +13,34 @@ Public Class Test_004_Versicherung
         Meldungen.Beobachten()
     End Sub
 
-    <Fact>
-    Public Sub Versicherung_mit_Beitrag_wird_gespeichert_und_wieder_gelesen()
-        Test_004_Formulare.Starten()
-        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
+    ''' <summary>A new liability insurance "HV 4711" at "Testversicherung" from 2024 with a premium of 12,50.</summary>
+    Friend Shared Function Haftpflicht_anlegen() As String
+        Return Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
                                                          Sub(d)
                                                              d.lbl_Vertragspartner.Text = "Testversicherung"
                                                              d.txt_Vertragsnummer.Text = "HV 4711"
                                                              d.txtdVertragsbeginn.Text = "01.01.2024"
                                                              ' the premium, entered in its own dialog from the page of the premiums
                                                              d.TabControl1.SelectedIndex = 2
-                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
-                                                                                                                             Sub(b)
-                                                                                                                                 b.txtwBetrag.Text = "12,50"
-                                                                                                                                 b.txtdAb.Text = "01.01.2024"
-                                                                                                                                 b.but_ok.PerformClick()
-                                                                                                                             End Sub))
+                                                             Assert.Equal("", Beitrag(d.but_Neu, "12,50", "01.01.2024"))
                                                              d.but_OK.PerformClick()
-                                                         End Sub))
+                                                         End Sub)
+    End Function
+
+    ''' <summary>A premium of Betrag from Ab, entered in the premium dialog that Knopf opens.</summary>
+    Friend Shared Function Beitrag(ByVal Knopf As Button, ByVal Betrag As String, ByVal Ab As String) As String
+        Return Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() Knopf.PerformClick(),
+                                                              Sub(b)
+                                                                  b.txtwBetrag.Text = Betrag
+                                                                  b.txtdAb.Text = Ab
+                                                                  b.but_ok.PerformClick()
+                                                              End Sub)
+    End Function
+
+    <Fact>
+    Public Sub Versicherung_mit_Beitrag_wird_gespeichert_und_wieder_gelesen()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Haftpflicht_anlegen())
         Assert.Equal("", Meldungen.Abholen())
 
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'HV 4711' AND lon_VArt = 601080000 AND byt_Dialog = 23")
@@ -61,12 +71,7 @@ Public Class Test_004_Versicherung
                                                                    d.txtwNominalbetrag.Text = "50.000,00"
                                                                    d.txtwWertAktuell.Text = "8.000,00"
                                                                    d.txtdWertdatum.Text = "31.12.2023"
-                                                                   Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu_DGV.PerformClick(),
-                                                                                                                                   Sub(b)
-                                                                                                                                       b.txtwBetrag.Text = "100,00"
-                                                                                                                                       b.txtdAb.Text = "01.01.2010"
-                                                                                                                                       b.but_ok.PerformClick()
-                                                                                                                                   End Sub))
+                                                                   Assert.Equal("", Beitrag(d.but_Neu_DGV, "100,00", "01.01.2010"))
                                                                    d.but_ok.PerformClick()
                                                                End Sub))
         Assert.Equal("", Meldungen.Abholen())
@@ -115,12 +120,7 @@ Public Class Test_004_Versicherung
                                                                                                                                                     End Sub))
                                                                                   Deckungen = d.DGV_Deckung.Rows.Count
                                                                                   d.TabControl1.SelectedIndex = 2
-                                                                                  Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
-                                                                                                                                                  Sub(b)
-                                                                                                                                                      b.txtwBetrag.Text = "10,00"
-                                                                                                                                                      b.txtdAb.Text = "01.01.2024"
-                                                                                                                                                      b.but_ok.PerformClick()
-                                                                                                                                                  End Sub))
+                                                                                  Assert.Equal("", Beitrag(d.but_Neu, "10,00", "01.01.2024"))
                                                                                   d.but_OK.PerformClick()
                                                                               End Sub),
             Sub(w)
