@@ -29,15 +29,6 @@ Public Class Test_004_Depot
                End Sub
     End Function
 
-    ''' <summary>Chooses the first bank in the partner list that Knopf opens.</summary>
-    Private Shared Function Bank_waehlen(ByVal Knopf As Button) As String
-        Return Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Knopf.PerformClick(),
-                                                                          Sub(l)
-                                                                              l.LiV_Liste.Items(0).Selected = True
-                                                                              l.but_OK.PerformClick()
-                                                                          End Sub)
-    End Function
-
     <Fact>
     Public Sub Depot_wird_neu_angelegt_und_wieder_gelesen()
         Test_004_Formulare.Starten()
@@ -47,7 +38,7 @@ Public Class Test_004_Depot
             Sub() Dialog = Test_004_Formulare.Bedienen(Of Form_Depot1)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(M_Prog.eAbsender.Vermoegen, ""),
                                                                         Sub(d)
                                                                             d.txt_Vertragsnummer.Text = "DP 4711"
-                                                                            Assert.Equal("", Bank_waehlen(d.but_wahlNeu))
+                                                                            Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_wahlNeu))
                                                                             d.txtwBetrag.Text = "0"
                                                                             d.comiKontoNr.SelectedIndex = 1
                                                                             d.but_ok.PerformClick()
@@ -87,7 +78,7 @@ Public Class Test_004_Depot
                                                                          d.comiZahlungsart.Text = "Überweisung"
                                                                          d.ComiKontoNr.SelectedIndex = 1
                                                                          d.TabControl1.SelectedIndex = 1
-                                                                         Assert.Equal("", Bank_waehlen(d.but_WahlNeu))
+                                                                         Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
                                                                          d.comiVKat.SelectedIndex = 1
                                                                          d.txtsVBezeichnung.Text = "Privatdarlehen"
                                                                          d.but_OK.PerformClick()

@@ -28,15 +28,6 @@ Public Class Test_004_EinAus
         Return f.PanelF.Controls.OfType(Of T).Single
     End Function
 
-    ''' <summary>Chooses the bank in the partner list that Knopf opens.</summary>
-    Private Shared Function Bank(ByVal Knopf As Button) As String
-        Return Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Knopf.PerformClick(),
-            Sub(l)
-                l.LiV_Liste.Items(0).Selected = True
-                l.but_OK.PerformClick()
-            End Sub)
-    End Function
-
     ''' <summary>
     ''' Fills the regular entry dialog with a monthly cash amount from January of Jahr; OK without the
     ''' amount is refused first. The contract's partner is the bank.
@@ -51,7 +42,7 @@ Public Class Test_004_EinAus
         d.TabControl1.SelectedIndex = 0
         d.txtwBetrag.Text = Betrag
         d.TabControl1.SelectedIndex = 1
-        Assert.Equal("", Bank(d.but_WahlNeu))
+        Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
         d.comiVKat.SelectedIndex = 1
         d.txtsVBezeichnung.Text = Vertrag
         d.but_OK.PerformClick()
@@ -140,13 +131,13 @@ Public Class Test_004_EinAus
             ' without an amount the dialog's own check refuses it
             Assert.Contains("offen bei", Test_004_Formulare.Bedienen(Of Form_Freistellungsauftrag)(Sub() l.but_neu.PerformClick(),
                 Sub(d)
-                    Assert.Equal("", Bank(d.but_WahlNeu))
+                    Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
                     d.but_OK.PerformClick()
                 End Sub))
             Meldungen.Abholen()
             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Freistellungsauftrag)(Sub() l.but_neu.PerformClick(),
                 Sub(d)
-                    Assert.Equal("", Bank(d.but_WahlNeu))
+                    Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
                     d.txtwFreistellungsbetrag.Text = "801,00"
                     d.txtdGueltigAb.Text = "01.01.2024"
                     d.txtdErteiltAm.Text = "15.12.2023"

@@ -104,11 +104,7 @@ Public Class Test_004_Versicherung
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(
             Sub() Dialog = Test_004_Formulare.Bedienen(Of Form_Versicherung)(Sub() v.but_Neu.PerformClick(),
                                                                               Sub(d)
-                                                                                  Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() d.but_WahlNeu.PerformClick(),
-                                                                                                                                                           Sub(l)
-                                                                                                                                                               l.LiV_Liste.Items(0).Selected = True
-                                                                                                                                                               l.but_OK.PerformClick()
-                                                                                                                                                           End Sub))
+                                                                                  Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
                                                                                   d.txt_Vertragsnummer.Text = "PH 4711"
                                                                                   ' an add-on coverage, stored by its dialog and listed in the coverage grid
                                                                                   d.TabControl1.SelectedIndex = 1

@@ -21,7 +21,7 @@ Public Class Test_004_Vertraege
     End Function
 
     ''' <summary>Chooses the first partner in the list that Knopf opens.</summary>
-    Private Shared Function Partner_waehlen(ByVal Knopf As Button) As String
+    Friend Shared Function Partner_waehlen(ByVal Knopf As Button) As String
         Return Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Knopf.PerformClick(),
                                                                           Sub(l)
                                                                               l.LiV_Liste.Items(0).Selected = True
