@@ -22,6 +22,24 @@ Public Class Test_004_Darlehen
         Return Test_004_Formulare.Gewaehlt(Of T)(Sub() v.NeuToolStripMenuItem.PerformClick(), Kategorie, Art, Eingabe)
     End Function
 
+    ''' <summary>
+    ''' The annuity loan "D 4711" at "Testbank" from 15.01.2020: 100.000,00 at 3 % with a rate of 500,00,
+    ''' first due 28.02.2020, worked out in the calculation dialog.
+    ''' </summary>
+    Friend Shared Sub Annuitaet_berechnen(ByVal d As Form_ImmoAnnuDarlehen)
+        d.txt_Vertragsnummer.Text = "D 4711"
+        d.lbl_Vertragspartner.Text = "Testbank"
+        d.txtdVertragsbeginn.Text = "15.01.2020"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
+            Sub(b)
+                b.txtwStartwert.Text = "100.000,00"
+                b.txtpStartzinssatz.Text = "3,00"
+                b.txtwStartAnnuitaet.Text = "500,00"
+                b.txtdfaellig1.Text = "28.02.2020"
+                b.but_OK.PerformClick()
+            End Sub))
+    End Sub
+
     ''' <summary>Runs Aufruf and answers its question box with "Ja" (the box's default is "Nein").</summary>
     Private Shared Sub Ja(ByVal Aufruf As Action)
         ' the first of the box's buttons (Ja, Nein), pressed by the message-box watcher
@@ -105,17 +123,7 @@ Public Class Test_004_Darlehen
             Dim Aenderungen As New List(Of String), NachLoeschen As Integer
             Dim Offen As String = Neu(Of Form_ImmoAnnuDarlehen)(f, "Immobiliendarlehen", "Annuitätendarlehen",
                 Sub(d)
-                    d.txt_Vertragsnummer.Text = "D 4711"
-                    d.lbl_Vertragspartner.Text = "Testbank"
-                    d.txtdVertragsbeginn.Text = "15.01.2020"
-                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
-                        Sub(b)
-                            b.txtwStartwert.Text = "100.000,00"
-                            b.txtpStartzinssatz.Text = "3,00"
-                            b.txtwStartAnnuitaet.Text = "500,00"
-                            b.txtdfaellig1.Text = "28.02.2020"
-                            b.but_OK.PerformClick()
-                        End Sub))
+                    Annuitaet_berechnen(d)
                     ' a new loan is stored before its payout; the plan follows from the payout
                     d.but_Speichern.PerformClick()
                     Gespeichert = Meldungen.Abholen()

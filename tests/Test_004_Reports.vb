@@ -223,17 +223,7 @@ Public Class Test_004_Reports
         Dim Plan As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ImmoAnnuDarlehen)(Sub() Call New Form_ImmoAnnuDarlehen().AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "Immobiliendarlehen", "Annuitätendarlehen"),
             Sub(d)
-                d.txt_Vertragsnummer.Text = "D 4711"
-                d.lbl_Vertragspartner.Text = "Testbank"
-                d.txtdVertragsbeginn.Text = "15.01.2020"
-                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
-                    Sub(b)
-                        b.txtwStartwert.Text = "100.000,00"
-                        b.txtpStartzinssatz.Text = "3,00"
-                        b.txtwStartAnnuitaet.Text = "500,00"
-                        b.txtdfaellig1.Text = "28.02.2020"
-                        b.but_OK.PerformClick()
-                    End Sub))
+                Test_004_Darlehen.Annuitaet_berechnen(d)
                 d.but_Speichern.PerformClick()
                 d.TabControl1.Focus()
                 d.TabControl1.SelectedTab = d.TabPage_Aenddaten
