@@ -19,16 +19,26 @@ Public Class Test_004_Darlehen
         Hauptfenster.Aufrufen(f, "Form_Verb_Aufruf")
         Dim v As Form_Verm = f.PanelF.Controls.OfType(Of Form_Verm).Single
         Meldungen.Abholen()
-        Dim Wahl As String = ""
-        Dim Dialog As String = Test_004_Formulare.Bedienen(Of T)(Sub() Wahl = Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() v.NeuToolStripMenuItem.PerformClick(),
-                                                                           Sub(w)
-                                                                               w.LiB_Kategorie.SelectedItem = Kategorie
-                                                                               w.LiB_Art.SelectedItem = Art
-                                                                               w.but_OK.PerformClick()
-                                                                           End Sub),
-                                              Eingabe)
-        Return Wahl & Dialog
+        Return Test_004_Formulare.Gewaehlt(Of T)(Sub() v.NeuToolStripMenuItem.PerformClick(), Kategorie, Art, Eingabe)
     End Function
+
+    ''' <summary>
+    ''' The annuity loan "D 4711" at "Testbank" from 15.01.2020: 100.000,00 at 3 % with a rate of 500,00,
+    ''' first due 28.02.2020, worked out in the calculation dialog.
+    ''' </summary>
+    Friend Shared Sub Annuitaet_berechnen(ByVal d As Form_ImmoAnnuDarlehen)
+        d.txt_Vertragsnummer.Text = "D 4711"
+        d.lbl_Vertragspartner.Text = "Testbank"
+        d.txtdVertragsbeginn.Text = "15.01.2020"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
+            Sub(b)
+                b.txtwStartwert.Text = "100.000,00"
+                b.txtpStartzinssatz.Text = "3,00"
+                b.txtwStartAnnuitaet.Text = "500,00"
+                b.txtdfaellig1.Text = "28.02.2020"
+                b.but_OK.PerformClick()
+            End Sub))
+    End Sub
 
     ''' <summary>Runs Aufruf and answers its question box with "Ja" (the box's default is "Nein").</summary>
     Private Shared Sub Ja(ByVal Aufruf As Action)
@@ -113,17 +123,7 @@ Public Class Test_004_Darlehen
             Dim Aenderungen As New List(Of String), NachLoeschen As Integer
             Dim Offen As String = Neu(Of Form_ImmoAnnuDarlehen)(f, "Immobiliendarlehen", "Annuitätendarlehen",
                 Sub(d)
-                    d.txt_Vertragsnummer.Text = "D 4711"
-                    d.lbl_Vertragspartner.Text = "Testbank"
-                    d.txtdVertragsbeginn.Text = "15.01.2020"
-                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
-                        Sub(b)
-                            b.txtwStartwert.Text = "100.000,00"
-                            b.txtpStartzinssatz.Text = "3,00"
-                            b.txtwStartAnnuitaet.Text = "500,00"
-                            b.txtdfaellig1.Text = "28.02.2020"
-                            b.but_OK.PerformClick()
-                        End Sub))
+                    Annuitaet_berechnen(d)
                     ' a new loan is stored before its payout; the plan follows from the payout
                     d.but_Speichern.PerformClick()
                     Gespeichert = Meldungen.Abholen()
