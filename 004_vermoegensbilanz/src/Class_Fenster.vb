@@ -81,7 +81,7 @@ Public Class Class_Fenster
     ''' </summary>
     Public Sub New(ByVal f As Object)
         MyForm = f
-        AddHandler MyForm.VisibleChanged, AddressOf Dialog_verborgen
+        If Gesperrt IsNot Nothing Then AddHandler MyForm.VisibleChanged, AddressOf Dialog_verborgen
     End Sub
 
     ' Under Mono, ShowDialog gives the windows it disabled back only when the dialog closes, not when
