@@ -14,18 +14,13 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' The main window with the depot of Test_004_Wertpapier.Depot_mit_zwei_Aktien and its view open. The
-    ''' shares get what the program stores with each (a dividend date, the two reminders), so that OK in
-    ''' their dialog saves them, as Speichern does here.
+    ''' The main window with the depot of Test_004_Wertpapier.Depot_mit_zwei_Aktien, its shares saved by
+    ''' their dialog, and its view open.
     ''' </summary>
     Private Shared Function Depotansicht(ByRef f As Form_Main, ByRef IDs As Guid()) As Form_Depot1
         f = Test_004_Wertpapier.Hauptfenster_oeffnen()
         IDs = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
-        Test_004_Formulare.Sql("UPDATE WP SET dat_Ertragsdatum = " & Service.DatumInSQL(New Date(Today.Year, 5, 15)))
         For Each ID As Guid In IDs.Skip(1)
-            For lfdNr As Integer = 1 To 2
-                Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) SELECT {Guid {" & Guid.NewGuid.ToString & "}}, ID, " & lfdNr & " FROM Vertrag WHERE ID__VermVerb = {Guid {" & ID.ToString & "}}")
-            Next
             Test_004_Wertpapier.Speichern(ID)
         Next
         f.TSMI_WP.PerformClick()

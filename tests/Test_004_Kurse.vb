@@ -157,19 +157,6 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
-    ''' Share 1 of Test_004_Wertpapier.Depot_mit_zwei_Aktien with the two reminders a new security gets and no
-    ''' dividend (which would ask for its date), so that OK saves it; returns its VermVerb ID.
-    ''' </summary>
-    Private Shared Function Aktie_zum_Speichern() As Guid
-        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
-        Test_004_Formulare.Sql("UPDATE WP SET wae_Ertrag = 0")
-        For lfdNr As Integer = 1 To 2
-            Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) SELECT {Guid {" & Guid.NewGuid.ToString & "}}, ID, " & lfdNr & " FROM Vertrag WHERE ID__VermVerb = {Guid {" & IDVV.ToString & "}}")
-        Next
-        Return IDVV
-    End Function
-
-    ''' <summary>
     ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
     ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse, for USD and
     ''' then for all currencies ("alle Währungen laden"); a rate is changed and one deleted; the chart shows the USD rates.
@@ -177,7 +164,7 @@ Public Class Test_004_Kurse
     <Fact>
     Public Sub Devisenkurse_des_Wertpapiers_und_90_Tage()
         Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Dim IDVV As Guid = Aktie_zum_Speichern()
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
         Dim Oeffnen As Action = Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern)
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Oeffnen,
             Sub(w)
@@ -370,7 +357,7 @@ Public Class Test_004_Kurse
     <Fact>
     Public Sub Chart_und_Sperrfrist()
         Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Dim IDVV As Guid = Aktie_zum_Speichern()
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
         Dim Stand As New List(Of String), Seiten As Integer = 0
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern),
             Sub(w)

@@ -136,27 +136,32 @@ Public Class Test_004_Wertpapier
     ''' <summary>
     ''' A depot of customer 1 at a bank with two shares bought a year ago (10 at 50 and 20 at 30), each with
     ''' a price a month old and a price-update template; returns the IDs of depot, share 1 and share 2 (VermVerb).
+    ''' The rows are as the program's dialogs write them (no partner or depot bank but Guid.Empty, a dividend
+    ''' with its date, a withholding-tax rate of 0, the two reminders of a new security), so OK saves them.
     ''' </summary>
     Friend Shared Function Depot_mit_zwei_Aktien() As Guid()
         Dim IDBank As Guid = Guid.NewGuid, IDDepot As Guid = Guid.NewGuid, IDDepotVV As Guid = Guid.NewGuid
         Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES (" & G(IDBank) & ", 'Testbank', False)")
         Sql("INSERT INTO VermVerb (ID, ID__idKunde, txt_Bezeichnung, txt_Kategorie, txt_Art1, byt_bKategorie, lon_Art, byt_Dialog, jn__VermFord, jn__Vermoegen, JN__NichtMitzaehlen) VALUES (" &
             G(IDDepotVV) & ", " & G(IDKunde1) & ", 'Wertpapierdepot', 'Wertpapiere', 'z Depot', 5, 702010001, 9, True, False, False)")
-        Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__VermVerb, lon_VArt, byt_Dialog, txt_Vertragsbezeichnung, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES (" &
-            G(IDDepot) & ", " & G(IDKunde1) & ", " & G(IDBank) & ", " & G(IDDepotVV) & ", 702010001, 9, 'Wertpapierdepot', '4711', 1, False)")
+        Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__Depotbank, ID__VermVerb, lon_VArt, byt_Dialog, txt_Vertragsbezeichnung, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES (" &
+            G(IDDepot) & ", " & G(IDKunde1) & ", " & G(IDBank) & ", " & G(Guid.Empty) & ", " & G(IDDepotVV) & ", 702010001, 9, 'Wertpapierdepot', '4711', 1, False)")
         Sql("INSERT INTO EinAus (ID, ID__VERTRAG, ID__idKunde, JN__EINAUS, byt_lfdNr, LON_ART, TXT_BEZEICHNUNG, WAE_BETRAG) VALUES (" &
             G(Guid.NewGuid) & ", " & G(IDDepot) & ", " & G(IDKunde1) & ", False, 1, 165, 'Depotgebühren', 0)")
         Dim IDs As New List(Of Guid) From {IDDepot}
         For Each a As String() In {({"DE0005557508", "Test AG", "10", "50"}), ({"DE0007164600", "Muster AG", "20", "30"})}
             Dim IDWP As Guid = Guid.NewGuid, IDVV As Guid = Guid.NewGuid, IDDetail As Guid = Guid.NewGuid, IDVertrag As Guid = Guid.NewGuid
-            Sql("INSERT INTO WP (ID, txt_ISIN, txt_KennNr, txt_WPKZ1, txt_WPKZ2, txt_WPKZ3, txt_Bezeichnung, txt_WPArt, lon_WPArt1, lon_WPArt2, lon_Risiko, lon_KursProXNW, lon_wahrung, txt_waehrungskuerzel, dbl_waehrungskurs, dbl_aktKurs, dat_Kursdatum, byt_ArtKursAktu, txt_KursAktu1, txt_UrlWPInfo, wae_Ertrag) VALUES (" &
+            Sql("INSERT INTO WP (ID, txt_ISIN, txt_KennNr, txt_WPKZ1, txt_WPKZ2, txt_WPKZ3, txt_Bezeichnung, txt_WPArt, lon_WPArt1, lon_WPArt2, lon_Risiko, lon_KursProXNW, lon_wahrung, txt_waehrungskuerzel, dbl_waehrungskurs, dbl_aktKurs, dat_Kursdatum, byt_ArtKursAktu, txt_KursAktu1, txt_UrlWPInfo, wae_Ertrag, dat_Ertragsdatum, dbl_Quellensteuersatz) VALUES (" &
                 G(IDWP) & ", '" & a(0) & "', '" & a(0).Substring(6, 6) & "', '', '', '', '" & a(1) & "', 'Aktie', 1, 1, 3, 1, 0, 'EUR', 1, " & a(3) & ", " & Service.DatumInSQL(Today.AddDays(-30)) &
-                ", 1, 'http://127.0.0.1:" & Port & "/kurs/#isin#|Kurs:|1', 'http://127.0.0.1:" & Port & "/info/#isin#', 1)")
+                ", 1, 'http://127.0.0.1:" & Port & "/kurs/#isin#|Kurs:|1', 'http://127.0.0.1:" & Port & "/info/#isin#', 1, " & Service.DatumInSQL(New Date(Today.Year, 5, 15)) & ", 0)")
             Sql("INSERT INTO VermVerb (ID, ID__idWP, ID__idDepot, ID__idKunde, txt_Bezeichnung, byt_Dialog, lon_Art, txt_Kategorie, byt_bKategorie, jn__VermFord, jn__Vermoegen, JN__NichtMitzaehlen) VALUES (" &
                 G(IDVV) & ", " & G(IDWP) & ", " & G(IDDepot) & ", " & G(IDKunde1) & ", 'Aktie: " & a(1) & "', 14, 105020101, 'Wertpapiere', 5, True, True, False)")
-            Sql("INSERT INTO DetailWertpapier (ID, ID__IDDepot) VALUES (" & G(IDDetail) & ", " & G(IDDepot) & ")")
-            Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__VermVerb, ID__Vertragsdetails, lon_VArt, byt_Dialog, txt_Vertragsbezeichnung, byt_Vertragseigner, jn__geloescht) VALUES (" &
-                G(IDVertrag) & ", " & G(IDKunde1) & ", " & G(IDVV) & ", " & G(IDDetail) & ", 105020101, 14, 'Aktie: " & a(1) & "', 1, False)")
+            Sql("INSERT INTO DetailWertpapier (ID, ID__IDDepot, dbl_Quellensteuersatz) VALUES (" & G(IDDetail) & ", " & G(IDDepot) & ", 0)")
+            Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, ID__Depotbank, ID__VermVerb, ID__Vertragsdetails, lon_VArt, byt_Dialog, txt_Vertragsbezeichnung, byt_Vertragseigner, jn__geloescht) VALUES (" &
+                G(IDVertrag) & ", " & G(IDKunde1) & ", " & G(Guid.Empty) & ", " & G(Guid.Empty) & ", " & G(IDVV) & ", " & G(IDDetail) & ", 105020101, 14, 'Aktie: " & a(1) & "', 1, False)")
+            For lfdNr As Integer = 1 To 2
+                Sql("INSERT INTO Termine (ID, ID__idVertrag, byt_lfdNr) VALUES (" & G(Guid.NewGuid) & ", " & G(IDVertrag) & ", " & lfdNr & ")")
+            Next
             Sql("INSERT INTO EinAus (ID, ID__VERTRAG, ID__idKunde, JN__EINAUS, byt_lfdNr, LON_ART, TXT_BEZEICHNUNG) VALUES (" &
                 G(Guid.NewGuid) & ", " & G(IDVertrag) & ", " & G(IDKunde1) & ", True, 1, 11, 'Dividende: " & a(1) & "')")
             Sql("INSERT INTO KaufVerkauf (ID, ID__idVermVerb, dat_Datum, byt_Kauf, txt_Art, dbl_Stueck, dbl_Kurs, dbl_WhrgKurs, wae_SpesenGesamt, wae_soEAGesamt, wae_Gesamt) VALUES (" &
@@ -174,7 +179,7 @@ Public Class Test_004_Wertpapier
         Return Hauptfenster.Oeffnen()
     End Function
 
-    ''' <summary>Opens the security and saves it with OK, as a user does after entering it: the dialog computes its values.</summary>
+    ''' <summary>Opens the security and saves it with OK, as a user does after entering it: the dialog computes its values and closes.</summary>
     Friend Shared Sub Speichern(ByVal IDVV As Guid)
         Dialog_bedienen(IDVV, Sub(f)
                                   Dim Daten As Form_Wertpapierdaten = f.TabPageWP1.Controls.OfType(Of Form_Wertpapierdaten).First
@@ -182,6 +187,7 @@ Public Class Test_004_Wertpapier
                                   Daten.ComzBranche.SelectedIndex = 0
                                   Daten.comzWaehrung.SelectedIndex = 0
                                   f.but_ok.PerformClick()
+                                  If f.Visible Then Assert.Fail("OK hat nicht gespeichert: " & Meldungen.Abholen())
                               End Sub)
     End Sub
 
