@@ -152,10 +152,10 @@ Public Class Test_004_Fondssparen
         Assert.True(CBool(Test_004_Formulare.Sql("SELECT jn__geloescht FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}")))
         Assert.Equal(0D, CDec(Wert(ID, "DetailWertpapier", "dbl_Stueck")))
 
-        ' deleted from the list: the question answered "Ja", the plan and its rows are gone, the fund held in the depot stays
+        ' deleted from the list: the question answered "Ja" while the dialog loads, so it never shows; the plan and its rows are gone, the fund held in the depot stays
         Meldungen.Knopf = 0
         Try
-            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Fondssparen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Loeschen), Sub(d) Return))
+            Assert.Equal("nicht geöffnet: Form_Fondssparen", Test_004_Formulare.Bedienen(Of Form_Fondssparen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Loeschen), Sub(d) Return))
         Finally
             Meldungen.Knopf = -1
         End Try

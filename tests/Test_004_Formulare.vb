@@ -42,13 +42,14 @@ Public Class Test_004_Formulare
     ''' stopped) is returned; else "".
     ''' </summary>
     Friend Shared Function Bedienen(Of T As Form)(ByVal Aufruf As Action, ByVal Eingabe As Action(Of T)) As String
-        Dim Offen As String = ""
+        Dim Offen As String = "nicht geöffnet: " & GetType(T).Name
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  Dim Offene As Form() = Application.OpenForms.Cast(Of Form).ToArray
                                  Dim f As T = Offene.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
                                  If f Is Nothing OrElse Offene.Any(Function(x) x.GetType.Name = "MessageBoxForm") Then Return
                                  Uhr.Stop()
+                                 Offen = ""
                                  Try
                                      Eingabe(f)
                                  Catch ex As Exception
