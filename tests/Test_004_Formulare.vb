@@ -39,7 +39,7 @@ Public Class Test_004_Formulare
     ''' Runs Aufruf, which opens a modal dialog of type T, and works that dialog with Eingabe as a user
     ''' would, once it shows and no message box stands before it. A dialog still open afterwards is
     ''' closed, never left waiting, and the name of its focused control (where the dialog's own check
-    ''' stopped) is returned; else "".
+    ''' stopped) is returned; a dialog that never opened gives "nicht geöffnet: " and T's name; else "".
     ''' </summary>
     Friend Shared Function Bedienen(Of T As Form)(ByVal Aufruf As Action, ByVal Eingabe As Action(Of T)) As String
         Dim Offen As String = "nicht geöffnet: " & GetType(T).Name
