@@ -198,7 +198,9 @@ Public Class Test_004_Depotpflege
     ''' D6: Einstellungen > Wertpapiere, "Wertpapierdetails" of a share (Form_WPDatenContainer with
     ''' Form_Wertpapierdaten): a new ISIN with a wrong check digit is refused, a right one taken; the
     ''' name changed through its input box; a sector added in its list (Form_Listen) and chosen, the
-    ''' type changed; OK stores them in WP.
+    ''' type changed; a price-update template stored from the address, chosen again (Form_KursAktuVorlage)
+    ''' and its test query run on the local server; the addresses go to the desktop's opener; OK stores
+    ''' them in WP.
     ''' </summary>
     <Fact>
     Public Sub Stammdaten_aendern()
@@ -240,6 +242,30 @@ Public Class Test_004_Depotpflege
                                                                                End Sub))
                 w.ComzBranche.Text = "Chemie"
                 w.comiWPArt.Text = "Vorzugsaktie"
+                ' the price-update template: stored from the address, chosen again, its test query on
+                ' the local server; the address and the info page go to the desktop's opener
+                Dim Adresse As String = "http://127.0.0.1:" & Test_004_Wertpapier.Port & "/kurs/"
+                w.Txt_UrlKursAkt.Text = Adresse & "DE000BSP0018"
+                w.txt_TextVorKurs.Text = "Kurs:"
+                w.rad_DezKomma.Checked = True
+                Test_004_Umsaetze.Eingeben("Bezeichnung der Vorlage", "Testserver")
+                w.but_VorlageAnlegen2.PerformClick()
+                w.Txt_UrlKursAkt.Text = ""
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_KursAktuVorlage)(Sub() w.but_VorlageWaehlen2.PerformClick(),
+                                                                                        Sub(v)
+                                                                                            Waehlen(v.DGV, "Testserver")
+                                                                                            v.but_OK.PerformClick()
+                                                                                        End Sub))
+                Assert.Equal(Adresse & "DE000BSP0018", w.Txt_UrlKursAkt.Text)
+                Using s As New Test_004_Kurse.Server(Function(Pfad) "<td>Kurs: </td><td>61,25 EUR</td>")
+                    w.but_TestAbfrage1.PerformClick()
+                End Using
+                Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", IO.Path.GetTempFileName)
+                w.but_wwwSeitenaufruf.PerformClick()
+                Assert.Contains("Geöffnet: " & Adresse & "DE000BSP0018", Test_004_Hilfe.Gemeldet(Adresse))
+                w.Txt_UrlWPInfo.Text = "http://127.0.0.1/info/DE000BSP0018"
+                w.but_wwwSeitenaufrufInfo.PerformClick()
+                Assert.Contains("Geöffnet: http://127.0.0.1/info/DE000BSP0018", Test_004_Hilfe.Gemeldet("/info/"))
                 c.but_OK.PerformClick()
             End Sub))
         Meldungen.Knopf = -1
@@ -247,6 +273,8 @@ Public Class Test_004_Depotpflege
         Dim Texte As String = Meldungen.Abholen()
         Assert.Contains("wurde geändert in DE000BSP0018", Texte)
         Assert.Contains("wurde geändert in Beispiel AG", Texte)
+        Assert.Contains("Vorlage  'Testserver'  gespeichert.", Texte)
+        Assert.Contains("Folgender Kurs wurde ermittelt: 61,25", Texte)
         Dim WP As String = "FROM WP WHERE txt_ISIN = 'DE000BSP0018'"
         Assert.Equal("Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Bezeichnung " & WP))
         Assert.Equal("Chemie", Test_004_Formulare.Sql("SELECT txt_Text FROM Liste WHERE lon_lID = (SELECT lon_Branche " & WP & ")"))
