@@ -283,6 +283,34 @@ Public Class Test_004_Depotpflege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' D6: a bond past its maturity date (Muster AG made one): "Endfälligkeit buchen" in its dialog
+    ''' (WP-Details) warns of nothing and books the redemption (kind 4) of the 20 held at 100.
+    ''' </summary>
+    <Fact>
+    Public Sub Endfaelligkeit_buchen()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depotansicht(f, IDs)
+        Test_004_Formulare.Sql("UPDATE WP SET lon_WPArt1 = 3 WHERE txt_ISIN = 'DE0007164600'")
+        Test_004_Formulare.Sql("UPDATE VermVerb SET dat_Enddatum = " & Service.DatumInSQL(Today.AddDays(-1)) & " WHERE ID = {Guid {" & IDs(2).ToString & "}}")
+        Waehlen(d.DGV_WP, "Muster AG")
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() d.MI_Details.PerformClick(),
+            Sub(w)
+                w.TabControl1.SelectedTab = w.TabPage_KVE_Liste
+                Application.DoEvents()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_KaufVerkauf)(Sub() w.but_Endfaelligkeit.PerformClick(),
+                                                                                    Sub(k)
+                                                                                        k.txt5Stueck.Text = "20"
+                                                                                        k.txt5Kurs.Text = "100"
+                                                                                        k.but_OK.PerformClick()
+                                                                                    End Sub))
+                w.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(20.0, CDbl(Test_004_Formulare.Sql("SELECT dbl_Stueck FROM KaufVerkauf WHERE byt_Kauf = 4 AND ID__idVermVerb = {Guid {" & IDs(2).ToString & "}}")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     ''' <summary>Enters one booking in Form_CashUmsatz, opened by Aufruf: Soll or Haben (the other one empty) and the text.</summary>
     Private Shared Sub Buchen(ByVal Aufruf As Action, ByVal Soll As String, ByVal Haben As String, ByVal Text As String)
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_CashUmsatz)(Aufruf,
