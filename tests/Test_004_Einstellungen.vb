@@ -25,6 +25,14 @@ Public Class Test_004_Einstellungen
         Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl = 1 WHERE int_lfdNr = 28")
         e.but_Startassistent.PerformClick()
         Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE int_lfdNr = 28")))
+        ' the tour shows at the next start; "nicht mehr anzeigen" on its last page and "Fertig" end that
+        Hauptfenster.Aufrufen(f, "Start_Assistenten_anzeigen")
+        Dim a As Form_StartAssistent1 = Application.OpenForms.OfType(Of Form_StartAssistent1).Single
+        a.WizardControl1.SelectedPage = a.WizardControl1.Pages(a.WizardControl1.Pages.Count - 1)
+        a.chk_NichtMehrAnzeigen.Checked = True
+        a.WizardControl1.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Button)).Single(Function(b) b.Text = "&Fertig").PerformClick()
+        Assert.False(a.Visible)
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE int_lfdNr = 28")))
         e.TabControl1.SelectedTab = e.TP_AllgEinstellungen
         e.chk_Internetverbindung_nicht_pruefen.Checked = True
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT lon_Zahl FROM Daten WHERE int_lfdNr = 30")))
