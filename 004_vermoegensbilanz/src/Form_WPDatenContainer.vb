@@ -54,8 +54,6 @@ Public Class Form_WPDatenContainer
     End Sub
 
     Private Sub Form_WPDatenContainer_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        ' Mono sperrt beim modalen Anzeigen alle anderen Formulare, auch die eingebetteten Wertpapierdaten.
-        fWPDaten.Enabled = True
         ' Shown fires after ShowDialog has started, so the message appears over the open dialog
         ' before it closes.
         If bWPArt > 3 Then

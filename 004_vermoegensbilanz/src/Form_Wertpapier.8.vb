@@ -113,8 +113,6 @@ Partial Public Class Form_Wertpapier
     End Sub
 
     Private Sub Form_Wertpapier_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        ' Mono sperrt beim modalen Anzeigen alle anderen Formulare, auch die eingebetteten Wertpapierdaten.
-        fWPDaten.Enabled = True
         If Not M_Prog.InformationsseitenAnzeigen Then TabControl1.TabPages.Remove(TabPageInformationen)
         If AenderArt = M_Prog.eAenderArt.Aufloesen Then but_KontoAufloesen_Click(Nothing, Nothing)
         If AenderArt = M_Prog.eAenderArt.Loeschen Then but_loeschen_Click(Nothing, Nothing)
