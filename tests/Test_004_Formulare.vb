@@ -39,10 +39,11 @@ Public Class Test_004_Formulare
     ''' Runs Aufruf, which opens a modal dialog of type T, and works that dialog with Eingabe as a user
     ''' would, once it shows and no message box stands before it. A dialog still open afterwards is
     ''' closed, never left waiting, and the name of its focused control (where the dialog's own check
-    ''' stopped) is returned; a dialog that never opened gives "nicht geöffnet: " and T's name; else "".
+    ''' stopped) is returned; a dialog that never opened gives "nicht geöffnet: " and T's name; else "". An exception thrown by Eingabe is thrown again afterwards.
     ''' </summary>
     Friend Shared Function Bedienen(Of T As Form)(ByVal Aufruf As Action, ByVal Eingabe As Action(Of T)) As String
         Dim Offen As String = "nicht geöffnet: " & GetType(T).Name
+        Dim Fehler As Exception = Nothing
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  Dim Offene As Form() = Application.OpenForms.Cast(Of Form).ToArray
@@ -53,7 +54,7 @@ Public Class Test_004_Formulare
                                  Try
                                      Eingabe(f)
                                  Catch ex As Exception
-                                     Offen = ex.ToString
+                                     Fehler = ex
                                  End Try
                                  If f.Visible Then
                                      Dim c As Control = f.ActiveControl
@@ -70,6 +71,7 @@ Public Class Test_004_Formulare
         Finally
             Uhr.Dispose()
         End Try
+        If Fehler IsNot Nothing Then Throw New Exception("in " & GetType(T).Name, Fehler)
         Return Offen
     End Function
 

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form_Validierungsfehler
     Inherits System.Windows.Forms.Form
 
