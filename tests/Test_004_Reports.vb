@@ -260,6 +260,49 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' The asset-class view's report, first with no asset in a class (every share 0/0), then with the cash
+    ''' booked wholly to "Kontoanlagen".
+    ''' </summary>
+    <Fact>
+    Public Sub Assetklassen_ohne_und_mit_Zuordnung_als_PDF()
+        Dim f As Form_Main = MitBargeld()
+        Dim Bericht As Func(Of String) = Function()
+                                             Hauptfenster.Aufrufen(f, "AssetklassengliederungToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+                                             ' the list of assets not classified that the view shows beside it
+                                             Application.OpenForms.OfType(Of Form_ListeAnzeigen).SingleOrDefault()?.Close()
+                                             Return Vorschau(Sub() f.PanelF.Controls.OfType(Of Form_Assets).Single.But_Report.PerformClick())
+                                         End Function
+        Dim Ohne As String = Bericht()
+        Assert.Contains("Assetklassen", Ohne)
+        Assert.Contains("Kontoanlagen" & vbLf & "0,00", Ohne)
+        Test_004_Formulare.Sql("UPDATE VermVerb SET int_iA1 = 1101, byt_bA1 = 100 WHERE txt_Art1 = 'Tresor'")
+        Assert.Contains("Kontoanlagen" & vbLf & "500,00" & vbLf & "1,00", Bericht())
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>The combined document with every part ticked, for an asset without a class.</summary>
+    <Fact>
+    Public Sub Gesamtdokument_mit_allen_Teilen()
+        Dim f As Form_Main = MitBargeld()
+        Hauptfenster.Aufrufen(f, "Form_ReportAuswahl_Aufruf")
+        Dim g As Form_Gesamtdokument = f.PanelF.Controls.OfType(Of Form_Gesamtdokument).Single
+        For Each Teil As TreeNode In g.TreeView1.Nodes
+            Teil.Checked = True
+            For Each Unterteil As TreeNode In Teil.Nodes
+                Unterteil.Checked = True
+            Next
+        Next
+        g.rad_ThisWindow.Checked = True
+        g.but_OK.PerformClick()
+        ' the one part that needs a saved history says so and is left out
+        Assert.StartsWith("Der Report kann nicht erstellt werden: Zur Erstellung des Reports ""Vermögensentwicklung in Zahlen""", Meldungen.Abholen())
+        Dim Vorschau As Form_Druckvorschau = f.PanelF.Controls.OfType(Of Form_Report_Einbettung).Single.Panel1.Controls.OfType(Of Form_Druckvorschau).Single
+        Assert.True(Vorschau.PrintControl1.PrintingSystem.Pages.Count > 23)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     <Fact>
     Public Sub Depotliste_der_Wertpapieransicht_als_PDF()
         Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()

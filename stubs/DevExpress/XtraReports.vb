@@ -337,7 +337,7 @@ Namespace DevExpress.XtraReports.UI
 
         Private Shared Function CellText(v As Object) As String
             If TypeOf v Is Date Then Return DirectCast(v, Date).ToShortDateString()
-            If TypeOf v Is Double OrElse TypeOf v Is Decimal OrElse TypeOf v Is Single Then Return CDec(v).ToString("#,##0.00")
+            If TypeOf v Is Double OrElse TypeOf v Is Decimal OrElse TypeOf v Is Single Then Return DirectCast(v, IFormattable).ToString("#,##0.00", Nothing)
             Return Convert.ToString(v)
         End Function
 
