@@ -153,11 +153,30 @@ Public Class Test_004_Reports
         Dim Versicherungen As String = Vorschau(Sub() Call New Class_Vertraege().Report_Versicherungen(2, 0))
         Assert.Contains("Versicherungen", Versicherungen)
         Assert.Contains("HV 4711", Versicherungen)
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
+    Public Sub Vertragspartner_mit_zwei_Vertraegen_als_PDF_und_nach_Excel()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        MitGirokonto()
+        Assert.Equal("", Test_004_Versicherung.Haftpflicht_anlegen())
+        Meldungen.Abholen()
+        Dim Partner As Guid = Guid.NewGuid
+        Ausfuehren("INSERT INTO Vertragspartner (ID, txt_Firma1) VALUES (?, 'Testversicherung')", Partner)
+        Ausfuehren("UPDATE Vertrag SET ID__Vertragspartner = ? WHERE txt_Vertragsnummer IN ('HV 4711', 'GK 4711')", Partner)
         Hauptfenster.Aufrufen(f, "Form_Vertragspartner_Aufruf")
-        Dim Partnerliste As String = Vorschau(Sub() f.PanelF.Controls.OfType(Of Form_Vertragspartner).Single.but_Repot.PerformClick())
+        Dim v As Form_Vertragspartner = f.PanelF.Controls.OfType(Of Form_Vertragspartner).Single
+        Dim Partnerliste As String = Vorschau(Sub() v.but_Repot.PerformClick())
         Assert.Contains("Vertragspartner", Partnerliste)
         Assert.Contains("Testversicherung", Partnerliste)
+        Dim Beginn As Date = Now.AddSeconds(-1)
+        v.but_ExcelExport.PerformClick()
+        ' the partner once, though a row per contract was read
+        Assert.Single(Excelmappe(Beginn), Function(z) z.Contains("Testversicherung"))
         Assert.Equal("", Meldungen.Abholen())
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(x) x.Visible AndAlso TypeOf x Is Form_warten)
         Hauptfenster.Schliessen(f)
     End Sub
 

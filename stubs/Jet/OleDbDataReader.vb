@@ -143,12 +143,14 @@ Namespace Global.System.Data.OleDb
         Private mVerhalten As CommandBehavior
         Private mTypen As Type()
         Private mAusdruecke As String()
+        Private mAussenverbund As Boolean
 
         Friend Sub New(ByVal rd As SqliteDataReader, ByVal Verbindung As OleDbConnection, ByVal Verhalten As CommandBehavior, Optional ByVal SQL As String = Nothing)
             mSqlite = rd
             mConnection = Verbindung
             mVerhalten = Verhalten
             mAusdruecke = Auswahlliste(SQL)
+            mAussenverbund = SQL IsNot Nothing AndAlso Text.RegularExpressions.Regex.IsMatch(SQL, "\b(LEFT|RIGHT|FULL|OUTER)\s+JOIN\b", Text.RegularExpressions.RegexOptions.IgnoreCase)
             Typen_lesen()
         End Sub
 
@@ -229,6 +231,8 @@ Namespace Global.System.Data.OleDb
                 ' Jet kennt keine Kataloge: Namen bleiben einteilig (CommandBuilder)
                 r(SchemaTableOptionalColumn.BaseCatalogName) = DBNull.Value
                 r(SchemaTableOptionalColumn.BaseServerName) = DBNull.Value
+                ' an outer join's result has no key (a row per match): the adapter sets no primary key for it
+                If mAussenverbund Then r(SchemaTableColumn.IsKey) = False : r(SchemaTableColumn.IsUnique) = False
             Next
             dt.AcceptChanges()
             Return dt
