@@ -5,8 +5,8 @@ Imports Xunit
 ''' <summary>
 ''' 004's restore (Extras > "Gesicherte Daten wiederherstellen", Form_DS) of a backup from 004's Extras
 ''' menu, of one made by 001 and of an export with its own password, each into the main window's
-''' data folder after the data changed; then the folder is opened again as the program's start opens
-''' it. Needs DISPLAY.
+''' data folder after the data changed; then the data are opened again through Datei > Öffnen, as the
+''' restore tells the user. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Datensicherung
 
@@ -25,8 +25,8 @@ Public Class Test_004_Datensicherung
 
     ''' <summary>
     ''' Changes a Daten row, restores Zip through Form_DS (the archive chosen in its open dialog; its
-    ''' password prompt gets Kennwort, or is cancelled when Kennwort is empty), opens the data folder
-    ''' again and checks that the row is the backup's. Returns whether the prompt came.
+    ''' password prompt gets Kennwort, or is cancelled when Kennwort is empty), opens the data again
+    ''' through Datei > Öffnen and checks that the row is the backup's. Returns whether the prompt came.
     ''' </summary>
     Private Shared Function Wiederherstellen(ByVal f As Form_Main, ByVal Zip As String, ByVal Kennwort As String) As Boolean
         Dim Gefragt As Boolean = False
@@ -48,9 +48,8 @@ Public Class Test_004_Datensicherung
                                                     ds.But_Schliessen.PerformClick()
                                                 End Sub)
         t.Stop()
-        Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
+        f.TSMI_Ku1.PerformClick()
         Assert.Equal(Vorher, Test_004_Formulare.Sql(Abfrage))
-        Hauptfenster.Schliessen(f)
         Return Gefragt
     End Function
 
@@ -64,6 +63,13 @@ Public Class Test_004_Datensicherung
         Assert.True(File.Exists(Zip))
 
         Assert.False(Wiederherstellen(f, Zip, ""))
+        ' the settings show the data folder again, and its tab can be worked
+        f.TSMI_Einstellungen.PerformClick()
+        Application.DoEvents()
+        Dim e As Form_Einstellungen = f.PanelF.Controls.OfType(Of Form_Einstellungen).Single
+        Assert.True(e.TP_Datenbank.Enabled)
+        Assert.Equal(Path.Combine(M_Prog.oDBank.StdDBpfad, "vb2.mdb"), e.Lbl_DBPfadAktuell.Text)
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>
@@ -76,6 +82,7 @@ Public Class Test_004_Datensicherung
         File.Delete(Path.Combine(Daten, "Error.log"))
 
         Assert.False(Wiederherstellen(f, Zip, ""))
+        Hauptfenster.Schliessen(f)
         ' the backup's save_ copy takes the place of the Error.log that is missing now
         Assert.Equal("Fehler", File.ReadAllText(Path.Combine(Daten, "Error.log")))
         Assert.Empty(Directory.GetFiles(Daten, "save_*"))
@@ -91,6 +98,7 @@ Public Class Test_004_Datensicherung
         Meldungen.Abholen()
 
         Assert.True(Wiederherstellen(f, Zip, "geheim123"))
+        Hauptfenster.Schliessen(f)
         Assert.Contains("DB-Import: Importdatei kann nicht geöffnet werden.", Meldungen.Abholen())
     End Sub
 

@@ -335,6 +335,8 @@ Partial Public Class Form_Main
     ''' Cancelling keeps the current customer and saves nothing.
     ''' </summary>
     Private Sub Kundenwechsel(ByVal AktivenKundenVorbelegen As Boolean)
+        ' Nach DBSchliessen (Wiederherstellung) den Datenordner wieder öffnen wie der Programmstart.
+        If M_Prog.oDBank.DBName = "" Then M_Prog.oDBank.ProgrammStart(Nothing)
         Dim fForm As New Form_Kundenwahl
         fForm.StartPosition = FormStartPosition.CenterScreen
         fForm.Aufruf1()

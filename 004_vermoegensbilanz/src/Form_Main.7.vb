@@ -8,6 +8,8 @@ Partial Public Class Form_Main
     ''' Die Testversion merkt sich die Wahl für den nächsten Start.
     ''' </summary>
     Private Sub PersonalVersKundeLaden(ByVal ZweiterKunde As Boolean)
+        ' Nach DBSchliessen (Wiederherstellung) den Datenordner wieder öffnen wie der Programmstart.
+        If M_Prog.oDBank.DBName = "" Then M_Prog.oDBank.ProgrammStart(Nothing)
         Dim IDKunde1 As New Guid("764B6536-7FFB-4A3F-B277-56EB80EAFCBB")
         Dim IDNeu As Guid = IDKunde1
 
