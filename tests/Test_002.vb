@@ -65,4 +65,28 @@ Public Class Test_002
                              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Speichern_schreibt_den_Bericht_in_die_gewaehlte_Datei()
+        Dim Datei As String = Path.Combine(Path.GetTempPath, "Test_002_" & Guid.NewGuid.ToString("N") & ".txt")
+        Dim f As New Form_SI
+        f.Show()
+        Application.DoEvents()
+        Dim t As Timer = Test_001.Dialoge("", Datei)
+        CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+        t.Stop()
+        Assert.Equal(f.Controls.Find("TextBox1", True)(0).Text, File.ReadAllText(Datei))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Homepage_geht_an_den_Browser()
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", Path.Combine(Path.GetTempPath, "Test_002_" & Guid.NewGuid.ToString("N") & ".txt"))
+        Dim f As New Form_SI
+        f.Show()
+        Application.DoEvents()
+        CType(f.Controls.Find("StatusStrip1", True)(0), StatusStrip).Items("ToolStripStatusLabel3").PerformClick()
+        Assert.Contains("Geöffnet: ", Test_004_Hilfe.Gemeldet("http://www.bilanz-software.example" & vbLf))
+        f.Close()
+    End Sub
+
 End Class

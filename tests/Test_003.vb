@@ -51,4 +51,27 @@ Public Class Test_003
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Oeffnen_zeigt_die_Ordner_im_Explorer()
+        Dim Basis As String = Path.Combine(Path.GetTempPath, "Test_003_" & Guid.NewGuid.ToString("N"))
+        Dim Anw As String = Path.Combine(Basis, "elrador", "Vermoegensbilanz")
+        Dim Vorher As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+        Directory.CreateDirectory(Anw)
+        File.WriteAllText(Path.Combine(Anw, "vermoegensbilanz.ini"), "[Pfade]" & vbCrLf & "DBPfad=" & Basis & "\Daten\" & vbCrLf)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Basis)
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", Path.Combine(Basis, "Protokoll.txt"))
+        Try
+            Dim f As New Form1
+            f.Show()
+            Application.DoEvents()
+            CType(f.Controls("but_imExplorerOeffnen"), Button).PerformClick()
+            Assert.Contains("Explorer: " & Basis & "\Daten\" & vbLf, Test_004_Hilfe.Gemeldet("Daten"))
+            CType(f.Controls("but_AnwPfadOeffnen"), Button).PerformClick()
+            Assert.Contains("Explorer: " & Anw & vbLf, Test_004_Hilfe.Gemeldet(Anw & vbLf))
+            f.Close()
+        Finally
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Vorher)
+        End Try
+    End Sub
+
 End Class
