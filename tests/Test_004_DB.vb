@@ -82,4 +82,29 @@ Public Class Test_004_DB
         Assert.Equal("", Meldungen.Abholen())
     End Sub
 
+    <Fact>
+    Public Sub Version_17_wird_auf_18_gebracht_zu_alte_und_zu_neue_abgewiesen()
+        Dim Pfad As String = Starten()
+        Meldungen.Knopf = 0     ' OK to the update's question: its default, Abbrechen, ends the program
+        Try
+            Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl=17 WHERE int_lfdNr=17")
+            Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
+            Assert.Equal("vb2.mdb", M_Prog.oDBank.DBName)
+            Assert.Equal(18, M_Prog.oDB.Get_Version)
+            Assert.True(File.Exists(Path.Combine(Pfad, "vb2_V17" & Today.ToString("-yyyy-MM-dd") & "_0.mdb")))
+            Assert.Contains("Datenbankupdate: Datenbankupdate wurde durchgeführt.", Meldungen.Abholen())
+
+            For Each Paar As String() In {({"3", "Datenbankversion 1-3"}), ({"19", "zu alten Programmversion"})}
+                Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl=" & Paar(0) & " WHERE int_lfdNr=17")
+                Assert.Equal(0, CInt(M_Prog.oDBank.ProgrammStart(Nothing)))
+                Assert.Equal("", M_Prog.oDBank.DBName)
+                Assert.Contains(Paar(1), Meldungen.Abholen())
+                Assert.Equal(CInt(Paar(0)), M_Prog.oDB.Get_Version)
+            Next
+            Assert.Single(Directory.GetFiles(Pfad, "vb2_V*"))
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+    End Sub
+
 End Class
