@@ -6,7 +6,8 @@ Imports Xunit
 ''' <summary>
 ''' The database templates vb2.mdb and vbdaten.mdb (004_vermoegensbilanz/src/vb2.sql, vbdaten.sql) as the
 ''' program uses them behind the licence check: DBank.ProgrammStart with an empty data folder, customer 1,
-''' and the look-ups in vbdaten.mdb. Needs DISPLAY (Form_warten).
+''' the look-ups in vbdaten.mdb and the update of an older version; from the main window, the clean-up
+''' and deletion of the data (A4, A5). Needs DISPLAY (Form_warten).
 ''' </summary>
 Public Class Test_004_DB
 
@@ -105,6 +106,93 @@ Public Class Test_004_DB
         Finally
             Meldungen.Knopf = -1
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A4: Einstellungen > Datenbank "ungenutzte ... löschen" removes a partner and a security (with its
+    ''' price) that nothing uses, after a backup; Extras > Datensicherung then compacts the database
+    ''' that the deletion left with free space. Every question answered with Ja.
+    ''' </summary>
+    <Fact>
+    Public Sub Ungenutzte_Daten_loeschen_und_nach_der_Datensicherung_komprimieren()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Partner As Guid = Guid.NewGuid, WP As Guid = Guid.NewGuid
+        M_Prog.oDB.Conn.Open()
+        Dim cmd = M_Prog.oDB.Conn.CreateCommand()
+        cmd.CommandText = "INSERT INTO Vertragspartner (ID, txt_Kurzbezeichnung, mem_Memo) VALUES (?, ?, ?)"
+        cmd.Parameters.AddWithValue("@ID", Partner)
+        cmd.Parameters.AddWithValue("@Name", "Ungenutzte Bank")
+        cmd.Parameters.AddWithValue("@Memo", New String("x"c, 2000000))
+        cmd.ExecuteNonQuery()
+        M_Prog.oDB.Conn.Close()
+        Test_004_Formulare.Sql("INSERT INTO WP (ID, txt_Bezeichnung) VALUES ({Guid {" & WP.ToString & "}}, 'Ungenutzte Aktie')")
+        Test_004_Formulare.Sql("INSERT INTO Kurse (ID__IDWP, dat_Datum, dbl_Kurs) VALUES ({Guid {" & WP.ToString & "}}, " & Service.DatumInSQL(Today) & ", 12.5)")
+        Dim Genutzt As Object = Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertragspartner WHERE ID IN (SELECT ID__Vertragspartner FROM Vertrag)")
+        Dim mdb As String = Path.Combine(M_Prog.oDBank.DBPfad, "vb2.mdb")
+        Dim Ordner As String = Path.Combine(Path.GetTempPath, "Test_004_DB_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Ordner)
+        Meldungen.Knopf = 0
+        Try
+            Dim e As Form_Einstellungen = Test_004_Einstellungen.Einstellungen_oeffnen(f)
+            e.TabControl1.SelectedTab = e.TP_Datenbank
+            Dim t As Timer = Test_001.Dialoge("", Path.Combine(Ordner, "vor-reorg.zip"), Path.Combine(Ordner, "sicherung.zip"))
+            e.but_ReorgDatenLoeschen.PerformClick()
+            Assert.True(File.Exists(Path.Combine(Ordner, "vor-reorg.zip")))
+            Assert.Contains("1 Wertpapiere mit Kurse und Splitdaten gelöscht" & vbCrLf & "1 Vertragspartner gelöscht", Meldungen.Abholen())
+            Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertragspartner WHERE ID={Guid {" & Partner.ToString & "}}")))
+            Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM WP WHERE ID={Guid {" & WP.ToString & "}}")))
+            Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Kurse WHERE ID__IDWP={Guid {" & WP.ToString & "}}")))
+            Assert.Equal(Genutzt, Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertragspartner WHERE ID IN (SELECT ID__Vertragspartner FROM Vertrag)"))
+
+            Dim Vorher As Long = New FileInfo(mdb).Length
+            f.TSMI_DS_sev.PerformClick()
+            t.Stop()
+            Assert.True(File.Exists(Path.Combine(Ordner, "sicherung.zip")))
+            Assert.Contains("Datenbank erfolgreich komprimiert: Datenbank wurde komprimiert", Meldungen.Abholen())
+            Assert.True(New FileInfo(mdb).Length < Vorher - 1000000)
+            Assert.Equal(18, M_Prog.oDB.Get_Version)
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>A5: Extras > "Alle Datenbanken löschen..." makes its backup, then deletes nothing on an answer other than "JA".</summary>
+    <Fact>
+    Public Sub Alle_Datenbanken_loeschen_ohne_JA_loescht_nichts()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Pfad As String = M_Prog.oDBank.StdDBpfad
+        Dim Dateien As String() = Directory.GetFiles(Pfad)
+        Dim Zip As String = Path.Combine(Path.GetTempPath, "Test_004_DB_" & Guid.NewGuid.ToString("N") & ".zip")
+        Dim t As Timer = Test_001.Dialoge("", Zip)
+        ' the input box asks again after "nein"; an empty answer ends the job. Dialoge would cancel
+        ' it, so it stops once the backup is written (its report stands before the input box).
+        Dim Antworten As New Queue(Of String)({"nein", ""})
+        Dim Zuletzt As Form = Nothing
+        Dim Uhr As New Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 If File.Exists(Zip) Then t.Stop()
+                                 Dim b As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x IsNot Zuletzt AndAlso x.GetType Is GetType(Form) AndAlso
+                                     x.Controls.OfType(Of Label).Any AndAlso x.Controls.OfType(Of TextBox).Any)
+                                 If b Is Nothing OrElse Antworten.Count = 0 Then Return
+                                 Zuletzt = b
+                                 b.Controls.OfType(Of TextBox).First.Text = Antworten.Dequeue
+                                 b.Controls.OfType(Of Button).First(Function(k) k.Text = "OK").PerformClick()
+                             End Sub
+        Meldungen.Knopf = 0
+        Try
+            Uhr.Start()
+            f.DatenbankenLoeschenToolStripMenuItem.PerformClick()
+        Finally
+            Uhr.Dispose()
+            t.Stop()
+            Meldungen.Knopf = -1
+        End Try
+        Assert.Empty(Antworten)
+        Assert.True(File.Exists(Zip))
+        Assert.Empty(Dateien.Except(Directory.GetFiles(Pfad)))
+        Assert.Equal(18, M_Prog.oDB.Get_Version)
+        Hauptfenster.Schliessen(f)
     End Sub
 
 End Class

@@ -12,7 +12,7 @@ Public Class Test_004_Einstellungen
         Test_004_Kunden.Unregistriert()
     End Sub
 
-    Private Shared Function Einstellungen_oeffnen(ByVal f As Form_Main) As Form_Einstellungen
+    Friend Shared Function Einstellungen_oeffnen(ByVal f As Form_Main) As Form_Einstellungen
         f.TSMI_Einstellungen.PerformClick()
         Application.DoEvents()
         Return f.PanelF.Controls.OfType(Of Form_Einstellungen).Single
