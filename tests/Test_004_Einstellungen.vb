@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports vermoegensbilanz
 Imports Xunit
 
@@ -94,6 +95,115 @@ Public Class Test_004_Einstellungen
         Assert.Equal("Muster Finanzberatung GmbH", Test_004_Formulare.Sql("SELECT txt_Text FROM Daten WHERE int_lfdNr = 51"))
         Assert.Equal("12345 Musterstadt", Test_004_Formulare.Sql("SELECT txt_Text FROM Daten WHERE int_lfdNr = 55"))
         Assert.Equal("", Meldungen.Abholen())
+        f.Close()
+    End Sub
+
+    ''' <summary>Chooses Ordner one after the other in the folder dialogs shown while the returned timer runs, each with OK.</summary>
+    Private Shared Function Ordner_waehlen(ParamArray Ordner As String()) As Timer
+        Dim Rest As New Queue(Of String)(Ordner)
+        Dim Eigner As FieldInfo = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic).GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each d As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) Eigner.DeclaringType.IsInstanceOfType(x)).ToList
+                                   Dim Dialog As FolderBrowserDialog = TryCast(Eigner.GetValue(d), FolderBrowserDialog)
+                                   If Not d.Visible OrElse Dialog Is Nothing OrElse Rest.Count = 0 Then Continue For
+                                   Dialog.SelectedPath = Rest.Dequeue
+                                   CType(d.AcceptButton, Button).PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>
+    ''' A6: the database folder chosen in Einstellungen > Datenbank; the program's own folder is refused
+    ''' and the folder dialog shows again, the next folder goes into vermoegensbilanz.ini (in a
+    ''' temporary settings folder, XDG_CONFIG_HOME). The restart that follows cannot run in the test
+    ''' runner (Mono's Application.Restart needs an entry assembly).
+    ''' </summary>
+    <Fact>
+    Public Sub Datenbankordner_aendern_nicht_in_den_Programmordner()
+        Dim Basis As String = IO.Path.Combine(IO.Path.GetTempPath, "Test_004_Einstellungen_" & Guid.NewGuid.ToString("N"))
+        Dim Neu As String = IO.Path.Combine(Basis, "Daten")
+        IO.Directory.CreateDirectory(Neu)
+        Dim XDG As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        e.TabControl1.SelectedTab = e.TP_Datenbank
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Basis)
+        Try
+            Dim t As Timer = Ordner_waehlen(IO.Path.GetDirectoryName(GetType(Form_Main).Assembly.Location), Neu)
+            Assert.Throws(Of NotSupportedException)(Sub() e.But_PfadDatenbank.PerformClick())
+            t.Stop()
+            Dim Ini As String = IO.Path.Combine(New IO.DirectoryInfo(FileIO.SpecialDirectories.CurrentUserApplicationData).Parent.FullName, "vermoegensbilanz.ini")
+            Assert.Contains("DBPfad=" & Neu & vbCrLf, IO.File.ReadAllText(Ini))
+            Dim s As String = Meldungen.Abholen()
+            Assert.Contains("Datenbankpfad festlegen: Datenbankpfad darf nicht das Programmverzeichnis sein!", s)
+            Assert.Contains("Ändern des Datenbank-Pfades: Das Programm wird jetzt neu gestartet.", s)
+        Finally
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", XDG)
+        End Try
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>A7: the keyword "mytest" behind "Spezial" shows the SQL console; it changes a row and answers an unknown table with the error.</summary>
+    <Fact>
+    Public Sub SQL_Konsole_nach_dem_Begriff()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        Test_004_Umsaetze.Eingeben("Testversion", "mytest")
+        e.but_Testversion.PerformClick()
+        Try
+            f.TSMI_PersDaten.PerformClick()     ' the settings open anew
+            e = Einstellungen_oeffnen(f)
+            e.TabControl1.SelectedTab = e.TP_Datenbank
+            Assert.True(e.But_SQL.Visible)
+            e.But_SQL.PerformClick()
+            Dim s As Form_SQL = Application.OpenForms.OfType(Of Form_SQL).Single
+            s.txt_SQL.Text = "UPDATE Daten SET txt_Text='geaendert' WHERE int_lfdNr=7"
+            s.but_senden.PerformClick()
+            Assert.Equal("1 Datensätze geändert.", s.txt_Antwort.Text)
+            Assert.Equal("geaendert", Test_004_Formulare.Sql("SELECT txt_Text FROM Daten WHERE int_lfdNr=7"))
+            Meldungen.Abholen()
+            s.txt_SQL.Text = "SELECT * FROM Gibtsnicht"
+            s.but_senden.PerformClick()
+            Assert.Contains("gibtsnicht", Meldungen.Abholen())
+            s.Close()
+        Finally
+            M_Prog.Entwicklung = False
+        End Try
+        f.Close()
+    End Sub
+
+    ''' <summary>K4: the automatic backup's settings on Einstellungen > Allgemein go into db.ini; its path is chosen and cleared again.</summary>
+    <Fact>
+    Public Sub Automatische_Datensicherung_in_db_ini()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim e As Form_Einstellungen = Einstellungen_oeffnen(f)
+        e.TabControl1.SelectedTab = e.TP_AllgEinstellungen
+        Dim Ini As String = IO.Path.Combine(M_Prog.oDBank.StdDBpfad, "db.ini")
+        Dim Ziel As String = IO.Path.Combine(IO.Path.GetTempPath, "Test_004_Einstellungen_" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(Ziel)
+        e.chk_taeglDS.Checked = True
+        e.chk_ohneDokumenteSichern.Checked = True
+        e.num_xProgStartsDS.Value = 5
+        Dim t As Timer = Ordner_waehlen(Ziel)
+        e.but_ProgDSPfad.PerformClick()
+        t.Stop()
+        Assert.Equal(Ziel, e.lbl_ProgDSPfad.Text)
+        Dim Zeilen As String() = IO.File.ReadAllLines(Ini)
+        Assert.Contains("savedaily=1", Zeilen)
+        Assert.Contains("saveohnedok=1", Zeilen)
+        Assert.Contains("saveallstarts=5", Zeilen)
+        Assert.Contains("dspath=" & Ziel, Zeilen)
+        Meldungen.Knopf = 0
+        Try
+            e.but_PfadLoeschenDS.PerformClick()
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Assert.Equal("", e.lbl_ProgDSPfad.Text)
+        Assert.Contains("dspath=", IO.File.ReadAllLines(Ini))
         f.Close()
     End Sub
 
