@@ -5,7 +5,8 @@ Imports Xunit
 ''' <summary>
 ''' 002's report as Form_SI builds it when shown: this machine's processor, system, locale, user,
 ''' screen and drive, and the data folder (db.ini, Error.log) that vermoegensbilanz.ini names (in a
-''' temporary settings folder, XDG_CONFIG_HOME). Needs DISPLAY.
+''' temporary settings folder, XDG_CONFIG_HOME); the report saved to a file, and the homepage link,
+''' which reaches the desktop's opener (stubs/bin/xdg-open). Needs DISPLAY.
 ''' </summary>
 Public Class Test_002
 
@@ -85,7 +86,7 @@ Public Class Test_002
         f.Show()
         Application.DoEvents()
         CType(f.Controls.Find("StatusStrip1", True)(0), StatusStrip).Items("ToolStripStatusLabel3").PerformClick()
-        Assert.Contains("Geöffnet: ", Test_004_Hilfe.Gemeldet("http://www.bilanz-software.example" & vbLf))
+        Assert.EndsWith("/http://www.bilanz-software.example" & vbLf, Test_004_Hilfe.Gemeldet("www.bilanz-software.example"))
         f.Close()
     End Sub
 

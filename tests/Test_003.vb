@@ -4,7 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' 003's Form1: the database path changed through the folder dialog and set back to the local
-''' folder; the user's settings folder is a temporary one (XDG_CONFIG_HOME). Needs DISPLAY.
+''' folder, and both folders opened in the explorer stand-in (stubs/bin/explorer); the user's settings
+''' folder is a temporary one (XDG_CONFIG_HOME). Needs DISPLAY.
 ''' </summary>
 Public Class Test_003
 

@@ -3,7 +3,8 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's program settings (jobs M1–M5), worked from the main window behind the licence check:
+''' 004's program settings (jobs M1–M5; the database folder A6, the SQL console A7, the automatic backup K4),
+''' worked from the main window behind the licence check:
 ''' Einstellungen > Programmeinstellungen opens Form_Einstellungen inside the main window. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Einstellungen
