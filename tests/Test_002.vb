@@ -5,7 +5,8 @@ Imports Xunit
 ''' <summary>
 ''' 002's report as Form_SI builds it when shown: this machine's processor, system, locale, user,
 ''' screen and drive, and the data folder (db.ini, Error.log) that vermoegensbilanz.ini names (in a
-''' temporary settings folder, XDG_CONFIG_HOME). Needs DISPLAY.
+''' temporary settings folder, XDG_CONFIG_HOME); the report saved to a file, and the homepage link,
+''' which reaches the desktop's opener (stubs/bin/xdg-open). Needs DISPLAY.
 ''' </summary>
 Public Class Test_002
 
@@ -63,6 +64,30 @@ Public Class Test_002
                                  Assert.Equal(Anw, Form_SI.Ermittle_DBPfad(dbpfad))
                                  Assert.Equal(Anw, dbpfad)
                              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Speichern_schreibt_den_Bericht_in_die_gewaehlte_Datei()
+        Dim Datei As String = Path.Combine(Path.GetTempPath, "Test_002_" & Guid.NewGuid.ToString("N") & ".txt")
+        Dim f As New Form_SI
+        f.Show()
+        Application.DoEvents()
+        Dim t As Timer = Test_001.Dialoge("", Datei)
+        CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+        t.Stop()
+        Assert.Equal(f.Controls.Find("TextBox1", True)(0).Text, File.ReadAllText(Datei))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Homepage_geht_an_den_Browser()
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", Path.Combine(Path.GetTempPath, "Test_002_" & Guid.NewGuid.ToString("N") & ".txt"))
+        Dim f As New Form_SI
+        f.Show()
+        Application.DoEvents()
+        CType(f.Controls.Find("StatusStrip1", True)(0), StatusStrip).Items("ToolStripStatusLabel3").PerformClick()
+        Assert.EndsWith("/http://www.bilanz-software.example" & vbLf, Test_004_Hilfe.Gemeldet("www.bilanz-software.example"))
+        f.Close()
     End Sub
 
 End Class
