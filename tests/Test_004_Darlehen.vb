@@ -77,12 +77,15 @@ Public Class Test_004_Darlehen
                     d.TabControl1.SelectedTab = d.TabPageKreditsicherheiten
                     Application.DoEvents()
                     Dim s As Form_Kreditsicherheiten = d.TabPageKreditsicherheiten.Controls.OfType(Of Form_Kreditsicherheiten).Single
-                    ' neither an asset nor a remark: refused by the dialog's own check
+                    ' neither an asset nor a remark: refused by the dialog's own check, its hint in a window
+                    Dim Hinweis As String = ""
                     Assert.Contains("offen bei", Test_004_Formulare.Bedienen(Of Form_Kreditsicherheit)(Sub() s.but_Neu_Dok.PerformClick(),
                         Sub(k)
                             k.comiSicherungsart.SelectedIndex = k.comiSicherungsart.FindStringExact("Verpfändung")
                             k.but_ok.PerformClick()
+                            Hinweis = Application.OpenForms.OfType(Of Form_Validierungsfehler).Single(Function(h) h.Visible).RichTextBox1.Text
                         End Sub))
+                    Assert.Equal("Bitte wählen Sie eine Sicherheit oder erfassen Sie diese unter ""Bemerkungen"".", Hinweis)
                     For Each Paar As String() In {({"Verpfändung", "Sparbuch 4711", "3.000,00"}), ({"Abtretung still", "Lohnabtretung", "2.000,00"})}
                         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kreditsicherheit)(Sub() s.but_Neu_Dok.PerformClick(),
                             Sub(k)

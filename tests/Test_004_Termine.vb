@@ -12,13 +12,25 @@ Public Class Test_004_Termine
         Meldungen.Beobachten()
     End Sub
 
-    Private Shared Function Neu(ByVal l As Form_Ereignisse, ByVal Text As String, ByVal Tage As Integer) As String
+    ''' <summary>A new appointment in Tage days; Ereignis and Aktion, when given, chosen from the dialog's lists.</summary>
+    Private Shared Function Neu(ByVal l As Form_Ereignisse, ByVal Text As String, ByVal Tage As Integer, Optional ByVal Ereignis As String = "", Optional ByVal Aktion As String = "") As String
         Return Test_004_Formulare.Bedienen(Of Form_Ereignis)(Sub() l.but_Neu.PerformClick(),
             Sub(d)
                 d.dtp_Datum.Value = Today.AddDays(Tage)
                 d.txt_sText.Text = Text
+                If Ereignis <> "" Then d.Com_Ereignis.SelectedIndex = d.Com_Ereignis.FindStringExact(Ereignis)
+                If Aktion <> "" Then d.Com_Aktion.SelectedIndex = d.Com_Aktion.FindStringExact(Aktion)
                 d.but_OK.PerformClick()
             End Sub)
+    End Function
+
+    Private Shared Function Eintraege(ByVal c As ComboBox) As String
+        Return String.Join("|", c.Items.Cast(Of Object))
+    End Function
+
+    ''' <summary>The headings of the list's visible columns, sorted (Mono's DisplayIndex moves no other column).</summary>
+    Private Shared Function Spalten(ByVal l As Form_Ereignisse) As String
+        Return String.Join("|", l.DGV.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.HeaderText).OrderBy(Function(t) t))
     End Function
 
     Private Shared Sub Markieren(ByVal l As Form_Ereignisse, ByVal Text As String)
@@ -38,9 +50,31 @@ Public Class Test_004_Termine
             ' a new appointment without its text is refused by the dialog's own check
             Assert.Equal("offen bei txt_sText", Test_004_Formulare.Bedienen(Of Form_Ereignis)(Sub() l.but_Neu.PerformClick(), Sub(d) d.but_OK.PerformClick()))
             Meldungen.Abholen()
+            ' J1: the dialog offers the kinds and actions of the list its list editor keeps (table Liste)
+            Dim Arten As String = "", Aktionen As String = ""
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Ereignis)(Sub() l.but_Neu.PerformClick(),
+                Sub(d)
+                    Arten = Eintraege(d.Com_Ereignis)
+                    Aktionen = Eintraege(d.Com_Aktion)
+                    d.but_Abbrechen.PerformClick()
+                End Sub))
+            Assert.Equal("|Geburtstag|Notiz|regelm. Abrechnung|regelm. Betreuung|Termin manuell", Arten)
+            Assert.Equal("|Aufgabe intern|Beratungsgespräch|Honorarabrechnung|Rücksprache mit Kunden", Aktionen)
+            ' the customer's list shows the columns it sets up, with their headings
+            Assert.Equal("|Aktion|Art, Ereignis|Beschreibung|Betrag|Termin|VI", Spalten(l))
             Assert.Equal("", Neu(l, "Bank anrufen", 2))
-            Assert.Equal("", Neu(l, "Steuer abgeben", 20))
+            Assert.Equal("", Neu(l, "Steuer abgeben", 20, "Notiz", "Aufgabe intern"))
             Assert.Equal("", Meldungen.Abholen())
+            Assert.Equal(2, l.DGV.Rows.Count)
+            ' the list filters by them
+            Assert.Equal("|Geburtstag|Notiz|regelm. Abrechnung|regelm. Betreuung|Termin autom.|Termin manuell", Eintraege(l.com_EreignisFilter))
+            Assert.Equal(Aktionen, Eintraege(l.Com_Aktionsfilter))
+            l.Com_Aktionsfilter.SelectedItem = "Aufgabe intern"
+            Assert.Equal("Steuer abgeben", CStr(l.DGV.Rows.Cast(Of DataGridViewRow).Single.Cells("txt_sText").Value))
+            l.Com_Aktionsfilter.SelectedIndex = 0
+            l.com_EreignisFilter.SelectedItem = "Notiz"
+            Assert.Equal("Steuer abgeben", CStr(l.DGV.Rows.Cast(Of DataGridViewRow).Single.Cells("txt_sText").Value))
+            l.com_EreignisFilter.SelectedIndex = 0
             Assert.Equal(2, l.DGV.Rows.Count)
             Assert.Equal(2, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Termine WHERE jn__manuell = True AND ID__idVertrag = {Guid {" & Guid.Empty.ToString & "}}")))
 
@@ -76,8 +110,9 @@ Public Class Test_004_Termine
             Try
                 a.AufrufAlleKunden()
                 Application.DoEvents()
-                Assert.True(a.DGV.Columns("txt_KundenName").Visible)
+                Assert.Equal("|Aktion|Art, Ereignis|Beschreibung|Betrag|Kunde|Termin|VI", Spalten(a))
                 Assert.Equal(2, a.DGV.Rows.Count)
+                Assert.Equal(CDate(a.DGV.Rows(0).Cells("dat_Datum").Value).ToString("dd.MM.yyyy  HH:mm"), CStr(a.DGV.Rows(0).Cells("dat_Datum").FormattedValue))
             Finally
                 M_Prog.ActiveBetreuer = False
                 a.Close()

@@ -13,7 +13,10 @@ Public Class Form_EinAusPauschDialog
     Private oliKat As New cListenKategorie
 
     Public ID As System.Guid
-    Friend Result As eAenderArt
+    ''' <summary>
+    ''' Closing without a button still reports Abbruch.
+    ''' </summary>
+    Friend Result As eAenderArt = eAenderArt.Abbruch
 
     Public Sub New()
 

@@ -158,6 +158,9 @@ Public Class Form_Ereignisse
     Private Sub Daten_Neu_Einlesen() 'Datenquelle wird neu erstellt
         oT.Termintabelle_Erstellen3(AlleKunden)
         DV_Filtern()
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below; both
+        ' calls show the form only afterwards, so the grid's window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = oT.DV_Termine
         DataGridView_Einrichten()
     End Sub

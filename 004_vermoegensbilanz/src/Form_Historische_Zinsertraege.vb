@@ -41,6 +41,9 @@ Public Class Form_Historische_Zinsertraege
 
       '------------------------------------------------------
       Daten_laden_Ertraege_Liste()
+      ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+      ' window is made first.
+      Dim Fenster As IntPtr = .Handle
       .DataSource = Get_DT_Ertraege
 
       Dim DGVSpalte As DataGridViewColumn

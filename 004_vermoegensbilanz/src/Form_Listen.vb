@@ -48,6 +48,9 @@ Public Class Form_Listen
         TextBox3.DataBindings.Add("Text", MyBindingSource, "txt_K2")
 
 
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first (the dialog is shown only at the end).
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = MyBindingSource
         DGV.Columns("lon_lID").Visible = False
         DGV.Columns("txt_Kategorie").Visible = False
@@ -95,6 +98,7 @@ Public Class Form_Listen
         TextBox1.DataBindings.Add("Text", MyBindingSource, "txt_Text")
         TextBox2.DataBindings.Add("Text", MyBindingSource, "int_zahl")
 
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = MyBindingSource
         DGV.Columns("lon_ID").Visible = False
         DGV.Columns("txt_Kategorie").Visible = False
@@ -131,6 +135,7 @@ Public Class Form_Listen
 
         MyBindingSource.DataSource = dt.Get_DT
         TextBox1.DataBindings.Add("Text", MyBindingSource, "txt_Text")
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = MyBindingSource
         DGV.Columns("lon_lID").Visible = False
         DGV.Columns("txt_Kategorie").Visible = False

@@ -110,9 +110,9 @@ Module Service
         oListenKat.ComboFuellen_Listen(com, "vertrag", IIf(einfachEa, "", "(byt_Dialog IS NULL OR byt_Dialog = 1)"), mitLeerzeile)
     End Sub
 
-    ''' <summary>Texte einer Liste (Tabelle Listen) als einfache Einträge.</summary>
+    ''' <summary>Texte einer Liste (Tabelle Liste, wie Form_Listen sie führt) als einfache Einträge.</summary>
     Public Sub ComboFuellen_StringsAus_Liste(ByVal com As ComboBox, ByVal sKategorie As String, ByVal mitLeerzeile As Boolean)
-        Dim Cmd As New OleDbCommand("SELECT txt_Text FROM Listen WHERE txt_Kategorie = ? ORDER BY byt_Nr", oDB.Conn)
+        Dim Cmd As New OleDbCommand("SELECT txt_Text FROM Liste WHERE txt_Kategorie = ? ORDER BY txt_Text", oDB.Conn)
         Cmd.Parameters.Add("@Kat", OleDbType.VarChar).Value = sKategorie
         com.Items.Clear()
         If mitLeerzeile Then com.Items.Add("")
