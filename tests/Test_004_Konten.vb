@@ -151,10 +151,16 @@ Public Class Test_004_Konten
     <Fact>
     Public Sub SparSoVerb_wird_angelegt_berechnet_und_wieder_gelesen()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__jnKI, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Testbank', True, False)")
         Dim Liste As Form_VVBilanz = Test_004_Produkte.Bilanz(f)
         Dim Eingabe = Sub(d As Form_SparSoVerb, Stand As String)
                           d.txt_Vertragsnummer.Text = "SV 4711"
-                          d.lbl_Vertragspartner.Text = "Testbank"
+                          ' the bank is chosen by a click on its label
+                          Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Hauptfenster.Aufrufen(d, "but_WahlNeu_Click", d.lbl_Vertragspartner, EventArgs.Empty),
+                                                                                                      Sub(l)
+                                                                                                          l.LiV_Liste.Items(0).Selected = True
+                                                                                                          l.but_OK.PerformClick()
+                                                                                                      End Sub))
                           d.comiSicherheit.SelectedIndex = 1
                           d.txtpHabenzinssatz.Text = "2,00"
                           d.txtwKontostand.Text = Stand
@@ -178,6 +184,41 @@ Public Class Test_004_Konten
                                                                          End Sub))
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal("SV 4711|10.000,00|10.000,00|2,000", Gelesen)
+
+        ' changed through the contracts list: the new balance is stored and read again
+        Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
+        v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Sparen mit Sonderverbindung").Selected = True
+        Dim X As String = Test_004_Formulare.Bedienen(Of Form_SparSoVerb)(Sub() v.but_Aendern.PerformClick(),
+                                                                Sub(d)
+                                                                    d.txtwKontostand.Text = "12.000,00"
+                                                                    d.but_ok.PerformClick()
+                                                                End Sub)
+        Assert.Equal("", X & Meldungen.Abholen())
+        Assert.Equal(12000D, CDec(Test_004_Formulare.Sql("SELECT d.wae_Kontostand FROM DetailSparprodukt d INNER JOIN Vertrag v ON v.ID__Vertragsdetails = d.ID WHERE v.ID = {Guid {" & ID.ToString & "}}")))
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_SparSoVerb)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                         Sub(d)
+                                                                             Gelesen = d.txtwKontostand.Text
+                                                                             d.but_abbrechen.PerformClick()
+                                                                         End Sub))
+        Assert.Equal("12.000,00", Gelesen)
+
+        ' deleted from the balance list, answered "Ja": the account and all its rows are gone
+        Liste = Test_004_Produkte.Bilanz(f)
+        Dim IDVV As Guid = CType(Test_004_Formulare.Sql("SELECT ID__VermVerb FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}"), Guid)
+        Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem).Single(Function(i) IDVV.Equals(i.Tag)).Selected = True
+        Meldungen.Knopf = 0
+        Try
+            Test_004_Formulare.Bedienen(Of Form_SparSoVerb)(Sub() Liste.LöschenToolStripMenuItem.PerformClick(), Sub(d) d.but_abbrechen.PerformClick())
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Assert.StartsWith("Löschen: Dieses Sparkonto", Meldungen.Abholen())
+        For Each Zeilen As String In {"Vertrag WHERE ID = {Guid {" & ID.ToString & "}}", "EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}",
+                                      "Termine WHERE ID__idVertrag = {Guid {" & ID.ToString & "}}", "VermVerb WHERE byt_Dialog = 24", "DetailSparprodukt"}
+            Assert.Equal(Zeilen & ": 0", Zeilen & ": " & CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & Zeilen)))
+        Next
+        Assert.DoesNotContain(Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem), Function(i) IDVV.Equals(i.Tag))
         f.Dispose()
     End Sub
 

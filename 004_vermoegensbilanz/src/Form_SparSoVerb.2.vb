@@ -449,6 +449,26 @@ Partial Public Class Form_SparSoVerb
                 .Kontostand = CDbl(txtwKontostand.Tag)
                 .DatumKontostand = CDate(dtp_DatumKtoStand.Tag)
             End With
+            ' The two reminders as in Form_Sparkonto: 1 the end of the investment, 2 the amount given notice.
+            With oSp.oTermine1
+                .Datum = oSp.oVermVerb.Enddatum
+                .Betrag = oSp.oVermVerb.WertAktuell
+                .sText = Strings.Left("Sparkonto vorgem. Ende der Anlage:  " & sBez & " - Konto Nr: " & oSp.oVertrag.Vertragsnummer & " bei " & oSp.oVP.Firma1, 255)
+                .lfdNr = 1
+            End With
+            With oSp.oTermine2
+                .Datum = oSp.oVertrag.gekuendigtZum
+                .Betrag = oSp.oDetail.gekuendigt
+                .sText = Strings.Left("Anlagebetrag gekündigt:  " & sBez & " - Nr. " & oSp.oVertrag.Vertragsnummer & " bei " & oSp.oVP.Firma1, 255)
+                .lfdNr = 2
+            End With
+            For Each t As cTermine In {oSp.oTermine1, oSp.oTermine2}
+                t.manuell = False
+                t.idKunde = M_Prog.IDKunde
+                t.PersNr = oSp.oVertrag.Vertragseigner
+                t.intern = False
+                t.Anlass = "Termin autom."
+            Next
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form_SparSoVerb > DatenFromFormToObj")
         End Try

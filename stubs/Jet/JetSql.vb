@@ -1,5 +1,5 @@
 ' Stand-in for the Jet SQL dialect of the Jet database engine: the statements 004 sends stay as they
-' are and are translated here where SQLite differs: {Guid {…}} and #date# literals, "text" strings,
+' are and are translated here where SQLite differs: {Guid {…}} and '{…}' GUIDs, #date# literals, "text" strings,
 ' TRUE/FALSE (-1/0), ? and @name parameters (bound by position), DISTINCTROW, TOP n, + between texts,
 ' DELETE * / DELETE t.* FROM …, UPDATE A, B SET …, Jet DDL types (text columns compare without case
 ' as in Jet, Yes/No columns hold No for Null, COUNTER), ALTER COLUMN, DROP CONSTRAINT and CREATE INDEX … WITH PRIMARY (table rebuilt).
@@ -70,6 +70,9 @@ Namespace Global.System.Data.OleDb
                         j += 1
                     End While
                     j = Math.Min(j + 1, sql.Length)
+                    ' Jet reads a text that is a whole {…} GUID as that GUID, as stored here
+                    Dim g As Match = GuidMuster.Match(Inhalt.ToString)
+                    If g.Success AndAlso g.Length = Inhalt.Length Then Inhalt = New Text.StringBuilder(g.Groups(1).Value.ToLowerInvariant)
                     l.Add(New Token(Art.Text, "'" & Inhalt.ToString.Replace("'", "''") & "'"))
                 ElseIf c = "["c Then
                     j = sql.IndexOf("]"c, i)
