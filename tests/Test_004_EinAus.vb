@@ -3,9 +3,9 @@ Imports Xunit
 
 ''' <summary>
 ''' Income and expenses from 004's main window behind the licence check: regular entries and flat
-''' amounts (Form_EinnAusg), the annual overview, the account movements and the chronological
-''' list, the exemption orders, the household book and its evaluations. Needs
-''' DISPLAY.
+''' amounts (Form_EinnAusg), the salary and the statutory pension changed and deleted, the annual
+''' overview, the account movements and the chronological list, the exemption orders, the household
+''' book and its evaluations. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_EinAus
 
@@ -88,6 +88,112 @@ Public Class Test_004_EinAus
             Assert.Equal(12, Texte(c.LiV_Umsaetze).Count(Function(t) t.Contains("Untermiete") AndAlso t.Contains("." & Jahr)))
 
             Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
+    ''' <summary>The rows of the contract ID: the contract, its income and expenses and its reminders.</summary>
+    Private Shared Function Zeilen(ByVal ID As Object) As String
+        Return String.Join("|", {"Vertrag WHERE ID", "EinAus WHERE ID__VERTRAG", "Termine WHERE ID__idVertrag"}.Select(Function(t) CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & t & " = {Guid {" & ID.ToString & "}}")).ToString))
+    End Function
+
+    <Fact>
+    Public Sub Gehalt_erscheint_in_Kontobewegungen_und_Jahresuebersicht_und_wird_geaendert_und_geloescht()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
+            Dim Jahr As Integer = Today.Year
+            Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_Gehalt)(Sub() e.but_NeuEin.PerformClick(), "Lohn, Gehalt", "",
+                Sub(d)
+                    Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
+                    d.comiVKat.SelectedIndex = 1
+                    d.txtsVBezeichnung.Text = "Arbeitsvertrag"
+                    d.txtdVertragsbeginn.Text = "01.01." & Jahr
+                    d.txtwBrutto.Text = "3.250,00"
+                    d.but_OK.PerformClick()
+                End Sub) & Meldungen.Abholen())
+            Assert.Contains(Texte(e.LiV_Einnahmen), Function(t) t.Contains("Arbeitsvertrag") AndAlso t.Contains("39.000,00"))
+            Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE byt_Dialog = 22")
+
+            ' F3, F4: the annual overview and the account movements show it month by month
+            Dim j As Form_EinAusJahresuebersicht = Ansicht(Of Form_EinAusJahresuebersicht)(f, "Form_EA_Jahresuebersicht_Aufruf")
+            Assert.Equal(3250, Math.Abs(j.ChartControlJahr.Series(0).Points(Today.Month - 1).Values(0)), 2)
+            Dim k As Form_EinAus_Umsatzliste = Ansicht(Of Form_EinAus_Umsatzliste)(f, "Form_EA_Kontoumsaetze_Aufruf")
+            Assert.Equal(12, Texte(k.LiV_Umsaetze).Count(Function(t) t.Contains("Arbeitsvertrag") AndAlso t.Contains("." & Jahr)))
+            Assert.Equal("", Meldungen.Abholen())
+
+            ' changed and deleted through the income list's menu
+            e = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
+            Dim Waehlen = Sub() e.LiV_Einnahmen.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(z) z.Text = "Arbeitsvertrag")).Selected = True
+            Waehlen()
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Gehalt)(Sub() e.AnzBearbEINToolStripMenuItem.PerformClick(),
+                Sub(d)
+                    d.txtwBrutto.Text = "3.500,00"
+                    d.but_OK.PerformClick()
+                End Sub) & Meldungen.Abholen())
+            Assert.Equal(3500D, CDec(Test_004_Formulare.Sql("SELECT WAE_BETRAG FROM EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
+            Dim Brutto As String = ""
+            Waehlen()
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Gehalt)(Sub() e.AnzBearbEINToolStripMenuItem.PerformClick(),
+                Sub(d)
+                    Brutto = d.txtwBrutto.Text
+                    d.but_Abbrechen.PerformClick()
+                End Sub))
+            Assert.Equal("3.500,00", Brutto)
+            Waehlen()
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Gehalt)(Sub() e.LoeschenEINToolStripMenuItem.PerformClick(), Sub(d) d.but_OK.PerformClick()) & Meldungen.Abholen())
+            Assert.Equal("0|0|0", Zeilen(ID))
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Gesetzliche_Rente_wird_geaendert_und_geloescht()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
+            Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_GRV)(Sub() e.but_NeuEin.PerformClick(), "sonstige Einkommen", "gesetzliche Rente",
+                Sub(d)
+                    d.txt_Vertragsnummer.Text = "12 345678 A 123"
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                        Sub(b)
+                            b.txt_AufwandBezeichnung.Text = "Rentenbeitrag"
+                            b.comiAufwandKategorie.Text = "Vorsorge, Sicherheit"
+                            b.txtwBetrag.Text = "400,00"
+                            b.txtdAb.Text = "01.01.2020"
+                            b.but_ok.PerformClick()
+                        End Sub))
+                    d.but_OK.PerformClick()
+                End Sub) & Meldungen.Abholen())
+            Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE byt_Dialog = 21")
+
+            ' G4: the insurance number changed through the contracts list
+            Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+            Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
+            Dim Waehlen = Sub() v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "gesetzliche Rente").Selected = True
+            Waehlen()
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Aendern.PerformClick(),
+                Sub(d)
+                    d.txt_Vertragsnummer.Text = "12 345678 B 456"
+                    d.but_OK.PerformClick()
+                End Sub) & Meldungen.Abholen())
+            Assert.Equal("12 345678 B 456", CStr(Test_004_Formulare.Sql("SELECT txt_Vertragsnummer FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}")))
+            Dim Nummer As String = ""
+            Waehlen()
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Aendern.PerformClick(),
+                Sub(d)
+                    Nummer = d.txt_Vertragsnummer.Text
+                    d.but_Abbrechen.PerformClick()
+                End Sub))
+            Assert.Equal("12 345678 B 456", Nummer)
+
+            ' and deleted there with its contribution, reminders and insurance row
+            Waehlen()
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Loeschen.PerformClick(), Sub(d) d.but_OK.PerformClick()) & Meldungen.Abholen())
+            Assert.Equal("0|0|0", Zeilen(ID))
+            Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Versicherung WHERE ID__idVertrag = {Guid {" & ID.ToString & "}}")))
         Finally
             Hauptfenster.Schliessen(f)
         End Try

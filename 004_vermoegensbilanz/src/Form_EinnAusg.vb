@@ -490,9 +490,9 @@ Public Class Form_EinnAusg
                         Liste.Font = Fontv
                         Liste.SubItems(0).ForeColor = Color.Green
                     End If
-                    ' The Tag holds the ID as a string. ZeileSelektieren compares it with
-                    ' ID.ToString to find the row again after a reload.
-                    Liste.Tag = DV(i)("ID").ToString
+                    ' The Tag holds the ID, which ZeileGewaehlt reads as a Guid; ZeileSelektieren
+                    ' compares its text with ID.ToString to find the row again after a reload.
+                    Liste.Tag = DV(i)("ID")
                     ' jn__Monatlich is True only when the yearly view is selected; then
                     ' wae_jahrNetto is shown unchanged.
                     If Not jn__Monatlich Then
@@ -591,8 +591,7 @@ Public Class Form_EinnAusg
                         Liste.Font = Fontv
                         Liste.SubItems(0).ForeColor = Color.Green
                     End If
-                    ' Here the Tag gets the raw ID value, not its string form as in the today
-                    ' view.
+                    ' The Tag holds the ID, as in the today view.
                     Liste.Tag = DV(i)("ID")
                     If Not jn__Monatlich Then
                         ' Same rule as the today view: yearly net divided by 12, rounded to 2
@@ -999,7 +998,7 @@ Public Class Form_EinnAusg
             For Each i In LIV.Items
                 ' EnsureVisible only scrolls the matching row into view; the selection is not
                 ' changed here, and any error is ignored.
-                If i.Tag = ID.ToString Then
+                If Convert.ToString(i.Tag) = ID.ToString Then
                     i.EnsureVisible()
                     Exit For
                 End If

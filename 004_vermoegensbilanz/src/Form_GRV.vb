@@ -336,6 +336,22 @@ Public Class Form_GRV
             .Bemerkung = CStr(txt_VMerkmale.Tag)
             .lfdNr = 1
         End With
+        ' The four reminders as Form_Versicherung fills them for a statutory pension: 1 the regular
+        ' retirement start, 2 to 4 without a date.
+        Dim Termine As cTermine() = {oVers.oTermine1, oVers.oTermine2, oVers.oTermine3, oVers.oTermine4}
+        For i As Integer = 0 To 3
+            With Termine(i)
+                .Datum = If(i = 0, CDate(txtdRegelaltersgrenze.Tag), Nothing)
+                .sText = If(i = 0, "Regulärer Rentenbeginn (gesetzliche Rentenversicherung)", "")
+                .Betrag = 0
+                .manuell = False
+                .intern = False
+                .Anlass = "Termin autom."
+                .idKunde = M_Prog.IDKunde
+                .PersNr = oVers.oVertrag.Vertragseigner
+                .lfdNr = CByte(i + 1)
+            End With
+        Next
     End Sub
 
     ''' <summary>

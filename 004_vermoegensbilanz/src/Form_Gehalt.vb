@@ -139,10 +139,31 @@ Partial Public Class Form_Gehalt
             .Intervallallmon = 1
             .Ab = CDate(txtdVertragsbeginn.Tag)
             .Bis = CDate(txtdVertragsende.Tag)
+            .Faellig = If(.Ab > Date.MinValue, .Ab, Today)
             .Dialogseite = 1
+            .Art = 0 'kein Kapitalertrag, also kein Steuerabzug
+            .ArtBerechnung = 0
+            .Zahlungsart = 2 'Überweisung
             .jahrBetrag = .JahrBetrag_setzen
             .jahrNetto = .jahrBetrag
         End With
+        ' The four reminders as Form_VEA numbers them: earliest notice, given notice to, contract end, renewal.
+        Dim Termine As cTermine() = {oVEA.oTermine1, oVEA.oTermine2, oVEA.oTermine3, oVEA.oTermine4}
+        Dim Daten As Date() = {oVEA.oVertrag.KuendFruehestens, oVEA.oVertrag.gekuendigtZum, oVEA.oVertrag.Vertragsende, oVEA.oVertrag.Verlaengerungsdatum}
+        Dim Texte As String() = {"Kündigungsmöglichkeit für  ", "Vertrag gekündigt:  ", "Vertragsende:  ", "Vertragsverlängerungsdatum:  "}
+        For i As Integer = 0 To 3
+            With Termine(i)
+                .Datum = Daten(i)
+                .sText = If(.Datum = Nothing, "", Strings.Left(Texte(i) & oVEA.oVertrag.Vertragsbezeichnung & " - Nr. " & oVEA.oVertrag.Vertragsnummer & " bei " & oVEA.oVP.Firma1, 255))
+                .Betrag = 0
+                .manuell = False
+                .intern = False
+                .Anlass = "Termin autom."
+                .idKunde = M_Prog.IDKunde
+                .PersNr = oVEA.oVertrag.Vertragseigner
+                .lfdNr = CByte(i + 1)
+            End With
+        Next
     End Sub
 
     Private Sub but_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_OK.Click
