@@ -342,4 +342,103 @@ Public Class Test_004_Kunden
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Musterdaten_loeschen_nur_in_einer_registrierten_Version()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        f.MusterdatenLoeschenToolStripMenuItem.PerformClick()
+        Assert.Equal("Musterdaten löschen: Die Musterdaten können nur in einer registrierten Version gelöscht werden", Meldungen.Abholen())
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Kunden")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Extras > Programm registrieren: a made-up key, key file and code are each refused; the copy stays a trial.</summary>
+    <Fact>
+    Public Sub Registrierung_lehnt_erfundenen_Key_Keydatei_und_Code_ab()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Lizenz_" & Guid.NewGuid.ToString("N") & ".key")
+        IO.File.WriteAllText(Datei, "erfunden")
+        Dim Code As String = "x"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Registrierungsdialog)(Sub() f.ProgrammRegistrierenToolStripMenuItem.PerformClick(),
+            Sub(r)
+                r.txt_lizenznehmer.Text = "Erika Muster"
+                r.txt_Lizenzkey.Text = Guid.NewGuid.ToString
+                r.but_Lizenzkey.PerformClick()
+                Dim Uhr As System.Windows.Forms.Timer = Test_004_Vertraege.Datei_oeffnen(Datei)
+                r.but_Lizenzdatei.PerformClick()
+                Uhr.Dispose()
+                r.TabControl1.SelectedTab = r.TabPage1
+                Application.DoEvents()
+                r.txt_Vorname.Text = "Erika"
+                r.txt_Name.Text = "Muster"
+                r.txt_PLZ.Text = "12345"
+                r.txt_FC.Text = "001ABCD-EFGH-IJKL"
+                r.but_Registrieren.PerformClick()
+                Code = r.txt_FC.Text
+                r.but_schliessenA.PerformClick()
+            End Sub))
+        Dim Abgelehnt As String = "Registrierung fehlgeschlagen: Die Registrierung war nicht erfolgreich." & vbCrLf & "Bitte achten Sie auf korrekte Eingabe der Daten." & vbCrLf & "Entnehmen Sie diese Ihrem Registrierungsschreiben."
+        Assert.Equal(Abgelehnt & vbLf & "Es ist ein Fehler aufgetreten: Fehler beim Einlesen der Key-Datei!" & vbCrLf & "Fehler: ErrorCode_None" & vbCrLf & vbCrLf & vbLf & Abgelehnt, Meldungen.Abholen())
+        Assert.Equal("", Code)
+        Assert.Equal("Testversion", f.ToolStripStatusLabel_Lizenznehmer.Text)
+        Assert.True(M_Prog.Testversion)
+        Assert.False(M_Prog.IsSevlockRegistered)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Daten WHERE int_lfdNr = 41")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>The trial's start screen as the licence check shows it within the trial days (Class_Lizenz.BerechtigungPruefenBeiProgStart), then after them.</summary>
+    <Fact>
+    Public Sub Startbild_der_Testversion_zeigt_Tage_Produktseite_und_Lizenzkey()
+        Environment.SetEnvironmentVariable("STANDIN_PROTOKOLL", IO.Path.GetTempFileName)
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim s As New Form_ProgStart_Testversion("100202", M_Prog.ProgrammURL, M_Prog.Programmbezeichnung)
+        Dim Tage As String = "", Schluessel As String = "x", Offen As Boolean
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ProgStart_Testversion)(Sub() s.Aufruf(False),
+            Sub(t)
+                Tage = t.Label_UsedDays.Text
+                t.But_Produktpage.PerformClick()
+                Schluessel = Test_004_Formulare.Bedienen(Of Form_Registrierungsdialog)(Sub() t.but_Registrieren.PerformClick(), Sub(r) r.but_SchliessenN.PerformClick())
+                Offen = t.Visible
+                t.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal("Heute ist der 0. Tag von insgesamt 10 Test-Tagen", Tage)
+        Assert.Contains("Geöffnet: " & M_Prog.ProgrammURL, Test_004_Hilfe.Gemeldet(M_Prog.ProgrammURL))
+        Assert.Equal("", Schluessel)
+        ' no key entered: the screen stays, and "weiter testen" goes on with the trial
+        Assert.True(Offen)
+        Assert.False(s.Registriert)
+        Assert.Equal(M_Prog.PrFunc.std, M_Prog.Funktion)
+        s.Dispose()
+        ' after the trial days only "beenden" is left
+        s = New Form_ProgStart_Testversion("100202", M_Prog.ProgrammURL, M_Prog.Programmbezeichnung)
+        Dim Knopf As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ProgStart_Testversion)(Sub() s.Aufruf(True),
+            Sub(t)
+                Knopf = t.but_OK.Text & "|" & t.com_FunArt.Enabled
+                t.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal("beenden|False", Knopf)
+        s.Dispose()
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>Einstellungen, "Spezial": the word "proftest" unlocks the Professional trial, "loeschen" takes it back.</summary>
+    <Fact>
+    Public Sub Spezial_schaltet_den_Professional_Test_frei_und_zurueck()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        f.TSMI_Einstellungen.PerformClick()
+        Application.DoEvents()
+        Dim e As Form_Einstellungen = f.PanelF.Controls.OfType(Of Form_Einstellungen).Single
+        Test_004_Umsaetze.Eingeben("Testversion", "proftest")
+        e.but_Testversion.PerformClick()
+        Assert.Equal("tsetforp", vermoegensbilanz.My.Settings.Testversion)
+        Assert.Equal("Testversion: Professional-Version zum Testen freigeschaltet." & vbCrLf & vbCrLf & "Bitte schließen Sie jezt das Programm und starten Sie es neu. ", Meldungen.Abholen())
+        Test_004_Umsaetze.Eingeben("Testversion", "loeschen")
+        e.but_Testversion.PerformClick()
+        Assert.Equal("", vermoegensbilanz.My.Settings.Testversion)
+        Assert.Equal("elrador: gelöscht", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

@@ -210,4 +210,63 @@ Public Class Test_004_Produkte
         f.Dispose()
     End Sub
 
+    ''' <summary>Selects the list row of the given name in the list of assets.</summary>
+    Private Shared Sub Zeile_waehlen(ByVal v As Form_Verm, ByVal Name As String)
+        v.LiV_Vermoegen.SelectedItems.Clear()
+        v.LiV_Vermoegen.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = Name).Selected = True
+    End Sub
+
+    <Fact>
+    Public Sub Immobilie_mit_Erbbaurecht_wird_angelegt_geaendert_und_geloescht()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Test_004_Gemeinsam.Klicken(f, "NavBarItem_VV_Verm")
+        Dim v As Form_Verm = Test_004_Gemeinsam.Ansicht(Of Form_Verm)(f)
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Kirchengemeinde', False)")
+        Dim Reiter As Boolean, Abgelehnt As String = ""
+        Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_Immobilie)(Sub() v.NeuToolStripMenuItem.PerformClick(), "Haus- und Grundbesitz", "mit Erbbaurecht",
+            Sub(d)
+                Reiter = d.TabControl1.TabPages.Contains(d.TabPage_Erbbaurecht)
+                d.txt_Bezeichnung.Text = "Haus am See"
+                d.comiArt1.SelectedIndex = 1
+                d.comiNutzung.SelectedIndex = 1
+                d.txtwStartwert.Text = "300.000,00"
+                d.txtwWertaktuell.Text = "350.000,00"
+                d.but_ok.PerformClick()
+                ' the ground lease's fields are still empty: the dialog stays on their tab
+                If d.Visible Then Abgelehnt = d.TabControl1.SelectedTab.Name
+                Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
+                d.txtdVertragsbeginn.Text = "01.01.2000"
+                d.txtdVerlaengerungsdatum.Text = "01.01.2005"
+                d.txtdVertragsende.Text = "31.12.2098"
+                d.txtwBetrag.Text = "100,00"
+                d.txtpProzentErhoehung.Text = "5,00"
+                d.txtiJahreZinsAnpassung.Text = "5"
+                d.comiZahlungsart.Text = "Barzahlung"
+                d.but_ok.PerformClick()
+            End Sub))
+        Assert.Equal("TabPage_Erbbaurecht", Abgelehnt)
+        Assert.True(Reiter)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM VermVerb WHERE txt_Bezeichnung = 'Haus am See' AND byt_Dialog = 4"), Guid)
+        Assert.Equal("Erbbaurechtsvertrag", Test_004_Formulare.Sql("SELECT txt_Vertragsbezeichnung FROM Vertrag WHERE ID__VermVerb = {Guid {" & ID.ToString & "}}"))
+
+        ' changed from the list ("Anzeigen, Ändern")
+        Zeile_waehlen(v, "Haus am See")
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Immobilie)(Sub() v.AnzeigenToolStripMenuItem.PerformClick(),
+            Sub(d)
+                d.txtwWertaktuell.Text = "360.000,00"
+                d.but_ok.PerformClick()
+            End Sub))
+        Assert.Equal(360000D, CDec(Test_004_Formulare.Sql("SELECT wae_WertAktuell FROM VermVerb WHERE ID = {Guid {" & ID.ToString & "}}")))
+
+        ' deleted from the list: the dialog asks with OK
+        Zeile_waehlen(v, "Haus am See")
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Immobilie)(Sub() v.LöschenToolStripMenuItem.PerformClick(), Sub(d) d.but_ok.PerformClick()))
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM VermVerb WHERE ID = {Guid {" & ID.ToString & "}}")))
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertrag WHERE ID__VermVerb = {Guid {" & ID.ToString & "}}")))
+        Assert.DoesNotContain(v.LiV_Vermoegen.Items.Cast(Of ListViewItem), Function(i) i.Text = "Haus am See")
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
