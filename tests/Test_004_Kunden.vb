@@ -441,4 +441,45 @@ Public Class Test_004_Kunden
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>A contract that ended years ago is listed when its customer is opened, and is deleted there for good.</summary>
+    <Fact>
+    Public Sub Abgelaufener_Vertrag_erscheint_beim_Oeffnen_des_Kunden_und_wird_endgueltig_geloescht()
+        Dim f As Form_Main = Professional_oeffnen()
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Arbeitgeber GmbH', False)")
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Gehalt)(M_Prog.eAbsender.Einnahme, "Lohn, Gehalt", "",
+                                                        Sub(d)
+                                                            Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))
+                                                            d.comiVKat.SelectedIndex = 1
+                                                            d.txtsVBezeichnung.Text = "Alter Arbeitsvertrag"
+                                                            d.txtdVertragsbeginn.Text = "01.04.2010"
+                                                            d.txtdVertragsende.Text = "31.12.2015"
+                                                            d.txtwBrutto.Text = "2000"
+                                                            d.but_OK.PerformClick()
+                                                        End Sub))
+        Dim Zeilen As New List(Of Integer), Vertrag As String = ""
+        Dim Loeschen As String = "x"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertraege_abgelaufene)(
+            Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kundenwahl)(Sub() f.TSMI_OpenProfEdition.PerformClick(),
+                Sub(k)
+                    Dim Zeile As DataGridViewRow = k.DGV_KU.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ID").Value.Equals(Test_004_Formulare.IDKunde1))
+                    k.DGV_KU.CurrentCell = Zeile.Cells("txt_Name")
+                    Zeile.Selected = True
+                    k.but_Wahl.PerformClick()
+                End Sub)),
+            Sub(a)
+                Zeilen.Add(a.DGV_VTRG.RowCount)
+                Vertrag = CStr(a.DGV_VTRG.Rows(0).Cells("txt_Vertragsbezeichnung").Value)
+                a.DGV_VTRG.Rows(0).Selected = True
+                Loeschen = Test_004_Formulare.Bedienen(Of Form_Gehalt)(Sub() a.VertragEndgültigLöschenToolStripMenuItem.PerformClick(), Sub(d) d.but_OK.PerformClick())
+                Zeilen.Add(a.DGV_VTRG.RowCount)
+                a.but_Schliessen.PerformClick()
+            End Sub))
+        Assert.Equal("Alter Arbeitsvertrag", Vertrag)
+        Assert.Equal("", Loeschen)
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertrag WHERE txt_Vertragsbezeichnung = 'Alter Arbeitsvertrag'")))
+        Assert.Equal({1, 0}, Zeilen)
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

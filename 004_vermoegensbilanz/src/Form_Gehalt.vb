@@ -143,6 +143,11 @@ Partial Public Class Form_Gehalt
             .jahrBetrag = .JahrBetrag_setzen
             .jahrNetto = .jahrBetrag
         End With
+        ' c_V_EA reads its four reminders back by lfdNr 1 to 4 (as Form_VEA numbers them); without it a delete finds none
+        Dim Termine As cTermine() = {oVEA.oTermine1, oVEA.oTermine2, oVEA.oTermine3, oVEA.oTermine4}
+        For i As Integer = 0 To 3
+            Termine(i).lfdNr = CByte(i + 1) : Termine(i).idKunde = M_Prog.IDKunde : Termine(i).PersNr = oVEA.oVertrag.Vertragseigner
+        Next
     End Sub
 
     Private Sub but_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_OK.Click
