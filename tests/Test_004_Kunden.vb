@@ -361,7 +361,7 @@ Public Class Test_004_Kunden
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Registrierungsdialog)(Sub() f.ProgrammRegistrierenToolStripMenuItem.PerformClick(),
             Sub(r)
                 r.txt_lizenznehmer.Text = "Erika Muster"
-                r.txt_Lizenzkey.Text = Guid.NewGuid.ToString
+                r.txt_Lizenzkey.Text = "0b1c2d3e-4f50-4617-8293-a4b5c6d7e8f9"
                 r.but_Lizenzkey.PerformClick()
                 Dim Uhr As System.Windows.Forms.Timer = Test_004_Vertraege.Datei_oeffnen(Datei)
                 r.but_Lizenzdatei.PerformClick()
