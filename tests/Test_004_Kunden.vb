@@ -393,6 +393,7 @@ Public Class Test_004_Kunden
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Dim s As New Form_ProgStart_Testversion("100202", M_Prog.ProgrammURL, M_Prog.Programmbezeichnung)
         Dim Tage As String = "", Schluessel As String = "x", Offen As Boolean
+        M_Prog.Funktion = M_Prog.PrFunc.prof
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ProgStart_Testversion)(Sub() s.Aufruf(False),
             Sub(t)
                 Tage = t.Label_UsedDays.Text
@@ -404,7 +405,7 @@ Public Class Test_004_Kunden
         Assert.Equal("Heute ist der 0. Tag von insgesamt 10 Test-Tagen", Tage)
         Assert.Contains("Geöffnet: " & M_Prog.ProgrammURL, Test_004_Hilfe.Gemeldet(M_Prog.ProgrammURL))
         Assert.Equal("", Schluessel)
-        ' no key entered: the screen stays, and "weiter testen" goes on with the trial
+        ' no key entered: the screen stays, and "weiter testen" goes on with the trial of the version chosen there
         Assert.True(Offen)
         Assert.False(s.Registriert)
         Assert.Equal(M_Prog.PrFunc.std, M_Prog.Funktion)
