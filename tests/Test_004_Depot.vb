@@ -13,7 +13,7 @@ Public Class Test_004_Depot
     End Sub
 
     ''' <summary>A bank and a current account of customer 1 to choose in the dialogs.</summary>
-    Private Shared Sub Bank_und_Girokonto()
+    Friend Shared Sub Bank_und_Girokonto()
         Dim IDBank As Guid = Guid.NewGuid
         Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__jnKI, jn__Auslandsbank) VALUES ({Guid {" & IDBank.ToString & "}}, 'Testbank', True, False)")
         Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, lon_VArt, byt_Dialog, txt_Vertragsnummer, byt_Vertragseigner, jn__geloescht) VALUES ({Guid {" &
@@ -104,13 +104,15 @@ Public Class Test_004_Depot
     End Sub
 
     ''' <summary>
-    ''' D13: Einstellungen > Wertpapiere lists the securities; "Kursaktualisierung ändern" gives the selected
-    ''' one the price template chosen from the saved ones.
+    ''' D13: Einstellungen > Wertpapiere lists the securities added through the dialogs; "Kursaktualisierung
+    ''' ändern" gives the selected one the price template chosen from the saved ones.
     ''' </summary>
     <Fact>
     Public Sub Wertpapierliste_setzt_die_Kursvorlage()
-        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Test_004_Depotpflege.Depots_ueber_Dialog(f, IDs, "4711")
+        Test_004_Depotpflege.Aktie_hinzufuegen(d, IDs(0), "DE0005557508", "555750", "Test AG")
+        Test_004_Depotpflege.Aktie_hinzufuegen(d, IDs(0), "DE0007164600", "", "Muster AG")
         Test_004_Formulare.Sql("INSERT INTO CSVEinstellungen (ID, txt_Art, txt_Bezeichnung, txt_Url, txt_Importverzeichnis, txt_Feldzuordnung, jn__DecimalKomma) VALUES ({Guid {" &
                                Guid.NewGuid.ToString & "}}, 'textvorkurs', 'Börse lokal', 'http://127.0.0.1/kurs?isin=', '#isin#', 'Letzter Kurs', True)")
         f.WertpapiereToolStripMenuItem.PerformClick()

@@ -28,9 +28,100 @@ Public Class Test_004_Depotpflege
     End Function
 
     ''' <summary>
+    ''' The main window with depots of customer 1 made through the depot dialog (Form_Wahl, Form_Depot1; the
+    ''' bank and current account of Test_004_Depot), one for each number, and the depot view open; IDs gets
+    ''' the depots' contract IDs.
+    ''' </summary>
+    Friend Shared Function Depots_ueber_Dialog(ByRef f As Form_Main, ByRef IDs As Guid(), ByVal ParamArray Nummern As String()) As Form_Depot1
+        f = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Test_004_Depot.Bank_und_Girokonto()
+        For Each Nummer As String In Nummern
+            Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Depot1)(M_Prog.eAbsender.Vermoegen, "Wertpapiere", "Depot",
+                                                                           Sub(d)
+                                                                               d.txt_Vertragsnummer.Text = Nummer
+                                                                               Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_wahlNeu))
+                                                                               d.txtwBetrag.Text = "0"
+                                                                               d.comiKontoNr.SelectedIndex = 1
+                                                                               d.but_ok.PerformClick()
+                                                                               d.but_abbrechen.PerformClick()
+                                                                           End Sub))
+        Next
+        IDs = Nummern.Select(Function(n) CType(Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE lon_VArt = 702010001 AND txt_Vertragsnummer = '" & n & "'"), Guid)).ToArray
+        f.TSMI_WP.PerformClick()
+        Return f.PanelF.Controls.OfType(Of Form_Depot1).Single
+    End Function
+
+    ''' <summary>
+    ''' Adds a share to the depot IDDepot through the view's "+ Wertpapier hinzufügen", as a user does: "Aktien"
+    ''' in Form_Wahl, depot, ISIN and WKN in Form_WPNeu, then in Form_Wertpapier its name and the price page on
+    ''' the local server ("Kurs:" before the price, decimal comma); OK stores it.
+    ''' </summary>
+    Friend Shared Sub Aktie_hinzufuegen(ByVal d As Form_Depot1, ByVal IDDepot As Guid, ByVal ISIN As String, ByVal WKN As String, ByVal Name As String)
+        Dim Neu As String = ""
+        Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_Wertpapier)(
+            Sub() Neu = Test_004_Formulare.Bedienen(Of Form_WPNeu)(
+                Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() d.But_WP_Neu.PerformClick(),
+                                                                                   Sub(w)
+                                                                                       w.LiB_Art.SelectedItem = "Aktien"
+                                                                                       w.but_OK.PerformClick()
+                                                                                   End Sub)),
+                Sub(n)
+                    n.comiDepot.SelectedValue = IDDepot.ToString
+                    n.txt_ISIN.Text = ISIN
+                    n.txt_KennNr.Text = WKN
+                    n.but_ok.PerformClick()
+                End Sub),
+            Sub(w)
+                Dim Daten As Form_Wertpapierdaten = w.TabPageWP1.Controls.OfType(Of Form_Wertpapierdaten).First
+                Daten.txt_Bezeichnung.Text = Name
+                Daten.Txt_UrlKursAkt.Text = "http://127.0.0.1:" & Test_004_Wertpapier.Port & "/kurs/" & ISIN
+                Daten.txt_TextVorKurs.Text = "Kurs:"
+                Daten.rad_DezKomma.Checked = True
+                Daten.comzLand.SelectedIndex = 0
+                Daten.ComzBranche.SelectedIndex = 0
+                Daten.comzWaehrung.SelectedIndex = 0
+                w.but_ok.PerformClick()
+            End Sub)
+        Assert.Equal("", Neu & Dialog & Meldungen.Abholen())
+    End Sub
+
+    ''' <summary>
+    ''' D2: with two depots the view shows all securities without a cash account; the depot choice in its
+    ''' toolbar (Form_PortfDepotWahl) switches it to one depot, with that depot's securities, cash balance
+    ''' (a deposit booked in its cash account) and old data, and on to the other.
+    ''' </summary>
+    <Fact>
+    Public Sub Depotwahl_wechselt_das_Depot()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depots_ueber_Dialog(f, IDs, "4711", "0815")
+        Aktie_hinzufuegen(d, IDs(0), "DE0005557508", "555750", "Test AG")
+        Aktie_hinzufuegen(d, IDs(1), "DE0007164600", "716460", "Muster AG")
+        Dim Stand As New List(Of String)
+        Dim Ansicht As Action = Sub() Stand.Add(String.Join(",", Namen(d.DGV_WP)) & " " & d.PanelCash.Visible & "/" & d.PanelAlteDaten.Visible & If(d.PanelCash.Visible, " " & d.LabelCash.Text, ""))
+        Dim Waehlen As Action(Of String) = Sub(Nummer)
+                                               Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PortfDepotWahl)(Sub() d.TSB_DPPFWahl.PerformClick(),
+                                                   Sub(w)
+                                                       w.LiV_Liste.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = Nummer).Checked = True
+                                                       w.but_OK.PerformClick()
+                                                   End Sub))
+                                               Ansicht()
+                                           End Sub
+        Ansicht()
+        Waehlen("4711")
+        d.TabControl1.SelectedTab = d.TabPageCashkonto
+        Application.DoEvents()
+        Buchen(Sub() d.TabPageCashkonto.Controls.OfType(Of Form_Cash).Single.but_Neu.PerformClick(), "", "1.000,00", "Einzahlung")
+        Waehlen("0815")
+        Waehlen("4711")
+        Assert.Equal({"Test AG,Muster AG False/False", "Test AG True/True 0,00", "Muster AG True/True 0,00", "Test AG True/True 1.000,00"}, Stand)
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
     ''' D3: "+ Wertpapier hinzufügen" → Aktien → Form_WPNeu: the name search in the reference data
-    ''' (vbdaten.mdb) fills the ISIN; a security not yet kept opens Form_Wertpapier as a new entry,
-    ''' which stores it in the depot.
+    ''' (vbdaten.mdb) fills ISIN and WKN; a security not yet kept opens Form_Wertpapier as a new entry,
+    ''' which stores it in the depot with both.
     ''' </summary>
     <Fact>
     Public Sub Neues_Wertpapier_ueber_die_Suche()
@@ -76,6 +167,7 @@ Public Class Test_004_Depotpflege
         Assert.Equal("DE000BSP0018", ISIN)
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal("Beispiel AG", Test_004_Formulare.Sql("SELECT txt_Bezeichnung FROM WP WHERE txt_ISIN = 'DE000BSP0018'"))
+        Assert.Equal("BSP001", Test_004_Formulare.Sql("SELECT txt_KennNr FROM WP WHERE txt_ISIN = 'DE000BSP0018'"))
         Assert.Contains("Beispiel AG", Namen(d.DGV_WP))
         Hauptfenster.Schliessen(f)
     End Sub
@@ -355,14 +447,16 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D13: Einstellungen > Wertpapiere, "CSV Liste exportieren" writes the shares as a CSV import
-    ''' list into the file chosen in the save dialog. (The list's "ändern" button has no code in the
-    ''' first commit.)
+    ''' D13: Einstellungen > Wertpapiere, "CSV Liste exportieren" writes the shares added through the
+    ''' dialogs as a CSV import list into the file chosen in the save dialog: the WKN typed in, else the one
+    ''' in a German ISIN. (The list's "ändern" button has no code in the first commit.)
     ''' </summary>
     <Fact>
     Public Sub Wertpapierliste_als_CSV_exportieren()
-        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Depots_ueber_Dialog(f, IDs, "4711")
+        Aktie_hinzufuegen(d, IDs(0), "DE0005557508", "TST001", "Test AG")
+        Aktie_hinzufuegen(d, IDs(0), "DE0007164600", "", "Muster AG")
         f.WertpapiereToolStripMenuItem.PerformClick()
         Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
         Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath, "Test_004_Depotpflege_" & Guid.NewGuid.ToString("N") & ".csv")
@@ -372,7 +466,7 @@ Public Class Test_004_Depotpflege
         Dim Zeilen As String() = IO.File.ReadAllLines(Datei)
         Assert.Equal("Musterdepot:MD1", Zeilen(0))
         ' one row a share: quantity 1, name, …, WKN (KennNr), …, ISIN
-        Assert.Equal({"Test AG 557508 DE0005557508", "Muster AG 164600 DE0007164600"},
+        Assert.Equal({"Test AG TST001 DE0005557508", "Muster AG 716460 DE0007164600"},
                      Zeilen.Where(Function(z) z.StartsWith("1,")).Select(Function(z) String.Join(" ", z.Split(","c)(1), z.Split(","c)(15), z.Split(","c).Last)).ToArray)
         Hauptfenster.Schliessen(f)
     End Sub

@@ -74,12 +74,15 @@ Public Class Test_004_Kurse
 
     ''' <summary>
     ''' D10: "Internet" fetches each price through the security's own template (here a page on the local
-    ''' server with "Kurs:" before the price), stores it and shows the change.
+    ''' server with "Kurs:" before the price), stores it and shows the change; the shares are added through
+    ''' the dialogs, one with a WKN and one without.
     ''' </summary>
     <Fact>
     Public Sub Kurse_aus_dem_Internet_werden_gespeichert()
-        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim Depot As Form_Depot1 = Test_004_Depotpflege.Depots_ueber_Dialog(f, IDs, "4711")
+        Test_004_Depotpflege.Aktie_hinzufuegen(Depot, IDs(0), "DE0005557508", "555750", "Test AG")
+        Test_004_Depotpflege.Aktie_hinzufuegen(Depot, IDs(0), "DE0007164600", "", "Muster AG")
         ' no ping: the connection check is switched off (Daten row 30), as the program reads it at start
         Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl = 1 WHERE int_lfdNr = 30")
         M_Prog.Internetverbindung_nicht_pruefen = True

@@ -238,4 +238,44 @@ Public Class Test_004_Wertpapier
         Assert.Equal(3, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM KaufVerkauf WHERE ID__idVermVerb = " & G(IDVV))))
     End Sub
 
+    ''' <summary>
+    ''' D4: in the dialog of a share added through the dialogs, a buy (Form_KaufVerkauf) shows at once in its
+    ''' list of purchases and sales, and a dividend (Form_Ertrag) in its list of income.
+    ''' </summary>
+    <Fact>
+    Public Sub Umsaetze_und_Ertraege_zeigen_die_Buchung()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Test_004_Depotpflege.Depots_ueber_Dialog(f, IDs, "4711")
+        Test_004_Depotpflege.Aktie_hinzufuegen(d, IDs(0), "DE0005557508", "555750", "Test AG")
+        d.DGV_WP.Rows(0).Selected = True
+        Dim Zeilen = Function(g As DataGridView) String.Join(";", g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ",
+                         r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.OwningColumn.Visible).OrderBy(Function(c) c.OwningColumn.DisplayIndex).Take(3).Select(Function(c) CStr(c.FormattedValue)))))
+        Dim Listen As New List(Of String)
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() d.MI_Details.PerformClick(),
+            Sub(w)
+                w.TabControl1.SelectedTab = w.TabPage_KVE_Liste
+                Application.DoEvents()
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_KaufVerkauf)(Sub() w.but_KVKaufNeu.PerformClick(),
+                    Sub(k)
+                        k.txtdDatum.Text = Today.AddDays(-100).ToString("dd.MM.yyyy")
+                        k.txt5Stueck.Text = "10"
+                        k.txt5Kurs.Text = "50"
+                        k.but_OK.PerformClick()
+                    End Sub))
+                Listen.Add(Zeilen(w.DGV_KaufVerkauf))
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Ertrag)(Sub() w.but_ErtragNeu.PerformClick(),
+                    Sub(e)
+                        e.txtdDatum.Text = Today.AddDays(-10).ToString("dd.MM.yyyy")
+                        e.txtweBrutto.Text = "20,00"
+                        e.txtwNetto.Text = "15,00"
+                        e.but_OK.PerformClick()
+                    End Sub))
+                Listen.Add(Zeilen(w.DGV_Ertraege))
+                w.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal({Today.AddDays(-100).ToString("dd.MM.yyyy") & " 00:00 Kauf 10", Today.AddDays(-10).ToString("dd.MM.yyyy") & " Dividende Test AG 20,00"}, Listen)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

@@ -415,6 +415,9 @@ Partial Public Class Form_Wertpapier
             .GridColor = SystemColors.Control
             .StandardTab = True
             .ReadOnly = True
+            ' no row for new entries (bookings come from their dialogs): Mono leaves the empty row it starts
+            ' there in the bound table's view, and the list then misses the rows refilled into the table
+            .AllowUserToAddRows = False
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect
             .RowHeadersVisible = False
             .MultiSelect = False

@@ -19,9 +19,10 @@ Partial Public Class Form_Wertpapier
     ''' <summary>
     ''' Neuanlage nach Form_WPNeu: Dialog 13 Anleihe, 14 Aktie, 18 Fonds im Depot ID_Depot_. ActionTODO_
     ''' ist die Wahl in Form_WPNeu: 1 das gespeicherte Wertpapier ID_WP_ ins Depot übernehmen, 2 seine
-    ''' Daten für ein neues Wertpapier übernehmen, 3 ein neues Wertpapier.
+    ''' Daten für ein neues Wertpapier übernehmen, 3 ein neues Wertpapier. ISIN und KennNr (WKN) sind die
+    ''' in Form_WPNeu eingegebenen.
     ''' </summary>
-    Friend Sub AufrufNEU(ByVal Absender_ As M_Prog.eAbsender, ByVal Dialog As Byte, ByVal ID_Depot_ As Guid, ByVal ID_WP_ As Guid, ByVal ISIN As String, ByVal ActionTODO_ As Byte)
+    Friend Sub AufrufNEU(ByVal Absender_ As M_Prog.eAbsender, ByVal Dialog As Byte, ByVal ID_Depot_ As Guid, ByVal ID_WP_ As Guid, ByVal ISIN As String, ByVal KennNr As String, ByVal ActionTODO_ As Byte)
         AenderArt = M_Prog.eAenderArt.Neu
         Absender = Absender_
         ActionTODO = ActionTODO_
@@ -41,6 +42,7 @@ Partial Public Class Form_Wertpapier
         With oWertpapier
             .oWP.WPArt1 = bWPArt
             If .oWP.ISIN = "" Then .oWP.ISIN = ISIN
+            If .oWP.KennNr = "" Then .oWP.KennNr = KennNr
             .oVermVerb.idDepot = ID_Depot_
             .oDetail.IDDepot = ID_Depot_
             .Auslandsdepot_ermitteln_ob(ID_Depot_)

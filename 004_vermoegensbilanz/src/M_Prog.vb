@@ -346,7 +346,7 @@ Partial Public Module M_Prog
                 Dim ID_Vertrag As Guid = f.ID_Vertrag
                 Dim bErg As Byte = f.byteResult
                 If bErg >= 1 AndAlso bErg <= 3 Then
-                    Dim fWP As New Form_Wertpapier : fWP.AufrufNEU(Absender, Nr, f.ID_Depot, f.ID_WP, f.ISIN, bErg) : fWP.Dispose()
+                    Dim fWP As New Form_Wertpapier : fWP.AufrufNEU(Absender, Nr, f.ID_Depot, f.ID_WP, f.ISIN, Trim(f.txt_KennNr.Text).ToUpper, bErg) : fWP.Dispose()
                 End If
                 f.Dispose()
                 If bErg = 0 Then Return eAenderArt.Abbruch

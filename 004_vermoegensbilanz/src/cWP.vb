@@ -1140,7 +1140,9 @@ Public Class cWP
                 ' added only for Neu. A new column has to go in at the same place in the INSERT
                 ' column list, the VALUES list, the SET list and this list.
                 .Add("@ISIN", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_ISIN)
-                .Add("@KennNr", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_KennNr)
+                ' KennNr and the three codes are stored as they are, "" too: the price update and the
+                ' CSV export read them as text.
+                .Add("@KennNr", System.Data.OleDb.OleDbType.VarChar).Value = _KennNr
                 .Add("@Bezeichnung", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_Bezeichnung)
                 ' The Int64 fields Branche, Region, Boerse, Risiko, WPArt1, WPArt2, wahrung and
                 ' KursProXNW are bound as OleDbType.Integer, a 32-bit type. Only values within the
@@ -1155,9 +1157,9 @@ Public Class cWP
                 .Add("@WPArt1", System.Data.OleDb.OleDbType.Integer).Value = Service.VorN(_WPArt1)
                 .Add("@WPArt2", System.Data.OleDb.OleDbType.Integer).Value = Service.VorN(_WPArt2)
                 .Add("@WPArt", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_WPArt)
-                .Add("@WPKZ2", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_WPKZ2)
-                .Add("@WPKZ3", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_WPKZ3)
-                .Add("@WPKZ1", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_WPKZ1)
+                .Add("@WPKZ2", System.Data.OleDb.OleDbType.VarChar).Value = _WPKZ2
+                .Add("@WPKZ3", System.Data.OleDb.OleDbType.VarChar).Value = _WPKZ3
+                .Add("@WPKZ1", System.Data.OleDb.OleDbType.VarChar).Value = _WPKZ1
                 .Add("@Notizen", System.Data.OleDb.OleDbType.VarChar).Value = Service.VorN(_Notizen)
                 .Add("@Kursdatum", System.Data.OleDb.OleDbType.Date).Value = Service.VorN(_Kursdatum)
                 ' Currency is a fixed-point type with four decimal places. A value such as 1.23456
