@@ -453,6 +453,7 @@ Partial Public Class Form_Depot1
         Handles TSB_DPPFWahl.Click
         Dim i As Integer
 
+        f = New Form_PortfDepotWahl
         f.Aufruf(Tdepots_Fportfolios)
         ' On cancel, the current selection and the data stay as they are.
         If f.Result = eAenderArt.Abbruch Then
