@@ -460,13 +460,15 @@ Public Class Test_004_Kunden
         Dim Zeilen As New List(Of Integer), Vertrag As String = ""
         Dim Loeschen As String = "x"
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertraege_abgelaufene)(
-            Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kundenwahl)(Sub() f.TSMI_OpenProfEdition.PerformClick(),
-                Sub(k)
-                    Dim Zeile As DataGridViewRow = k.DGV_KU.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ID").Value.Equals(Test_004_Formulare.IDKunde1))
-                    k.DGV_KU.CurrentCell = Zeile.Cells("txt_Name")
-                    Zeile.Selected = True
-                    k.but_Wahl.PerformClick()
-                End Sub)),
+            Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Terminhinweis)(
+                Sub() Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kundenwahl)(Sub() f.TSMI_OpenProfEdition.PerformClick(),
+                    Sub(k)
+                        Dim Zeile As DataGridViewRow = k.DGV_KU.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ID").Value.Equals(Test_004_Formulare.IDKunde1))
+                        k.DGV_KU.CurrentCell = Zeile.Cells("txt_Name")
+                        Zeile.Selected = True
+                        k.but_Wahl.PerformClick()
+                    End Sub)),
+                Sub(h) h.but_Abbrechen.PerformClick())),
             Sub(a)
                 Zeilen.Add(a.DGV_VTRG.RowCount)
                 Vertrag = CStr(a.DGV_VTRG.Rows(0).Cells("txt_Vertragsbezeichnung").Value)
