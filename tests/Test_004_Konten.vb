@@ -222,4 +222,53 @@ Public Class Test_004_Konten
         f.Dispose()
     End Sub
 
+    ''' <summary>C7 normal savings account: made from the balance list, changed through the contracts list (the details row too), deleted.</summary>
+    <Fact>
+    Public Sub Sparkonto_wird_geaendert_und_geloescht()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__jnKI, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Testbank', True, False)")
+        Dim Liste As Form_VVBilanz = Test_004_Produkte.Bilanz(f)
+        Assert.Equal("", Test_004_Produkte.Liste_Neu(Of Form_Sparkonto)(Liste, "Bankguthaben", "Sparkonto",
+            Sub(d)
+                d.txt_Vertragsnummer.Text = "SK 4711"
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() Hauptfenster.Aufrufen(d, "but_WahlNeu_Click", d.lbl_Vertragspartner, EventArgs.Empty),
+                                                                                            Sub(l)
+                                                                                                l.LiV_Liste.Items(0).Selected = True
+                                                                                                l.but_OK.PerformClick()
+                                                                                            End Sub))
+                d.comiSicherheit.SelectedIndex = 1
+                d.txtpHabenzinssatz.Text = "1,00"
+                d.rad_KtoStandAkt.Checked = True
+                d.txtwKontostand.Text = "5.000,00"
+                d.but_ok.PerformClick()
+            End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'SK 4711' AND byt_Dialog = 16"), Guid)
+
+        Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
+        v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) ID.Equals(i.Tag)).Selected = True
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Sparkonto)(Sub() v.but_Aendern.PerformClick(),
+                                                                      Sub(d)
+                                                                          d.txtwKontostand.Text = "6.000,00"
+                                                                          d.but_ok.PerformClick()
+                                                                      End Sub) & Meldungen.Abholen())
+        Assert.Equal(6000D, CDec(Test_004_Formulare.Sql("SELECT d.wae_Kontostand FROM DetailSparprodukt d INNER JOIN Vertrag v ON v.ID__Vertragsdetails = d.ID WHERE v.ID = {Guid {" & ID.ToString & "}}")))
+
+        Liste = Test_004_Produkte.Bilanz(f)
+        Dim IDVV As Guid = CType(Test_004_Formulare.Sql("SELECT ID__VermVerb FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}"), Guid)
+        Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem).Single(Function(i) IDVV.Equals(i.Tag)).Selected = True
+        Meldungen.Knopf = 0
+        Try
+            Test_004_Formulare.Bedienen(Of Form_Sparkonto)(Sub() Liste.LöschenToolStripMenuItem.PerformClick(), Sub(d) d.but_abbrechen.PerformClick())
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Assert.StartsWith("Löschen: Dieses Sparkonto", Meldungen.Abholen())
+        For Each Zeilen As String In {"Vertrag WHERE ID = {Guid {" & ID.ToString & "}}", "Termine WHERE ID__idVertrag = {Guid {" & ID.ToString & "}}", "DetailSparprodukt"}
+            Assert.Equal(Zeilen & ": 0", Zeilen & ": " & CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & Zeilen)))
+        Next
+        f.Dispose()
+    End Sub
+
 End Class
