@@ -3,7 +3,7 @@ Imports Xunit
 
 ''' <summary>
 ''' Income and expenses from 004's main window behind the licence check: regular entries and flat
-''' amounts (Form_EinnAusg), the salary and the statutory pension changed and deleted, the annual
+''' amounts (Form_EinnAusg), the salary changed and deleted, the annual
 ''' overview, the account movements and the chronological list, the exemption orders, the household
 ''' book and its evaluations. Needs DISPLAY.
 ''' </summary>
@@ -144,56 +144,6 @@ Public Class Test_004_EinAus
             Waehlen()
             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Gehalt)(Sub() e.LoeschenEINToolStripMenuItem.PerformClick(), Sub(d) d.but_OK.PerformClick()) & Meldungen.Abholen())
             Assert.Equal("0|0|0", Zeilen(ID))
-        Finally
-            Hauptfenster.Schliessen(f)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub Gesetzliche_Rente_wird_geaendert_und_geloescht()
-        Dim f As Form_Main = Hauptfenster_mit_Bank()
-        Try
-            Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
-            Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_GRV)(Sub() e.but_NeuEin.PerformClick(), "sonstige Einkommen", "gesetzliche Rente",
-                Sub(d)
-                    d.txt_Vertragsnummer.Text = "12 345678 A 123"
-                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
-                        Sub(b)
-                            b.txt_AufwandBezeichnung.Text = "Rentenbeitrag"
-                            b.comiAufwandKategorie.Text = "Vorsorge, Sicherheit"
-                            b.txtwBetrag.Text = "400,00"
-                            b.txtdAb.Text = "01.01.2020"
-                            b.but_ok.PerformClick()
-                        End Sub))
-                    d.but_OK.PerformClick()
-                End Sub) & Meldungen.Abholen())
-            Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE byt_Dialog = 21")
-
-            ' G4: the insurance number changed through the contracts list
-            Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-            Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
-            Dim Waehlen = Sub() v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "gesetzliche Rente").Selected = True
-            Waehlen()
-            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Aendern.PerformClick(),
-                Sub(d)
-                    d.txt_Vertragsnummer.Text = "12 345678 B 456"
-                    d.but_OK.PerformClick()
-                End Sub) & Meldungen.Abholen())
-            Assert.Equal("12 345678 B 456", CStr(Test_004_Formulare.Sql("SELECT txt_Vertragsnummer FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}")))
-            Dim Nummer As String = ""
-            Waehlen()
-            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Aendern.PerformClick(),
-                Sub(d)
-                    Nummer = d.txt_Vertragsnummer.Text
-                    d.but_Abbrechen.PerformClick()
-                End Sub))
-            Assert.Equal("12 345678 B 456", Nummer)
-
-            ' and deleted there with its contribution, reminders and insurance row
-            Waehlen()
-            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Loeschen.PerformClick(), Sub(d) d.but_OK.PerformClick()) & Meldungen.Abholen())
-            Assert.Equal("0|0|0", Zeilen(ID))
-            Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Versicherung WHERE ID__idVertrag = {Guid {" & ID.ToString & "}}")))
         Finally
             Hauptfenster.Schliessen(f)
         End Try

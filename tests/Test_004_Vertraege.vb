@@ -4,7 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' 004's contracts from the main window behind the licence check (Hauptfenster): the salary and the
-''' statutory pension contracts through the dispatcher (Form_Wahl, then the dialog), the expense kinds
+''' statutory pension contracts through the dispatcher (Form_Wahl, then the dialog; the pension also changed
+''' and deleted through the contracts list), the expense kinds
 ''' of the template and the contract partners' list. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Vertraege
@@ -85,7 +86,7 @@ Public Class Test_004_Vertraege
     End Sub
 
     <Fact>
-    Public Sub Gesetzliche_Rente_mit_Beitrag_und_Rente_wird_gespeichert_und_wieder_gelesen()
+    Public Sub Gesetzliche_Rente_mit_Beitrag_und_Rente_wird_gespeichert_gelesen_geaendert_und_geloescht()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_GRV)(M_Prog.eAbsender.Einnahme, "sonstige Einkommen", "gesetzliche Rente",
                                                      Sub(d)
@@ -126,6 +127,32 @@ Public Class Test_004_Vertraege
         Assert.Equal(1, Beitraege)
         Assert.Equal(1, Renten)
         Assert.Equal("1.500,00", Rente)
+
+        ' G4: the insurance number changed through the contracts list and read again
+        Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
+        Dim Waehlen = Sub() v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) ID.Equals(i.Tag)).Selected = True
+        Waehlen()
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Aendern.PerformClick(),
+            Sub(d)
+                d.txt_Vertragsnummer.Text = "12 345678 B 456"
+                d.but_OK.PerformClick()
+            End Sub) & Meldungen.Abholen())
+        Assert.Equal("12 345678 B 456", CStr(Test_004_Formulare.Sql("SELECT txt_Vertragsnummer FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}")))
+        Dim Nummer As String = ""
+        Waehlen()
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Aendern.PerformClick(),
+            Sub(d)
+                Nummer = d.txt_Vertragsnummer.Text
+                d.but_Abbrechen.PerformClick()
+            End Sub))
+        Assert.Equal("12 345678 B 456", Nummer)
+
+        ' and deleted there with its contributions, pension, reminders and insurance row
+        Waehlen()
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GRV)(Sub() v.but_Loeschen.PerformClick(), Sub(d) d.but_OK.PerformClick()) & Meldungen.Abholen())
+        Assert.Equal("0|0|0|0", String.Join("|", {"Vertrag WHERE ID", "EinAus WHERE ID__VERTRAG", "Termine WHERE ID__idVertrag", "Versicherung WHERE ID__idVertrag"}.
+                                                 Select(Function(t) CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & t & " = {Guid {" & ID.ToString & "}}")).ToString)))
         Hauptfenster.Schliessen(f)
     End Sub
 
