@@ -3,8 +3,8 @@ Imports Xunit
 
 ''' <summary>
 ''' Lists from 004's main window behind the licence check: the grids that lay out their columns before
-''' they are shown (C11 the building-savings contract's interest income, M5 the selection lists of
-''' Form_Listen) and the flat amount the household evaluation hands on (F2). Needs DISPLAY.
+''' they are shown (M5 the selection lists of Form_Listen; C11's in Test_004_Produkte) and the flat
+''' amount the household evaluation hands on (F2). Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Listen
 
@@ -13,44 +13,10 @@ Public Class Test_004_Listen
     End Sub
 
     ''' <summary>The visible columns in their order: heading, and the format where one is set.</summary>
-    Private Shared Function Spalten(ByVal g As DataGridView) As String
+    Friend Shared Function Spalten(ByVal g As DataGridView) As String
         Return String.Join("|", g.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).
                            Select(Function(c) c.HeaderText & If(c.DefaultCellStyle.Format = "", "", " (" & c.DefaultCellStyle.Format & ")")))
     End Function
-
-    <Fact>
-    Public Sub Bausparvertrag_zeigt_die_Zinsertraege_in_ihren_Spalten()
-        Dim f As Form_Main = Hauptfenster.Oeffnen()
-        Try
-            Assert.Equal("", Test_004_Produkte.Liste_Neu(Of Form_Bausparvertrag)(Test_004_Produkte.Bilanz(f), "Bausparvertrag", "",
-                Sub(d)
-                    d.txtsVertragsnummer.Text = "BV 4711"
-                    d.lbl_Vertragspartner.Text = "Bausparkasse"
-                    d.txt_Tarif.Text = "Classic"
-                    d.txtpMindestguthaben.Text = "40,00"
-                    d.txtlMindestsparzeit.Text = "84"
-                    d.txtwNominalbetrag.Text = "50.000,00"
-                    d.txtdVertragsbeginn.Text = "01.01.2020"
-                    d.txtpGuthabenzinssatz.Text = "0,50"
-                    d.txtwWertAktuell.Text = "5.000,00"
-                    d.txtdWertdatum.Text = "01.12.2026"
-                    d.but_ok.PerformClick()
-                End Sub))
-            ' opened again: the tab of historical interest income lists them in the columns it sets up
-            Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'BV 4711'"), Guid)
-            Dim Liste As String = ""
-            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bausparvertrag)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
-                Sub(d)
-                    d.TabControl1.SelectedTab = d.TabPageHistErtraege
-                    Application.DoEvents()
-                    Liste = Spalten(d.TabPageHistErtraege.Controls.OfType(Of Form_Historische_Zinsertraege).Single.DGV_Ertraege)
-                    d.but_abbrechen.PerformClick()
-                End Sub))
-            Assert.Equal("Datum (dd.MM.yyyy)|Bezeichnung|Brutto (n)|Netto (n)", Liste)
-        Finally
-            Hauptfenster.Schliessen(f)
-        End Try
-    End Sub
 
     <Fact>
     Public Sub Auswahlliste_zeigt_nur_ihre_Texte()

@@ -186,13 +186,15 @@ Public Class Test_004_Produkte
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'BV 4711'")
         Assert.IsType(Of Guid)(ID)
 
-        ' reopened: an interest income of a past year, entered on the tab of historical interest, is listed there
-        Dim Ertrag As String = "x", Zeilen As Integer = -1
+        ' reopened: the tab of historical interest shows the columns it sets up, and an interest income of a
+        ' past year, entered there, is listed
+        Dim Ertrag As String = "x", Zeilen As Integer = -1, Spalten As String = ""
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bausparvertrag)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
                                                                              Sub(d)
                                                                                  d.TabControl1.SelectedTab = d.TabPageHistErtraege
                                                                                  Application.DoEvents()
                                                                                  Dim h As Form_Historische_Zinsertraege = d.TabPageHistErtraege.Controls.OfType(Of Form_Historische_Zinsertraege).Single
+                                                                                 Spalten = Test_004_Listen.Spalten(h.DGV_Ertraege)
                                                                                  Ertrag = Test_004_Formulare.Bedienen(Of Form_ErtragZins)(Sub() h.But_Neu.PerformClick(),
                                                                                                                                          Sub(z)
                                                                                                                                              z.txtdDatum.Text = "30.12.2025"
@@ -204,6 +206,7 @@ Public Class Test_004_Produkte
                                                                                  Zeilen = h.DGV_Ertraege.Rows.Count
                                                                                  d.but_abbrechen.PerformClick()
                                                                              End Sub))
+        Assert.Equal("Datum (dd.MM.yyyy)|Bezeichnung|Brutto (n)|Netto (n)", Spalten)
         Assert.Equal("", Ertrag)
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal("1|1", Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAusEinzeln WHERE ID__idFremd = {Guid {" & ID.ToString & "}}").ToString & "|" & Zeilen)
