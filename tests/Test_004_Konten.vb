@@ -148,6 +148,45 @@ Public Class Test_004_Konten
         f.Dispose()
     End Sub
 
+    ''' <summary>Changes the savings account ID through the contracts list with Aendern; returns the messages shown.</summary>
+    Private Shared Function Ueber_die_Vertraege_aendern(Of T As Form)(ByVal f As Form_Main, ByVal ID As Object, ByVal Aendern As Action(Of T)) As String
+        Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
+        v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) ID.Equals(i.Tag)).Selected = True
+        Return Test_004_Formulare.Bedienen(Of T)(Sub() v.but_Aendern.PerformClick(), Aendern) & Meldungen.Abholen()
+    End Function
+
+    ''' <summary>The balance stored in the details row of the savings account ID.</summary>
+    Private Shared Function Kontostand(ByVal ID As Object) As Decimal
+        Return CDec(Test_004_Formulare.Sql("SELECT d.wae_Kontostand FROM DetailSparprodukt d INNER JOIN Vertrag v ON v.ID__Vertragsdetails = d.ID WHERE v.ID = {Guid {" & ID.ToString & "}}"))
+    End Function
+
+    ''' <summary>
+    ''' Deletes the savings account ID (made by its dialog T, number Dialog) from the balance list, the
+    ''' question answered "Ja": the account and all its rows are gone, and it is no longer listed.
+    ''' </summary>
+    Private Shared Sub Aus_der_Bilanz_loeschen(Of T As Form)(ByVal f As Form_Main, ByVal ID As Object, ByVal Dialog As Integer)
+        Dim Liste As Form_VVBilanz = Test_004_Produkte.Bilanz(f)
+        Dim IDVV As Guid = CType(Test_004_Formulare.Sql("SELECT ID__VermVerb FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}"), Guid)
+        Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem).Single(Function(i) IDVV.Equals(i.Tag)).Selected = True
+        Meldungen.Knopf = 0
+        Try
+            Test_004_Formulare.Bedienen(Of T)(Sub() Liste.LöschenToolStripMenuItem.PerformClick(),
+                Sub(d)
+                    ' nothing to do: the dialog asks and deletes in its Shown handler, then hides itself
+                    ' (a click here could land between the answer and the deletion)
+                End Sub)
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Assert.StartsWith("Löschen: Dieses Sparkonto", Meldungen.Abholen())
+        For Each Zeilen As String In {"Vertrag WHERE ID = {Guid {" & ID.ToString & "}}", "EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}",
+                                      "Termine WHERE ID__idVertrag = {Guid {" & ID.ToString & "}}", "VermVerb WHERE byt_Dialog = " & Dialog, "DetailSparprodukt"}
+            Assert.Equal(Zeilen & ": 0", Zeilen & ": " & CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & Zeilen)))
+        Next
+        Assert.DoesNotContain(Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem), Function(i) IDVV.Equals(i.Tag))
+    End Sub
+
     <Fact>
     Public Sub SparSoVerb_wird_angelegt_berechnet_und_wieder_gelesen()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
@@ -186,16 +225,11 @@ Public Class Test_004_Konten
         Assert.Equal("SV 4711|10.000,00|10.000,00|2,000", Gelesen)
 
         ' changed through the contracts list: the new balance is stored and read again
-        Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-        Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
-        v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Sparen mit Sonderverbindung").Selected = True
-        Dim X As String = Test_004_Formulare.Bedienen(Of Form_SparSoVerb)(Sub() v.but_Aendern.PerformClick(),
-                                                                Sub(d)
-                                                                    d.txtwKontostand.Text = "12.000,00"
-                                                                    d.but_ok.PerformClick()
-                                                                End Sub)
-        Assert.Equal("", X & Meldungen.Abholen())
-        Assert.Equal(12000D, CDec(Test_004_Formulare.Sql("SELECT d.wae_Kontostand FROM DetailSparprodukt d INNER JOIN Vertrag v ON v.ID__Vertragsdetails = d.ID WHERE v.ID = {Guid {" & ID.ToString & "}}")))
+        Assert.Equal("", Ueber_die_Vertraege_aendern(Of Form_SparSoVerb)(f, ID, Sub(d)
+                                                                                d.txtwKontostand.Text = "12.000,00"
+                                                                                d.but_ok.PerformClick()
+                                                                            End Sub))
+        Assert.Equal(12000D, Kontostand(ID))
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_SparSoVerb)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
                                                                          Sub(d)
                                                                              Gelesen = d.txtwKontostand.Text
@@ -203,22 +237,8 @@ Public Class Test_004_Konten
                                                                          End Sub))
         Assert.Equal("12.000,00", Gelesen)
 
-        ' deleted from the balance list, answered "Ja": the account and all its rows are gone
-        Liste = Test_004_Produkte.Bilanz(f)
-        Dim IDVV As Guid = CType(Test_004_Formulare.Sql("SELECT ID__VermVerb FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}"), Guid)
-        Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem).Single(Function(i) IDVV.Equals(i.Tag)).Selected = True
-        Meldungen.Knopf = 0
-        Try
-            Test_004_Formulare.Bedienen(Of Form_SparSoVerb)(Sub() Liste.LöschenToolStripMenuItem.PerformClick(), Sub(d) d.but_abbrechen.PerformClick())
-        Finally
-            Meldungen.Knopf = -1
-        End Try
-        Assert.StartsWith("Löschen: Dieses Sparkonto", Meldungen.Abholen())
-        For Each Zeilen As String In {"Vertrag WHERE ID = {Guid {" & ID.ToString & "}}", "EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}",
-                                      "Termine WHERE ID__idVertrag = {Guid {" & ID.ToString & "}}", "VermVerb WHERE byt_Dialog = 24", "DetailSparprodukt"}
-            Assert.Equal(Zeilen & ": 0", Zeilen & ": " & CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & Zeilen)))
-        Next
-        Assert.DoesNotContain(Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem), Function(i) IDVV.Equals(i.Tag))
+        ' deleted from the balance list, answered "Ja"
+        Aus_der_Bilanz_loeschen(Of Form_SparSoVerb)(f, ID, 24)
         f.Dispose()
     End Sub
 
@@ -245,29 +265,12 @@ Public Class Test_004_Konten
         Assert.Equal("", Meldungen.Abholen())
         Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'SK 4711' AND byt_Dialog = 16"), Guid)
 
-        Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-        Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
-        v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) ID.Equals(i.Tag)).Selected = True
-        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Sparkonto)(Sub() v.but_Aendern.PerformClick(),
-                                                                      Sub(d)
-                                                                          d.txtwKontostand.Text = "6.000,00"
-                                                                          d.but_ok.PerformClick()
-                                                                      End Sub) & Meldungen.Abholen())
-        Assert.Equal(6000D, CDec(Test_004_Formulare.Sql("SELECT d.wae_Kontostand FROM DetailSparprodukt d INNER JOIN Vertrag v ON v.ID__Vertragsdetails = d.ID WHERE v.ID = {Guid {" & ID.ToString & "}}")))
-
-        Liste = Test_004_Produkte.Bilanz(f)
-        Dim IDVV As Guid = CType(Test_004_Formulare.Sql("SELECT ID__VermVerb FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}"), Guid)
-        Liste.LiV_Vermoegen.Items.Cast(Of ListViewItem).Single(Function(i) IDVV.Equals(i.Tag)).Selected = True
-        Meldungen.Knopf = 0
-        Try
-            Test_004_Formulare.Bedienen(Of Form_Sparkonto)(Sub() Liste.LöschenToolStripMenuItem.PerformClick(), Sub(d) d.but_abbrechen.PerformClick())
-        Finally
-            Meldungen.Knopf = -1
-        End Try
-        Assert.StartsWith("Löschen: Dieses Sparkonto", Meldungen.Abholen())
-        For Each Zeilen As String In {"Vertrag WHERE ID = {Guid {" & ID.ToString & "}}", "Termine WHERE ID__idVertrag = {Guid {" & ID.ToString & "}}", "DetailSparprodukt"}
-            Assert.Equal(Zeilen & ": 0", Zeilen & ": " & CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & Zeilen)))
-        Next
+        Assert.Equal("", Ueber_die_Vertraege_aendern(Of Form_Sparkonto)(f, ID, Sub(d)
+                                                                               d.txtwKontostand.Text = "6.000,00"
+                                                                               d.but_ok.PerformClick()
+                                                                           End Sub))
+        Assert.Equal(6000D, Kontostand(ID))
+        Aus_der_Bilanz_loeschen(Of Form_Sparkonto)(f, ID, 16)
         f.Dispose()
     End Sub
 
