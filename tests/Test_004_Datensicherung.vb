@@ -64,9 +64,7 @@ Public Class Test_004_Datensicherung
 
         Assert.False(Wiederherstellen(f, Zip, ""))
         ' the settings show the data folder again, and its tab can be worked
-        f.TSMI_Einstellungen.PerformClick()
-        Application.DoEvents()
-        Dim e As Form_Einstellungen = f.PanelF.Controls.OfType(Of Form_Einstellungen).Single
+        Dim e As Form_Einstellungen = Test_004_Einstellungen.Einstellungen_oeffnen(f)
         Assert.True(e.TP_Datenbank.Enabled)
         Assert.Equal(Path.Combine(M_Prog.oDBank.StdDBpfad, "vb2.mdb"), e.Lbl_DBPfadAktuell.Text)
         Hauptfenster.Schliessen(f)

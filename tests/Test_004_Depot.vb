@@ -137,12 +137,8 @@ Public Class Test_004_Depot
     ''' </summary>
     <Fact>
     Public Sub Depotansicht_zeigt_die_Wertpapiere()
-        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Dim IDs As Guid() = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
-        Test_004_Wertpapier.Speichern(IDs(1))
-        Test_004_Wertpapier.Speichern(IDs(2))
-        f.TSMI_WP.PerformClick()
-        Dim d As Form_Depot1 = f.PanelF.Controls.OfType(Of Form_Depot1).Single
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Test_004_Depotpflege.Depotansicht(f, IDs)
         Dim Zeilen = Function(g As DataGridView) g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.OwningColumn.Visible AndAlso c.OwningColumn.Width > 0).Select(Function(c) CStr(c.FormattedValue)).Take(7))).ToArray
         Assert.Equal({"Test AG Aktie 50,00 10 500,00 0,00 500,00", "Muster AG Aktie 30,00 20 600,00 0,00 600,00"}, Zeilen(d.DGV_WP))
         Assert.Equal("", Meldungen.Abholen())

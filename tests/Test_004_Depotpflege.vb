@@ -17,7 +17,7 @@ Public Class Test_004_Depotpflege
     ''' The main window with the depot of Test_004_Wertpapier.Depot_mit_zwei_Aktien, its shares saved by
     ''' their dialog, and its view open.
     ''' </summary>
-    Private Shared Function Depotansicht(ByRef f As Form_Main, ByRef IDs As Guid()) As Form_Depot1
+    Friend Shared Function Depotansicht(ByRef f As Form_Main, ByRef IDs As Guid()) As Form_Depot1
         f = Test_004_Wertpapier.Hauptfenster_oeffnen()
         IDs = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
         For Each ID As Guid In IDs.Skip(1)

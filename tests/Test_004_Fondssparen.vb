@@ -85,11 +85,10 @@ Public Class Test_004_Fondssparen
         ' a new price of 55,00 taken in by the recalculation of all securities (Einstellungen: value with selling costs):
         ' 40 × 55,00 = 2.200,00 worth, 2.200,00 − 900,00 = 1.300,00 gained
         Test_004_Formulare.Sql("UPDATE WP SET dbl_aktKurs = 55 WHERE txt_ISIN = '" & ISIN & "'")
-        f.TSMI_Einstellungen.PerformClick()
-        Application.DoEvents()
+        Dim e As Form_Einstellungen = Test_004_Einstellungen.Einstellungen_oeffnen(f)
         Meldungen.Knopf = 0
         Try
-            f.PanelF.Controls.OfType(Of Form_Einstellungen).Single.rad_WPVerm_KWVerkGeb.Checked = True
+            e.rad_WPVerm_KWVerkGeb.Checked = True
         Finally
             Meldungen.Knopf = -1
         End Try

@@ -428,9 +428,7 @@ Public Class Test_004_Kunden
     <Fact>
     Public Sub Spezial_schaltet_den_Professional_Test_frei_und_zurueck()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
-        f.TSMI_Einstellungen.PerformClick()
-        Application.DoEvents()
-        Dim e As Form_Einstellungen = f.PanelF.Controls.OfType(Of Form_Einstellungen).Single
+        Dim e As Form_Einstellungen = Test_004_Einstellungen.Einstellungen_oeffnen(f)
         Test_004_Umsaetze.Eingeben("Testversion", "proftest")
         e.but_Testversion.PerformClick()
         Assert.Equal("tsetforp", vermoegensbilanz.My.Settings.Testversion)

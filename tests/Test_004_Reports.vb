@@ -324,12 +324,8 @@ Public Class Test_004_Reports
 
     <Fact>
     Public Sub Depotliste_der_Wertpapieransicht_als_PDF()
-        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
-        Dim IDs As Guid() = Test_004_Wertpapier.Depot_mit_zwei_Aktien()
-        Test_004_Wertpapier.Speichern(IDs(1))
-        Test_004_Wertpapier.Speichern(IDs(2))
-        f.TSMI_WP.PerformClick()
-        Dim d As Form_Depot1 = f.PanelF.Controls.OfType(Of Form_Depot1).Single
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Test_004_Depotpflege.Depotansicht(f, IDs)
         d.TabControl1.SelectedTab = d.TabPageWP_GV
         ' the landscape layout with yields, the default answer
         Dim Liste As String = Vorschau(Sub() d.But_ReportAktienliste.PerformClick())
