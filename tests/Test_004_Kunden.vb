@@ -444,7 +444,7 @@ Public Class Test_004_Kunden
     <Fact>
     Public Sub Abgelaufener_Vertrag_erscheint_beim_Oeffnen_des_Kunden_und_wird_endgueltig_geloescht()
         Dim f As Form_Main = Professional_oeffnen()
-        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Arbeitgeber GmbH', False)")
+        Test_004_Vertraege.Partner_anlegen("Arbeitgeber GmbH")
         Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Gehalt)(M_Prog.eAbsender.Einnahme, "Lohn, Gehalt", "",
                                                         Sub(d)
                                                             Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_WahlNeu))

@@ -224,7 +224,7 @@ Public Class Test_004_Produkte
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Test_004_Gemeinsam.Klicken(f, "NavBarItem_VV_Verm")
         Dim v As Form_Verm = Test_004_Gemeinsam.Ansicht(Of Form_Verm)(f)
-        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Kirchengemeinde', False)")
+        Test_004_Vertraege.Partner_anlegen("Kirchengemeinde")
         Dim Reiter As Boolean, Abgelehnt As String = ""
         Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_Immobilie)(Sub() v.NeuToolStripMenuItem.PerformClick(), "Haus- und Grundbesitz", "mit Erbbaurecht",
             Sub(d)

@@ -15,7 +15,7 @@ Public Class Test_004_Vertraege
     End Sub
 
     ''' <summary>A contract partner of the given name; returns its ID.</summary>
-    Private Shared Function Partner_anlegen(ByVal Name As String) As Guid
+    Friend Shared Function Partner_anlegen(ByVal Name As String) As Guid
         Dim ID As Guid = Guid.NewGuid
         Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & ID.ToString & "}}, '" & Name & "', False)")
         Return ID
