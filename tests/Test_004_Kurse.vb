@@ -86,7 +86,7 @@ Public Class Test_004_Kurse
         ' no ping: the connection check is switched off (Daten row 30), as the program reads it at start
         Test_004_Formulare.Sql("UPDATE Daten SET lon_Zahl = 1 WHERE int_lfdNr = 30")
         M_Prog.Internetverbindung_nicht_pruefen = True
-        Dim Tabelle As String = ""
+        Dim Tabelle As String = "", Depots As String = ""
         Using s As New Server(Function(Pfad) "<html><body><p>Test</p><td>Kurs: </td><td>" & If(Pfad.EndsWith("DE0005557508"), "61,25", "1.033,10") & " EUR</td></body></html>")
             ' the price table shows first while the prices are fetched, then as a dialog with the results
             Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
@@ -95,6 +95,7 @@ Public Class Test_004_Kurse
                                      If t Is Nothing Then Return
                                      Uhr.Stop()
                                      Tabelle = String.Join(";", t.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("txt_ISIN").Value & "=" & r.Cells("dbl_NKurs").FormattedValue))
+                                     Depots = String.Join(";", t.DGV_Depot.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.HeaderText))
                                      t.but_schliessen.PerformClick()
                                  End Sub
             Uhr.Start()
@@ -112,6 +113,7 @@ Public Class Test_004_Kurse
         End Using
         Assert.Equal("", Meldungen.Abholen())
         Assert.Contains("DE0005557508=61,25", Tabelle)
+        Assert.Equal("Depot Nr;Bank/Spk.;Name;alter Stand;neuer Stand;Veränderung;Verändg %", Depots)
         Assert.Equal(61.25, CDbl(Test_004_Formulare.Sql("SELECT dbl_aktKurs FROM WP WHERE txt_ISIN = 'DE0005557508'")))
         Assert.Equal(1033.1, CDbl(Test_004_Formulare.Sql("SELECT dbl_aktKurs FROM WP WHERE txt_ISIN = 'DE0007164600'")))
         Assert.Equal(Today, CDate(Test_004_Formulare.Sql("SELECT max(dat_Datum) FROM Kurse WHERE dbl_Schluss = 61.25")))

@@ -219,7 +219,10 @@ Public Class Form_KursTabelle
     Public Sub DGV_Depot_Einrichten(ByVal dt As DataTable)
         Dim col As DataGridViewColumn
 
-        ' Unlike Erstaufruf, this table is only bound and not kept in a field.
+        ' Unlike Erstaufruf, this table is only bound and not kept in a field. It is bound before the
+        ' form is shown, and Mono's grid binds anew when its window is made, dropping the columns set
+        ' up below, so the window is made first.
+        Dim Fenster As IntPtr = DGV_Depot.Handle
         DGV_Depot.DataSource = dt
 
         With DGV_Depot
