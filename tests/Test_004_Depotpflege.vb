@@ -471,4 +471,22 @@ Public Class Test_004_Depotpflege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>D13: Einstellungen > Wertpapiere, "Kunden anzeigen" of a share lists the customer holding it.</summary>
+    <Fact>
+    Public Sub Wertpapierliste_zeigt_die_Kunden_des_Wertpapiers()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Test_004_Wertpapier.Depot_mit_zwei_Aktien()
+        f.WertpapiereToolStripMenuItem.PerformClick()
+        Dim l As Form_WPListe = f.PanelF.Controls.OfType(Of Form_WPListe).Single
+        Waehlen(l.DGV, "Test AG")
+        Dim Kunden As String() = Nothing
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ListeDGVAnzeige)(Sub() l.KundenToolStripMenuItem.PerformClick(),
+            Sub(a)
+                Kunden = a.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_name").Value)).ToArray
+                a.but_Schliessen.PerformClick()
+            End Sub))
+        Assert.Equal({CStr(Test_004_Formulare.Sql("SELECT txt_name FROM Kunden WHERE ID = {Guid {" & Test_004_Formulare.IDKunde1.ToString & "}}"))}, Kunden)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

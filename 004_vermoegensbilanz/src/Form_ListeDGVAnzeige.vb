@@ -6,7 +6,9 @@ Public Class Form_ListeDGVAnzeige
         Me.id_WP = id_WP
         Daten_ermitteln()
         ' Binding happens before DataGridView_Einrichten because the columns it looks up by name
-        ' are only generated when the DataSource is set.
+        ' are only generated when the DataSource is set. Mono's grid binds anew when its window is
+        ' made, dropping that set-up, so the window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = t.Get_DT
         DataGridView_Einrichten()
         Me.ShowDialog()
@@ -83,7 +85,7 @@ Public Class Form_ListeDGVAnzeige
             Next
             '-----------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------'
             'Column txt_Name
-            With .Columns("txt_Name")
+            With .Columns("txt_name")
                 ' With Fill, this column takes whatever width the two 130-pixel columns leave as
                 ' the form is resized.
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
@@ -120,7 +122,7 @@ Public Class Form_ListeDGVAnzeige
                 .HeaderText = "Gesamt"
             End With
             '-----------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------'
-            .Sort(.Columns("txt_Name"), System.ComponentModel.ListSortDirection.Ascending)
+            .Sort(.Columns("txt_name"), System.ComponentModel.ListSortDirection.Ascending)
         End With
     End Sub
 
