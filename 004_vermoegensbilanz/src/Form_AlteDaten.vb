@@ -26,6 +26,9 @@ Public Class Form_AlteDaten
         ' Einrichten must run after the DataSource is set, because it looks up the bound columns
         ' by name. Each name it uses (ID, txt_ISIN, txt_Bezeichnung, wae_GVrealisiert) must exist
         ' in the result, or the With block fails on Nothing.
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV_Uebersicht.Handle
         DGV_Uebersicht.DataSource = oDepot.AusgebuchteWP_AlteDatenBereich()
         DGV_Uebersicht_Einrichten()
 
@@ -34,6 +37,9 @@ Public Class Form_AlteDaten
     Private Sub Daten_laden_Details()
 
         ' The result must supply every column named in DGV_Details_Einrichten, or setup fails.
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV_Details.Handle
         DGV_Details.DataSource = oDepot.AusgebuchteWP_AlteDatenBereich_Details()
         DGV_Details_Einrichten()
 

@@ -23,6 +23,9 @@ Public Class Form_Cash
         Daten_Laden() 'Formdaten laden
         ' The grid is bound only after the first load, because DGV_einrichten looks up columns by
         ' name and expects all of the Cash columns to exist.
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = Tc.Get_DT  'sorgt für eine Sortierflag im DT der an DGV geknüpft ist
         DGV_einrichten()
 

@@ -426,6 +426,9 @@ Partial Public Class Form_DepotAuswertungen
     Private Sub DataGrid_WPs_Einstellung()
 
         '' Bind Datasource data
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV1.Handle
         DGV1.DataSource = Me.DV
 
         With Me.DGV1

@@ -15,6 +15,9 @@ Public Class Form_Devisenkurse_auto
         but_schliessen.Visible = False                  ' erst nach Update
         but_KurseAktualisieren.Visible = False
         Daten_aufbereiten()
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DataGridView1.Handle
         DataGridView1.DataSource = oTLaender.Get_DT
         DGV_Einrichten(2)
         ' The dialog is modal here, while the currency list opens modeless.
@@ -29,6 +32,9 @@ Public Class Form_Devisenkurse_auto
         but_schliessen.Visible = False
         but_KurseAktualisieren.Visible = True
         Daten_aufbereiten()
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DataGridView1.Handle
         DataGridView1.DataSource = oTLaender.Get_DT
         DGV_Einrichten(1)
         Show()

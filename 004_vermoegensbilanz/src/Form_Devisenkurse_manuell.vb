@@ -23,6 +23,9 @@ Public Class Form_Devisenkurse_manuell
             adapter = New OleDbDataAdapter("SELECT ISONum, Land, Whrg, KursBrief FROM Laender " & _
                                            "WHERE WK=true AND ISONum<>0 ", oDB.Conn)
             adapter.Fill(table)
+            ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+            ' window is made first.
+            Dim Fenster As IntPtr = DataGridView1.Handle
             Me.DataGridView1.DataSource = table
 
             If oDB.Conn.State <> ConnectionState.Closed Then

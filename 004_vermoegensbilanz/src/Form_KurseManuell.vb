@@ -50,6 +50,9 @@ Public Class Form_KurseManuell
         oTWP = oTWP1
         ' Set the data source before DGV_einrichten, because the bound columns it formats come
         ' from this binding.
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = oTWP.Get_DT
         DGV_einrichten()
     End Sub
