@@ -84,9 +84,9 @@ Public Class Test_004_Diagramme
         Hauptfenster.Aufrufen(f, "AssetklassengliederungToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Equal("", Meldungen.Abholen())
         Assert.True(f.PanelF.Controls.OfType(Of Form_Assets).Single.LiV.Items.Count > 0)
-        ' cash has no asset class in the template: the view lists it among the assets not classified
+        ' cash has no asset class in the template: the view's grid lists it among the assets not classified
         Dim Liste As Form_ListeAnzeigen = Application.OpenForms.OfType(Of Form_ListeAnzeigen).Single
-        Assert.Equal({500.0}, CType(Liste.DGV.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("wae_Wertaktuell"))))
+        Assert.Equal({"500,00"}, Liste.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("wae_Wertaktuell").FormattedValue)))
         Liste.Close()
         Hauptfenster.Schliessen(f)
     End Sub

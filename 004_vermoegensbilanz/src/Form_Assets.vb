@@ -99,6 +99,9 @@ Public Class Form_Assets
         ' The grid takes its columns from DTFehler, which must contain the five column names used
         ' below. If one is missing, Columns(name) returns Nothing and the following property set
         ' fails.
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below (with
+        ' AutoGenerateColumns off: all of them), so the window is made first.
+        Dim Fenster As IntPtr = Liste1.DGV.Handle
         With Liste1.DGV
             .DataSource = DTFehler
             .RowTemplate.Height = 21
