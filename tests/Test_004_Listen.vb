@@ -24,19 +24,26 @@ Public Class Test_004_Listen
         Try
             Hauptfenster.Aufrufen(f, "Form_AL_Ereignis_Aufruf")
             Dim l As Form_Ereignisse = f.PanelF.Controls.OfType(Of Form_Ereignisse).Single
-            Dim Liste As String = "", Zeilen As Integer
+            Dim Liste As String = "", Zeilen, Neu As Integer
             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Ereignis)(Sub() l.but_Neu.PerformClick(),
                 Sub(d)
                     Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Listen)(Sub() d.but_AktionEinstellungen.PerformClick(),
                         Sub(a)
                             Liste = Spalten(a.DGV)
                             Zeilen = a.DGV.Rows.Count
+                            ' a new entry saved: one row more in the grid, not two (Mono's grid added it twice)
+                            a.but_Neu.PerformClick()
+                            a.TextBox1.Text = "Anrufen"
+                            a.but_speichernNeuanlage.Focus()
+                            a.but_speichernNeuanlage.PerformClick()
+                            Neu = a.DGV.Rows.Count
                             a.but_abbrechen.PerformClick()
                         End Sub))
                     d.but_Abbrechen.PerformClick()
                 End Sub))
             Assert.Equal("Termin Aktion", Liste)
             Assert.Equal(4, Zeilen)
+            Assert.Equal(5, Neu)
             Assert.Equal("", Meldungen.Abholen())
         Finally
             Hauptfenster.Schliessen(f)

@@ -249,8 +249,10 @@ Public Class Form_Listen
             Return
         Else
             ' Commits the new row to the DataTable only; it reaches the database when OK is
-            ' pressed.
+            ' pressed. Mono's grid adds the row once more at the commit (already at AddNew), so the
+            ' grid's rows are laid anew from the list.
             MyBindingSource.EndEdit()
+            MyBindingSource.ResetBindings(False)
             EndeNeuEinstellung()
         End If
     End Sub
