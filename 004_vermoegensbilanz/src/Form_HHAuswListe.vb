@@ -19,6 +19,9 @@ Public Class Form_HHAuswListe
     Private Sub Liste_fuellen()
         oHH.DT_aus_DB_fuellen_DIAGRAMM(DateSerial(Today.Year, Today.Month - 11, 1), Today.Date, IIf(rad_Einnahmen.Checked, 1, 2))
         Dim dt As DataTable = oHH.Get_DT_KAT
+        ' Mono's grid binds anew when its window is made, dropping the formats set below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = dt
         For Each col As DataGridViewColumn In DGV.Columns
             col.DefaultCellStyle.Format = "n"

@@ -283,6 +283,9 @@ Partial Public Class Form_Immobilie
         sSQL &= "ORDER BY EinAus.byt_bKat "
         oEAVerkn.DT_aus_DB_fuellen_SQL_ohneCmdBuilder(sSQL)
         dt = oEAVerkn.Get_DT
+        ' Mono's grid binds anew when its window is made (the tab is shown only after this),
+        ' dropping the columns set up below, so the window is made first.
+        Dim Fenster As IntPtr = DGV_EA.Handle
         DGV_EA.DataSource = dt
         DataGridView_einrichten()
     End Sub
@@ -366,7 +369,7 @@ Partial Public Class Form_Immobilie
                 col.Visible = False
             Next
 
-            With .Columns("txt_Bezeichnung")
+            With .Columns("TXT_BEZEICHNUNG")
                 .DisplayIndex = 1
                 .Visible = True
                 .Width = 250
@@ -391,7 +394,7 @@ Partial Public Class Form_Immobilie
                 .DefaultCellStyle.Format = "n"
             End With
             ' Ascending on jn__EinAus puts False before True, so expenses are listed above income.
-            .Sort(.Columns("jn__EinAus"), System.ComponentModel.ListSortDirection.Ascending)
+            .Sort(.Columns("JN__EINAUS"), System.ComponentModel.ListSortDirection.Ascending)
         End With
     End Sub
     Private Sub DataGridView1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGV_EA.CellFormatting
@@ -399,7 +402,7 @@ Partial Public Class Form_Immobilie
         ' selection colours are overridden so the red stays readable.
         If e.ColumnIndex = DGV_EA.Columns("monBetrag").Index Then
             If LCase(DGV_EA.Columns(e.ColumnIndex).Name) = LCase("monBetrag") Then
-                If DGV_EA.Rows(e.RowIndex).Cells("jn__EinAus").Value = False Then
+                If DGV_EA.Rows(e.RowIndex).Cells("JN__EINAUS").Value = False Then
                     DGV_EA.Rows(e.RowIndex).DefaultCellStyle.SelectionBackColor = System.Drawing.Color.WhiteSmoke
                     DGV_EA.Rows(e.RowIndex).DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Black
                     e.CellStyle.ForeColor = System.Drawing.Color.Red
@@ -447,7 +450,7 @@ Partial Public Class Form_Immobilie
         If CType(DGV_EA.SelectedRows(0).Cells("ID").Value, Guid).ToString = oImmo.oEinAus.ID_EA.ToString Then
             MessageBox.Show("Der Erbbauzins dieser Immobilie kann nicht entfernt werden.", "Entfernen", MessageBoxButtons.OK, MessageBoxIcon.Hand)
         Else
-            retD = MessageBox.Show(CStr("Möchten Sie »" + DGV_EA.SelectedRows(0).Cells("txt_Bezeichnung").Value + "« wirklich aus der Liste entfernen?"), _
+            retD = MessageBox.Show(CStr("Möchten Sie »" + DGV_EA.SelectedRows(0).Cells("TXT_BEZEICHNUNG").Value + "« wirklich aus der Liste entfernen?"), _
                                    "Entfernen", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
             If retD = Windows.Forms.DialogResult.No Then
                 Exit Sub

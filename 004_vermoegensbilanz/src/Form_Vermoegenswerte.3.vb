@@ -240,6 +240,9 @@ Partial Public Class Form_Vermoegenswerte
 
         oEAVerkn.DT_aus_DB_fuellen_SQL_ohneCmdBuilder(ss)
         dt = oEAVerkn.Get_DT
+        ' Mono's grid binds anew when its window is made (the tab is shown only after this),
+        ' dropping the columns set up below, so the window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = dt
 
         DataGridView_einrichten()
@@ -337,7 +340,7 @@ Partial Public Class Form_Vermoegenswerte
                 c.Visible = False
             Next
 
-            Dim col2 As DataGridViewColumn = .Columns("txt_Bezeichnung")
+            Dim col2 As DataGridViewColumn = .Columns("TXT_BEZEICHNUNG")
             With col2
                 .DisplayIndex = 1
                 .Visible = True
@@ -373,7 +376,7 @@ Partial Public Class Form_Vermoegenswerte
 
 
             ' Ascending order on a Boolean puts False first, so expenses are listed before income.
-            .Sort(.Columns("jn__EinAus"), System.ComponentModel.ListSortDirection.Ascending)
+            .Sort(.Columns("JN__EINAUS"), System.ComponentModel.ListSortDirection.Ascending)
 
         End With
 
@@ -386,7 +389,7 @@ Partial Public Class Form_Vermoegenswerte
         If e.ColumnIndex = DGV.Columns("monBetrag").Index Then
             If LCase(DGV.Columns(e.ColumnIndex).Name) = LCase("monBetrag") Then
                 ' Expense amounts stay red even when the row is selected.
-                If DGV.Rows(e.RowIndex).Cells("jn__EinAus").Value = False Then ' Dann Ausgabe
+                If DGV.Rows(e.RowIndex).Cells("JN__EINAUS").Value = False Then ' Dann Ausgabe
                     DGV.Rows(e.RowIndex).DefaultCellStyle.SelectionBackColor = Color.WhiteSmoke
                     DGV.Rows(e.RowIndex).DefaultCellStyle.SelectionForeColor = Color.Black
                     e.CellStyle.ForeColor = Color.Red
@@ -437,7 +440,7 @@ Partial Public Class Form_Vermoegenswerte
         If zeilenID.ToString() = Guid.Empty.ToString() Then Exit Sub
 
         ' MultiSelect is off, so the first selected row is the one whose ID was read above.
-        r = MessageBox.Show("Möchten Sie »" + DGV.SelectedRows(0).Cells("txt_Bezeichnung").Value _
+        r = MessageBox.Show("Möchten Sie »" + DGV.SelectedRows(0).Cells("TXT_BEZEICHNUNG").Value _
             + "« wirklich aus der Liste entfernen?", _
                                "Entfernen", _
                                MessageBoxButtons.YesNo, _

@@ -40,6 +40,9 @@ Public Class Form_Ziele
             End If
         Next
 
+        ' Mono's grid binds anew when its window is made, dropping the formats and heading set
+        ' below, so the window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = dt
         DGV.Columns("Zielbetrag").DefaultCellStyle.Format = "n"
         DGV.Columns("Wert").DefaultCellStyle.Format = "n"
