@@ -61,6 +61,9 @@ Partial Public Class Form_Girokonto
 
     Private Sub EAsInDGVanzeigen()
         ot.DT_aus_DB_fuellen("Select * From EinAusEinzeln WHERE ID__idFremd={Guid {" & Me.ID_Vertrag.ToString & "}}", False)
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV_Ertraege.Handle
         DGV_Ertraege.DataSource = ot.Get_DT
         DGV_Ertraege.ClearSelection()
         ' Must run after DataSource is set. The named column lookups inside need the columns

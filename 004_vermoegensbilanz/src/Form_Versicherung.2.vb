@@ -60,7 +60,9 @@ Partial Public Class Form_Versicherung
         RisikenNeuAnlegen(VNr, Me.IDHauptversicherung)
         DeckungLesen()
         RisikenLesen(Me.IDHauptversicherung)
-        ' The grid is bound only after all risk rows are loaded.
+        ' The grid is bound only after all risk rows are loaded. Mono's grid binds anew when its
+        ' window is made, dropping the columns set up below, so the window is made first.
+        Dim Fenster As IntPtr = DGV_R.Handle
         DGV_R.DataSource = otRisiken.Get_DT
         DGV_Risiken_einrichten()
 
@@ -108,6 +110,9 @@ Partial Public Class Form_Versicherung
         For Each row As DataRow In oTDeckung.Get_DT.Rows
             RisikenLesen(CType(row.Item("ID"), Guid))
         Next
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first.
+        Dim Fenster As IntPtr = DGV_R.Handle
         DGV_R.DataSource = otRisiken.Get_DT
         DGV_Risiken_einrichten()
         EAsInDGVanzeigen()

@@ -140,6 +140,9 @@ Public Class Form_Versicherungsangebote
         ' Every call replaces the table and the binding, which throws away the previous filter.
         oT = New Class_DBTabelle("Versicherungsangebote", oDB.Conn)
         oT.DT_aus_DB_fuellen(strSQL, False)
+        ' Mono's grid binds anew when its window is made, dropping the columns set up afterwards, so
+        ' the window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = oT.Get_DT
 
     End Sub
