@@ -56,7 +56,9 @@ Public Class Form_ListeEAFuerVerknuepfungen
 
         dt = oEA.Get_DT
 
-
+        ' Mono's grid binds anew when its window is made, dropping the columns set up below, so the
+        ' window is made first (the dialog is shown only at the end).
+        Dim Fenster As IntPtr = DataGridView1.Handle
         DataGridView1.DataSource = dt
 
         ' This must run after the DataSource is set, because it looks up the generated columns by
@@ -106,7 +108,7 @@ Public Class Form_ListeEAFuerVerknuepfungen
             End With
 
 
-            With .Columns("txt_Bezeichnung")
+            With .Columns("TXT_BEZEICHNUNG")
                 .DisplayIndex = 2
                 .Visible = True
                 .Width = 200
@@ -144,7 +146,7 @@ Public Class Form_ListeEAFuerVerknuepfungen
             If LCase(DataGridView1.Columns(e.ColumnIndex).Name) = LCase("wae_jahrBetrag") Then
 
                 ' A row whose JN__EINAUS is False shows its amount in red, also while selected.
-                If DataGridView1.Rows(e.RowIndex).Cells("jn__EinAus").Value = False Then
+                If DataGridView1.Rows(e.RowIndex).Cells("JN__EINAUS").Value = False Then
                     e.CellStyle.ForeColor = Color.Red
                     e.CellStyle.SelectionForeColor = Color.Red
                 End If
