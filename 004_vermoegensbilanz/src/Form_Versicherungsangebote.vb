@@ -407,7 +407,11 @@ Public Class Form_Versicherungsangebote
         ' The grid is reloaded only when the dialog was not cancelled. Filtern then applies the
         ' current combo choices to the new view.
         If Not VADialog.GetResult = M_Prog.eAenderArt.Abbruch Then
+            ' Mono's grid makes columns for a new table only with AutoGenerateColumns, so they are
+            ' made and set up again.
+            DGV.AutoGenerateColumns = True
             Daten_einlesen()
+            DGV_Einrichten()
             Filtern()
         End If
         VADialog.Dispose()
