@@ -140,6 +140,9 @@ Public Class Form_Versicherungsangebote
         ' Every call replaces the table and the binding, which throws away the previous filter.
         oT = New Class_DBTabelle("Versicherungsangebote", oDB.Conn)
         oT.DT_aus_DB_fuellen(strSQL, False)
+        ' Mono's grid binds anew when its window is made, dropping the columns set up afterwards, so
+        ' the window is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = oT.Get_DT
 
     End Sub
@@ -404,7 +407,11 @@ Public Class Form_Versicherungsangebote
         ' The grid is reloaded only when the dialog was not cancelled. Filtern then applies the
         ' current combo choices to the new view.
         If Not VADialog.GetResult = M_Prog.eAenderArt.Abbruch Then
+            ' Mono's grid makes columns for a new table only with AutoGenerateColumns, so they are
+            ' made and set up again.
+            DGV.AutoGenerateColumns = True
             Daten_einlesen()
+            DGV_Einrichten()
             Filtern()
         End If
         VADialog.Dispose()
