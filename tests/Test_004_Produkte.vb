@@ -40,6 +40,23 @@ Public Class Test_004_Produkte
         Assert.Equal("KFZ", Art)
         Assert.Equal("", Meldungen.Abholen())
         Assert.Equal(203030000L, CLng(Test_004_Formulare.Sql("SELECT lon_Art FROM VermVerb WHERE txt_Bezeichnung = 'Oldtimer' AND byt_Dialog = 5")))
+
+        ' a premium linked to it on its links tab through "Hinzufügen" and the list of unlinked entries
+        Assert.Equal("", Test_004_Versicherung.Haftpflicht_anlegen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM VermVerb WHERE txt_Bezeichnung = 'Oldtimer'")
+        Dim Verknuepft As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vermoegenswerte)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                              Sub(d)
+                                                                                  d.TabControl1.SelectedTab = d.TabPage_Vertragsverknuepfung
+                                                                                  Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_ListeEAFuerVerknuepfungen)(Sub() d.but_Hinzufuegen.PerformClick(),
+                                                                                                                                                                 Sub(l)
+                                                                                                                                                                     l.DataGridView1.Rows(0).Selected = True
+                                                                                                                                                                     l.but_OK.PerformClick()
+                                                                                                                                                                 End Sub))
+                                                                                  Verknuepft = String.Join(";", d.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("TXT_BEZEICHNUNG").FormattedValue))
+                                                                                  d.but_abbrechen.PerformClick()
+                                                                              End Sub))
+        Assert.Equal(Test_004_Formulare.Sql("SELECT TXT_BEZEICHNUNG FROM EinAus WHERE ID__LV_VermVerb = {Guid {" & ID.ToString & "}}"), Verknuepft)
         f.Dispose()
     End Sub
 

@@ -191,6 +191,11 @@ Namespace Global.System.Data.OleDb
             Return a.Contains("'") OrElse a.Contains("||") OrElse Text.RegularExpressions.Regex.IsMatch(a, "^\s*(substr|trim|ltrim|rtrim|upper|lower)\s*\(", Text.RegularExpressions.RegexOptions.IgnoreCase)
         End Function
 
+        ''' <summary>A column computed by a division: Jet types it as a number also without a value.</summary>
+        Private Function Teilung(ByVal ordinal As Integer) As Boolean
+            Return mAusdruecke IsNot Nothing AndAlso ordinal < mAusdruecke.Length AndAlso mAusdruecke(ordinal).Contains("/")
+        End Function
+
         Private Sub Typen_lesen()
             ReDim mTypen(mSqlite.FieldCount - 1)
             For i As Integer = 0 To mTypen.Length - 1
@@ -214,6 +219,7 @@ Namespace Global.System.Data.OleDb
             If mTypen(ordinal) IsNot Nothing Then Return mTypen(ordinal)
             Dim t As Type = mSqlite.GetFieldType(ordinal)
             If (t Is GetType(Object) OrElse t Is GetType(DBNull)) AndAlso Textausdruck(ordinal) Then Return GetType(String)
+            If (t Is GetType(Object) OrElse t Is GetType(DBNull)) AndAlso Teilung(ordinal) Then Return GetType(Double)
             If t Is GetType(Long) Then Return GetType(Integer)
             If t Is GetType(String) AndAlso Datumstext.IsMatch(Convert.ToString(mSqlite.GetValue(ordinal))) Then Return GetType(Date)
             Return t
