@@ -72,6 +72,9 @@ Public Class Form_Bankenliste
 
 
     Sub DataGridView_einrichten()
+        ' Mono's grid binds anew when its window is made, dropping the set-up below, so the window
+        ' is made first.
+        Dim Fenster As IntPtr = DGV.Handle
         With DGV
             .DataSource = myTab.Get_DataView
 

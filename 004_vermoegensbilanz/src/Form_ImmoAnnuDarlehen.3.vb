@@ -298,6 +298,9 @@ Partial Public Class Form_ImmoAnnuDarlehen
         ' The plan must know the loan ID before it loads the change data.
         oDR.oTP.ID_VermVerb = oDR.oVermVerb.ID
         Dim col As DataGridViewColumn
+        ' Mono's grid binds anew when its window is made, dropping the set-up below, so the window
+        ' is made first.
+        Dim Fenster As IntPtr = DGV_Aend.Handle
         With DGV_Aend
             .DataSource = oDR.oTP.Get_DV_Aenderungsdaten
             ' Every column is hidden first, so only the columns listed below are shown. The data

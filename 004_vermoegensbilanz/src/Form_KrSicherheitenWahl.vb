@@ -37,6 +37,9 @@ Public Class Form_KrSicherheitenWahl
         dt = oVV.Get_DT
         ' Column setup must follow the binding because it looks up the generated columns by their
         ' query names. Renaming a SELECT column breaks both the setup and DGV_GewaehlteZeile.
+        ' Mono's grid binds anew when its window is made, dropping that setup, so the window is
+        ' made first.
+        Dim Fenster As IntPtr = DataGridView1.Handle
         Me.DataGridView1.DataSource = dt
         DataGridView_einrichten_Verm()
         ' Blocks until OK or cancel hides the form. The form is hidden, not closed, so the fields
@@ -161,6 +164,7 @@ Public Class Form_KrSicherheitenWahl
 
         oVV.DT_aus_DB_fuellen(Sql, False)
         dt = oVV.Get_DT
+        Dim Fenster As IntPtr = DataGridView1.Handle
         Me.DataGridView1.DataSource = dt
         DataGridView_einrichten_GS()
         Me.ShowDialog()

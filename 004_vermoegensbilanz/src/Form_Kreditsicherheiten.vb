@@ -82,6 +82,9 @@ Public Class Form_Kreditsicherheiten
 
         dt2 = oDB_VVR.Get_DT
         ' Each new table gets its columns anew (Mono keeps none of the old ones), then their set-up.
+        ' Mono's grid also binds anew when its window is made, dropping the set-up, so the window is
+        ' made first.
+        Dim Fenster As IntPtr = DGV.Handle
         DGV.AutoGenerateColumns = True
         DGV.DataSource = dt2
         Call DGV_DoK_Einrichten()
