@@ -6,7 +6,7 @@ Imports Xunit
 ''' 004's contracts from the main window behind the licence check (Hauptfenster): the salary and the
 ''' statutory pension contracts through the dispatcher (Form_Wahl, then the dialog; the pension also changed
 ''' and deleted through the contracts list), the expense kinds
-''' of the template and the contract partners' list. Needs DISPLAY.
+''' of the template and the contract partners' list (a new partner taken over from the bank list). Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Vertraege
 
@@ -164,6 +164,37 @@ Public Class Test_004_Vertraege
         Assert.False(vp.Chk_nurKunde.Checked)
         Assert.True(vp.but_Neu.Visible)
         Assert.True(vp.but_Loeschen.Visible)
+
+        ' a new partner taken over from the bank list (vbdaten's KI table; the template holds no banks)
+        Dim DBDaten As New Class_DB_Access
+        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
+        DBDaten.Conn.Open()
+        Dim cmd = DBDaten.Conn.CreateCommand()
+        cmd.CommandText = "INSERT INTO KI (Bankleitzahl, Bezeichnung, PLZ, Ort, Kurzbezeichnung) VALUES (?, ?, ?, ?, ?)"
+        For Each Wert As Object In {10020030, "Testbank Berlin", "10117", "Berlin", "TBB"}
+            cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, Wert)
+        Next
+        cmd.ExecuteNonQuery()
+        DBDaten.Conn.Close()
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Dialog)(Sub() vp.but_Neu.PerformClick(),
+            Sub(d)
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bankenliste)(
+                    Sub()
+                        Try
+                            d.But_Banken.PerformClick()
+                        Finally
+                            ' a fault in the list (it escapes its ShowDialog under Mono) leaves its window open
+                            Application.OpenForms.OfType(Of Form_Bankenliste).ToList.ForEach(Sub(l) l.Close())
+                        End Try
+                    End Sub,
+                    Sub(b)
+                        b.DGV.Rows(0).Selected = True
+                        b.But_OK.PerformClick()
+                    End Sub))
+                d.but_OK.PerformClick()
+            End Sub))
+        Assert.Equal(10020030, CInt(Test_004_Formulare.Sql("SELECT lon_BLZ FROM Vertragspartner WHERE txt_Firma1 = 'Testbank Berlin' AND txt_Ort = 'Berlin' AND jn__jnKI = True")))
+        Assert.Equal("", Meldungen.Abholen())
         Hauptfenster.Schliessen(f)
     End Sub
 
