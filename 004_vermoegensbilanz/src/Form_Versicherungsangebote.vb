@@ -143,6 +143,9 @@ Public Class Form_Versicherungsangebote
         ' Mono's grid binds anew when its window is made, dropping the columns set up afterwards, so
         ' the window is made first.
         Dim Fenster As IntPtr = DGV.Handle
+        ' Mono's grid makes columns for a new table only with AutoGenerateColumns (DGV_Einrichten
+        ' turns it off), so they are made anew.
+        DGV.AutoGenerateColumns = True
         DGV.DataSource = oT.Get_DT
 
     End Sub
@@ -407,9 +410,6 @@ Public Class Form_Versicherungsangebote
         ' The grid is reloaded only when the dialog was not cancelled. Filtern then applies the
         ' current combo choices to the new view.
         If Not VADialog.GetResult = M_Prog.eAenderArt.Abbruch Then
-            ' Mono's grid makes columns for a new table only with AutoGenerateColumns, so they are
-            ' made and set up again.
-            DGV.AutoGenerateColumns = True
             Daten_einlesen()
             DGV_Einrichten()
             Filtern()
