@@ -7,7 +7,20 @@ bash build.sh || exit 1
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export LC_ALL=de_DE.UTF-8 MONO_IOMAP=all PATH="$PWD/stubs/bin:$PWD/bin:$PATH" LD_LIBRARY_PATH="$PWD/tests/bin"
 out=$(mktemp)
-timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Tests.dll -noshadow -parallel none "$@" 2>&1 | tee "$out"
+# Mono has now and then crashed natively under these tests (a "double free" or "corrupted double-linked
+# list" in libgdiplus or libsqlite3) and then hung in its own crash report. The watch below stops such a
+# run a minute after the crash, and the tests run once more; the timeout stops any other hang.
+wache() {
+  while IFS= read -r z; do
+    printf '%s\n' "$z"
+    case $z in *"Native Crash Reporting"*) (sleep 60; pkill -KILL -f "^mono .*xunit.console.exe") ;; esac
+  done
+}
+for lauf in 1 2; do
+  xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 30 2400 mono "$runner" tests/bin/Tests.dll -noshadow -parallel none "$@" 2>&1 | wache | tee "$out"
+  grep -q "Native Crash Reporting" "$out" || break
+  [ $lauf = 1 ] && echo "Mono crashed natively (above); the tests run once more."
+done
 summary=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -1)
 rm -f "$out"
 [ -n "$summary" ] || { echo "0 passed, 1 failed"; exit 1; }

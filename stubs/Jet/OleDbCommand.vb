@@ -177,7 +177,7 @@ Namespace Global.System.Data.OleDb
                 Dim cmd As SqliteCommand = Vorbereiten(Erledigt)
                 ' KeyInfo would append SQLite's hidden key columns; the schema table has the keys anyway.
                 Dim b As CommandBehavior = behavior And (CommandBehavior.SingleRow Or CommandBehavior.SchemaOnly Or CommandBehavior.SingleResult)
-                Return New OleDbDataReader(cmd.ExecuteReader(b), mConnection, behavior, cmd.CommandText)
+                Return New OleDbDataReader(cmd.ExecuteReader(b), mConnection, behavior, cmd.CommandText, cmd)
             Catch ex As SqliteException
                 Throw Fehler(ex)
             End Try

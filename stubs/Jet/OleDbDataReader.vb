@@ -144,9 +144,12 @@ Namespace Global.System.Data.OleDb
         Private mTypen As Type()
         Private mAusdruecke As String()
         Private mAussenverbund As Boolean
+        ' the SQLite command behind the reader: freed when the reader closes, not later by the garbage collector's thread
+        Private mBefehl As SqliteCommand
 
-        Friend Sub New(ByVal rd As SqliteDataReader, ByVal Verbindung As OleDbConnection, ByVal Verhalten As CommandBehavior, Optional ByVal SQL As String = Nothing)
+        Friend Sub New(ByVal rd As SqliteDataReader, ByVal Verbindung As OleDbConnection, ByVal Verhalten As CommandBehavior, Optional ByVal SQL As String = Nothing, Optional ByVal Befehl As SqliteCommand = Nothing)
             mSqlite = rd
+            mBefehl = Befehl
             mConnection = Verbindung
             mVerhalten = Verhalten
             mAusdruecke = Auswahlliste(SQL)
@@ -389,6 +392,8 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Sub Close()
             If Not mSqlite.IsClosed Then mSqlite.Close()
+            If mBefehl IsNot Nothing Then mBefehl.Dispose()
+            mBefehl = Nothing
             If (mVerhalten And CommandBehavior.CloseConnection) <> 0 Then mConnection.Close()
         End Sub
 
