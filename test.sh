@@ -10,6 +10,8 @@ out=$(mktemp)
 # Mono has now and then crashed natively under these tests (a "double free" or "corrupted double-linked
 # list" in libgdiplus or libsqlite3) and then hung in its own crash report. The watch below stops such a
 # run a minute after the crash, and the tests run once more; the timeout stops any other hang.
+# Xvfb runs with -noreset: on a machine with one processor, Mono's first connection to a new Xvfb that
+# resets itself failed now and then ("Could not open display").
 wache() {
   while IFS= read -r z; do
     printf '%s\n' "$z"
@@ -17,9 +19,9 @@ wache() {
   done
 }
 for lauf in 1 2; do
-  xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 30 2400 mono "$runner" tests/bin/Tests.dll -noshadow -parallel none "$@" 2>&1 | wache | tee "$out"
+  xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" timeout -k 30 2400 mono "$runner" tests/bin/Tests.dll -noshadow -parallel none "$@" 2>&1 | wache | tee "$out"
   grep -q "Native Crash Reporting" "$out" || break
-  [ $lauf = 1 ] && echo "Mono crashed natively (above); the tests run once more."
+  [ $lauf = 1 ] && echo "Mono crashed natively (above); the tests run once more." && sleep 5
 done
 summary=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -1)
 rm -f "$out"
