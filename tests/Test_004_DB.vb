@@ -49,22 +49,8 @@ Public Class Test_004_DB
     Public Sub Bankleitzahl_und_Fonds_in_vbdaten_nachschlagen()
         Starten()
         ' the templates hold no banks or funds: one of each, put into the copied vbdaten.mdb
-        Dim DBDaten As New Class_DB_Access
-        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
-        DBDaten.Conn.Open()
-        Dim cmd = DBDaten.Conn.CreateCommand()
-        cmd.CommandText = "INSERT INTO KI (Bankleitzahl, Bezeichnung) VALUES (?, ?)"
-        cmd.Parameters.AddWithValue("@BLZ", 10020030)
-        cmd.Parameters.AddWithValue("@Bez", "Testbank Berlin")
-        cmd.ExecuteNonQuery()
-        cmd = DBDaten.Conn.CreateCommand()
-        cmd.CommandText = "INSERT INTO Fonds (Bezeichnung, ISIN, WKN, Waehrung) VALUES (?, ?, ?, ?)"
-        cmd.Parameters.AddWithValue("@Bez", "Testfonds")
-        cmd.Parameters.AddWithValue("@ISIN", "DE0008474503")
-        cmd.Parameters.AddWithValue("@WKN", "847450")
-        cmd.Parameters.AddWithValue("@Whrg", "EUR")
-        cmd.ExecuteNonQuery()
-        DBDaten.Conn.Close()
+        Test_004_Formulare.Vbdaten("INSERT INTO KI (Bankleitzahl, Bezeichnung) VALUES (?, ?)", 10020030, "Testbank Berlin")
+        Test_004_Formulare.Vbdaten("INSERT INTO Fonds (Bezeichnung, ISIN, WKN, Waehrung) VALUES (?, ?, ?, ?)", "Testfonds", "DE0008474503", "847450", "EUR")
 
         ' Form_Giro_Umsatz: the button shows the bank's name for the booking's bank code
         Dim f As New Form_Giro_Umsatz

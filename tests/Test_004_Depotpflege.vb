@@ -127,13 +127,7 @@ Public Class Test_004_Depotpflege
     Public Sub Neues_Wertpapier_ueber_die_Suche()
         Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
         Dim d As Form_Depot1 = Depotansicht(f, IDs)
-        Dim DBDaten As New Class_DB_Access
-        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
-        DBDaten.Conn.Open()
-        Dim cmd = DBDaten.Conn.CreateCommand()
-        cmd.CommandText = "INSERT INTO WP (Bezeichnung, ISIN, WKN, Kuerzel) VALUES ('Beispiel AG', 'DE000BSP0018', 'BSP001', 'BSP')"
-        cmd.ExecuteNonQuery()
-        DBDaten.Conn.Close()
+        Test_004_Formulare.Vbdaten("INSERT INTO WP (Bezeichnung, ISIN, WKN, Kuerzel) VALUES ('Beispiel AG', 'DE000BSP0018', 'BSP001', 'BSP')")
 
         Dim ISIN As String = "", Neu As String = ""
         Dim Dialog As String = Test_004_Formulare.Bedienen(Of Form_Wertpapier)(

@@ -35,6 +35,20 @@ Public Class Test_004_Formulare
         Return Class_DBCmd.DB_Scalar(s, M_Prog.oDB.Conn)
     End Function
 
+    ''' <summary>Runs s, with Werte as its parameters in order, on the data folder's vbdaten.mdb (the template holds no banks, funds or securities).</summary>
+    Friend Shared Sub Vbdaten(ByVal s As String, ParamArray Werte As Object())
+        Dim DBDaten As New Class_DB_Access
+        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
+        DBDaten.Conn.Open()
+        Dim cmd = DBDaten.Conn.CreateCommand()
+        cmd.CommandText = s
+        For Each Wert As Object In Werte
+            cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, Wert)
+        Next
+        cmd.ExecuteNonQuery()
+        DBDaten.Conn.Close()
+    End Sub
+
     ''' <summary>
     ''' Runs Aufruf, which opens a modal dialog of type T, and works that dialog with Eingabe as a user
     ''' would, once it shows and no message box stands before it. A dialog still open afterwards is

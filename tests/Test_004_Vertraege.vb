@@ -166,16 +166,7 @@ Public Class Test_004_Vertraege
         Assert.True(vp.but_Loeschen.Visible)
 
         ' a new partner taken over from the bank list (vbdaten's KI table; the template holds no banks)
-        Dim DBDaten As New Class_DB_Access
-        Assert.Equal(0, CInt(DBDaten.Init("vbdaten.mdb", M_Prog.oDBank.DBPfad, "")))
-        DBDaten.Conn.Open()
-        Dim cmd = DBDaten.Conn.CreateCommand()
-        cmd.CommandText = "INSERT INTO KI (Bankleitzahl, Bezeichnung, PLZ, Ort, Kurzbezeichnung) VALUES (?, ?, ?, ?, ?)"
-        For Each Wert As Object In {10020030, "Testbank Berlin", "10117", "Berlin", "TBB"}
-            cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, Wert)
-        Next
-        cmd.ExecuteNonQuery()
-        DBDaten.Conn.Close()
+        Test_004_Formulare.Vbdaten("INSERT INTO KI (Bankleitzahl, Bezeichnung, PLZ, Ort, Kurzbezeichnung) VALUES (?, ?, ?, ?, ?)", 10020030, "Testbank Berlin", "10117", "Berlin", "TBB")
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Dialog)(Sub() vp.but_Neu.PerformClick(),
             Sub(d)
                 Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bankenliste)(
