@@ -5,7 +5,7 @@ Imports Xunit
 ''' Loans from 004's main window behind the licence check: a new liability is chosen in
 ''' the list of liabilities ("Verbindlichkeiten", Form_Verm → Form_Wahl) and entered in its dialog
 ''' as a user would — the instalment loan (Form_Ratenkredit) with its effective rate and its
-''' collateral (Form_Kreditsicherheiten; an own asset chosen in Form_KrSicherheitenWahl), the annuity loan (Form_ImmoAnnuDarlehen) with its start data
+''' collateral (Form_Kreditsicherheiten; an own asset and a land charge chosen in Form_KrSicherheitenWahl), the annuity loan (Form_ImmoAnnuDarlehen) with its start data
 ''' (Form_DarlehenBerechnen) and its changes. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Darlehen
@@ -55,12 +55,14 @@ Public Class Test_004_Darlehen
     Public Sub Ratenkredit_zeigt_den_Effektivzins_und_fuehrt_Kreditsicherheiten()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Try
-            Dim Rendite As String = "", Liste As New List(Of String), Danach As Integer, Pfand As Object = Nothing
+            Dim Rendite As String = "", Liste As New List(Of String), Danach As Integer, Pfand As Object = Nothing, Grundschuld As Object = Nothing
             Test_004_Umsaetze.Girokonto(f)
+            Test_004_Produkte.Immobilie_mit_Grundbuch(f)
             Dim Offen As String = Neu(Of Form_Ratenkredit)(f, "sonstige Kredite und Darlehen", "Ratenkredit",
                 Sub(d)
                     d.txtsVertragsnummer.Text = "RK 815"
-                    d.lbl_Vertragspartner.Text = "Testbank"
+                    ' the lender picked in the list of partners: the creditor of the land charge
+                    Assert.Equal("", Test_004_Vertraege.Partner_waehlen(d.but_VPWahlNeu))
                     d.txtdVertragsbeginn.Text = "01.01.2020"
                     d.txtwStartwert.Text = "1.125,51"
                     d.txtdStartdatum.Text = "01.01.2020"
@@ -87,13 +89,14 @@ Public Class Test_004_Darlehen
                             Hinweis = Application.OpenForms.OfType(Of Form_Validierungsfehler).Single(Function(h) h.Visible).RichTextBox1.Text
                         End Sub))
                     Assert.Equal("Bitte wählen Sie eine Sicherheit oder erfassen Sie diese unter ""Bemerkungen"".", Hinweis)
-                    ' the first pledges an own asset, the Girokonto, chosen in the list of the customer's assets
-                    For Each Paar As String() In {({"Verpfändung", "", "1.000,00"}), ({"Abtretung still", "Lohnabtretung", "2.000,00"})}
+                    ' the first pledges an own asset, the Girokonto, chosen in the list of the customer's assets; the
+                    ' third, with no kind chosen, the lender's land charge, chosen in the list of those (its kind comes with it)
+                    For Each Paar As String() In {({"Verpfändung", "", "1.000,00"}), ({"Abtretung still", "Lohnabtretung", "2.000,00"}), ({"", "", "50.000,00"})}
                         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kreditsicherheit)(Sub() s.but_Neu_Dok.PerformClick(),
                             Sub(k)
                                 k.comiSicherungsart.SelectedIndex = k.comiSicherungsart.FindStringExact(Paar(0))
                                 If Paar(1) = "" Then
-                                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_KrSicherheitenWahl)(Sub() k.but_SicherheitWaehlen.PerformClick(),
+                                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_KrSicherheitenWahl)(Sub() Call If(Paar(0) = "", k.but_GSwaehlen, k.but_SicherheitWaehlen).PerformClick(),
                                         Sub(w)
                                             w.DataGridView1.Rows(0).Selected = True
                                             w.but_ok.PerformClick()
@@ -108,6 +111,7 @@ Public Class Test_004_Darlehen
                     Application.DoEvents()
                     Liste.AddRange(s.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_text").Value) & ": " & CStr(r.Cells("Bezeichnung").Value)))
                     Pfand = Test_004_Formulare.Sql("SELECT ID__Vermoegen FROM Sicherheiten WHERE byt_Art = 3")
+                    Grundschuld = Test_004_Formulare.Sql("SELECT ID__Grundbuch FROM Sicherheiten WHERE byt_Art = 22")
                     s.DGV.ClearSelection()
                     s.DGV.Rows(0).Selected = True
                     Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kreditsicherheit)(Sub() s.but_Entfernen_Dok.PerformClick(), Sub(k) k.but_ok.PerformClick()))
@@ -117,7 +121,8 @@ Public Class Test_004_Darlehen
                     d.but_OK.PerformClick()
                 End Sub)
             Assert.True(Offen = "", Offen)
-            Assert.Equal({"Verpfändung: Girokonto", "Abtretung still: Lohnabtretung"}, Liste)
+            Assert.Equal({"Verpfändung: Girokonto", "Grundschuld (mit Brief): Haus am See Seeweg 1", "Abtretung still: Lohnabtretung"}, Liste)
+            Assert.Equal(Test_004_Formulare.Sql("SELECT ID FROM Grundbuch WHERE byt_Abteilung = 3"), Grundschuld)
             Assert.Equal(Test_004_Formulare.Sql("SELECT ID__VermVerb FROM Vertrag WHERE txt_Vertragsnummer = 'GK 0815'"), Pfand)
             ' 12 monthly rates of 100 from a month after the payout repay 100 · (1 − 1,01^−12) / 0,01 = 1.125,51
             ' at 1 % a month, so the effective annual rate (PAngV, months as twelfths) is 1,01^12 − 1 = 12,68 %

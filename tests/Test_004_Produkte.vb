@@ -3,7 +3,7 @@ Imports vermoegensbilanz.DB
 Imports Xunit
 
 ''' <summary>
-''' 004's product dialogs (jobs C9–C14) created through the choice dialog as the lists' "neu" does it
+''' 004's product dialogs (jobs C9–C15) created through the choice dialog as the lists' "neu" does it
 ''' (M_Prog.Dialogaufruf_NEUANLAGE) and opened again through M_Prog.Dialogaufruf, behind the licence
 ''' check. Needs DISPLAY.
 ''' </summary>
@@ -234,6 +234,67 @@ Public Class Test_004_Produkte
     Private Shared Sub Zeile_waehlen(ByVal v As Form_Verm, ByVal Name As String)
         v.LiV_Vermoegen.SelectedItems.Clear()
         v.LiV_Vermoegen.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = Name).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' "Haus am See" (Seeweg 1) made through the list of assets' "neu" and saved; in its land register then a
+    ''' Wegerecht (section 2) and a Grundschuld of 200.000,00 (section 3) for "Testbank", a partner made in the
+    ''' list of partners that the land charge's dialog opens. Returns the two lists' rows (rank and kind).
+    ''' </summary>
+    Friend Shared Function Immobilie_mit_Grundbuch(ByVal f As Form_Main) As String
+        Test_004_Gemeinsam.Klicken(f, "NavBarItem_VV_Verm")
+        Dim v As Form_Verm = Test_004_Gemeinsam.Ansicht(Of Form_Verm)(f)
+        Dim Zeilen = Function(l As ListView) String.Join("|", l.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(2).Text))
+        Dim Grundbuch As String = ""
+        Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_Immobilie)(Sub() v.NeuToolStripMenuItem.PerformClick(), "Haus- und Grundbesitz", "Immobilie",
+            Sub(d)
+                d.txt_Bezeichnung.Text = "Haus am See"
+                d.txt_Adresse.Text = "Seeweg 1"
+                d.comiArt1.SelectedIndex = 1
+                d.comiNutzung.SelectedIndex = 1
+                d.txtwStartwert.Text = "300.000,00"
+                d.txtwWertaktuell.Text = "350.000,00"
+                d.but_speichern.PerformClick()
+                d.TabControl1.Focus()
+                d.TabControl1.SelectedTab = d.TabPage_Grundbuch
+                d.TabControl2.SelectedTab = d.TabPage_A2
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_GBLastenBeschr)(Sub() d.but_Neu2.PerformClick(),
+                    Sub(g)
+                        g.txtiRangstelle.Text = "1"
+                        g.comiArt.SelectedIndex = g.comiArt.FindStringExact("Wegerecht")
+                        g.txtdDatumEintrag.Text = "01.03.2020"
+                        g.but_ok.PerformClick()
+                    End Sub))
+                d.TabControl2.SelectedTab = d.TabPage_A3
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Grundpfandrecht)(Sub() d.but_Neu3.PerformClick(),
+                    Sub(g)
+                        g.txtiRangstelle.Text = "1"
+                        g.comiArt.SelectedIndex = g.comiArt.FindStringExact("Grundschuld (mit Brief)")
+                        g.txtwBetrag.Text = "200.000,00"
+                        g.txtdDatumEintrag.Text = "01.03.2020"
+                        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Liste)(Sub() g.but_WahlNeu.PerformClick(),
+                            Sub(l)
+                                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Dialog)(Sub() l.but_Neu.PerformClick(),
+                                    Sub(p)
+                                        p.txt_Firma1.Text = "Testbank"
+                                        p.but_OK.PerformClick()
+                                    End Sub))
+                                l.but_OK.PerformClick()
+                            End Sub))
+                        g.but_ok.PerformClick()
+                    End Sub))
+                Grundbuch = Zeilen(d.LiV_A2) & " / " & Zeilen(d.LiV_A3)
+                d.but_ok.PerformClick()
+            End Sub))
+        Return Grundbuch
+    End Function
+
+    <Fact>
+    Public Sub Immobilie_fuehrt_Rechte_und_Grundpfandrechte_im_Grundbuch()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Assert.Equal("1 Wegerecht / 1 Grundschuld (mit Brief)", Immobilie_mit_Grundbuch(f))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
     End Sub
 
     <Fact>

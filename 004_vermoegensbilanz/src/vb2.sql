@@ -1483,6 +1483,11 @@ INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALU
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'Sicherheitenart', 'Verpfändung');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'Sicherheitenart', 'Sicherungsübereignung mit Übergabe');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (5, 5, 'Sicherheitenart', 'Sicherungsübereignung ohne Übergabe');
+-- Sicherheitenart 21-24: a land charge chosen as collateral brings its GB3Eintrag number as its kind
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (21, 21, 'Sicherheitenart', 'Grundschuld (ohne Brief)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (22, 22, 'Sicherheitenart', 'Grundschuld (mit Brief)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (23, 23, 'Sicherheitenart', 'abgetretene(r) Grundschuld(-anteil)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (24, 24, 'Sicherheitenart', 'Hypothek');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 105020100, 'ArtAktien', 'Aktie');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 105020300, 'ArtAktien', 'Vorzugsaktie');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 105020500, 'ArtAktien', 'Immobilienaktie (REIT)');
@@ -1527,6 +1532,34 @@ INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALU
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 1, 'Gueterstand', 'Zugewinngemeinschaft');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 2, 'Gueterstand', 'Gütertrennung');
 INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'Gueterstand', 'Gütergemeinschaft');
+-- Listen: the land register's entries (Grundbuch.byt_Art) with the numbers Class_Sicherheiten.GBEintragArt names: section 2's
+-- rights and burdens, section 3's land charges (Form_Grundpfandrecht asks for the original creditor of 23, the assigned one)
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 1, 'GB2Eintrag', 'Erbbaurecht');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 2, 'GB2Eintrag', 'Wegerecht');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'GB2Eintrag', 'Wohnrecht');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'GB2Eintrag', 'Vorkaufsrecht');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (5, 5, 'GB2Eintrag', 'Wiederkaufsrecht');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (9, 9, 'GB2Eintrag', 'sonstiges Recht');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (21, 21, 'GB3Eintrag', 'Grundschuld (ohne Brief)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (22, 22, 'GB3Eintrag', 'Grundschuld (mit Brief)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (23, 23, 'GB3Eintrag', 'abgetretene(r) Grundschuld(-anteil)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (24, 24, 'GB3Eintrag', 'Hypothek');
+-- Listen: a person's occupation status (Form_Person) and a contract partner's salutation (Form_Vertragspartner_Dialog, up to 10 characters)
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 1, 'Beruf', 'Angestellte(r)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 2, 'Beruf', 'Arbeiter(in)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'Beruf', 'Beamte(r)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'Beruf', 'Selbständige(r)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (5, 5, 'Beruf', 'Freiberufler(in)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (6, 6, 'Beruf', 'Auszubildende(r)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (7, 7, 'Beruf', 'Student(in)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (8, 8, 'Beruf', 'Rentner(in)/Pensionär(in)');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (9, 9, 'Beruf', 'Hausfrau/Hausmann');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (10, 10, 'Beruf', 'ohne Beschäftigung');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (1, 1, 'Anrede', 'Herr');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (2, 2, 'Anrede', 'Frau');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (3, 3, 'Anrede', 'Firma');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (4, 4, 'Anrede', 'Familie');
+INSERT INTO [Listen] ([byt_Nr], [lon_IdentNr], [txt_kategorie], [txt_text]) VALUES (5, 5, 'Anrede', 'Eheleute');
 
 -- Liste: the sectors a security is filed under (WP.lon_Branche = lon_lID; the user keeps this list in Form_Listen)
 INSERT INTO [Liste] ([int_Zahl], [txt_Kategorie], [txt_Text]) VALUES (0, 'Branche', 'sonstige');
