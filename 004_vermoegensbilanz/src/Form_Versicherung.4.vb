@@ -531,9 +531,9 @@ Partial Public Class Form_Versicherung
                 ' box.
                 .bJN = 2
                 .Bezeichnung = r("txt_Bezeichnung")
-                .BezeichnungE1 = r("txt_BezeichnungE1")
+                .BezeichnungE1 = r("txt_BezeichnungE1").ToString
                 .EText1 = ""
-                .BezeichnungE2 = r("txt_BezeichnungE2")
+                .BezeichnungE2 = r("txt_BezeichnungE2").ToString
 
                 .EText2 = ""
                 .idVersicherung = IDVersicherung
@@ -625,9 +625,9 @@ Partial Public Class Form_Versicherung
                             ' once.
                             .bJN = 2
                             .Bezeichnung = rO("txt_Bezeichnung")
-                            .BezeichnungE1 = rO("txt_BezeichnungE1")
+                            .BezeichnungE1 = rO("txt_BezeichnungE1").ToString
                             .EText1 = ""
-                            .BezeichnungE2 = rO("txt_BezeichnungE2")
+                            .BezeichnungE2 = rO("txt_BezeichnungE2").ToString
 
                             .EText2 = ""
                             .idVersicherung = _IDVersicherung
