@@ -11,6 +11,8 @@ Partial Public Class Form_Versicherung
     ''' </summary>
     Private Sub Risiken_Speichern()
         Try
+            ' Read anew: a new insurance's main coverage is stored only by the save before this.
+            oTDeckung.DT_aus_DB_Aktualisieren()
             For Each rowDeck As DataRow In oTDeckung.Get_DT.Rows
                 Dim oDBT As New Class_DBTabelle("VersRisiko", oDB.Conn)
 
