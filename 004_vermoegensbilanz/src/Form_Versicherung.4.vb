@@ -444,8 +444,8 @@ Partial Public Class Form_Versicherung
                 .HeaderText = ""
                 .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-                ' Three states are needed because RisikenLesen turns the value 2 into DBNull,
-                ' which shows as an undecided box.
+                ' Three states are needed because RisikenLesen turns the value 2 into
+                ' CheckState.Indeterminate, an undecided box.
                 .ThreeState = True
 
             End With
@@ -555,14 +555,12 @@ Partial Public Class Form_Versicherung
         Dim strSQL_pos As String = " SELECT *  " & _
         "FROM  VersRisiko " & _
         "  WHERE ID__idVersicherung={Guid {" + idVersicherung.ToString + "}}"
+        ' Mono's check box cell ticks only a Boolean or CheckState value, so byt_bJN is read into a
+        ' column of any type and its 0, 1 and 2 become the check box's states.
+        If otRisiken.Get_DT.Columns.Count = 0 Then otRisiken.Get_DT.Columns.Add("byt_bJN", GetType(Object))
         otRisiken.DT_aus_DB_fuellen(strSQL_pos, True)
         For Each r As DataRow In otRisiken.Get_DT.Rows
-            ' Only the stored value 2 becomes DBNull for the three-state check box; DBNull and all
-            ' other values stay as they are.
-            If IsDBNull(r.Item("byt_bJN")) OrElse r.Item("byt_bJN") <> 2 Then
-            Else
-                r.Item("byt_bJN") = DBNull.Value
-            End If
+            If Not IsDBNull(r.Item("byt_bJN")) Then r.Item("byt_bJN") = CType(r.Item("byt_bJN"), CheckState)
         Next
         DGV_R.AutoResizeRows()
 
