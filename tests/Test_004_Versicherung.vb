@@ -131,4 +131,76 @@ Public Class Test_004_Versicherung
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>A risk kind typed into its Einstellungen dialog (Form_Versicherungsrisiko), opened from the list l; Feld2 "" switches the second field off.</summary>
+    Private Shared Function Risikoart(ByVal l As Form_Versicherungsrisiken, ByVal Name As String, ByVal Feld1 As String, ByVal Feld2 As String) As String
+        Return Test_004_Formulare.Bedienen(Of Form_Versicherungsrisiko)(Sub() l.but_Neu.PerformClick(),
+                                                                        Sub(r)
+                                                                            r.txt_Bezeichnung.Text = Name
+                                                                            r.CheckBox1.Checked = True
+                                                                            r.txt_Bezeichnung2.Text = Feld1
+                                                                            r.CheckBox2.Checked = Feld2 <> ""
+                                                                            r.txt_Bezeichnung3.Text = Feld2
+                                                                            r.but_OK.PerformClick()
+                                                                        End Sub)
+    End Function
+
+    ''' <summary>The rows of the risks grid DGV_R by the risk's name.</summary>
+    Private Shared Function Risiken(ByVal d As Form_Versicherung) As Dictionary(Of String, DataGridViewRow)
+        Return d.DGV_R.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells("txt_Bezeichnung").Value))
+    End Function
+
+    <Fact>
+    Public Sub Hausrat_mit_Risiken_aus_den_Einstellungen_speichert_Eintraege_und_Haken()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim e As Form_Einstellungen = Test_004_Einstellungen.Einstellungen_oeffnen(f)
+        e.TabControl1.SelectedTab = e.TabPageDaten
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Versicherungsrisiken)(Sub() e.but_VersicherungenRisiken.PerformClick(),
+                                                                                   Sub(l)
+                                                                                       Assert.Equal("", Risikoart(l, "Wasserrohrbruch", "Summe", "SB"))
+                                                                                       Assert.Equal("", Risikoart(l, "Fahrraddiebstahl", "bis Euro", ""))
+                                                                                       l.but_schliessen.PerformClick()
+                                                                                   End Sub))
+        ' both assigned to the Hausratversicherung
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Zurodnungen)(Sub() e.but_VersicherungenRisikoZuO.PerformClick(),
+                                                                          Sub(z)
+                                                                              z.DGV_Haupt.CurrentCell = z.DGV_Haupt.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("lon_VNr").Value) = 604020000).Cells("txt_VBezeichnung")
+                                                                              z.DGV_verfgb.SelectAll()
+                                                                              z.but_Zuordnen.PerformClick()
+                                                                              z.but_Schliessen.PerformClick()
+                                                                          End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+
+        ' a new Hausratversicherung lists both risks; entries and ticks typed into its grid
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haus, Wohnung, Inventar", "Hausratversicherung",
+                                                                           Sub(d)
+                                                                               d.lbl_Vertragspartner.Text = "Testversicherung"
+                                                                               d.TabControl1.SelectedIndex = 1
+                                                                               Dim r = Risiken(d)
+                                                                               r("Wasserrohrbruch").Cells("txt_EText1").Value = "65.000"
+                                                                               r("Wasserrohrbruch").Cells("txt_EText2").Value = "150"
+                                                                               r("Wasserrohrbruch").Cells.OfType(Of DataGridViewCheckBoxCell).Single.Value = CheckState.Checked
+                                                                               r("Fahrraddiebstahl").Cells("txt_EText1").Value = "1.500"
+                                                                               r("Fahrraddiebstahl").Cells.OfType(Of DataGridViewCheckBoxCell).Single.Value = CheckState.Unchecked
+                                                                               d.TabControl1.SelectedIndex = 2
+                                                                               Assert.Equal("", Beitrag(d.but_Neu, "8,00", "01.01.2024"))
+                                                                               d.but_OK.PerformClick()
+                                                                           End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM VersRisiko WHERE txt_Bezeichnung = 'Wasserrohrbruch' AND byt_bJN = 1 AND txt_EText1 = '65.000' AND txt_EText2 = '150'")))
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM VersRisiko WHERE txt_Bezeichnung = 'Fahrraddiebstahl' AND byt_bJN = 0 AND txt_EText1 = '1.500'")))
+
+        ' opened again: the entries and each tick as stored
+        Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE lon_VArt = 604020000"), Guid)
+        Dim Gezeigt As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Versicherung)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
+                                                                           Sub(d)
+                                                                               For Each r In {Risiken(d)("Wasserrohrbruch"), Risiken(d)("Fahrraddiebstahl")}
+                                                                                   Gezeigt &= r.Cells.OfType(Of DataGridViewCheckBoxCell).Single.FormattedValue.ToString & " " & r.Cells("txt_EText1").Value.ToString & "|"
+                                                                               Next
+                                                                               d.but_Abbrechen.PerformClick()
+                                                                           End Sub))
+        Assert.Equal("Checked 65.000|Unchecked 1.500|", Gezeigt)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
