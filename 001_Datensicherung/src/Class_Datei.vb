@@ -68,6 +68,7 @@ Public Class Class_Datei
         Try
             Dim Result As Integer
             Result = WritePrivateProfileString(SectionName, KeyName, TheValue, INIPath)
+            If Result = 0 Then MessageBox.Show(New System.ComponentModel.Win32Exception(Marshal.GetLastWin32Error()).Message)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Exit Sub
