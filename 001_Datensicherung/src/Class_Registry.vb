@@ -27,6 +27,7 @@ Public Class Class_Registry
 
         'Wert auslesen. 
         MyReturnValue = pKey.GetValue(skey)
+        pKey.Close()
         If MyReturnValue Is Nothing Then Return Nothing
 
         Return MyReturnValue
