@@ -127,6 +127,10 @@ Public Class Class_Zip
                 End If
             End If
         Catch ex As Exception
+            If MitProgressbar = True AndAlso F IsNot Nothing AndAlso Not F.IsDisposed Then
+                F.Close()
+                F.Dispose()
+            End If
             MessageBox.Show(ex.Message + "| Class_ZipSev > DatensicherungInZipDatei" & vbNewLine & NachZipdatei)
         End Try
 
@@ -186,6 +190,7 @@ Public Class Class_Zip
 
         ' db.ini and Error.log go into the archive under the names save_db.ini and save_Error.log
         ' and get their own names back after zipping.
+        Try
         If System.IO.File.Exists(IO.Path.Combine(pString, "db.ini")) Then
             System.IO.File.Move(IO.Path.Combine(pString, "db.ini"), IO.Path.Combine(pString, "save_db.ini"))
         End If
@@ -202,6 +207,8 @@ Public Class Class_Zip
             End If
         End If
 
+        Finally
+
 
         If System.IO.File.Exists(IO.Path.Combine(pString, "save_db.ini")) Then
             System.IO.File.Move(IO.Path.Combine(pString, "save_db.ini"), IO.Path.Combine(pString, "db.ini"))
@@ -209,6 +216,7 @@ Public Class Class_Zip
         If System.IO.File.Exists(IO.Path.Combine(pString, "save_Error.log")) Then
             System.IO.File.Move(IO.Path.Combine(pString, "save_Error.log"), IO.Path.Combine(pString, "Error.log"))
         End If
+        End Try
 
         Return d
     End Function
