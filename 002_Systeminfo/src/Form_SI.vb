@@ -280,7 +280,7 @@ Public Class Form_SI
 
 
         Dim p As String = "Software\Microsoft\NET Framework Setup\NDP\"
-        Dim k As RegistryKey
+        Dim k As RegistryKey = Nothing
         Dim k2 As RegistryKey
         Dim vers As String = ""
         Dim s As String = ""
@@ -294,9 +294,11 @@ Public Class Form_SI
             For Each subKey In k.GetSubKeyNames()
                 If subKey.StartsWith("v") Then
                     k2 = Registry.LocalMachine.OpenSubKey(p & subKey.ToString & "\", False)
-                    ' A subkey without a Version value is shown as "Version 0".
-                    vers = "Version " & k2.GetValue("Version", 0).ToString
-                    s = s & vbTab & vers & vbNewLine
+                    Using k2
+                        ' A subkey without a Version value is shown as "Version 0".
+                        vers = "Version " & k2.GetValue("Version", 0).ToString
+                        s = s & vbTab & vers & vbNewLine
+                    End Using
                 End If
 
             Next subKey
@@ -304,6 +306,8 @@ Public Class Form_SI
             ' The heading already collected in s is kept, and the exception text follows it.
             s = s & "Fehler bei Zugriff auf Registryschlüssel LocalMachine\SOFTWARE\Microsoft\NET Framework Setup\NDP\  Exception-Message: " & ex.Message.ToString
             Return s
+        Finally
+            If k IsNot Nothing Then k.Close()
         End Try
 
         Return s
