@@ -48,6 +48,7 @@ Partial Public Class Class_ADOX
                 If ValidationRule.Length > 0 Then .Properties("Jet OLEDB:Column Validation Rule").Value = ValidationRule
             End With
             cat.Tables(TableName).Columns.Append(col)
+            Return col
 
         Catch exp As Exception
             ' Cnn may be Nothing here, so the data source is read only when a connection exists.
