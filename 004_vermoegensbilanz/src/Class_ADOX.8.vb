@@ -38,7 +38,7 @@ Partial Public Class Class_ADOX
                         ' The destination string is the source string with only the file name
                         ' replaced, so provider, password and other settings carry over.
                         CnnDest.ConnectionString = Replace(SrcCnnStr, FilenameSrc, FilenameDest)
-                        If JetEngVersion > 0 Then CnnDest.ConnectionString = CnnDest.ConnectionString & ";Jet OLEDB:Engine_Type=" & JetEngVersion.ToString
+                        If JetEngVersion > 0 Then CnnDest.ConnectionString = CnnDest.ConnectionString & ";Jet OLEDB:Engine Type=" & CInt(JetEngVersion).ToString
                         DestCnnStr = CnnDest.ConnectionString
                         CnnDest = Nothing
                         ' JRO needs the source file closed before it can compact it. The caller's
