@@ -99,10 +99,11 @@ Public Class Class_Aktien
 
         Catch ex
             Class_Fehler.Fehler(ex, "class Aktien > Projektdaten_Speichern")
-            ' The error is reported and swallowed, so the caller gets no signal that nothing was
+            ' The error is reported and passed on, so the caller learns that nothing was
             ' saved.
             Dbtran.Rollback()
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
+            Throw
         End Try
 
     End Sub
