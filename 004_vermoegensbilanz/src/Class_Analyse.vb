@@ -14,6 +14,7 @@ Public Class Class_Analyse
         fAY = f
         ' Clearing the list keeps sections from an earlier run out of this document.
         Me.oReport.MyReports.Clear()
+        Me.ATextBesonderheit = ""
 
         Me.fAY.ProgressBar1.Maximum = 5
         ' This runs on the UI thread, so DoEvents lets label and progress changes repaint between
@@ -104,6 +105,7 @@ Public Class Class_Analyse
             Dim nFormReport As New Form_Druckvorschau(XR, False, False)
             nFormReport.ShowDialog()
             nFormReport.Close()
+            nFormReport.Dispose()
         End If
 
         ' The return value is the number of merged reports, counting the first.
