@@ -384,6 +384,7 @@ weiter:
                 TabelleAnlegen(2)
                 Daten_START_2(NichtMitzaehlenx, bInhaberx, False)
             Case Else
+                If frm_warten IsNot Nothing Then frm_warten.Ende()
                 MessageBox.Show("Fehler")
                 Return Nothing
         End Select
@@ -429,6 +430,7 @@ weiter:
                 frm = New Form_Druckvorschau(Report, True, False)
                 frm.ShowDialog()
                 frm.Close()
+                frm.Dispose()
                 Return Nothing
             End If
         End If
