@@ -202,7 +202,7 @@ Public Class class_Bundesschatzbrief
                 Dim sql As String = " Select count(*) From VermVerb WHERE ID__idWP = {guid {" & oWP.ID.ToString & "}}"
                 Dim ob As Object = Class_DBCmd.DB_Scalar(sql, M_Prog.oDB.Conn)
 
-                If Not IsNumeric(ob) OrElse CInt(ob) <= 0 Then
+                If Not IsNumeric(ob) OrElse CInt(ob) > 0 Then
                     ' --- Schritt entfernt, da immer ein eigener Datensatz bei Neuanlage eines Titel erfolgt (gleicher Titel kann mehrfach im Depot existieren) ---
                 Else
                     oWP.DatenSpeichernInDB(AenderArt)
@@ -216,7 +216,7 @@ Public Class class_Bundesschatzbrief
 
             ' Any failure undoes every table written under tn. The error is only reported here, so
             ' the caller gets no exception.
-            tn.Rollback()
+            If tn.Connection IsNot Nothing Then tn.Rollback()
             If Not M_Prog.oDB.Conn.State() = ConnectionState.Closed Then M_Prog.oDB.Conn.Close()
         End Try
 
@@ -307,7 +307,7 @@ Public Class class_Bundesschatzbrief
                 End If
 
                 If TypABC = "A" Then
-                    VSt = VslSteuernBerechnen(Today.Date, .Stand_vS - .investiert) ' Verwendung: Zin, Gwv und ErtragB
+                    VSt = VslSteuernBerechnen(Today.Date, .Stand - .investiert) ' Verwendung: Zin, Gwv und ErtragB
                     .Stand_vS = .Stand
                     .Stand_St = .Stand - VSt
                     .Stand_vS_St = .Stand_St
