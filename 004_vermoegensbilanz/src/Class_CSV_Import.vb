@@ -202,7 +202,7 @@ Public Class Class_CSV_Import
             ' position. With a header in the first line one more line is skipped. For example,
             ' EinlesenAbZeile = 1 with a header gives i = 2, so reading starts at
             ' array_CSVText(1), the second physical line.
-            For i As Integer = oCSVImportDaten.EinlesenAbZeile + IIf(oCSVImportDaten.FeldbezIn1Zeile, 1, 0) To array_CSVText.Length - 1
+            For i As Integer = oCSVImportDaten.EinlesenAbZeile + IIf(oCSVImportDaten.FeldbezIn1Zeile, 1, 0) To array_CSVText.Length
 
                 Dim dr As DataRow = MyCT.Get_NeueDataRow
 
