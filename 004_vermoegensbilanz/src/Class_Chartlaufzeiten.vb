@@ -72,6 +72,8 @@ Public Class Class_Chartlaufzeiten
                 Dim MyForm_Druckvorschau As New Form_Druckvorschau(Report, True, False)
                 MyForm_Druckvorschau.ShowDialog()
                 MyForm_Druckvorschau.Close()
+                MyForm_Druckvorschau.Dispose()
+                Report.Dispose()
             Case 3
                 Return Report
         End Select
@@ -335,12 +337,16 @@ Public Class class_Produktlfzt
             Dim gr As Graphics = Graphics.FromImage(currentImage)
 
             'Fill the gradient in the rectangle
-            gr.FillRectangle(New Drawing2D.LinearGradientBrush(hPanel.ClientRectangle, clr1, clr2, clrPosition), hPanel.ClientRectangle)
+            Dim gradientBrush As New Drawing2D.LinearGradientBrush(hPanel.ClientRectangle, clr1, clr2, clrPosition)
+            gr.FillRectangle(gradientBrush, hPanel.ClientRectangle)
+            gradientBrush.Dispose()
 
             'placing the gradient image in the Panel
+            Dim oldImage As Image = hPanel.BackgroundImage
             hPanel.BackgroundImage = currentImage
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
-            ' Only the Graphics is disposed, because the bitmap stays in use as the label's
+            ' The Graphics is disposed, but the new bitmap stays in use as the label's
             ' background.
             gr.Dispose()
         Catch ex As Exception
