@@ -16,8 +16,8 @@ Public Class Class_DBCmd
                                                   ByVal conn As OleDbConnection) As Integer
 
         Dim myResult As Integer
+        Dim Cmd As New OleDbCommand(ssQL, conn)
         Try
-            Dim Cmd As New OleDbCommand(ssQL, conn)
 
             If conn.State <> ConnectionState.Open Then conn.Open()
             myResult = Cmd.ExecuteNonQuery()
@@ -28,6 +28,8 @@ Public Class Class_DBCmd
             Return myResult
         Catch e As Exception
             Class_Fehler.Fehler(e, "db_executeNonQuery")
+            If conn.State = ConnectionState.Open Then conn.Close()
+            Cmd.Dispose()
             Return myResult
         End Try
     End Function
