@@ -346,6 +346,7 @@ Public Class Class_DBTabelle
 
         Catch ex As OleDbException
             Class_Fehler.Fehler(ex, "VermVerb speichern in DB")
+            Throw
         End Try
 
     End Sub
