@@ -103,12 +103,17 @@ Public Class Class_DBTabelle2
 
         Try
             With DA
+                .SelectCommand.Transaction = tr
+                If .DeleteCommand Is Nothing Then .DeleteCommand = cb.GetDeleteCommand()
+                If .InsertCommand Is Nothing Then .InsertCommand = cb.GetInsertCommand()
+                If .UpdateCommand Is Nothing Then .UpdateCommand = cb.GetUpdateCommand()
                 .DeleteCommand.Transaction = tr
                 .InsertCommand.Transaction = tr
                 .UpdateCommand.Transaction = tr
             End With
             DA.Update(DT)
-            DT_aus_DB_Aktualisieren()
+            DT.Clear()
+            DA.Fill(DT)
 
         Catch ex As OleDbException
             Class_Fehler.Fehler(ex, "Class_DBTabelle2 > Daten_Speichern_in_DB_GanzeTabelle mit TR")
@@ -252,10 +257,13 @@ Public Class Class_DBTabelle2
                 .UpdateCommand.Transaction = tr
             End With
             DA1.Update(DT1)
-            DT_aus_DB_Aktualisieren()
+            DA.SelectCommand.Transaction = tr
+            DT.Clear()
+            DA.Fill(DT)
 
         Catch ex As OleDbException
             Class_Fehler.Fehler(ex, "Class_DBTabelle2 > Daten_Speichern_in_DB mit TR")
+            Throw
         End Try
 
     End Sub
