@@ -22,7 +22,7 @@ Friend Class Class_DateiVerschluesseln
     End Function 'GenerateKey
 
     Private Sub EncryptFile(ByVal sInputFilename As String, ByVal sOutputFilename As String, ByVal sKey As String)
-        Dim fsInput As FileStream = New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
+        Using fsInput As FileStream = New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
         Dim fsEncrypted As FileStream = New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
 
         Dim DES As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -44,6 +44,7 @@ Friend Class Class_DateiVerschluesseln
         fsInput.Read(bytearrayinput, 0, bytearrayinput.Length)
         cryptostream.Write(bytearrayinput, 0, bytearrayinput.Length)
         cryptostream.Close()
+        End Using
     End Sub 'EncryptFile
 
     Private Sub DecryptFile(ByVal sInputFilename As String, ByVal sOutputFilename As String, ByVal sKey As String)
@@ -55,20 +56,27 @@ Friend Class Class_DateiVerschluesseln
         DES.IV = Encoding.ASCII.GetBytes(sKey)
 
         'Create a file stream to read the encrypted file back.
-        Dim fsread As New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
+        Using fsread As New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
 
         'Create a DES decryptor from the DES instance.
         Dim desdencrypt As ICryptoTransform = DES.CreateDecryptor()
         'Create crypto stream set to read and do a 
         'DES decryption transform on incoming bytes.
 
-        Dim cryptostreamDecr As New CryptoStream(fsread, desdencrypt, CryptoStreamMode.Read)
+        Using cryptostreamDecr As New CryptoStream(fsread, desdencrypt, CryptoStreamMode.Read)
 
         'Write the contents of the decrypted file.
-        Dim fsDecrypted As New System.IO.StreamWriter(sOutputFilename)
-        fsDecrypted.Write((New System.IO.StreamReader(cryptostreamDecr)).ReadToEnd)
-        fsDecrypted.Flush()
-        fsDecrypted.Close()
+        Using fsDecrypted As New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
+            Dim buffer(4095) As Byte
+            Dim count As Integer = cryptostreamDecr.Read(buffer, 0, buffer.Length)
+            Do While count > 0
+                fsDecrypted.Write(buffer, 0, count)
+                count = cryptostreamDecr.Read(buffer, 0, buffer.Length)
+            Loop
+            fsDecrypted.Flush()
+        End Using
+        End Using
+        End Using
 
     End Sub 'DecryptFile
 
@@ -76,6 +84,7 @@ Friend Class Class_DateiVerschluesseln
         Dim Key As String = GenerateKey()
         Dim hGlobal As GCHandle = GCHandle.Alloc(Key, GCHandleType.Pinned)
         EncryptFile(pfaddatei, pfaddateivers, Key)
+        hGlobal.Free()
     End Sub
 
     Public Sub Datei_entschluesseln(ByVal pfaddateivers As String, ByVal pfaddatei As String)
