@@ -410,8 +410,8 @@ Public Class Class_Depotauswertungen
                     Else ' gesamt einsetzen
                         ' hier liegt ein Fehler die Gesamtsummen werden nur bei der letzten Spalte gefüllt, wenn hier Kursseinträge
                         ' undatiert vorkommen, hat das immer den Wert aus dem davor liegenden Datum.
-                        Darr(0)(9 + zähler) = DVZeit(o)("Gesamt")
-                        Darr(0)(9 + AnzahlDetailsDeges + zähler) = DVZeit(o)("GesamtmC") ' GesamtmC einfügen.
+                        Darr(0)(9 + zähler) = DTZeit.Rows(o)("Gesamt")
+                        Darr(0)(9 + AnzahlDetailsDeges + zähler) = DTZeit.Rows(o)("GesamtmC") ' GesamtmC einfügen.
                     End If
                 Next
                 ' Tabelle leeren
@@ -567,7 +567,7 @@ Public Class Class_Depotauswertungen
         ' Compute returns DBNull when no row falls in the range. IsNumeric then fails and the sum
         ' stays 0. Ranges are inclusive, and a lon_Art value outside all of them counts in no
         ' type.
-        Sum = TabArt.Get_DT.Compute("SUM(BrSu)", "lon_Art>=105010100 AND lon_Art<=105019999")
+        Sum = TabArt.Get_DT.Compute("SUM(BrSu)", "lon_Art>=105010000 AND lon_Art<=105019999")
         If IsNumeric(Sum) Then DWertP = Sum ' Festverzinsliche
         Sum = TabArt.Get_DT.Compute("SUM(BrSu)", "lon_Art>=105020000 AND lon_Art<=105029999")
         If IsNumeric(Sum) Then DAkti = Sum ' Aktien
