@@ -383,7 +383,7 @@ Public Class Class_Depotuebertrag
                         Notiz = vbCrLf & vbCrLf & "Notiz von WP aus Depotübertrag:" & vbCrLf & Notiz
                         ' Single quotes are doubled so the memo stays inside the SQL literal, e.g.
                         ' it's becomes it''s.
-                        Anz = db_ExecuteNonQuery("Update WP SET mem_Memo=mem_Memo + '" & _
+                        Anz = db_ExecuteNonQuery("Update Vertrag SET mem_Memo=IIF(mem_Memo Is Null, '', mem_Memo) + '" & _
                                                      Notiz.Replace("'", "''") & "' WHERE ID={Guid {" & IDVertrag_Ziel.ToString & "}}", oDB.Conn, tr)
                     End If
                 End If
