@@ -53,6 +53,7 @@ Public Class Class_Dokumente
                 IO.File.Delete(tmp.Substring(0, tmp.Length - 4))
             Else
                 Class_Fehler.Fehler("Fehler beim Zippen des Dokumentes " & vbCrLf & tmp)
+                IO.File.Delete(tmp.Substring(0, tmp.Length - 4))
                 Return 4
             End If
             ' The caller gets the full path without ".dat", such as "...\1$§01brief.pdf"; the
@@ -435,14 +436,13 @@ CR:
             If AnzFehler2 > 0 Then
                 aFehler2 = "Folgende " & AnzFehler2.ToString & " Dokumente sind vorhanden, aber nicht (mehr) mit dem Programm verknüpft:" & vbCrLf & vbCrLf & aFehler2
             End If
-            ' Fehler and sFehler are only set inside this block, which runs only when the document
-            ' folder exists.
-            If (AnzFehler1 > 0) OrElse (AnzFehler2 > 0) Then
-                Fehler = True
-                sFehler = aFehler1 & aFehler2
-            Else
-                Fehler = False
-            End If
+        End If
+        ' Fehler and sFehler are set here, also when the document folder does not exist.
+        If (AnzFehler1 > 0) OrElse (AnzFehler2 > 0) Then
+            Fehler = True
+            sFehler = aFehler1 & aFehler2
+        Else
+            Fehler = False
         End If
     End Sub
 
