@@ -306,7 +306,7 @@ Public Class Class_EinAus
                 Filter &= "AND (byt_Vertragseigner = 0 OR byt_Vertragseigner=" & bInhaber.ToString & " OR byt_Vertragseigner is NULL)"
         End Select
 
-        If Trim(sKontoNr) <> "" Then Filter &= "AND KontoNr = " & Trim(sKontoNr)
+        If Trim(sKontoNr) <> "" Then Filter &= "AND KontoNr = '" & Trim(sKontoNr) & "'"
 
         If Filter.StartsWith("AND ") Then Filter = Trim(Mid(Filter, 4))
         DV.RowFilter = Filter
@@ -364,16 +364,16 @@ Public Class Class_EinAus
             Case 0 ' Haushalt
                 ' kein weiterer Filter nötig
             Case 1 ' Ehemann
-                Filter &= "AND (byt_Vertragseigner = 1 OR byt_Vertragseigner = 3 OR byt_Vertragseigner is NULL)"
+                Filter &= "AND (byt_Vertragseigner = 0 OR byt_Vertragseigner = 1 OR byt_Vertragseigner = 3 OR byt_Vertragseigner is NULL)"
             Case 2 ' Ehefrau
-                Filter &= "AND (byt_Vertragseigner = 2 OR byt_Vertragseigner = 3 OR byt_Vertragseigner is NULL)"
+                Filter &= "AND (byt_Vertragseigner = 0 OR byt_Vertragseigner = 2 OR byt_Vertragseigner = 3 OR byt_Vertragseigner is NULL)"
             Case 3 ' Beide
-                Filter &= "AND (byt_Vertragseigner = 1 OR byt_Vertragseigner = 2 OR byt_Vertragseigner = 3 OR byt_Vertragseigner is NULL)"
+                Filter &= "AND (byt_Vertragseigner = 0 OR byt_Vertragseigner = 1 OR byt_Vertragseigner = 2 OR byt_Vertragseigner = 3 OR byt_Vertragseigner is NULL)"
             Case Else
-                Filter &= "AND byt_Vertragseigner = " & bInhaber.ToString & " OR byt_Vertragseigner is NULL"
+                Filter &= "AND (byt_Vertragseigner = 0 OR byt_Vertragseigner = " & bInhaber.ToString & " OR byt_Vertragseigner is NULL)"
         End Select
 
-        If Trim(sKontoNr) <> "" Then Filter &= "AND KontoNr = " & Trim(sKontoNr)
+        If Trim(sKontoNr) <> "" Then Filter &= "AND KontoNr = '" & Trim(sKontoNr) & "'"
 
         If Filter.StartsWith("AND ") Then Filter = Trim(Mid(Filter, 4))
         DV.RowFilter = Filter
@@ -436,7 +436,7 @@ Public Class Class_EinAus
                 Filter &= "AND (byt_Vertragseigner = 0 OR byt_Vertragseigner = " & bInhaber.ToString & " OR byt_Vertragseigner IS NULL)"
         End Select
 
-        If Trim(sKontoNr) <> "" Then Filter &= "AND KontoNr = " & Trim(sKontoNr)
+        If Trim(sKontoNr) <> "" Then Filter &= "AND KontoNr = '" & Trim(sKontoNr) & "'"
 
         ' Einnahmen
         DV.RowFilter = "jn__EinAus = True " & Filter
