@@ -89,12 +89,15 @@ Partial Public Class Class_EinAus_Umsaetze
     ''' runs once per instance.
     ''' </summary>
     Private Sub Umsaetze()
-        Call gefilterteEinAusDataViewErzeugen()
-        Call Umsaetze_Erzeugen_ArtBer0u1u2()
-        Call EinzelneUmsaetzeHinzufuegen()
-        Call ZAST_Abzug_in_Umsaetze()
-        fw.Close()
-        fw.Dispose()
+        Try
+            Call gefilterteEinAusDataViewErzeugen()
+            Call Umsaetze_Erzeugen_ArtBer0u1u2()
+            Call EinzelneUmsaetzeHinzufuegen()
+            Call ZAST_Abzug_in_Umsaetze()
+        Finally
+            fw.Close()
+            fw.Dispose()
+        End Try
     End Sub
     Private Sub gefilterteEinAusDataViewErzeugen()
         Dim SQLS As String = ""
@@ -323,12 +326,17 @@ Partial Public Class Class_EinAus_Umsaetze
 
                 ElseIf ArtBer = 1 Then
 
-                    Call ListeErstellenDynBetraege(ur.Item("dat_DynStart"), ur.Item("wae_DynStartbetrag"), ur.Item("dbl_DynProz"), ur.Item("byt_DynIntervall"), ur.Item("dat_AB"), ur.Item("dat_BIS"))
+                    Call ListeErstellenDynBetraege(ur.Item("dat_DynStart"), ur.Item("wae_DynStartbetrag"), ur.Item("dbl_DynProz"), ur.Item("byt_DynIntervall"), ur.Item("dat_AB"), If(IsDBNull(ur.Item("dat_BIS")), New Date, CDate(ur.Item("dat_BIS"))))
 
                     rngbeitrag = 0
                     Do
-                        zahlmon += ur.Item("byt_Intervallallmon")
-                        Datum_Schleife = oDatum.AddMonths(zahlmon)
+                        If intervall <> 13 Then
+                            zahlmon += intervall
+                            Datum_Schleife = oDatum.AddMonths(zahlmon)
+                        Else
+                            zahlmon += 1
+                            Datum_Schleife = oDatum.AddDays(7 * zahlmon)
+                        End If
                         Dim schreiben As Boolean = (Datum_Schleife >= _dAb And Datum_Schleife <= _dBis) And _
                         (ur.Item("dat_Ab") Is DBNull.Value OrElse Datum_Schleife >= ur.Item("dat_Ab")) And _
                         (ur.Item("dat_Bis") Is DBNull.Value OrElse Datum_Schleife <= ur.Item("dat_Bis"))
@@ -352,6 +360,7 @@ Partial Public Class Class_EinAus_Umsaetze
                             'Falls Depotbank vorliegt, soll die Vertrasgnummer und nicht der Vertragspartner angezeigt werde
                             If Not IsDBNull(ur.Item("ID__Depotbank")) AndAlso ur.Item("ID__Depotbank") <> Guid.Empty Then
                                 dr_Umsaetze.Item("KI") = ur.Item("ID__Depotbank")
+                                dr_Umsaetze.Item("sKI") = "(Depot)"
                             Else
                                 dr_Umsaetze.Item("KI") = ur.Item("ID__Vertragspartner")
                                 dr_Umsaetze.Item("sKI") = ur.Item("txt_Firma1")
