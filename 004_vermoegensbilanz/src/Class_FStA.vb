@@ -131,6 +131,7 @@ Public Class Class_FStA
                 Dim test As New Form_Druckvorschau(oReport, True, False)
                 test.ShowDialog()
                 test.Close()
+                test.Dispose()
 
                 '------------------------------------------------------------------------------------
             Case 3 'Gesamt - Dokumentation
