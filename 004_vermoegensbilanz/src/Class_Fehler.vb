@@ -4,6 +4,8 @@
 ''' </summary>
 Public Class Class_Fehler
 
+    Private Shared LetzterTooltip As ToolTip
+
     Public Shared Sub Fehler(ByVal e As Exception)
         MessageBox.Show(e.Message & vbNewLine, "Es ist ein Fehler aufgetreten", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Try
@@ -51,6 +53,8 @@ Public Class Class_Fehler
     Public Shared Sub Validierungsfehler(ByVal MyControl As Control, ByVal Als1Balloon2Fenster As Byte, ByVal strFeldBezeichnung As String, ByVal sText As String)
         If Als1Balloon2Fenster = 1 Then
             Dim MyTooltip As New ToolTip
+            If LetzterTooltip IsNot Nothing Then LetzterTooltip.Dispose()
+            LetzterTooltip = MyTooltip
             If TypeOf (MyControl) Is TextBox Then
                 MyControl.Focus()
                 CType(MyControl, TextBox).SelectAll()
@@ -68,6 +72,8 @@ Public Class Class_Fehler
     Public Shared Sub Validierungsfehler(ByVal MyControl As Control, ByVal Als1Balloon2Fenster As Byte, ByVal AnzeigeSekunden As Byte, ByVal strFeldBezeichnung As String, ByVal sText As String)
         If Als1Balloon2Fenster = 1 Then
             Dim MyTooltip As New ToolTip
+            If LetzterTooltip IsNot Nothing Then LetzterTooltip.Dispose()
+            LetzterTooltip = MyTooltip
             If TypeOf (MyControl) Is TextBox Then
                 MyControl.Focus()
                 CType(MyControl, TextBox).SelectAll()
