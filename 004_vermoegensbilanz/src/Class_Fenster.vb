@@ -55,6 +55,8 @@ Public Class Class_Fenster
         NW
     End Enum
     Private MyTooltip As New ToolTip()
+    Private DGVTooltip As New ToolTip()
+    Private Shared DGVTooltip_S As New ToolTip()
 #End Region
 
     'Meldet dem Aufrufer, wenn Inhalt im Form geändert wurde
@@ -317,7 +319,11 @@ Public Class Class_Fenster
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Class_Fenster, ListeInComboLaden")
         End Try
-        If dtrSQL IsNot Nothing Then dtrSQL.Close()
+        If dtrSQL IsNot Nothing Then
+            dtrSQL.Close()
+        ElseIf oDB.Conn.State = ConnectionState.Open Then
+            oDB.Conn.Close()
+        End If
     End Sub
 #End Region
 
@@ -434,7 +440,7 @@ Public Class Class_Fenster
         With DGV
             Try
                 If .SelectedRows.Count = 0 Then
-                    Dim toT As New ToolTip()
+                    Dim toT As ToolTip = DGVTooltip
                     toT.ToolTipTitle = "Keine Zeile markiert"
                     toT.ToolTipIcon = ToolTipIcon.Warning
                     toT.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1)
@@ -442,7 +448,7 @@ Public Class Class_Fenster
                     Return Nothing
                 End If
                 If .SelectedRows.Count > 1 Then
-                    Dim toT As New ToolTip()
+                    Dim toT As ToolTip = DGVTooltip
                     toT.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
                     toT.ToolTipIcon = ToolTipIcon.Warning
 
@@ -468,7 +474,7 @@ Public Class Class_Fenster
         With DGV
             Try
                 If .SelectedRows.Count = 0 Then
-                    Dim toT As New ToolTip()
+                    Dim toT As ToolTip = DGVTooltip_S
                     toT.ToolTipTitle = "Keine Zeile markiert"
                     toT.ToolTipIcon = ToolTipIcon.Warning
 
@@ -477,7 +483,7 @@ Public Class Class_Fenster
                     Return Nothing
                 End If
                 If .SelectedRows.Count > 1 Then
-                    Dim toT As New ToolTip()
+                    Dim toT As ToolTip = DGVTooltip_S
                     toT.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
                     toT.ToolTipIcon = ToolTipIcon.Warning
 
@@ -1058,8 +1064,12 @@ Public Class Class_Fenster
                 Dim zciLeft As Integer
                 Dim zciTop As Integer
                 Position(ctrl, zciLeft, zciTop)
-                formFehler = New Form_Feldfehler(zciLeft, zciTop, CType(ctrl, TextBox), sFT)
-                formFehler.ShowDialog()
+                If TypeOf ctrl Is TextBox Then
+                    formFehler = New Form_Feldfehler(zciLeft, zciTop, CType(ctrl, TextBox), sFT)
+                    formFehler.ShowDialog()
+                Else
+                    ZeigeFehlerInTooltip(ctrl, sFT)
+                End If
 
             Else
                 ' Tag holds the parsed DateTime and Text its short date form, so a time entered
@@ -1835,21 +1845,20 @@ Public Class Class_Fenster
 
                     If TypeOf (ctrl) Is NumericUpDown Then
 
-                        If Mid(ctrl.Name, 4, 1) = "l" Then
+                        If Mid(ctrl.Name, 4, 1).ToLower = "l" Then
                             ' The Decimal Value is turned into text in the current culture before
                             ' parsing. A value with decimals, or one outside the target range,
-                            ' fails and stores the empty marker. The fourth-letter checks in this
-                            ' block compare case-sensitively, unlike the rest of the class.
+                            ' fails and stores the empty marker.
                             If Not [Long].TryParse(CType(ctrl, NumericUpDown).Value, CType(ctrl, Control).Tag) Then
                                 ctrl.Tag = System.Int64.MinValue
                             End If
                         End If
-                        If Mid(ctrl.Name, 4, 1) = "i" Then
+                        If Mid(ctrl.Name, 4, 1).ToLower = "i" Then
                             If Not [Int32].TryParse(CType(ctrl, NumericUpDown).Value, CType(ctrl, Control).Tag) Then
                                 ctrl.Tag = System.Int32.MinValue
                             End If
                         End If
-                        If Mid(ctrl.Name, 4, 1) = "b" Then
+                        If Mid(ctrl.Name, 4, 1).ToLower = "b" Then
                             If Not [Byte].TryParse(CType(ctrl, NumericUpDown).Value, CType(ctrl, Control).Tag) Then
                                 ctrl.Tag = System.Byte.MaxValue
                             End If
