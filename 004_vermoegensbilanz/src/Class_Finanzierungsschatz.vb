@@ -72,14 +72,15 @@ Public Class Class_Finanzierungsschatz
     #End Region
     #Region "Projektdaten_Speichern_NEU"
     ''' <summary>
-    ''' One transaction covers all writes; on any exception it is rolled back and the error is
-    ''' logged, not rethrown. Open is outside Try, so the connection must be closed on entry.
+    ''' One transaction covers all writes; on any exception before commit it is rolled back, and
+    ''' errors are logged, not rethrown. Open is outside Try, so the connection must be closed on entry.
     ''' </summary>
     Friend Sub Projektdaten_Speichern(ByVal AenderArt As eAenderArt) Implements iVVDaten.Projektdaten_Speichern
         Dim obj As Object
         Dim s As String
         M_Prog.oDB.Conn.Open()
         Dim Trans As System.Data.OleDb.OleDbTransaction = M_Prog.oDB.Conn.BeginTransaction()
+        Dim bCommitted As Boolean = False
         Try
             ' Security first so VermVerb gets idWP; VermVerb and details before the contract,
             ' which stores their IDs; cash flow and appointments last, as they take the contract
@@ -132,6 +133,7 @@ Public Class Class_Finanzierungsschatz
                 End If
             End If
             Trans.Commit()
+            bCommitted = True
             If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then
                 M_Prog.oDB.Conn.Close()
             End If
@@ -149,7 +151,9 @@ Public Class Class_Finanzierungsschatz
             End If
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "class Finanzierungsschatz > Projektdaten_Speichern")
-            Trans.Rollback()
+            If Not bCommitted Then
+                Trans.Rollback()
+            End If
             If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then
                 M_Prog.oDB.Conn.Close()
             End If
