@@ -115,7 +115,7 @@ Public Class Class_Fonds
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Class Fonds > Projektdaten_Speichern")
-            Trans.Rollback()
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
             If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then
                 M_Prog.oDB.Conn.Close()
             End If
