@@ -202,6 +202,7 @@ Public Class Class_Fondssparen
     Friend Sub Projektdaten_Speichern(ByVal AenderArt As eAenderArt) Implements iVVDaten.Projektdaten_Speichern
         oDB.Conn.Open()
         Dim myT As OleDbTransaction = oDB.Conn.BeginTransaction
+        Dim bCommitted As Boolean = False
 
         Try
             ' New plan: the security is saved first so its ID can go into VermVerb, and Detail and
@@ -272,6 +273,7 @@ Public Class Class_Fondssparen
             End If
 
             myT.Commit()
+            bCommitted = True
             If Not oDB.Conn.State = ConnectionState.Closed Then oDB.Conn.Close()
 
             Dim i As Integer
@@ -301,7 +303,7 @@ Public Class Class_Fondssparen
         Catch ex As Exception
             ' Errors are logged through Fehler and not rethrown, so the caller gets no failure
             ' signal.
-            myT.Rollback()
+            If Not bCommitted Then myT.Rollback()
             If Not oDB.Conn.State = ConnectionState.Closed Then oDB.Conn.Close()
             Fehler(ex, "Class_Fondssparen > Projektdaten_Speichern" & vbNewLine & _
             "ÄnderArt: " & AenderArt.ToString & vbNewLine & _
@@ -644,7 +646,7 @@ Public Class Class_Fondssparen
                     .GVp = 0
                 End If
                 .Rendite = Effektivzins_ermitteln(Today.Date, .Stand)
-                If Not .Rendite = Double.MinValue Then
+                If Double.IsNaN(.Rendite) Then
                     .Rendite = Double.MinValue
                 End If
 
