@@ -582,7 +582,11 @@ Public Class Class_Girokonto
 
             'Zins/ Termin = Kapital * Zinssatz% / 12 * Intervall
             HabenZins_pro_Intervall = Kapital * Zins / 1200
-            HabenZins_pro_Intervall = HabenZins_pro_Intervall * Intervall
+            If Intervall = 13 Then
+                HabenZins_pro_Intervall = (HabenZins_pro_Intervall / 30) * 7 'Wochenzins !
+            Else
+                HabenZins_pro_Intervall = HabenZins_pro_Intervall * Intervall
+            End If
             'Betrag eintragen
             oEinAus_HabenZi.Betrag = HabenZins_pro_Intervall
 
@@ -611,9 +615,13 @@ Public Class Class_Girokonto
                 ' dividing 12 the last one falls exactly on the year, e.g. four flows for interval
                 ' 3.
                 Do
-                    n = n + Intervall
-
-                    BestandsDatum = StartBestandsDatum.AddMonths(n)
+                    If Intervall = 13 Then
+                        n = n + 7
+                        BestandsDatum = StartBestandsDatum.AddDays(n)
+                    Else
+                        n = n + Intervall
+                        BestandsDatum = StartBestandsDatum.AddMonths(n)
+                    End If
                     Zz.Hinzu(BestandsDatum, HabenZins_pro_Intervall)
 
                 Loop While BestandsDatum < StartBestandsDatum.AddYears(1)
@@ -690,6 +698,7 @@ Public Class Class_Girokonto
             Dispo = oDetail.Dispo
             Dispozinssatz = oDetail.Dispozinssatz
             Ueberziehungszinssatz = oDetail.Ueberziehungszinssatz
+            If Ueberziehungszinssatz = Double.MinValue Then Ueberziehungszinssatz = 0
             Intervallallmon = oEinAus_SollZi.Intervallallmon 'aus oEinAus
 
             '7. SollZins  
@@ -784,7 +793,7 @@ Public Class Class_Girokonto
         With oEinAus_HabenZi
             ' Only for contract type 102010200 (Tagesgeld in ReportdatenLesen) does the current
             ' period start become Ab. Get_Umsaetze_Unreg uses Ab as the earliest interest start.
-            If (oVertrag.VArt = 102010200) Then
+            If (oVertrag.VArt = 102010200) AndAlso .Intervallallmon > 0 Then
                 '-------------------------------------------------------------------------------------
                 ' Beginn des aktuellen Habenzins-Zeitraums setzen
                 .Ab = StartAktHabenzinsZeitraum(.Intervallallmon, .Faellig)
