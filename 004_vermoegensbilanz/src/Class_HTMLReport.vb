@@ -99,7 +99,8 @@ Public Class Class_HTMLReport
                 Select Case col.DataType.Name
                     Case "Boolean"
                         MyBuilder.Append("<td align='left' valign='top'>")
-                        If row(col.ColumnName) = True Then
+                        If IsDBNull(row(col.ColumnName)) Then
+                        ElseIf row(col.ColumnName) = True Then
                             MyBuilder.Append("Ja")
                         Else
                             MyBuilder.Append("Nein")
