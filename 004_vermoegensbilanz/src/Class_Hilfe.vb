@@ -20,7 +20,7 @@ Public Class Class_Hilfe
             With p.StartInfo
                 ' For example, key "lv" gives the arguments /A "page=27=OpenActions" followed by
                 ' the quoted manual path.
-                .Arguments = (" /A " & """") & "page" & "=" & mySeitenr.ToString & "=" & "OpenActions" & """" & """" & myPath & """"
+                .Arguments = (" /A " & """") & "page" & "=" & mySeitenr.ToString & "=" & "OpenActions" & """" & " " & """" & myPath & """"
                 .UseShellExecute = True
                 .WindowStyle = ProcessWindowStyle.Normal
                 .FileName = "AcroRd32.exe"
