@@ -164,6 +164,7 @@ Public Class Class_ImmoDarlehen
             Class_Fehler.Fehler(ex, "class_ImmoDarlehen > Projektdaten_Speichern, ID_Vtrg: " & _ID_Vertrag.ToString)
             tmpTA.Rollback()
             If Not oDB.Conn.State = ConnectionState.Closed Then oDB.Conn.Close()
+            Throw
         End Try
 
 
@@ -534,6 +535,8 @@ Public Class Class_ImmoDarlehen
 
                 oVorschau.ShowDialog()
                 oVorschau.Close()
+                oVorschau.Dispose()
+                xr_Tilgungsplan.Dispose()
 
                 Report_Tilgungsplan = vbNullString
             Case Else
