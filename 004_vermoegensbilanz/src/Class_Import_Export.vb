@@ -5,8 +5,8 @@ Public Class Class_Import_Export
 
     ''' <summary>
     ''' Writes the rows of one select to aOutputXMLDirectory\&lt;name&gt;.XML, and optionally a
-    ''' matching .XSD. Any exception is swallowed, so a missing or stale file is the only sign that
-    ''' the export failed.
+    ''' matching .XSD. Any exception is passed on to the caller, so a failed export is not taken
+    ''' for a successful one.
     ''' </summary>
     Public Shared Sub ExportTable(ByVal strCon As String, _
             ByVal aSelectStatement As String, _
@@ -54,6 +54,7 @@ Public Class Class_Import_Export
                 End If
 
             Catch ex As Exception
+                Throw
 
             End Try
 
@@ -81,7 +82,7 @@ Public Class Class_Import_Export
 
                 ' The schema must be read before the data so the columns keep their types. Its
                 ' name comes from the XML name, e.g. C:\x\Kunden.XML becomes C:\x\Kunden.XSD.
-                SQLDataset.ReadXmlSchema(SourceXml.Replace(".XML", ".XSD"))
+                SQLDataset.ReadXmlSchema(Path.ChangeExtension(SourceXml, ".XSD"))
                 SQLDataset.ReadXml(SourceXml)
                 ImportDatasetToSQL(SQLDataset, aSQLConnectionString)
 
@@ -125,22 +126,22 @@ Public Class Class_Import_Export
         Dim SQLCommand As New OleDbCommand(strSQLSelect, aConnection)
         Dim SQLAdapter As New OleDbDataAdapter(SQLCommand)
         SQLAdapter.FillSchema(aDataTable, SchemaType.Source)
-        SQLAdapter.Fill(aDataTable.DataSet, aDataTable.TableName)
+        SQLAdapter.Fill(New DataTable(aDataTable.TableName))
 
         Dim SQLCommandBuilder As New OleDbCommandBuilder(SQLAdapter)
         SQLCommandBuilder.SetAllValues = False
 
         For Each NewRow As DataRow In aDataTable.Rows
-            ' OLE DB binds parameters by position, not by name. The order of aDataTable.Columns
-            ' must therefore match the column order of the generated INSERT. A failing insert
+            ' OLE DB binds parameters by position, not by name. The values are therefore taken in
+            ' the parameter order of the generated INSERT. A failing insert
             ' throws and ends this table.
             Dim SQLInsertCommand As New OleDbCommand(SQLCommandBuilder.GetInsertCommand().CommandText, aConnection)
             SQLInsertCommand.Parameters.Clear()
 
             Dim intParameterNumber As Integer = 0
-            For Each ColumnEntry As DataColumn In aDataTable.Columns
+            For Each InsertParameter As OleDbParameter In SQLCommandBuilder.GetInsertCommand().Parameters
                 intParameterNumber += 1
-                SQLInsertCommand.Parameters.AddWithValue("@p" & intParameterNumber, NewRow(ColumnEntry.ColumnName))
+                SQLInsertCommand.Parameters.AddWithValue("@p" & intParameterNumber, NewRow(InsertParameter.SourceColumn))
             Next
 
             Dim returnValue As Integer = SQLInsertCommand.ExecuteNonQuery()
