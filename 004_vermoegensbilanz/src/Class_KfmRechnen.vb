@@ -16,7 +16,13 @@ Public Class Class_KfmRechnen
             Dim factor As Double
             value = Math.Abs(value)
             factor = 10 ^ decimals
-            value *= factor
+            ' Markers such as Double.MinValue, NaN or infinity lie outside Decimal and keep
+            ' the plain Double product.
+            If value * factor < 1.0E+28 Then
+                value = CDbl(CDec(value) * CDec(factor))
+            Else
+                value *= factor
+            End If
             value += 0.5
             KfmRunden = i * Math.Floor(value) / factor
         Catch ex As Exception
@@ -127,14 +133,14 @@ Public Class Class_KfmRechnen
         End If
         If d2 > d1.AddYears(1) Then Return False
         dT = d1
-        Do
+        Do While dT < d2
             dT = dT.AddDays(1)
             If dT.Month = 2 Then
                 If dT.Day = 29 Then
                     Return True
                 End If
             End If
-        Loop While dT <> d2
+        Loop
         Return False
     End Function
 
