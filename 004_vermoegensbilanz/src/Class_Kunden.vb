@@ -115,13 +115,13 @@ Public Class Class_Kunden
             End If
 
         Catch ex
-            ' The error is reported and swallowed, so callers see no failure.
+            ' The error is reported and passed on to the caller.
             Class_Fehler.Fehler(ex, "class_Kunden > Projektdaten_Speichern")
             Trans.Rollback()
             If oDB.Conn.State <> ConnectionState.Closed Then
                 oDB.Conn.Close()
             End If
-            Exit Sub
+            Throw
 
         End Try
 
