@@ -151,11 +151,11 @@ Public Class Class_KursAktualisierung
 
                         ' The placeholders are replaced with this security's identifiers to build
                         ' the URL of the quote page.
-                        Kompletttext = Kompletttext.Replace("#isin#", CStr(drK.Item("txt_ISIN")))
-                        Kompletttext = Kompletttext.Replace("#kennnr#", CStr(drK.Item("txt_KennNr")))
-                        Kompletttext = Kompletttext.Replace("#symbol1#", CStr(drK.Item("txt_WPKZ1")))
-                        Kompletttext = Kompletttext.Replace("#symbol2#", CStr(drK.Item("txt_WPKZ2")))
-                        Kompletttext = Kompletttext.Replace("#symbol3#", CStr(drK.Item("txt_WPKZ3")))
+                        Kompletttext = Kompletttext.Replace("#isin#", drK.Item("txt_ISIN").ToString)
+                        Kompletttext = Kompletttext.Replace("#kennnr#", drK.Item("txt_KennNr").ToString)
+                        Kompletttext = Kompletttext.Replace("#symbol1#", drK.Item("txt_WPKZ1").ToString)
+                        Kompletttext = Kompletttext.Replace("#symbol2#", drK.Item("txt_WPKZ2").ToString)
+                        Kompletttext = Kompletttext.Replace("#symbol3#", drK.Item("txt_WPKZ3").ToString)
                         Kurs = 0
                         KursErmittelt = Kurs_ermitteln(Kompletttext, Kurstext, jn_KommaIstDezi, Kurs)
 
@@ -208,6 +208,7 @@ Public Class Class_KursAktualisierung
 
         If Kunde1_DB2_ = 1 Then
             DepotWerteErmitteln(False)
+            WertGesamtAktuell = CDbl(dtDepots.Rows(dtDepots.Rows.Count - 1).Item("wae_EndWert"))
             f.lbl_Wertveraenderung.Text = FormatNumber(WertGesamtAktuell)
             f.Summenzeile_formatieren()
         End If
@@ -397,7 +398,8 @@ Public Class Class_KursAktualisierung
 
             ' Tries each occurrence of the marker in turn. When no number follows one occurrence,
             ' the text up to the end of that marker is dropped and the search repeats. The loop
-            ' ends when a number is parsed or the marker is no longer found; each pass shortens
+            ' ends when a number is parsed, the marker is no longer found, or the marker is empty
+            ' and no number follows; each pass shortens
             ' the text only if the marker is non-empty.
             Do
 
@@ -415,6 +417,7 @@ Public Class Class_KursAktualisierung
                 Wert = ZahlAusString(Kurstext, deziKomma)
 
                 If Wert <> Double.MinValue Then Exit Do
+                If vb.Len(TextDavor) = 0 Then Exit Do
 
                 GanzerText = vb.Mid(GanzerText, Position + TextDavor.Length)
 
@@ -452,10 +455,14 @@ Public Class Class_KursAktualisierung
             oWebRQ.Method = "GET"
 
             oWebResp = oWebRQ.GetResponse
-            oReader = New StreamReader(oWebResp.GetResponseStream)
-            sResult = oReader.ReadToEnd
-            oReader.Close()
-            oWebResp.Close()
+            Using oWebResp
+                oReader = New StreamReader(oWebResp.GetResponseStream)
+                Using oReader
+                    sResult = oReader.ReadToEnd
+                    oReader.Close()
+                    oWebResp.Close()
+                End Using
+            End Using
 
             Return sResult
 
@@ -671,8 +678,8 @@ Public Class Class_KursAktualisierung
         If lAnzahl = 0 Then
             ' neues Datum eintragen
 
-            Sql = "INSERT INTO Kurse (ID__IDWP, Dat_Datum, dbl_Erster, dbl_Hoch, dbl_Tief, dbl_Schluss) VALUES ({" & _
-                   IDWP.ToString & "}, " & DatumInSQL(KursDatum) & ", " & _
+            Sql = "INSERT INTO Kurse (ID__IDWP, Dat_Datum, dbl_Erster, dbl_Hoch, dbl_Tief, dbl_Schluss) VALUES ({Guid {" & _
+                   IDWP.ToString & "}}, " & DatumInSQL(KursDatum) & ", " & _
                     " NULL, NULL, NULL, " & KursNeu.ToString.Replace(",", ".") & ")"
             db_ExecuteNonQuery(Sql, oDB.Conn)
 
