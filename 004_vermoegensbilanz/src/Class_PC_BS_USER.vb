@@ -140,6 +140,7 @@ EH:
         UName = ""
         Rechner = ""
         Dim accountName As String = p.Identity.Name
+        windowsIdentity.Dispose()
         ' Mono names the account without its computer ("root" instead of "PC\root")
         If accountName.IndexOf("\") < 0 Then accountName = Environment.MachineName & "\" & accountName
         ' Hole den Account-Namen ohne Domain oder Computer-Namen
@@ -194,6 +195,7 @@ EH:
         Else
         End If
 
+        windowsIdentity.Dispose()
         User_LogInState = priv
     End Function
 
