@@ -533,7 +533,7 @@ TryAgain:
         End If
     End Sub
     ''' <summary>
-    ''' Maps 1 to 0, 2 to 1, 3 to 0 (person 1's slot), and 4 to 10 to nr - 2, e.g. 4 to 2 and 10 to
+    ''' Maps 1 to 0, 2 to 1, 3 to 0 (person 1's slot), and 4 to 10 to nr - 1, e.g. 4 to 3 and 9 to
     ''' 8. Any other number is logged and falls back to 0.
     ''' </summary>
     Private Function Nr123ToNr(ByVal nr As Byte) As Byte
@@ -543,7 +543,7 @@ TryAgain:
             Case 3          '3    0
                 Return 0
             Case 4 To 10
-                Return nr - 2
+                Return nr - 1
             Case Else
                 Fehler("Get_PersDaten_perPNr123 > Falsche PersonenNr übergeben")
                 Return 0
@@ -857,12 +857,14 @@ TryAgain:
             Text += Anz.ToString & " Verträge" & vbCrLf
 
             oTa.Commit()
+            oDB.Conn.Close()
             MessageBox.Show("Person wurde gelöscht. " & vbCrLf & vbCrLf & Text, " ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
 
         Catch ex As Exception
             ' Nothing is committed on error, and the message reports that the person was not
             ' deleted.
             oTa.Rollback()
+            oDB.Conn.Close()
             Fehler(ex, "Beim Löschen einer Person ist ein Fehler aufgetreten. Person wurde nicht gelöscht.")
         End Try
     End Sub
@@ -1105,6 +1107,7 @@ TryAgain:
             Text += Anz.ToString & " Kunden" & vbCrLf
 
             oTa.Commit()
+            oDB.Conn.Close()
             If MitAbschlussDialog Then
                 MessageBox.Show("Kunde wurde gelöscht. " & vbCrLf & vbCrLf & Text, " ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
@@ -1118,6 +1121,7 @@ TryAgain:
 
         Catch ex As Exception
             oTa.Rollback()
+            oDB.Conn.Close()
             Fehler(ex, "Beim Löschen eines Kunden ist ein Fehler aufgetreten. Person wurde nicht gelöscht.")
         End Try
     End Sub
@@ -1234,7 +1238,7 @@ TryAgain:
                     picbox.Sizing = DevExpress.XtraPrinting.ImageSizeMode.AutoSize
                 Else
                     picbox.Sizing = DevExpress.XtraPrinting.ImageSizeMode.ZoomImage
-                    picbox.Size = New Size(bes_Hoehe_mm, bes_Breite_mm)
+                    picbox.Size = New Size(bes_Breite_mm, bes_Hoehe_mm)
                 End If
                 picbox = Nothing
             Else        'kein Logo vorhanden
