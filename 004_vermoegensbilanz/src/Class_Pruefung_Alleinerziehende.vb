@@ -7,8 +7,8 @@ Public Class Class_Pruefung_Alleinerziehende
     Dim jnFehleranzeige As Boolean
 
     ''' <summary>
-    ''' This is never cleared, so a second call on the same instance still holds the names from the
-    ''' first call.
+    ''' This is cleared at the start of each call, so a second call on the same instance only holds
+    ''' the names from that call.
     ''' </summary>
     Dim sGesamtFehler As String = ""
 
@@ -20,6 +20,7 @@ Public Class Class_Pruefung_Alleinerziehende
 
         Me.jnFehleranzeige = Fehleranzeige
 
+        sGesamtFehler = ""
         Start()
 
         If sGesamtFehler = "" Then
