@@ -60,6 +60,7 @@ Public Class Class_Pruefung_DB_WP
         Dim zaehler As Integer = 0
         f = New Form_warten("Prüfe Verträge ..", True)
         f.Show()
+        Try
         ' Lets the wait form paint before the first query blocks the thread. The DoEvents call in
         ' each loop keeps the counter text updating.
         Application.DoEvents()
@@ -222,8 +223,10 @@ Public Class Class_Pruefung_DB_WP
             Application.DoEvents()
         Next
 
+        Finally
         f.Cursor = Cursors.Default
         f.Ende()
+        End Try
 
     End Sub
 
