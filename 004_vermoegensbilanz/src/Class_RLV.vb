@@ -197,7 +197,7 @@ Public Class Class_RLV
                     If IsNumeric(oDataview.Item(i).Row("dbl_RenditeAktuell")) Then
                         oDataview.Item(i).Row("Rendite") = oDataview.Item(i).Row("dbl_RenditeAktuell")
                     End If
-                    If IsNumeric(oDataview.Item(i).Row("dbl_RenditeAktuell")) Then
+                    If IsNumeric(oDataview.Item(i).Row("dbl_Rendite")) Then
                         oDataview.Item(i).Row("RenditeSpezial") = oDataview.Item(i).Row("dbl_Rendite")
                     End If
                 ElseIf oDataview.Item(i).Row("lon_Art") Like "1050101##" Then 'konventionelle Investmentzertifikate
@@ -224,7 +224,7 @@ Public Class Class_RLV
         For i = 0 To oDataview.Count - 1
             If oDataview.Item(i).Row("NB") = False Then
                 'weiterzählenx actuelles Vermögen
-                angabe += CDbl(oDataview.Item(i).Row("wae_Wertaktuell"))
+                If IsNumeric(oDataview.Item(i).Row("wae_Wertaktuell")) Then angabe += CDbl(oDataview.Item(i).Row("wae_Wertaktuell"))
                 If IsNumeric(oDataview.Item(i).Row("wae_WertAktuell")) AndAlso IsNumeric(oDataview.Item(i).Row("Rendite")) Then
                     Rendite += oDataview.Item(i).Row("wae_WertAktuell") * oDataview.Item(i).Row("Rendite")
                 End If
