@@ -23,7 +23,7 @@ Public Class Class_RTF
         s = s.Replace("<i>", "\i ")
         s = s.Replace("</i>", "\i0 ")
         s = s.Replace("<u>", "\ul ")
-        s = s.Replace("</u>", "\ulnone")
+        s = s.Replace("</u>", "\ulnone ")
         s = s.Replace("<br>", "\par" & vbCrLf)
         s = s.Replace("<tab>", "\tab ")
         s = s.Replace("ä", "\'e4")
@@ -35,8 +35,8 @@ Public Class Class_RTF
 
         s = s.Replace("<ul>", "\pard{\pntext\f1\'B7\tab}{\*\pn\pnlvlblt\pnf1\pnindent0{\pntxtb\'B7}}\fi-284\li568 ")
         s = s.Replace("<li>", "{\pntext\f1\'B7\tab}")
-        s = s.Replace("</li>", "\par")
-        s = s.Replace("</ul>", "\pard\par")
+        s = s.Replace("</li>", "\par ")
+        s = s.Replace("</ul>", "\pard\par ")
 
         s = s.Replace("<7>", "\fs14 " & vbCrLf)
         s = s.Replace("<8>", "\fs16 " & vbCrLf)
