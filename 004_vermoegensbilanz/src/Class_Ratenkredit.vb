@@ -144,12 +144,14 @@ Public Class Class_Ratenkredit
       If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
 
     Catch myException As Exception
-      ' The error is reported and rolled back but not passed on; the caller sees a normal return.
+      ' The error is reported and rolled back, then passed on to the caller.
       Class_Fehler.Fehler(myException, "cLV > LV_Projektdaten_Speichern")
 
       myTransaction.Rollback()
 
       If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
+
+      Throw
 
     End Try
 
