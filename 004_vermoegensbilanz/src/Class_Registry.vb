@@ -27,6 +27,7 @@ Public Class Class_Registry
         End If
 
         oValue = oRegkey.GetValue(skey)                  'Lesen. unter dem entsprechenden Parameter
+        oRegkey.Close()
 
         If oValue Is Nothing Then Return Nothing
         Return oValue
