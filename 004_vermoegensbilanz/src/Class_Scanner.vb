@@ -73,7 +73,9 @@ Public Class Class_Scanner
             objImageFile.SaveFile(JPG_PfadDateiG)
             JPG_PfadDatei = IO.Path.Combine(tmpPfad, IO.Path.GetFileNameWithoutExtension(IO.Path.GetRandomFileName) & ".jpg")
 
-            JPEGCompression(System.Drawing.Image.FromFile(JPG_PfadDateiG), JPG_PfadDatei, 100)
+            Using Img As System.Drawing.Image = System.Drawing.Image.FromFile(JPG_PfadDateiG)
+                JPEGCompression(Img, JPG_PfadDatei, 100)
+            End Using
         Else
             MsgBox("Es wurde kein Bild erfasst!", MsgBoxStyle.Information, "Information")
         End If
@@ -100,7 +102,8 @@ Public Class Class_Scanner
         DevExpress.XtraReports.UI.XtraReport.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, Rep), True)
 
         Dim B As DevExpress.XtraReports.UI.XRPictureBox = CType(XR1.Bands("TopMargin").Controls("pictureBox1"), DevExpress.XtraReports.UI.XRPictureBox)
-        B.Image = New System.Drawing.Bitmap(JPG_PfadDateiG)
+        Dim Bmp As System.Drawing.Bitmap = New System.Drawing.Bitmap(JPG_PfadDateiG)
+        B.Image = Bmp
 
         B.Visible = True
         With B
@@ -111,6 +114,8 @@ Public Class Class_Scanner
 
         PDF_PfadDatei = IO.Path.Combine(IO.Path.GetDirectoryName(JPG_PfadDatei), IO.Path.GetFileNameWithoutExtension(JPG_PfadDatei)) & ".pdf"
         XR1.ExportToPdf(PDF_PfadDatei)
+        XR1.Dispose()
+        Bmp.Dispose()
 
         XR1 = Nothing
 
