@@ -65,7 +65,7 @@ Public Class Class_Sicherheiten
       sText.Append("<br>" & "- " & s1 & "  " & _
                                 FormatNumber(R("wae_Betrag"), -1) & " EUR " & _
                                 " vom " & R("dat_Vertragsdatum").toshortdatestring)
-      If R("txt_sText") <> "" And Not IsDBNull(R("txt_sText")) Then sText.Append("<br>" & " " & " " & R("txt_sText").ToString)
+      If Not IsDBNull(R("txt_sText")) AndAlso R("txt_sText") <> "" Then sText.Append("<br>" & " " & " " & R("txt_sText").ToString)
 
       If Not IsDBNull(R("ID__Verbindlichkeit")) Then
 
@@ -115,14 +115,14 @@ Public Class Class_Sicherheiten
     Try
       Dim sSQL As String   '-------------
       ' The inner join omits entries without a creditor. The left join repeats an entry once per
-      ' collateral row linked to it. Entries are ordered by division, then rank.
+      ' collateral row linked to it; the loop skips these repeats. Entries are ordered by division, then rank.
       sSQL = " SELECT     Vertragspartner.txt_Firma1, Grundbuch.byt_Abteilung, Grundbuch.byt_Rangstelle, " & _
              "Grundbuch.byt_Art, Grundbuch.wae_Betrag," & _
              "            Grundbuch.ID, Grundbuch.dat_DatumEintrag, Grundbuch.txt_sText, Sicherheiten.byt_Art AS Expr1, Sicherheiten.txt_sText AS Expr2, Sicherheiten.dat_Vertragsdatum, " & _
              "            Sicherheiten.wae_Betrag AS ZwErklBetrag, Sicherheiten.txt_Sicherheitenbeschreibung " & _
              "FROM       ((Vertragspartner INNER JOIN Grundbuch ON Vertragspartner.ID = Grundbuch.ID__GSGlaeubiger) LEFT OUTER JOIN Sicherheiten ON Grundbuch.ID = Sicherheiten.ID__Grundbuch) " & _
              " WHERE      Grundbuch.ID__VVHuG={Guid {" & id_Verm.ToString & "}} " & _
-             "ORDER BY   Grundbuch.byt_Abteilung, Grundbuch.byt_Rangstelle"
+             "ORDER BY   Grundbuch.byt_Abteilung, Grundbuch.byt_Rangstelle, Grundbuch.ID"
 
       Dim oTab As New Class_DBTabelleZumAnzeigen("Grundbuch", oDB.Conn)
       oTab.DT_aus_DB_fuellen(sSQL)
@@ -130,18 +130,21 @@ Public Class Class_Sicherheiten
       Dim oTab_2 As New Class_DBTabelleZumAnzeigen("Sicherheiten", oDB.Conn)
       oTab_2.DT_aus_DB_fuellen("")
       Dim R As DataRow, R1 As DataRow
+      Dim ID_Vorher As Object = Nothing
       For Each R In oTab.Get_DT.Rows
+        If ID_Vorher IsNot Nothing AndAlso R("ID").Equals(ID_Vorher) Then Continue For
+        ID_Vorher = R("ID")
         sText.Append("<br>Abt" & R("byt_Abteilung").ToString & "  " & R("byt_Rangstelle").ToString & ".Rang:  " & _
                      Betrag(R("wae_Betrag")) & " " & GBEintragArt(R("byt_Art").ToString) & " z.G. " & _
                      R("txt_firma1"))
-        If Trim(R("txt_sText")) <> "" Then sText.Append("<br>" & R("txt_sText"))
+        If Trim(R("txt_sText").ToString) <> "" Then sText.Append("<br>" & R("txt_sText"))
 
         ' Only division 3 entries get their purpose declarations listed. They are matched on
         ' ID__Grundbuch against the second table.
         If R("Byt_Abteilung") = 3 Then
           ' jetzt alle Zweckererklärungen suchen
           For Each R1 In oTab_2.Get_DT.Rows
-            If R1("ID__Grundbuch") = R("ID") Then sText.Append("<9>" & "<br>" & " - Zweckerklärung über " & _
+            If Not IsDBNull(R1("ID__Grundbuch")) AndAlso R1("ID__Grundbuch") = R("ID") Then sText.Append("<9>" & "<br>" & " - Zweckerklärung über " & _
                                                                Betrag(R1("wae_Betrag")) & " EUR v. " & _
                                                                R1("dat_Vertragsdatum").toshortdatestring & _
                                                                " für " & VerbindlkDaten(R1("ID__Verbindlichkeit")) & "<9>")
@@ -202,7 +205,7 @@ Public Class Class_Sicherheiten
         If Not IsDBNull(R("GrubuText")) AndAlso R("GrubuText") <> "" Then sText.Append("<br>" + " " + " " + R("GrubuText").ToString)
       End If
 
-      If R("txt_sText") <> "" And Not IsDBNull(R("txt_sText")) Then sText.Append("<br>" + " " + " " + R("txt_sText").ToString)
+      If Not IsDBNull(R("txt_sText")) AndAlso R("txt_sText") <> "" Then sText.Append("<br>" + " " + " " + R("txt_sText").ToString)
     Next
     Return sText.ToString
   End Function
