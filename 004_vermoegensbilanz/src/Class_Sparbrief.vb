@@ -178,7 +178,9 @@ Public Class Class_Sparbrief
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "class Anleihe > Projektdaten_Speichern")
-            DBTrans.Rollback()
+            If DBTrans.Connection IsNot Nothing Then
+                DBTrans.Rollback()
+            End If
             If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then
                 M_Prog.oDB.Conn.Close()
             End If
@@ -282,7 +284,7 @@ Public Class Class_Sparbrief
                 ' Coupon dates are stepped from the end date's month and day, starting two years
                 ' before the purchase year. ZinsIntervall must be at least 1, otherwise e never
                 ' passes Enddatum and the loop never ends.
-                d = New Date(Kaufdatum.Year - 2, Enddatum.Month, Enddatum.Day)
+                d = Enddatum.Date.AddYears(Kaufdatum.Year - 2 - Enddatum.Year)
                 Anz = 0
                 Gesamtzins = 0
                 Do
@@ -302,7 +304,7 @@ Public Class Class_Sparbrief
                     End If
                 Loop
             Else
-                d = New Date(Kaufdatum.Year - 2, Enddatum.Month, Enddatum.Day)
+                d = Enddatum.Date.AddYears(Kaufdatum.Year - 2 - Enddatum.Year)
                 Anz = 0
                 Gesamtzins = 0
                 Do
@@ -315,7 +317,7 @@ Public Class Class_Sparbrief
                             Dim EinZinsBerechnet As Double = Class_KfmRechnen.Zins(1, Nennwert, Zinssatz, ZinslaufAb, ErsterZinstermin)
                             Gesamtzins = Gesamtzins + EinZinsBerechnet
                             If e <= Today.Date Then
-                                ZinsBisHeute = ZinsBisHeute + EinerZins
+                                ZinsBisHeute = ZinsBisHeute + EinZinsBerechnet
                             End If
                         Else
                             Gesamtzins = Gesamtzins + EinerZins
