@@ -92,6 +92,7 @@ Public Class Class_Steuerrechnen
 
     Private Sub ZastSoli()
         ZastAbgSteuer = Class_KfmRechnen.KfmRunden((SteuerBrutto - Freigestellt) * ZastAbgSteuerSatz / 100, 2)
+        If ZastAbgSteuer < 0 Then ZastAbgSteuer = 0
         'Freistellungsauftrag kann nur auf  vollen Betrag gruppert sein
         Soli = Class_KfmRechnen.KfmRunden(ZastAbgSteuer * SoliSatz / 100, 2)
     End Sub
@@ -100,6 +101,7 @@ Public Class Class_Steuerrechnen
     Private Sub HalbeinkuenfteVerfahren()
         ' Half-income method taxes only half of the gross before the exemption is taken off.
         ZastAbgSteuer = Class_KfmRechnen.KfmRunden(((SteuerBrutto / 2) - Freigestellt) * ZastAbgSteuerSatz / 100, 2)
+        If ZastAbgSteuer < 0 Then ZastAbgSteuer = 0
         'Freistellungsauftrag kann nur auf  vollen Betrag gruppert sein
         Soli = Class_KfmRechnen.KfmRunden(ZastAbgSteuer * SoliSatz / 100, 2)
     End Sub
