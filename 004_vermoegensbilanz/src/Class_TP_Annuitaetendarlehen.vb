@@ -859,6 +859,7 @@ Partial Public Class Class_TP_Annuitaetendarlehen
             Intervall1 = Me.Intervall_Aktuell
             Zinssatz1 = Me.Zinssatz_aktuell
             Annuitaet1 = Me.Annuitaet_aktuell
+            If Tilgungssatz <> Double.MinValue Then Tilgungssatz1 = Tilgungssatz
             VoraussDarlehensende1 = Me.VoraussDarlehensende
         Catch ex As Exception
             Call Class_Fehler.Fehler(ex, "Class_Annuitaetendarlehen > AktuelleDatenErmitteln")
