@@ -37,10 +37,10 @@ Public Class Class_Termine
             If DV_Termine(z)("lon_Tage") = 0 Then s = s & "Heute:  "
 
             s = s & Format(DV_Termine(z)("dat_Datum"), "ddd  dd.MM.yyyy")
-            TextLaenge = CStr(DV_Termine(z)("txt_sText")).Length
+            TextLaenge = DV_Termine(z)("txt_sText").ToString.Length
             ' The text is cut to 100 characters: a 130-character text shows its first 100 followed
             ' by "...".
-            s = s & vbNewLine & Left(CStr(DV_Termine(z)("txt_sText")), 100)
+            s = s & vbNewLine & Left(DV_Termine(z)("txt_sText").ToString, 100)
             If TextLaenge > 100 Then s = s & "..."
             s = s & vbNewLine & vbNewLine
         Next
@@ -385,6 +385,7 @@ Public Class Class_Termine
                 Dim oVorschau As New Form_Druckvorschau(oReport, True, False)
                 oVorschau.ShowDialog()
                 oVorschau.Close()
+                oVorschau.Dispose()
                 Return Nothing
             End If
 
