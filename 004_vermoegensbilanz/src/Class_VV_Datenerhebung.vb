@@ -16,6 +16,7 @@ Public Class Class_VV_Datenerhebung
 
     Dim Gliederung_DB_Bezeichnung As String = "" 'z. B. 'Verwendungszweck'
     Dim Gliederung_Anzahl_Kategorie As Byte = 0
+    Dim Gliederung_Anzahl_Vermoegen As Integer = 0
     Dim Gliederung_DBTabVermVerbSpalteBez As String = "" 'z. B. 'lon_Verwendung'
     Dim Gliederung_Bezeichnung As String = "" 'z. B. 'Verwendungszweck' --> zur Anzeige im Titel 
     Dim SummeVerm As Double
@@ -275,8 +276,12 @@ Public Class Class_VV_Datenerhebung
                 DT.Rows.Remove(DT.Rows(i))
             End If
         Next
-        DT.Columns.Add("NeuerWert", GetType(String))
-        DT.Columns.Add("Waehrung", GetType(String))
+        If Not DT.Columns.Contains("NeuerWert") Then
+            DT.Columns.Add("NeuerWert", GetType(String))
+        End If
+        If Not DT.Columns.Contains("Waehrung") Then
+            DT.Columns.Add("Waehrung", GetType(String))
+        End If
         For i = 0 To DT.Rows.Count - 1
             ' A numeric code above 0 is looked up as ISONum in Laender. A missing match gives an
             ' empty currency, and no code means EUR.
@@ -366,6 +371,8 @@ Public Class Class_VV_Datenerhebung
                         oDB.Conn.Close()
                     End If
                 End Try
+
+                Gliederung_Anzahl_Vermoegen = strlstNames.Count
 
                 strSQL = "SELECT txt_Text, lon_IdentNr " & _
                             "FROM ListenKategorie " & _
@@ -586,11 +593,11 @@ Public Class Class_VV_Datenerhebung
             For i As Integer = 0 To DV.Count - 1
                 Verbindlichkeitsoberpunkt = AusDB(DV(i).Item(Gliederung_DBTabVermVerbSpalteBez), 1)
                 If Verbindlichkeitsoberpunkt = 21 Then
-                    IndexVerbindlichkeiten = 1
+                    IndexVerbindlichkeiten = Gliederung_Anzahl_Vermoegen + 1
                 ElseIf Verbindlichkeitsoberpunkt = 22 Then
-                    IndexVerbindlichkeiten = 2
+                    IndexVerbindlichkeiten = Gliederung_Anzahl_Vermoegen + 2
                 ElseIf Verbindlichkeitsoberpunkt = 25 Then
-                    IndexVerbindlichkeiten = 3
+                    IndexVerbindlichkeiten = Gliederung_Anzahl_Vermoegen + 3
                 Else
                     ' In the "alle" case, codes other than 21, 22 and 25 use the stored code
                     ' itself as the row index. That code must not exceed
