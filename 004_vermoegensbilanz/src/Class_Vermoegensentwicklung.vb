@@ -7,8 +7,8 @@ Imports DevExpress.XtraReports.UI
 Public Class Class_Vermoegensentwicklung
 
     ''' <summary>
-    ''' Holds the history of one customer as loaded by Daten_einlesenInDV. Chart filtering writes
-    ''' into it.
+    ''' Holds the history of one customer as loaded by Daten_einlesenInDV. Chart filtering works
+    ''' on a copy of it.
     ''' </summary>
     Private DT As DataTable
     Public DV_Chart As DataView
@@ -198,14 +198,15 @@ Public Class Class_Vermoegensentwicklung
             oErhebung.A_Initialisierung(M_Prog.IDKunde, 0, False, False, True, 3, False, True, 0, 0, True)
 
             Dim VE As New cVermEntwicklung
+            Dim AnzGespeichert As Integer = 0
 
             ' The connection is opened here so the transaction can bind to it. It must be closed
             ' again on both paths below.
             M_Prog.oDB.Conn.Open()
             Dim myTrans As OleDb.OleDbTransaction = M_Prog.oDB.Conn.BeginTransaction
 
-            ' Either every row is written or none is. On failure the rollback runs and the method
-            ' exits without a message.
+            ' Either every row is written or none is. On failure the rollback runs, the error is
+            ' reported and the method exits.
             Try
                 For i = 0 To oErhebung.DV.Count - 1
                     'Zeile weitergehen, wenn es sich um Sachwertkonto handelt
@@ -231,6 +232,7 @@ Public Class Class_Vermoegensentwicklung
                         .Wert2 = CDbl(IIf(IsDBNull(oErhebung.DV(i)("wae_Wert2")), Double.MinValue, oErhebung.DV(i)("wae_Wert2")))
                         ' Passing myTrans makes each insert part of the open transaction.
                         ._DatenSpeichernInDB1(M_Prog.eAenderArt.Neu, myTrans, True)
+                        AnzGespeichert += 1
                     End With
                 Next
 
@@ -239,10 +241,11 @@ Public Class Class_Vermoegensentwicklung
             Catch ex As Exception
                 myTrans.Rollback()
                 If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then M_Prog.oDB.Conn.Close()
+                Class_Fehler.Fehler(ex, "Class_Vermoegensentwicklung > Vermoegensentwicklung_Stand_Speichern")
                 Exit Sub
             End Try
 
-            Dim Frm As New Form_KurzhinweisNEU(CType(1, Byte), "Vermögensentwicklung", oErhebung.DV.Count.ToString & " Vermögenswerte" _
+            Dim Frm As New Form_KurzhinweisNEU(CType(1, Byte), "Vermögensentwicklung", AnzGespeichert.ToString & " Vermögenswerte" _
                 & " wurden in die Historie gespeichert.", 2, 1)
             Frm.ShowDialog()
             Frm.Dispose()
@@ -303,9 +306,9 @@ Public Class Class_Vermoegensentwicklung
     End Sub
     Public Sub Daten_Chart_filtern(ByVal PersNr As Byte, ByVal Verm1Verb2Rein3VVReport4Reini5 As Byte, ByVal Ab As Date, ByVal Bis As Date, ByVal Kategorienansicht As Boolean, ByRef Startwert As Double, ByVal intervall As Byte)
         'Funktion: filtert die Daten passend zum "Person" und "Fordg./Verb." heraus in DV_Chart Funktioniert mit drei Filterstufen
-        DV_Chart = New DataView(DT)
-        ' This writes wae_Wert into the rows of DT itself, not into a copy, and it runs before any
-        ' filter, so every row of the history is adjusted for PersNr.
+        DV_Chart = New DataView(DT.Copy)
+        ' This writes wae_Wert into the rows of a copy of DT, and it runs before any filter, so
+        ' every row of the copy is adjusted for PersNr.
         VermEntw_BeiImmoUndGegenstWerteSetzenAnhandPerson(PersNr, DV_Chart)
 
         Dim sFilter As String = ""
@@ -356,8 +359,7 @@ Public Class Class_Vermoegensentwicklung
 
             For i = DV_Chart.Count - 1 To 0 Step -1
                 ' Deleting runs backwards so the remaining indices do not shift.
-                ' DataRowView.Delete marks the row in DT itself, so later views on the same DT no
-                ' longer show it until Daten_einlesenInDV reloads.
+                ' DataRowView.Delete marks the row in the copy only, so DT keeps it.
                 If DV_Chart(i)("wae_Wert") = -999999.99 Then DV_Chart(i).Delete()
             Next
         End If
@@ -967,6 +969,8 @@ Public Class Class_Vermoegensentwicklung
         p = New Form_Druckvorschau(report1, True, False)
         p.ShowDialog()
         p.Close()
+        p.Dispose()
+        report1.Dispose()
         Return Nothing
 
     End Function
