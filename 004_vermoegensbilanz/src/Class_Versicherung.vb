@@ -179,7 +179,7 @@ Public Class Class_Versicherung
                     oTermine4.idVertrag = System.Guid.Empty
                     oTermine4.intern = True
                     oTermine4.erledigt = True
-                    oTermine4.DatenSpeichernInDB(eAenderArt.Loeschen, oTran)
+                    oTermine4.DatenSpeichernInDB(eAenderArt.Aendern, oTran)
                 End If
 
                 ' Termin 3 löschen oder internalisieren
@@ -189,7 +189,7 @@ Public Class Class_Versicherung
                     oTermine3.idVertrag = System.Guid.Empty
                     oTermine3.intern = True
                     oTermine3.erledigt = True
-                    oTermine3.DatenSpeichernInDB(eAenderArt.Loeschen, oTran)
+                    oTermine3.DatenSpeichernInDB(eAenderArt.Aendern, oTran)
                 End If
 
                 ' Termin 2 löschen oder internalisieren
@@ -199,7 +199,7 @@ Public Class Class_Versicherung
                     oTermine2.idVertrag = System.Guid.Empty
                     oTermine2.intern = True
                     oTermine2.erledigt = True
-                    oTermine2.DatenSpeichernInDB(eAenderArt.Loeschen, oTran)
+                    oTermine2.DatenSpeichernInDB(eAenderArt.Aendern, oTran)
                 End If
 
                 ' Termin 1 löschen oder internalisieren
@@ -209,7 +209,7 @@ Public Class Class_Versicherung
                     oTermine1.idVertrag = System.Guid.Empty
                     oTermine1.intern = True
                     oTermine1.erledigt = True
-                    oTermine1.DatenSpeichernInDB(eAenderArt.Loeschen, oTran)
+                    oTermine1.DatenSpeichernInDB(eAenderArt.Aendern, oTran)
                 End If
 
                 'Auch die Versicherungen löschen!
