@@ -72,7 +72,7 @@ Public Class Class_Wertpapiere
             ' The WKN comes from txt_KennNr if it is set. Otherwise, for a German ISIN, it is
             ' characters 6 to 11: "DE000ABC1234" gives "ABC123". Papers with neither are skipped
             ' and listed in sFehler.
-            If oRow("txt_KennNr") <> "" Then
+            If oRow("txt_KennNr").ToString <> "" Then
                 sWKN = CStr(oRow("txt_KennNr"))
             ElseIf Mid(CStr(oRow("txt_ISIN")), 1, 2) = "DE" Then
                 sWKN = Mid(oRow("txt_ISIN").ToString, 6, 6)
@@ -92,7 +92,10 @@ Public Class Class_Wertpapiere
             ' data. Only name, WKN and ISIN vary per paper.
             bui.Append("1")
             bui.Append(",")
+            ' A name with a comma is quoted so that it stays within one field.
+            If InStr(Left(CStr(oRow("txt_bezeichnung")), 40), ",") > 0 Then bui.Append(Chr(34))
             bui.Append(Left(CStr(oRow("txt_bezeichnung")), 40))
+            If InStr(Left(CStr(oRow("txt_bezeichnung")), 40), ",") > 0 Then bui.Append(Chr(34))
             bui.Append(",")
             bui.Append("01.01.20")
             bui.Append(",")
@@ -133,7 +136,7 @@ Public Class Class_Wertpapiere
 
             If oRow("lon_WPArt1") <> 2 Then Continue For
 
-            If oRow("txt_KennNr") <> "" Then
+            If oRow("txt_KennNr").ToString <> "" Then
                 sWKN = CStr(oRow("txt_KennNr"))
             ElseIf Mid(CStr(oRow("txt_ISIN")), 1, 2) = "DE" Then
                 sWKN = Mid(oRow("txt_ISIN").ToString, 6, 6)
