@@ -163,7 +163,7 @@ Public Class Class_ZP_Wertpapier
                     dv.Item(i)("Tage") = Class_KfmRechnen.Tage(0, dr_alt("Datum"), dv.Item(i)("Datum"))
                     dv.Item(i)("AltKapital") = dr_alt("Kapital")
                     dv.Item(i)("Zins") = Class_KfmRechnen.Zins(ZBM, dv.Item(i)("AltKapital"), dr_alt("Zinssatz"), dv.Item(i)("Tage"))
-                    ' Interest accrues across rows until a row of Art 2, 3 or 8 resets it. For
+                    ' Interest accrues across rows until a row of Art 2, 3, 7 or 8 resets it. For
                     ' example, 5.00 at a rate change plus 7.50 here gives aufgZins 12.50.
                     dv.Item(i)("aufgZins") = dr_alt("aufgZins") + dv.Item(i)("Zins")
                     ' Ein mit Zinsen belasten
@@ -268,6 +268,8 @@ Public Class Class_ZP_Wertpapier
                     ' Gesamtzins berechnen
                     dv.Item(i)("Zins_gesamt") = dr_alt("Zins_gesamt") + dv.Item(i)("aufgZins")
                     dv.Item(i)("Zins_gesamt") = Class_KfmRechnen.KfmRunden(dv.Item(i)("Zins_gesamt"), 2)
+                    ' aufgelaufene Zinsen auf Null setzen
+                    dv.Item(i)("aufgZins") = 0
                     Exit Select
                 Case 8 ' Ende ohne Zinskapitalisierung
                     dv.Item(i)("Tage") = Class_KfmRechnen.Tage(0, dr_alt("Datum"), dv.Item(i)("Datum"))
