@@ -220,6 +220,10 @@ Wiederholung:               'Sprungmarke
             End If
 
         Catch exp As Exception
+            If MitProgressbar AndAlso F IsNot Nothing AndAlso Not F.IsDisposed Then
+                F.Close()
+                F.Dispose()
+            End If
             Class_Fehler.Fehler(exp, "Class_ZipSev > DatensicherungInZipDatei" & vbCrLf & targetPath)
         End Try
 
@@ -324,6 +328,7 @@ Wiederholung:               'Sprungmarke
                                 System.IO.Path.Combine(inSourceVerz, "save_db.ini"))
         End If
 
+        Try
         'inSourceVerz: Datei Error.log  zwischen speichern
         If System.IO.File.Exists(System.IO.Path.Combine(inSourceVerz, "Error.log")) Then
             ' Error.log gets the same treatment and ends up in the archive as save_Error.log.
@@ -346,8 +351,8 @@ Wiederholung:               'Sprungmarke
                                                  hdl.ToInt32)
 
         Else
-            ' If there is neither a progress dialog nor a TextBox, no zip call is made and the
-            ' function returns 0. The caller then reports "0 Dateien gesichert".
+            ' Without a progress dialog, the handle of the given TextBox is passed. Without a
+            ' TextBox, a handle of 0 is passed, so no progress output window is given.
             If TxtProgress IsNot Nothing Then
                 hdl = TxtProgress.Handle
                 AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
@@ -357,12 +362,21 @@ Wiederholung:               'Sprungmarke
                                                      inPw, _
                                                      vollVerz, _
                                                      hdl.ToInt32)
+            Else
+                AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
+                                                     inSourceVerz, _
+                                                     "*.*", _
+                                                     unterverzeichnisse, _
+                                                     inPw, _
+                                                     vollVerz, _
+                                                     0)
             End If
         End If
 
+        Finally
         'inSourceVerz: Datei db.ini zurücksetzen
         If System.IO.File.Exists(System.IO.Path.Combine(inSourceVerz, "save_db.ini")) Then
-            ' The restore runs only once sevZIP_ZipFolderEx has returned. Until then the live
+            ' The restore runs once sevZIP_ZipFolderEx has returned or failed. Until then the live
             ' folder holds save_db.ini and no db.ini.
             System.IO.File.Move(System.IO.Path.Combine(inSourceVerz, "save_db.ini"), _
                                 System.IO.Path.Combine(inSourceVerz, "db.ini"))
@@ -374,6 +388,7 @@ Wiederholung:               'Sprungmarke
                                 System.IO.Path.Combine(inSourceVerz, "Error.log"))
         End If
 
+        End Try
         Return AnzahlSichern
 
     End Function
@@ -533,8 +548,8 @@ Wiederholung:               'Sprungmarke
             ' The export archive is unpacked into a fresh random temp folder.
             Dim rück As Long = AusZipExtrahieren(ZipPfadDatei, targetTmp, "<ZIP_PASSWORD>", 2, "*.*")
 
-            ' Only 0 is treated as a failed extraction here.
-            If rück = 0 Then
+            ' Zero or a negative result is treated as a failed extraction here.
+            If rück <= 0 Then
                 Class_Fehler.Fehler("Datenbankimport ist fehlgeschlagen. Export in TempPfad war nicht möglich. Class_ZipSev > DatenbankimportAusZipDatei")
                 Exit Sub
             End If
@@ -570,10 +585,8 @@ Wiederholung:               'Sprungmarke
                     For Each file In target.GetFiles
                         file.Delete()
                     Next
-                    ' DirectoryInfo.Delete without recursion needs an empty folder. A subfolder
-                    ' inside it throws into the catch below, and the import stops after the old
-                    ' database file has already been deleted.
-                    target.Delete()
+                    ' The folder is deleted together with any subfolders.
+                    target.Delete(True)
                 End If
             End If
 
@@ -603,10 +616,12 @@ Wiederholung:               'Sprungmarke
                 Dim ziel As String = System.IO.Path.Combine(System.IO.Path.Combine(dbPfadname, "dokumente"), dbName)
                 Dim ziner As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(System.IO.Path.Combine(System.IO.Path.Combine(targetTmp, "dokumente"), dbName))
 
-                ' Only the top-level files of the documents folder are moved. Subfolders stay in
-                ' the temp folder.
+                ' The top-level files and the subfolders of the documents folder are moved.
                 For Each fil As System.IO.FileInfo In ziner.GetFiles
                     fil.MoveTo(System.IO.Path.Combine(ziel, fil.Name))
+                Next
+                For Each unterOrdner As System.IO.DirectoryInfo In ziner.GetDirectories
+                    unterOrdner.MoveTo(System.IO.Path.Combine(ziel, unterOrdner.Name))
                 Next
 
             End If
@@ -839,8 +854,8 @@ Wiederholung:               'Sprungmarke
         Dim unzulZeichen As Char() = System.IO.Path.GetInvalidFileNameChars
         Dim zeichen As String
         Dim erlaubt = "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz_-"
-        For i As Integer = 0 To erlaubt.Length - 1
-            zeichen = erlaubt.Substring(i, 1)
+        For i As Integer = 0 To Dateiname.Length - 1
+            zeichen = Dateiname.Substring(i, 1)
             If erlaubt.IndexOf(zeichen) < 0 Then Return False
         Next
     End Function
