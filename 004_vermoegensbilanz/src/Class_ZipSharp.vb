@@ -27,6 +27,7 @@ Public Class Class_ZipSharp
 
         Try
             _withSubFolders = mitUnterordner ' We wish to backup subfolders
+            _uptoFileCount = 0
 
             ' _withSubFolders is set first because FolderContentsCount only recurses when it is
             ' True; the count becomes the divisor for the percentage.
@@ -58,6 +59,7 @@ Public Class Class_ZipSharp
             Return True
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Testfastzipcreate")
+            If mitFortschrittsdialog Then f.Close()
             Return False
         End Try
 
