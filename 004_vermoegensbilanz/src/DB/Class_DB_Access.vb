@@ -252,7 +252,7 @@ Public Class Class_DB_Access
                         dbe.CompactDatabase( _
                                "Data Source=" & DBPfadDatei & ";" & _
                                "Jet OLEDB:Database Password=" & DBK & ";", _
-                               "Data Source=" & DBPfadDatei & ".bak;" & "Jet OLEDB:Encrypt Database=False;" & _
+                               "Data Source=" & DBPfadDatei & ".bak;" & _
                                "Jet OLEDB:Database Password=" & DBK & ";")
                     Case 1
                         ' verschlüsseln
