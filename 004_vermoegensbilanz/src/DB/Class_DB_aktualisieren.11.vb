@@ -87,6 +87,8 @@ Partial Public Class Class_DB_aktualisieren
             Class_Fehler.SchreibeInFehlerdatei("DB-Update von Vers. 14 auf Vers. 15 (2) erfolgreich durchgeführt." & vbNewLine & oDB.Get_DBPfadDatei)
 
         Catch ex As Exception
+            If objRecordset IsNot Nothing AndAlso objRecordset.State <> 0 Then objRecordset.Close()
+            objRecordset = Nothing
             Class_Fehler.Fehler(ex, "Class_DB_aktualisieren > DBakt_14_15(2)")
             Fehler = True
             Exit Sub
@@ -196,6 +198,8 @@ Partial Public Class Class_DB_aktualisieren
             Class_Fehler.SchreibeInFehlerdatei("DB-Update von Vers. 15 auf Vers. 16 (2) erfolgreich durchgeführt." & vbNewLine & oDB.Get_DBPfadDatei)
 
         Catch ex As Exception
+            If objRecordset IsNot Nothing AndAlso objRecordset.State <> 0 Then objRecordset.Close()
+            objRecordset = Nothing
             Class_Fehler.Fehler(ex, "Class_DB_aktualisieren > DBakt_15_16(2)")
             Fehler = True
             Exit Sub
