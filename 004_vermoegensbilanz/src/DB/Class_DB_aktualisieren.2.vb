@@ -491,6 +491,7 @@ Namespace DB
                 ' Rollback covers only the commands run through Trans. Fehler is set to True, and
                 ' Exit Sub keeps the recompute phase from running.
                 Trans.Rollback()
+                If acnX.State <> 0 Then acnX.Close()
                 If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
                 Class_Fehler.Fehler(ex, "Fehler bei der Aktualisierung der Datenbank aufgetreten")
                 Fehler = True
