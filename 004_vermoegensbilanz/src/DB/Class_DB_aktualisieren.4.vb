@@ -138,6 +138,7 @@ Partial Public Class Class_DB_aktualisieren
             cn.Close()
             cn = Nothing
         Catch exi
+            If cn IsNot Nothing AndAlso cn.State <> 0 Then cn.Close()
             ' A failure here only sets Fehler. The version still rises to 6, and the new columns
             ' then stay without the zero-length allowance.
             Fehler = True
@@ -321,7 +322,11 @@ Partial Public Class Class_DB_aktualisieren
                         ' and then 14.06.2012. AddMonths keeps the day inside the target month, so
                         ' 30.01 plus one month gives the end of February.
                         dt_Vertragsende = CDate(dtRow("dat_bis")).AddDays(-1)
-                        dt_Vertragsende = dt_Vertragsende.AddMonths(CInt(dtRow("BYT_INTERVALLALLMON")))
+                        If dt_Vertragsende <= Date.MaxValue.AddMonths(-CInt(dtRow("BYT_INTERVALLALLMON"))) Then
+                            dt_Vertragsende = dt_Vertragsende.AddMonths(CInt(dtRow("BYT_INTERVALLALLMON")))
+                        Else
+                            dt_Vertragsende = Date.MaxValue.Date
+                        End If
 
                         'Frist bei Vertragsende
                         If Not IsDBNull(dtRow("dat_Vertragsende")) AndAlso dt_Vertragsende > CDate(dtRow("dat_Vertragsende")) Then dt_Vertragsende = CDate(dtRow("dat_Vertragsende"))
