@@ -1296,7 +1296,7 @@ Partial Public Class Class_DB_aktualisieren
                     Class_DBCmd.db_ExecuteNonQuery(sSQL, oDB.Conn)
                 End If
                 ' Rentenzahlungen gestuft
-                Dim zeile() As String = CStr(dr.Item("txt_Vertragsart2")).Split("|"c)
+                Dim zeile() As String = dr.Item("txt_Vertragsart2").ToString.Split("|"c)
                 ' Length 3 means exactly two separators. With any other count all three amounts
                 ' are skipped, but the text fields are still cleared below.
                 If zeile.Length = 3 Then
@@ -1351,7 +1351,7 @@ Partial Public Class Class_DB_aktualisieren
                     .Brutto = dr.Item("wae_Betrag")
                     .wBrutto = dr.Item("wae_Betrag")
                     ' txt_sonstiges held the net amount as text. Non-numeric text gives 0.
-                    .Netto = IIf(IsNumeric(dr.Item("txt_sonstiges").ToString), CDbl(dr.Item("txt_sonstiges").ToString), 0)
+                    .Netto = If(IsNumeric(dr.Item("txt_sonstiges").ToString), CDbl(dr.Item("txt_sonstiges").ToString), 0)
                     .waehrung = "EUR"
                     .WKurs = 1
                     .Datum = dr.Item("dat_AB")
