@@ -7,12 +7,13 @@ Partial Public Class Class_DB_aktualisieren
     ''' ----------------------------------------------------------------------------------------
     Private Sub Uebernahme_VersRisikoArt()
         Dim dbTemp As New Class_DB_Access
-        ' Init returns True on failure. This path leaves without setting Fehler and before the
+        ' Init returns True on failure. This path sets Fehler and leaves before the
         ' main connection is opened.
         If dbTemp.Init("vbdaten.mdb", Me.oDB.Get_DBPfad, "") Then
             MessageBox.Show(dbTemp.HatFehler & vbNewLine & vbNewLine & _
                   "Die Daten-Datenbank steht nicht zur Verfügung.", "Es ist ein Fehler aufgetreten", _
                   MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Fehler = True
             Exit Sub
         End If
         Dim dtLese As New Class_DBTabelle("VersRisikoArt", dbTemp.Conn)
@@ -86,6 +87,7 @@ Partial Public Class Class_DB_aktualisieren
             MessageBox.Show(dbTemp.HatFehler & vbNewLine & vbNewLine & _
                   "Die Daten-Datenbank steht nicht zur Verfügung.", "Es ist ein Fehler aufgetreten", _
                   MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Fehler = True
             Exit Sub
         End If
         Dim dtLese As New Class_DBTabelle("Zuordnungen", dbTemp.Conn)
