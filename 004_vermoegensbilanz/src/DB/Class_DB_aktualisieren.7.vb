@@ -404,10 +404,12 @@ Partial Public Class Class_DB_aktualisieren
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Class_DB_aktualisieren > DBakt_10_11")
+            Fehler = True
+            Exit Sub
         End Try
 
-        ' This runs in every case except the two Exit Sub paths, including when the outer catch
-        ' above handled an error. The existing file is removed first, then the copy from the
+        ' This runs in every case except the Exit Sub paths of the catches above. The existing
+        ' file is removed first, then the copy from the
         ' program directory replaces it. A failure here is only reported and does not set Fehler.
         Try
             Dim FileVbd As New IO.FileInfo(IO.Path.Combine(M_Prog.oDBank.DBPfad, "vbdaten.mdb"))
