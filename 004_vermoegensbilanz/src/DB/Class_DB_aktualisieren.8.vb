@@ -90,9 +90,10 @@ Partial Public Class Class_DB_aktualisieren
             Exit Sub
         End Try
         ''### 2 #### Hier die Datenbankaktion über ADO (kein SQL) ###############################################################################################
+        Dim CN As Object = Nothing
         Try
             Dim Catalog As New ADOX.Catalog
-            Dim CN As Object = CreateObject("ADODB.Connection")
+            CN = CreateObject("ADODB.Connection")
             ' Reuses the OleDb connection string. oDB.Conn is already closed here after phase 1.
             CN.ConnectionString = oDB.Conn.ConnectionString
             CN.Open()
@@ -121,6 +122,9 @@ Partial Public Class Class_DB_aktualisieren
             Class_DBCmd.db_ExecuteNonQuery("UPDATE Daten SET lon_Zahl=12 WHERE int_LfdNr=17", oDB.Conn)
             Class_Fehler.SchreibeInFehlerdatei("DB-Update von Vers. 11 auf Vers. 12 erfolgreich durchgeführt." & vbNewLine & oDB.Get_DBPfadDatei)
         Catch ex As Exception
+            If CN IsNot Nothing AndAlso CN.State <> 0 Then
+                CN.Close()
+            End If
             Class_Fehler.Fehler(ex, "Class_DB_aktualisieren > DBakt_11_12(2)")
             Fehler = True
             Exit Sub
