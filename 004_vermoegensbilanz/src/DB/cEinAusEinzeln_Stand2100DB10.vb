@@ -351,7 +351,7 @@ Public Class cEinAusEinzeln_Stand2100DB10
             Class_Fehler.Fehler(ex, "cEinAusEinzeln > DatenLesenAusDB1")
         Finally
             If MitTR = False Then oDB.Conn.Close()
-            DR.Close()
+            If DR IsNot Nothing Then DR.Close()
         End Try
     End Sub
 
