@@ -492,13 +492,16 @@ Public Class cTermine_Stand2100DB10
 
         ' Kommunikation mit DB
         If Not MitTR Then oDB.Conn.Open()
-        Anzahl = cmd.ExecuteNonQuery()
-        ' A count other than 1 only shows a message and raises no error. For example, an update or
-        ' delete whose ID is no longer in the table reports 0 and returns normally.
-        If Anzahl <> 1 Then
-            MsgBox(Anzahl.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Anzahl = cmd.ExecuteNonQuery()
+            ' A count other than 1 only shows a message and raises no error. For example, an update or
+            ' delete whose ID is no longer in the table reports 0 and returns normally.
+            If Anzahl <> 1 Then
+                MsgBox(Anzahl.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
 
     End Sub
 End Class
