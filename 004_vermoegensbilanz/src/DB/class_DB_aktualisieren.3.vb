@@ -296,7 +296,11 @@ Partial Public Class Class_DB_aktualisieren
 
             ' When Fehler is already set, the version row stays unchanged and no commit is made
             ' here.
-            If Fehler Then Exit Sub
+            If Fehler Then
+                trans.Rollback()
+                If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
+                Exit Sub
+            End If
 
             Dim oErg As Object
             ' Row int_LfdNr 17 of Daten holds the schema version in lon_Zahl. It is written inside
@@ -319,6 +323,8 @@ Partial Public Class Class_DB_aktualisieren
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
             Class_Fehler.Fehler(ex, "Fehler bei der Aktualisierung der Datenbank aufgetreten")
             Fehler = True
+        Finally
+            If oCon.State <> 0 Then oCon.Close()
         End Try
     End Sub
 #End Region
@@ -528,7 +534,7 @@ Partial Public Class Class_DB_aktualisieren
                 Next
 
                 ' hier muss leerer Ordner EigeneDaten gelöscht werden
-                oVerz.Delete(True)
+                If oVerz.GetFileSystemInfos().Length = 0 Then oVerz.Delete(False)
             End If
 
             ' alle Musterdaten in richtigen Struktur verschieben,vorher Liste aufbauen, da Verzeichnis permanent geändert wird
@@ -553,8 +559,9 @@ Partial Public Class Class_DB_aktualisieren
 
 
         Catch ex As Exception
-            ' This outer handler logs the error but does not set Fehler.
+            ' This outer handler logs the error and sets Fehler.
             Class_Fehler.Fehler(ex, "Class_DB_aktualisieren > DBakt_3_4")
+            Fehler = True
         End Try
 
     End Sub
