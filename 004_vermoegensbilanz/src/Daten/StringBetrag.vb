@@ -35,10 +35,10 @@ Friend Structure StringBetrag
 
     ''' <summary>
     ''' Orders by text only, and the amount is ignored. On a default value _Zeichenkette is Nothing,
-    ''' so this call throws; Nothing in other sorts first.
+    ''' and Nothing on either side sorts first.
     ''' </summary>
     Public Overloads Function CompareTo(ByVal other As StringBetrag) As Integer Implements System.IComparable(Of StringBetrag).CompareTo
-        Return _Zeichenkette.CompareTo(other._Zeichenkette)
+        Return String.Compare(_Zeichenkette, other._Zeichenkette)
     End Function
 
 
