@@ -190,8 +190,8 @@ Inst_Fehler:
 
             On Error Resume Next 'Hauptschleifenfunktion
             For z = 0 To DGV.Rows.Count - 1
-                For s = 1 To DGV.Columns.Count
-                    If DGV.Rows(z).Cells(s).Value IsNot DBNull.Value And DGV.Rows(z).Cells(s).Value.GetType.ToString IsNot "System.Guid" Then .Cells(z + 2, s + 1).value = DGV.Rows(z).Cells(s).Value
+                For s = 0 To DGV.Columns.Count - 1
+                    If DGV.Rows(z).Cells(s).Value IsNot DBNull.Value And DGV.Rows(z).Cells(s).Value.GetType.ToString <> "System.Guid" Then .Cells(z + 2, s + 1).value = DGV.Rows(z).Cells(s).Value
                 Next
                 Fortschrittsdialog.ProgressBar1.Value = (z)
                 If SpaltenNrWirdAngezeigt >= 0 Then
