@@ -10,6 +10,7 @@ Public Class Form2
         If Woher = 0 Then
             Label1.Text = sFrage
             Me.Text = "Vermögensentwicklung"
+            Result = M_Prog.eAenderArt.Abbruch
             Me.ShowDialog()
 
 
