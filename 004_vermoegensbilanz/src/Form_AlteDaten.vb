@@ -332,9 +332,9 @@ Public Class Form_AlteDaten
 
                     Call Daten_laden_Uebersicht()
                     Call Daten_laden_Details()
-                End If
 
-                MessageBox.Show("Wertpapierdaten wurden endgültig gelöscht.", "Löschen", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Wertpapierdaten wurden endgültig gelöscht.", "Löschen", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
 
             Catch ex As Exception
                 ' Errors go to Class_Fehler.Fehler with this location tag instead of propagating
