@@ -548,7 +548,7 @@ Public Class Form_Assets
                 Call oA.Daten_START_2(chk_ohneKZ.Checked, getPersNr, False)
                 Call Kategorien_inLVGroups_einlesen()
                 Call Daten_einlesen_inListView()
-                If RadioButton1.Checked = True Then Call KuchenDiagramm(1)
+                If RadioButton1.Checked = True Then RadioButton2.Checked = True
                 If RadioButton2.Checked = True Then Call KuchenDiagramm(2)
                 If RadioButton3.Checked = True Then Call KuchenDiagramm(3)
                 ' Hidden because KuchenDiagramm builds Detail 1 only for scheme 1.
