@@ -40,6 +40,7 @@ Public Class Form_Bankenliste
     Sub Aufruf(SucheNach_0Nix1Name2BLZ3Ort As Byte)
         SucheNach_0Nix1Name2BLZ3Ort_ = SucheNach_0Nix1Name2BLZ3Ort
         Daten_laden()
+        If myTab Is Nothing Then Exit Sub
         DataGridView_einrichten()
         Me.ShowDialog()
     End Sub
