@@ -239,10 +239,10 @@ Public Class Form_Bargeld
 
         Try
             oBG.Projektdaten_Speichern(AenderArt)
+            Result = AenderArt
         Catch ex As Exception
             Call Class_Fehler.Fehler(ex)
         End Try
-        Result = AenderArt
 
         ' After this the instance cannot be opened again, because oBG is Nothing.
         oBG = Nothing
