@@ -182,7 +182,8 @@ Partial Public Class Form_Bausparvertrag
         fVerAuf.Dispose()
 
         For Each cEA As cEinAus In oBV.ListEinAus
-            If cEA.Bis > dat Then
+            If cEA.Aenderart_EA = eAenderArt.Loeschen Or cEA.Aenderart_EA = eAenderArt.LN Then Continue For
+            If cEA.Bis > dat Or (cEA.Bis = Nothing And cEA.ArtBerechnung <> 3) Then
                 MessageBox.Show("Bitte berichtigen Sie zuerst die 'bis incl.'-Daten der Beiträge!" + vbNewLine + "Diese dürfen nicht nach dem Auflösungsdatum liegen oder unbefristet sein.", "Vertrag auflösen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
@@ -236,6 +237,7 @@ Partial Public Class Form_Bausparvertrag
         End If
 
         Call DatenSpeichernInDB()
+        If mDatenFehler And AenderArt <> eAenderArt.Loeschen Then Exit Sub
 
         Me.Result = AenderArt
         ' oBV is Nothing from here on, so this form instance must not run any handler that touches
@@ -250,8 +252,11 @@ Partial Public Class Form_Bausparvertrag
     End Sub
 
     ' -------- die Form-Werte in das Objekt und dann in die DB speichern ----------
+    Private mDatenFehler As Boolean
+
     Private Sub DatenSpeichernInDB()
         Call DatenFromFormToObj()
+        If mDatenFehler And AenderArt <> eAenderArt.Loeschen Then Exit Sub
 
         oBV.Projektdaten_Speichern(AenderArt) ' Bausparvertrag, standard ---
     End Sub
@@ -319,8 +324,9 @@ Partial Public Class Form_Bausparvertrag
 
     ' --- die Werte aus der Form in das Objekt setzen ----
     Private Sub DatenFromFormToObj()
-        ' Any exception is only reported and swallowed; the caller still goes on to
-        ' Projektdaten_Speichern with the objects as far as they were filled.
+        ' Any exception is reported and marked in mDatenFehler; outside deletion the caller then
+        ' does not go on to Projektdaten_Speichern.
+        mDatenFehler = False
         Try
             '----- Vertrag -----------
             With oBV.oVertrag
@@ -457,6 +463,7 @@ Partial Public Class Form_Bausparvertrag
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form_Bausparvertrag > DatenFromFormToObj")
+            mDatenFehler = True
         End Try
     End Sub
 
