@@ -66,11 +66,15 @@ Public Class Form_BenutzerVertreter
             Dim nZ As Integer = Cmd.ExecuteNonQuery
             If nZ <= 0 Then
                 MessageBox.Show("Vertreter wurde nicht gespeichert!")
+                oDB.Conn.Close()
+                Exit Sub
             End If
             oDB.Conn.Close()
             Daten_laden()
         Catch ex As Exception
+            If oDB.Conn.State = ConnectionState.Open Then oDB.Conn.Close()
             Class_Fehler.Fehler(ex, "Fehler beim Speichern eines Vertreters")
+            Exit Sub
         End Try
         '   Jetzt noch Logging
         sB.AppendLine(Now.ToString)
@@ -136,6 +140,7 @@ Public Class Form_BenutzerVertreter
             sB.AppendLine("------------------------------------------")
             InterneDokuSpeichern()
         Catch ex As Exception
+            If oDB.Conn.State = ConnectionState.Open Then oDB.Conn.Close()
             Class_Fehler.Fehler(ex, "Fehler beim Löschen eines Vertreters")
         End Try
     End Sub
@@ -153,6 +158,7 @@ Public Class Form_BenutzerVertreter
         Dim Benutzer As New Class_Benutzer
         tx = crypt2.entschluesseln(o.ToString, Benutzer.GetSparbuch)
         tx = tx & sB.ToString
+        sB.Length = 0
         ' The text must be encrypted with the same GetSparbuch value that decrypts it, or later
         ' reads cannot recover earlier entries.
         t = crypt2.verschluesseln(tx, Benutzer.GetSparbuch)
