@@ -10,6 +10,7 @@ Public Class Form_CSVDateiImport
     Dim oCSVEinstellungen() As cCSVEinstellungen
     Dim oCSV As Class_CSV_Import
     Dim ISIN As String
+    Dim tips As ToolTip
   
     Public Sub Aufruf(ByVal oCSV1 As Class_CSV_Import, ByVal ISIN_ As String)
 
@@ -67,12 +68,16 @@ Public Class Form_CSVDateiImport
 
     End Sub
 
+    Private Sub Form_CSVDateiWahl_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        If tips IsNot Nothing Then tips.Dispose()
+    End Sub
+
     Private Sub but_Browser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Browser.Click
 
         Try
             If oCSV.CSVImp_Art = Class_CSV_Import.eCSVImp.WPHistKurse Then
                 Clipboard.SetDataObject(ISIN)
-                Dim tips As New ToolTip
+                If tips Is Nothing Then tips = New ToolTip
                 With tips
                     .ToolTipTitle = "ISIN wurde in Zwischenablage kopiert."
                     .ToolTipIcon = ToolTipIcon.Info
@@ -119,7 +124,9 @@ Public Class Form_CSVDateiImport
         Dim Datei As String
         If oFD.ShowDialog = Windows.Forms.DialogResult.OK Then
             Datei = oFD.FileName
+            oFD.Dispose()
         Else
+            oFD.Dispose()
             Exit Sub
         End If
 
