@@ -291,7 +291,7 @@ Public Class Form_CSVImportEinstUmsManuell
         Else : Exit Sub
         End If
         Try
-            Shell("notepad.exe """ & textdatei, AppWinStyle.NormalFocus)
+            Shell("notepad.exe """ & textdatei & """", AppWinStyle.NormalFocus)
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "CSVImportEinstUmsManuell > but_CSVDateiOeffnen_click")
         End Try
@@ -338,7 +338,7 @@ Public Class Form_CSVImportEinstUmsManuell
             Exit Function
         End If
         If rad_Dec_Komma.Checked = False And Rad_Dec_Punkt.Checked = False Then
-            Class_Fehler.Validierungsfehler(rad_Komma, 1, "Dezimaltrennzeichen", "Bitte wählen Sie das Dezimaltrennzeichen (z.B. in der Betragsangabe)")
+            Class_Fehler.Validierungsfehler(rad_Dec_Komma, 1, "Dezimaltrennzeichen", "Bitte wählen Sie das Dezimaltrennzeichen (z.B. in der Betragsangabe)")
             Exit Function
         End If
         ' Which columns are required depends on Art. A column control showing 0 means the column
