@@ -83,8 +83,8 @@ Public Class Form_CSVImportEinstellungen
             ' entry.
             If oDB.Conn.State = ConnectionState.Open Then oDB.Conn.Close()
             ' Setting the index raises SelectedIndexChanged, which moves the first profile's ID
-            ' into Tag; with no rows Tag keeps its previous value.
-            If com_Einstellung.Items.Count > 0 Then com_Einstellung.SelectedIndex = 0
+            ' into Tag; with no rows Tag is reset to Guid.Empty.
+            If com_Einstellung.Items.Count > 0 Then com_Einstellung.SelectedIndex = 0 Else com_Einstellung.Tag = System.Guid.Empty
         End Try
     End Sub
 
