@@ -788,7 +788,7 @@ Partial Class Form_CSVImportEinstellungsAssistent
         '
         'but_zurueck3
         '
-        Me.but_zurueck3.Location = New System.Drawing.Point(319, 519)
+        Me.but_zurueck3.Location = New System.Drawing.Point(247, 427)
         Me.but_zurueck3.Name = "but_zurueck3"
         Me.but_zurueck3.Size = New System.Drawing.Size(100, 25)
         Me.but_zurueck3.TabIndex = 6
