@@ -82,9 +82,9 @@ Public Class Form_CSVImportEinstellungsAssistent
                 v_FeldbezIn1Zeile = .FeldbezIn1Zeile
                 chk_FeldbezIn1Zeile.Checked = v_FeldbezIn1Zeile
                 v_DecimalKomma = .DecimalKomma
-                ' Setting Komma to False does not check Punkt. A stored point setting therefore
-                ' leaves both unchecked, and Seite2_Pruefen asks for a choice.
+                ' Setting Komma to False does not check Punkt, so both are set from the stored value.
                 rad_DezTrennKomma.Checked = v_DecimalKomma
+                rad_dezTrennPunkt.Checked = Not v_DecimalKomma
                 v_Importdateiname = .Importdatei
                 txt_Importdateiname.Text = v_Importdateiname
                 v_importverzeichnis = .Importverzeichnis
@@ -206,7 +206,7 @@ Public Class Form_CSVImportEinstellungsAssistent
             AnzTrennzeichen(2) = spl.Length
             If AnzTrennzeichen(0) > AnzTrennzeichen(1) And AnzTrennzeichen(0) > AnzTrennzeichen(2) Then
                 ' Setting Checked raises rad_Spaltentrenner_CheckedChanged, which fills the
-                ' preview. This method does not call TextInLIVeinlesen itself.
+                ' preview. In this branch the method does not call TextInLIVeinlesen itself.
                 Me.rad_Semicolon.Checked = True
             End If
             If AnzTrennzeichen(1) > AnzTrennzeichen(0) And AnzTrennzeichen(1) > AnzTrennzeichen(2) Then
@@ -215,6 +215,8 @@ Public Class Form_CSVImportEinstellungsAssistent
             If AnzTrennzeichen(2) > AnzTrennzeichen(0) And AnzTrennzeichen(2) > AnzTrennzeichen(1) Then
                 Me.rad_Tab.Checked = True
             End If
+        Else
+            TextInLIVeinlesen()
         End If
 
     End Sub
@@ -463,7 +465,7 @@ Public Class Form_CSVImportEinstellungsAssistent
             Return False
         End If
         For Each LivItem As System.Windows.Forms.ListViewItem In Me.LiV_DB.Items
-            If Not FeldTypen_Pruefen(LivItem.Tag.ToString, LivItem.SubItems(3).Text) Then Return False
+            If Not FeldTypen_Pruefen(LivItem.Text, LivItem.SubItems(3).Text) Then Return False
         Next
         Return True
     End Function
@@ -491,9 +493,11 @@ Public Class Form_CSVImportEinstellungsAssistent
                             End If
                         Case "double", "integer"
                             If lvwCSV.SubItems(1).Text <> "" Then
-                                ' IsNumeric uses the current culture, not the decimal separator
-                                ' chosen on this page.
-                                If Not IsNumeric(lvwCSV.SubItems(1).Text) Then
+                                ' The sample is read as the import reads it, with the decimal
+                                ' separator chosen on this page, so "1,234.56" passes under Punkt.
+                                Dim Zahl As String = lvwCSV.SubItems(1).Text
+                                If rad_DezTrennKomma.Checked Then Zahl = Zahl.Replace(".", "") Else Zahl = Zahl.Replace(",", "").Replace(".", ",")
+                                If Not IsNumeric(Zahl) Then
                                     MessageBox.Show("Wert von " & csvFeld & " ist keine Zahl.", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                     Return False
                                 End If
