@@ -167,7 +167,7 @@ Public Class Form_ChartLaufzeiten
             ' Without chk_HuG every category 7 row is removed. With it, category 7 stays and rows
             ' whose lon_Art begins with either prefix below are removed instead.
             If chk_HuG.Checked = False Then
-                If rvDV("byt_bKategorie") = 7 Then rvDV.Delete()
+                If IsDBNull(rvDV("byt_bKategorie")) = False AndAlso rvDV("byt_bKategorie") = 7 Then rvDV.Delete()
             Else
                 If rvDV("lon_Art").ToString.StartsWith("2020101") = True Then rvDV.Delete()
                 If rvDV("lon_Art").ToString.StartsWith("2020201") = True Then rvDV.Delete()
@@ -481,7 +481,11 @@ Public Class Form_ChartLaufzeiten
         ' Ignored while boStart is True. A resize rescales and re-creates the labels of the
         ' existing ProduktListe without reading the data again.
         If boStart = True Then Exit Sub
+        Dim alteControls As New ArrayList(MyPanel.Controls)
         MyPanel.Controls.Clear()
+        For Each c As Control In alteControls
+            If Not TypeOf c.Tag Is class_Produktlfzt Then c.Dispose()
+        Next
         '-------------------------------------------------------------------------------------------------------------------
         '  Faktoren zur Anpassung an OberflächenDisplay
         '-------------------------------------------------------------------------------------------------------------------
@@ -568,7 +572,7 @@ Public Class Form_ChartLaufzeiten
                 If FaktorX < 2.6 Then                                      ' Wenn zu wenig Platz für alle Monate
                 ElseIf FaktorX < 6 Then                                    ' wenn wenig Platz für Beschriftung vorhanden nur Monatszahl
                     With DarstellungMonat
-                        g.DrawString(Format(DarstellungMonat, "m"), fnt, Brushes.Black, xpos - 3, MyPanel.Height - RandUnten + 10)
+                        g.DrawString(Format(DarstellungMonat, "%M"), fnt, Brushes.Black, xpos - 3, MyPanel.Height - RandUnten + 10)
                     End With
                 Else                                                    ' wenn genügend Platz ist
                     g.DrawString(Format(DarstellungMonat, "MMM yy"), fnt, Brushes.Black, xpos + 3, MyPanel.Height - RandUnten + 7)
@@ -581,6 +585,7 @@ Public Class Form_ChartLaufzeiten
             sMon = "Laufzeit"
         End If
         blackPen.Dispose()
+        fnt.Dispose()
         Dim fnt1 As New System.Drawing.Font("Arial", 9, FontStyle.Bold)
         g.DrawString(sMon, fnt1, Brushes.Black, MyPanel.Width - 70, MyPanel.Height - 30)
         '=============================================================================================================
@@ -613,7 +618,7 @@ Public Class Form_ChartLaufzeiten
         Dim odlg As New SaveFileDialog
         Dim CBild As Class_Bild
         odlg.InitialDirectory = "c:\"
-        odlg.Filter = "jpg-Dateien (*.jpg;*.jpeg)|*.jpg;*.jpg"
+        odlg.Filter = "jpg-Dateien (*.jpg;*.jpeg)|*.jpg;*.jpeg"
         odlg.Filter += "|bmp-Dateien (*.bmp)|*.bmp"
         odlg.Filter += "|emf-Dateien (*.emf)|*.emf"
         odlg.Filter += "|exif-Dateien (*.exif)|*.exif"
