@@ -59,6 +59,7 @@ Public Class Form_DBExport
         If Path.GetDirectoryName(DBPfadDatei) = My.Application.Info.DirectoryPath Then
             MessageBox.Show("Auswahl aus dem Programmverzeichnis ist nicht möglich.", "Datenbank öffnen", MessageBoxButtons.OK, MessageBoxIcon.Error)
             DBPfadDatei = ""
+            lbl_DBDatei.Text = ""
         Else
             DBPfad = Path.GetDirectoryName(DBPfadDatei)
             DBDatei = Path.GetFileName(DBPfadDatei)
@@ -193,6 +194,7 @@ Public Class Form_DBExport
         Dim c As Integer = Asc(e.KeyChar)
 
         Select Case c
+            Case 0 To 31                                                ' Steuerzeichen (Rücktaste, Strg-Tasten)
             Case 65 To 90                                               ' A-Z
             Case 97 To 122                                              ' a-z
             Case 228, 246, 252, 196, 214, 220                           ' Umlaute
