@@ -204,8 +204,6 @@ Public Class Form_DBImport
                 Label_Versionspruefung.Text &= "dann aber nicht mehr in das Export-Programm importiert werden kann. "
                 Label_Versionspruefung.Text &= "BITTE IMPORTIEREN SIE DIE DATENBANK NUR DANN, WENN DIESE AUSSCHLIESSLICH IN PROGRAMME MIT DER HÖHEREN VERSION VERWENDET WIRD!"
                 Label_Versionspruefung.BackColor = color.LightYellow
-                Lbl_ZipPfadDatei.Text = ""
-                Exit Sub
             End If
 
             'Datenbank-Datum der Importdatei
@@ -255,6 +253,7 @@ Public Class Form_DBImport
             MessageBox.Show("Auswahl aus dem Programmverzeichnis ist nicht möglich.", "Datenbank öffnen", MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Lbl_Name.Text = ""
             Lbl_Name.Tag = Nothing
+            DBNameNeu = ""
             Exit Sub
         End If
 
