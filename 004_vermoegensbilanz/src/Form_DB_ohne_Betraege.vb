@@ -1,6 +1,8 @@
 Public Class Form_DB_ohne_Betraege
 
     Private odbEXXP As New DB.Class_DB_Access
+    Private iVerarbeitet As Integer = -1
+    Private bSchrittFehler As Boolean = False
     ''' <summary>
     ''' Opens Pfad read-only through odbEXXP. A nonzero result means failure and shows the HatFehler
     ''' text.
@@ -49,8 +51,8 @@ Public Class Form_DB_ohne_Betraege
 
     ''' <summary>
     ''' Moving forward first runs the step for the page being left, then shows the next page. Moving
-    ''' back runs no step, so going back and forward again repeats a step on data it has already
-    ''' changed. For example, Personen.txt_Name goes from "Mueller" to "uel" and then to "el".
+    ''' back runs no step, and going forward again does not repeat a step that has already run;
+    ''' only the export step may run again. A failed step keeps the current page.
     ''' </summary>
     Private Sub blaettern(ByVal weiter As Boolean)
         With Me.TabControl1
@@ -58,19 +60,24 @@ Public Class Form_DB_ohne_Betraege
             If weiter Then
                 If .SelectedIndex < .TabCount - 1 Then
                     'Aktuellen Tab entsprechend Verarbeiten
-                    Select Case .SelectedIndex
-                        Case 0
-                            ChangeToTab2()
-                        Case 1
-                            ChangeToTab3()
-                        Case 2
-                            ChangeToTab4()
-                        Case 3
-                            ChangeToTab5()
-                        ' Index 4 is the last page; the guard above keeps it from ever reaching
-                        ' this Select.
-                        Case 4
-                    End Select
+                    If .SelectedIndex > iVerarbeitet Then
+                        bSchrittFehler = False
+                        Select Case .SelectedIndex
+                            Case 0
+                                ChangeToTab2()
+                            Case 1
+                                ChangeToTab3()
+                            Case 2
+                                ChangeToTab4()
+                            Case 3
+                                ChangeToTab5()
+                            ' Index 4 is the last page; the guard above keeps it from ever reaching
+                            ' this Select.
+                            Case 4
+                        End Select
+                        If bSchrittFehler Then Exit Sub
+                        If .SelectedIndex < 3 Then iVerarbeitet = .SelectedIndex
+                    End If
 
                     ' Zu Tab wechseln
                     .SelectedIndex = .SelectedIndex + 1
@@ -140,6 +147,7 @@ Public Class Form_DB_ohne_Betraege
             MessageBox.Show("Datenbank-Kopie wurde angelegt: " & Kopierdatei, "")
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Sicherungskopie anlegen")
+            bSchrittFehler = True
             ' When the copy fails, the method returns before oDBank is switched to the copy.
             Exit Sub
         End Try
@@ -523,7 +531,15 @@ Public Class Form_DB_ohne_Betraege
         End While
 
         ' Packs the working copy, not the original database.
+        If IO.File.Exists(Pfad) Then IO.File.Delete(Pfad)
         Zip_Datei_AES256(System.IO.Path.Combine(oDBank.DBPfad, "vb2EXP.mdb"), Pfad)
+        If Not IO.File.Exists(Pfad) Then
+            MessageBox.Show("Die ZIP-Datei konnte nicht erstellt werden.", _
+                            "Es ist ein Fehler aufgetreten", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            bSchrittFehler = True
+            saveFileDialog = Nothing
+            Exit Sub
+        End If
 
         ' Opens Explorer with the new ZIP selected. The doubled quotes keep a path with spaces as
         ' one argument, and Wait=False makes the call return at once.
