@@ -119,8 +119,8 @@ Public Class Form_DS
                 saveFD = Nothing
                 Exit Sub
             End If
-            ' Exact, case-sensitive comparison with ZielDBPfad, unlike the archive check.
-            If Path.GetDirectoryName(saveFD.FileName) <> ZielDBPfad Then
+            ' Comparison with ZielDBPfad ignores letter case and a trailing backslash.
+            If Not String.Equals(Path.GetDirectoryName(saveFD.FileName).TrimEnd("\"c), ZielDBPfad.TrimEnd("\"c), StringComparison.OrdinalIgnoreCase) Then
                 Exit Do
             End If
 
@@ -442,13 +442,21 @@ ReTry:
             If i = 0 Then
                 ' unzip_flags.USE_FOLDER
                 i = M_sevZip40.sevZIP_UnzipEx(datei, Zielverzeichnis, "*.*", flags, Kennwort, res, TxtStatus.Handle.ToInt32)
-                Label_Ergebnis.Text = "Datenbanken wurden aus dem Archiv wiederhergestellt." & ControlChars.CrLf & _
-                    ControlChars.CrLf & "Nach dem Schließen des Dialogs müssen Sie die Datenbank " & _
-                    "neu öffnen" & ControlChars.CrLf & _
-                    "(Menü 'Datei' > 'Öffnen')"
+                If i > 0 Then
+                    Label_Ergebnis.Text = "Datenbanken wurden aus dem Archiv wiederhergestellt." & ControlChars.CrLf & _
+                        ControlChars.CrLf & "Nach dem Schließen des Dialogs müssen Sie die Datenbank " & _
+                        "neu öffnen" & ControlChars.CrLf & _
+                        "(Menü 'Datei' > 'Öffnen')"
 
-                result = True
-                ok = True
+                    result = True
+                    ok = True
+                Else
+                    Label_Ergebnis.Text = "Die Datenbanken konnten nicht wiederhergestellt werden!"
+                    MessageBox.Show("Die Datenbanken konnten nicht wiederhergestellt werden!", "Fehler", _
+                                    MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    result = False
+                    ok = False
+                End If
 
                 ' A save_ copy becomes the live file only when no live file exists. Otherwise it
                 ' is removed by the deletes below.
@@ -508,7 +516,6 @@ ReTry:
         With Me.Panel1
             g.DrawLine(System.Drawing.Pens.Black, 0, .Height - 1, .Width, .Height - 1)
         End With
-        g.Dispose()
     End Sub
 
 End Class
