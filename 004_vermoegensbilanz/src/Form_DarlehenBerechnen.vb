@@ -455,7 +455,7 @@ Public Class Form_DarlehenBerechnen
 
     End Sub
 #End Region
-    Private Sub txt_Startwert_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txt_Startwert_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtwStartwert.Validating
         ' The loan must be between 1 and 999,999,999. That keeps the divisions by the loan amount
         ' elsewhere away from zero.
         If Not (PruefeZahlA(txtwStartwert, 1, 999999999, False)) Then e.Cancel = True : Exit Sub
