@@ -48,7 +48,7 @@ Partial Public Class Form_Depot1
                 oDB.Conn.Close()
             End If
         End Try
-        Reader.Close()
+        If Reader IsNot Nothing Then Reader.Close()
 
         ' The first pass only counted rows so the array could be sized. With no depot, i is 0 and
         ' New Guid(-1) {} gives an empty array, not an error.
@@ -83,7 +83,7 @@ Partial Public Class Form_Depot1
                 oDB.Conn.Close()
             End If
         End Try
-        Reader.Close()
+        If Reader IsNot Nothing Then Reader.Close()
 
         ' With no depot the form only shows the hint and stays hidden. Show is never called in
         ' this branch.
@@ -458,10 +458,13 @@ Partial Public Class Form_Depot1
                 .Add("@Verw_ZielBetrag", OleDb.OleDbType.Currency).Value = VorN(oDepot.oVermVerb.Verw_ZielBetrag)
             End With
 
-            oDB.Conn.Open()
-            ' The number of updated securities is reported in the tooltip below.
-            i = command.ExecuteNonQuery()
-            If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
+            If oDB.Conn.State <> ConnectionState.Open Then oDB.Conn.Open()
+            Try
+                ' The number of updated securities is reported in the tooltip below.
+                i = command.ExecuteNonQuery()
+            Finally
+                If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
+            End Try
         End If
 
 
