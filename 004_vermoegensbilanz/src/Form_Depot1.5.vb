@@ -488,6 +488,8 @@ Partial Public Class Form_Depot1
         lbl_gGVgesamt.Tag = 0
         lbl_gGVProz.Text = ""
         lbl_gGVProz.Tag = 0
+        lbl_gGewinnVerlust.Text = ""
+        lbl_gGewinnVerlust.ForeColor = Color.Black
 
         Try
 
@@ -539,7 +541,7 @@ Partial Public Class Form_Depot1
             ' Gain as a percentage of the investment, one decimal: 250 gain on 2,000 invested
             ' gives 12.5. Zero gain on zero invested gives NaN, shown as 0.
             tbProz = Math.Round(tbGV * 100 / tbInvest, 1)
-            If Double.IsNaN(tbProz) Then tbProz = 0
+            If Double.IsNaN(tbProz) OrElse Double.IsInfinity(tbProz) Then tbProz = 0
             lbl_gGVProz.Text = FormatNumber(tbProz, , , , ) & " %"
             If tbProz >= 0 Then
                 lbl_gGVProz.ForeColor = Color.Black
