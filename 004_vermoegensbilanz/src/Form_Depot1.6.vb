@@ -330,13 +330,14 @@ Partial Public Class Form_Depot1
         Select Case WPArt
             Case 1, 2, 3
                 Dim oWP As Class_Wertpapier
+                Dim oKV As Form_KaufVerkauf = Nothing
 
                 Try
                     oWP = New Class_Wertpapier
                     oWP.Projektdaten_Laden(M_Prog.eAenderArt.Aendern, ID, Guid.Empty)
 
                     ' VIP Übergabe Waehrungskuerzel 2008.08.29
-                    Dim oKV As New Form_KaufVerkauf(oWP)
+                    oKV = New Form_KaufVerkauf(oWP)
                     ' 1 is passed for a purchase and 3 for a sale.
                     oKV.AufrufNEU(WPArt, CByte(IIf(Kauf, 1, 3)), oWP.oVermVerb.ID, oWP.oWP.Bezeichnung, oWP.oWP.ISIN)
 
@@ -396,6 +397,7 @@ Partial Public Class Form_Depot1
 
                 Catch ex As Exception
                     Call Fehler(ex, "Form_Depot1 > KaufVerkauf_erfassen, Aktien")
+                    If oKV IsNot Nothing Then oKV.Dispose()
                 End Try
 
             Case Else
