@@ -33,11 +33,9 @@ Partial Public Class Form_Depot1
                 If RowInitial("txt_StopHinweis") IsNot DBNull.Value AndAlso RowInitial("txt_StopHinweis") <> "" Then
                     lvi = .Items.Add(RowInitial("txt_Bezeichnung"))
                     lvi.SubItems.Add(RowInitial("txt_stopHinweis"))
+                    ' This is set only for rows that carry a stop hint.
+                    boStops = True
                 End If
-
-                ' This is set for every row, so it becomes True whenever the table has any row at
-                ' all.
-                boStops = True
             Next RowInitial
 
             .EndUpdate()
@@ -438,7 +436,7 @@ Partial Public Class Form_Depot1
         If Me.Tdepots_Fportfolios = False Then
             Me.TSB_Cashkonto.Enabled = False
         Else
-            If Me.Depots.Length = 1 Then
+            If Me.Depots Is Nothing = True OrElse Me.Depots.Length = 1 Then
                 Me.TSB_Cashkonto.Enabled = True
             Else
                 Me.TSB_Cashkonto.Enabled = False
