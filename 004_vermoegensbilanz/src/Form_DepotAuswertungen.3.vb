@@ -453,10 +453,10 @@ Partial Public Class Form_DepotAuswertungen
                 LiV_Liste.Items.Add(LiVItem)
             Next
 
-            LiV_Liste.EndUpdate()
-
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV_Liste.EndUpdate()
         End Try
 
     End Sub
@@ -533,10 +533,10 @@ Partial Public Class Form_DepotAuswertungen
                 LiV_Liste.Items.Add(LiVItem)
             Next
 
-            LiV_Liste.EndUpdate()
-
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV_Liste.EndUpdate()
         End Try
 
     End Sub
@@ -608,10 +608,10 @@ Partial Public Class Form_DepotAuswertungen
 
             Next
 
-            LiV_Liste.EndUpdate()
-
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV_Liste.EndUpdate()
         End Try
 
     End Sub
