@@ -73,11 +73,11 @@ Partial Public Class Form_DepotAuswertungen
 
             Next
 
-            Me.LiV_Liste.EndUpdate()
-
 
         Catch ex As System.Exception
             Call Class_Fehler.Fehler(ex)
+        Finally
+            Me.LiV_Liste.EndUpdate()
         End Try
 
     End Sub
@@ -155,10 +155,10 @@ Partial Public Class Form_DepotAuswertungen
 
             Next
 
-            Me.LiV_Liste.EndUpdate()
-
         Catch ex As System.Exception
             Call Class_Fehler.Fehler(ex)
+        Finally
+            Me.LiV_Liste.EndUpdate()
         End Try
 
     End Sub
@@ -172,11 +172,12 @@ Partial Public Class Form_DepotAuswertungen
         '*************************************************
         ' Qualität für Druckexport höherer dpi verbessern
 
-        Dim objTempChart As New ChartControl
+        Dim objTempChart As ChartControl
         ' The print works on a clone, so showing the titles and setting zoom here leave the
         ' on-screen chart unchanged.
         objTempChart = ChartControl1.Clone
 
+        Try
         With objTempChart
 
             .OptionsPrint.SizeMode = PrintSizeMode.Zoom
@@ -199,11 +200,12 @@ Partial Public Class Form_DepotAuswertungen
 
             Me_Druckvorschau = Nothing
 
+        End With
+        Finally
             ' The clone is only needed for the preview and is released once the preview call
             ' returns.
-            .Dispose()
-
-        End With
+            objTempChart.Dispose()
+        End Try
 
     End Sub
 
