@@ -235,9 +235,9 @@ Partial Public Class Form_DepotAuswertungen
                 ' The earliest Datum comes from the bound table, so the table must be bound before
                 ' this runs.
                 Dim arrData() As DataRow = .DataSource.Select("", "Datum")
-                ' With no rows the function leaves here and returns the default Date value, not a
-                ' period start.
-                If arrData.Length = 0 Then Exit Function
+                ' With no rows the function leaves here and returns today's date, not a period
+                ' start.
+                If arrData.Length = 0 Then Return Today.Date
                 StartDatum = arrData(0)("Datum")
             End If
             If rad_Alles.Checked Then
@@ -350,7 +350,7 @@ Partial Public Class Form_DepotAuswertungen
 
 
     Private Sub but_DE_DruckExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_DE_DruckExport.Click
-        Dim ChartClone As New ChartControl
+        Dim ChartClone As ChartControl
         ' The preview works on a clone, so the zoom print setting does not reach the on-screen
         ' chart.
         ChartClone = CType(Me.ChartControl_DE.Clone, ChartControl)
