@@ -61,7 +61,7 @@ Public Class Form_Depotwahl
 
         ' Guid.Empty means no depot is left out.
         If ohneDepotID <> Guid.Empty Then
-            sSQL = sSQL & " AND (Vertrag.ID <> {" & ohneDepotID.ToString & "})"
+            sSQL = sSQL & " AND (Vertrag.ID <> {Guid {" & ohneDepotID.ToString & "}})"
         End If
         ComD = New OleDb.OleDbCommand(sSQL, M_Prog.oDB.Conn)
         DataR = Nothing
