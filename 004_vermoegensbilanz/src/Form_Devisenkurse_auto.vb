@@ -79,6 +79,7 @@ Public Class Form_Devisenkurse_auto
             End If
 
         Catch ex As Exception
+            Class_Fehler.Fehler(ex, "Form_Devisenkurse > Shown")
         End Try
     End Sub
 #Region "Methoden"
@@ -269,7 +270,7 @@ Public Class Form_Devisenkurse_auto
             System.Windows.Forms.Application.DoEvents()
 
             'upload_download ausführen mit Timeout Überwachung
-            Dim prozess = New Process()
+            Using prozess = New Process()
             prozess.StartInfo.FileName = My.Application.Info.DirectoryPath & "\downloadenVb.exe"
             prozess.StartInfo.Arguments = My.Settings.URL_Devisenkurse
             prozess.Start()
@@ -278,6 +279,7 @@ Public Class Form_Devisenkurse_auto
             If Not prozess.WaitForExit(10000) Then
                 prozess.Kill()
             End If
+            End Using
 
             Threading.Thread.Sleep(100)
             System.Windows.Forms.Application.DoEvents()
@@ -319,6 +321,7 @@ Public Class Form_Devisenkurse_auto
         settings.ValidationType = System.Xml.ValidationType.Schema
         settings.IgnoreWhitespace = True
         reader = System.Xml.XmlReader.Create(Datei1, settings)
+        DtK.Clear()
 
         Try
             Do While reader.Read() = True                   'Datei XML einlesen 
@@ -334,10 +337,9 @@ Public Class Form_Devisenkurse_auto
                                 Dim schluessel As String = reader.Name
                                 Dim Wert As String = reader.Value
                                 If schluessel = "currency" Then ISOCode = Trim(Wert)
-                                ' The rate is parsed with the current culture after "." is turned
-                                ' into ",", so this assumes a comma decimal separator. For example
-                                ' "1.0823" becomes "1,0823".
-                                If schluessel = "rate" Then Kurs = Double.Parse(Wert.Replace(".", ","))
+                                ' The rate is parsed with the invariant culture, so "." is the
+                                ' decimal separator whatever the system culture is.
+                                If schluessel = "rate" Then Kurs = Double.Parse(Wert, Globalization.CultureInfo.InvariantCulture)
                             Loop While reader.MoveToNextAttribute()
 
                             ' Only elements that carry a currency attribute become rows, so
@@ -359,12 +361,15 @@ Public Class Form_Devisenkurse_auto
 
         Catch ex As System.Xml.XmlException
             Class_Fehler.Fehler(ex, "Form_WPKurserfassung > Waehrungskurse - but_XMLImport.Click")
+            Cursor = Cursors.Default
+            PanelDL.Visible = False
+            Return False
         Finally
             reader.Close()
         End Try
 
-        ' An XmlException is only reported, and True is still returned with the rows read before
-        ' the error.
+        ' An XmlException is reported and False is returned, so the rows read before the error
+        ' are neither displayed nor saved.
         Return True
     End Function
 
