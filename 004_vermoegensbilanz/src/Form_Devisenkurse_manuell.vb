@@ -84,6 +84,9 @@ Public Class Form_Devisenkurse_manuell
             Me.ShowDialog()
 
         Catch ex As Exception
+            If oDB.Conn.State <> ConnectionState.Closed Then
+                oDB.Conn.Close()
+            End If
             Class_Fehler.Fehler(ex)
             Me.Close()
         End Try
@@ -153,6 +156,7 @@ Public Class Form_Devisenkurse_manuell
 
         iRowErrorCount = 0
 
+        Try
         If oDB.Conn.State <> ConnectionState.Open Then
             oDB.Conn.Open()
         End If
@@ -170,6 +174,14 @@ Public Class Form_Devisenkurse_manuell
 
         ' Update all changes
         adapter.Update(table)
+        Catch ex As Exception
+            If oDB.Conn.State <> ConnectionState.Closed Then
+                oDB.Conn.Close()
+            End If
+            Me.Cursor = Cursors.Default
+            Class_Fehler.Fehler(ex)
+            Exit Sub
+        End Try
 
         ' Check for errors
         For Each row In Me.DataGridView1.Rows
