@@ -169,7 +169,7 @@ Public Class Form_Dokument
         Try
             If lbl_PfadDatei.Text <> "" Then
                 ' If the path cannot be resolved, the dialog opens in its default folder.
-                D.InitialDirectory = IO.Path.GetFullPath(lbl_PfadDatei.Text)
+                D.InitialDirectory = IO.Path.GetDirectoryName(Pfad)
             End If
         Catch ex As Exception
         End Try
@@ -179,7 +179,7 @@ Public Class Form_Dokument
             lbl_PfadDatei.Text = CompactPath(D.FileName, Me.lbl_PfadDatei)
             Pfad = D.FileName
             If txt_Bezeichnung.Text = "" Then
-                txt_Bezeichnung.Text = IO.Path.GetFileNameWithoutExtension(Me.lbl_PfadDatei.Text)
+                txt_Bezeichnung.Text = IO.Path.GetFileNameWithoutExtension(D.FileName)
             End If
 
             Dim fi As IO.FileInfo = New IO.FileInfo(D.FileName)
@@ -227,9 +227,9 @@ Public Class Form_Dokument
                 But_anzeigen.Enabled = True
                 but_Abbrechen.Enabled = True
 
-                ' After a scan, the file choice must stay locked even though the lines above
-                ' re-enabled it.
-                If Scan = True Then
+                ' After a scan or in change mode, the file choice must stay locked even though the
+                ' lines above re-enabled it.
+                If Scan = True OrElse AenderArt = eAenderArt.Aendern Then
                     chk_Verknuepfung.Enabled = False
                     but_DateiWaehlen.Enabled = False
                     but_Scannen.Enabled = False
@@ -250,6 +250,11 @@ Public Class Form_Dokument
                 But_anzeigen.Enabled = True
                 but_Abbrechen.Enabled = True
                 LabelHinweis.Visible = False
+                If Scan = True Then
+                    chk_Verknuepfung.Enabled = False
+                    but_DateiWaehlen.Enabled = False
+                    but_Scannen.Enabled = False
+                End If
                 Exit Sub
             End If
         End If
@@ -263,7 +268,14 @@ Public Class Form_Dokument
             End If
         End If
 
-        DatenSpeichernInDB()
+        Try
+            DatenSpeichernInDB()
+        Catch
+            If AenderArt = eAenderArt.Neu Then DateiLoeschen()
+            LabelHinweis.Visible = False
+            Me.Hide()
+            Exit Sub
+        End Try
 
         ' Result is set only after saving. The form is hidden rather than closed, so the caller
         ' can still read GetResult.
@@ -319,6 +331,7 @@ Public Class Form_Dokument
             Fehler(ex, "Form_Dokument > DatenSpeichernInDB")
             ' The connection is closed so a failed save does not leave it open.
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
+            Throw
         End Try
 
     End Sub
