@@ -58,9 +58,11 @@ Public Class Form_Dokumente_alle
             but_NeuDocKunde.Text = "      Neues Dokument (vertragsübergreifend)"
         End If
 
-        Daten_Lesen()
-        Kategorien_inLVGroups_einlesen()
-        Daten_einlesen_inListView()
+        If ComgKunde.SelectedValue IsNot Nothing Then
+            Daten_Lesen()
+            Kategorien_inLVGroups_einlesen()
+            Daten_einlesen_inListView()
+        End If
     End Sub
 
 
@@ -105,7 +107,7 @@ Public Class Form_Dokumente_alle
         ' Contract groups are headed by contract name plus partner firm. The inner join on
         ' Vertragspartner leaves out contracts without a matching partner, and the query at the
         ' end of this method adds those with an empty partner ID.
-        Dim h As String = " SELECT Distinct Vertrag.txt_Vertragsbezeichnung + ' ' + Vertragspartner.txt_Firma1 AS VERTRAG, Dokumente.ID__Vertrag  " & _
+        Dim h As String = " SELECT Distinct Vertrag.txt_Vertragsbezeichnung AS VERTRAG, Vertragspartner.txt_Firma1 AS FIRMA, Dokumente.ID__Vertrag  " & _
                           "FROM ((Vertrag INNER JOIN  Dokumente ON Vertrag.ID = Dokumente.ID__Vertrag) INNER JOIN  Vertragspartner ON Vertrag.ID__Vertragspartner = Vertragspartner.ID)  WHERE Vertrag.ID__idKunde={Guid {" & ComgKunde.SelectedValue.ToString & "}}"
         Dim DBAdapter = New OleDb.OleDbCommand(h, M_Prog.oDB.Conn)
         Dim DBReader As OleDb.OleDbDataReader = Nothing
@@ -119,7 +121,8 @@ Public Class Form_Dokumente_alle
                 While DBReader.Read
                     grpListViewGroup = New ListViewGroup
                     grpListViewGroup.Name = DBReader.Item("ID__Vertrag").ToString
-                    grpListViewGroup.Header = DBReader.Item("VERTRAG")
+                    ' A missing name or firm counts as empty text.
+                    grpListViewGroup.Header = DBReader.Item("VERTRAG").ToString & " " & DBReader.Item("FIRMA").ToString
                     LiV.Groups.Add(grpListViewGroup)
                 End While
             End Using
@@ -225,9 +228,10 @@ Public Class Form_Dokumente_alle
                 LiV.Items.Add(itmLVEinzeilen)
             Next
 
-            LiV.EndUpdate()
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV.EndUpdate()
         End Try
 
     End Sub
@@ -236,13 +240,14 @@ Public Class Form_Dokumente_alle
     Private Sub ComgKunde_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComgKunde.SelectedIndexChanged
         ' In single-client mode the list is loaded only in the Shown handler.
         If M_Prog.MaxKunden < 2 Then Exit Sub
+        If start = True OrElse ComgKunde.SelectedValue Is Nothing Then Exit Sub
 
         Try
             Daten_Lesen()
             Kategorien_inLVGroups_einlesen()
             Daten_einlesen_inListView()
         Catch ex As Exception
-
+            Class_Fehler.Fehler(ex)
         End Try
     End Sub
 
