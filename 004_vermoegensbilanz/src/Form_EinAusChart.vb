@@ -73,7 +73,7 @@ Public Class Form_EinAusChart
         ' explicitly on the next line.
         Rad_EA1.Checked = True
         BalkenDiagramm(True)
-        Lbl_ogV.Visible = False
+        Lbl_ogV.Visible = chk_ohneVarEA.Checked
         Lbl_Name.Text = ""
         ' chk_Filter's handler has no boStart check, so it runs here and writes the same value
         ' back.
