@@ -49,11 +49,14 @@ Public Class Form_EinAusJahresuebersicht
         ' Both forms are disabled while the transactions are read, so no further input arrives
         ' during the query, and they are enabled again afterwards.
         M_Prog.MainForm.Enabled = False : Me.Enabled = False
-        Dim oEAU As New Class_EinAus_Umsaetze
-        ' getPersNr yields a single digit, so CByte always gets a value from 0 to 9.
-        oEAU.Umsaetze_ermitteln(Nud_Jahr.Value, CByte(getPersNr), CStr(getKontoNr), Not chk_ohneVarEA.Checked, 0, False, False)
-        MyTableEinAusReal = oEAU.Get_DT_Umsaetze
-        M_Prog.MainForm.Enabled = True : Me.Enabled = True
+        Try
+            Dim oEAU As New Class_EinAus_Umsaetze
+            ' getPersNr yields a single digit, so CByte always gets a value from 0 to 9.
+            oEAU.Umsaetze_ermitteln(Nud_Jahr.Value, CByte(getPersNr), CStr(getKontoNr), Not chk_ohneVarEA.Checked, 0, False, False)
+            MyTableEinAusReal = oEAU.Get_DT_Umsaetze
+        Finally
+            M_Prog.MainForm.Enabled = True : Me.Enabled = True
+        End Try
     End Sub
 
     Private Sub Chart_ZS_fuellen()
@@ -364,6 +367,8 @@ Public Class Form_EinAusJahresuebersicht
         ' Opened modally with this form as owner, so the chart cannot change while the preview is
         ' open.
         CType(ps.PreviewFormEx, System.Windows.Forms.Form).ShowDialog(Me)
+        link.Dispose()
+        ps.Dispose()
 
     End Sub
 
