@@ -11,6 +11,7 @@ Public Class Form_EinAusPauschDialog
     ''' </summary>
     Private Start As Boolean = True
     Private oliKat As New cListenKategorie
+    Private Gespeichert As Boolean = False
 
     Public ID As System.Guid
     ''' <summary>
@@ -100,8 +101,6 @@ Public Class Form_EinAusPauschDialog
         Me.Text = " Pauschalbetrag in ""regelmäßige Einn./Ausgaben"" eintragen"
 
         ListenLaden()
-        Kategorien_laden()
-        Bezeichnungen_laden()
 
         If Absender = eAbsender.Einnahme Then
             RaB_Einnahme.Checked = True
@@ -110,10 +109,12 @@ Public Class Form_EinAusPauschDialog
         If Absender = eAbsender.Ausgabe Then
             RaB_Ausgabe.Checked = True
         End If
+        Kategorien_laden()
 
         but_loeschen.Visible = False
 
         comiKategorie.Text = Kategorie
+        Bezeichnungen_laden()
         com_Bezeichnung.Text = Bezeichnung
         txtwMonBetrag.Text = Format(Betrag, "G")
         Dim d As DateTime = DateTime.Today
@@ -395,7 +396,11 @@ Public Class Form_EinAusPauschDialog
 
         Me.Cursor = Cursors.Default
 
-        Result = AenderArt
+        If Gespeichert Then
+            Result = AenderArt
+        Else
+            Result = eAenderArt.Abbruch
+        End If
         ' The entry object is released after saving. The dialog is only hidden, so the caller can
         ' still read Result and ID.
         oEinAus = Nothing
@@ -411,6 +416,7 @@ Public Class Form_EinAusPauschDialog
 
         Dim tr As System.Data.OleDb.OleDbTransaction
 
+        Gespeichert = False
         oDB.Conn.Open()
         ' Everything DatenSpeichernInDB_EinAus writes runs in one transaction. On an exception it
         ' is rolled back and the connection is closed.
@@ -419,6 +425,7 @@ Public Class Form_EinAusPauschDialog
         Try
             oEinAus.DatenSpeichernInDB_EinAus(AenderArt, tr)
             tr.Commit()
+            Gespeichert = True
 
             If Not oDB.Conn.State = ConnectionState.Closed Then
                 oDB.Conn.Close()
