@@ -316,6 +316,7 @@ Public Class Form_EinAus_Umsatzliste
                 End If
             Next
 
+            If FoundFirst > LiV_Umsaetze.Items.Count - 1 Then FoundFirst = LiV_Umsaetze.Items.Count - 1
             'noch 'ne Zeile zurück ...
             If Monat > Today Then
                 If FoundFirst > 0 Then
