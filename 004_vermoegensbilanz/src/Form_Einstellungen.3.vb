@@ -384,7 +384,7 @@ Partial Public Class Form_Einstellungen
     ''' </summary>
     Private Sub Datenbankpfad_aendern(Optional ByVal jnLoeschen As Boolean = False)
         Dim str As String = "", old_PfadDB As String = "", V_PfadDB As String = ""
-        old_PfadDB = Lbl_DBPfadAktuell.Text
+        old_PfadDB = lbl_PfadDatenbank.Text
         ' The default database folder is the parent of the per-user application data folder. The
         ' path file is also written there.
         Dim DirInfo As New System.IO.DirectoryInfo(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData)
@@ -422,7 +422,7 @@ Partial Public Class Form_Einstellungen
         If old_PfadDB = "" Then old_PfadDB = pfad_old1
         If str = "" Then str = pfad_old1
 
-        If str = old_PfadDB Then
+        If str.TrimEnd("\"c) = old_PfadDB.TrimEnd("\"c) Then
             MessageBox.Show("alter Pfad = neuer Pfad" & vbCrLf & "Bitte anderen Pfad wählen!", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
