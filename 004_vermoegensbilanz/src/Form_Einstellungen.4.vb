@@ -254,6 +254,8 @@ Partial Public Class Form_Einstellungen
 
 #Region "Wertpapiere Verlustausweis"
 
+    Private oToolTipWPStops As System.Windows.Forms.ToolTip
+
     Private Sub but_WPStops_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_WPStops.Click
         Dim ToolTip1 As System.Windows.Forms.ToolTip
 
@@ -306,7 +308,8 @@ Partial Public Class Form_Einstellungen
             Class_DBCmd.db_ExecuteNonQuery("UPDATE Daten SET lon_Zahl=" & Me.txtwStopMGewinn.Tag.ToString.Replace(",", ".") & " WHERE txt_text = 'StopMGewinn'", oDB.Conn)
         End If
 
-        ToolTip1 = New System.Windows.Forms.ToolTip
+        If oToolTipWPStops Is Nothing Then oToolTipWPStops = New System.Windows.Forms.ToolTip
+        ToolTip1 = oToolTipWPStops
         ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
         ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
         ToolTip1.Show(" ", but_WPStops, (-60), (-60), 1500)
@@ -539,7 +542,10 @@ Partial Public Class Form_Einstellungen
 
         oForm = New Form_PW2(1)
         oForm.ShowDialog()
-        If oForm.Result <> eAenderArt.OK Then Exit Sub
+        If oForm.Result <> eAenderArt.OK Then
+            oForm.Dispose()
+            Exit Sub
+        End If
         If Not oDB.RepairAndCompactDatabase(True, 1, oForm.txt_PW1.Text) Then
             Class_Fehler.Fehler(oDB.HatFehler)
         End If
