@@ -84,7 +84,7 @@ Partial Public Class Form_Einstellungen
                                   "Datenbank komprimieren", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
 
         If Abfrage = DialogResult.Yes Then
-            oDB.RepairAndCompactDatabase(True, 0, "")
+            If Not oDB.RepairAndCompactDatabase(True, 0, "") Then Fehler(oDB.HatFehler)
         End If
 
     End Sub
@@ -310,12 +310,16 @@ Partial Public Class Form_Einstellungen
                            "Geben Sie das Passwort ein."
         PWDlg.ShowDialog()
 
-        If PWDlg.Result = eAenderArt.Abbruch Then Exit Sub
+        If PWDlg.Result = eAenderArt.Abbruch Then
+            PWDlg.Dispose()
+            Exit Sub
+        End If
 
         If PWDlg.txt_Password.Text = obj.GetSparbuch() OrElse PWDlg.txt_Password.Text = "<LOESCH_PASSWORT>" Then
 
         Else
             MessageBox.Show("Sorry")
+            PWDlg.Dispose()
             Exit Sub
         End If
 
@@ -332,8 +336,10 @@ Partial Public Class Form_Einstellungen
                 End If
             End If
 
+            PWDlg.Dispose()
             Exit Sub
         End If
+        PWDlg.Dispose()
 
         Dim obj1 As Object = DB_Scalar("SELECT mem_mText FROM intern WHERE int_lfdNr=1", oDB.Conn)
         ' The stored log is decrypted with the same GetSparbuch value that the password was just
