@@ -129,6 +129,7 @@ Public Class Form_EinstellungenProf
         Dim logoHoehe, logoBreite As Integer
         logoHoehe = logo.Height
         logoBreite = logo.Width
+        logo.Dispose()
         txtilogoBreite.Text = logoBreite.ToString
         txtilogoHoehe.Text = logoHoehe.ToString
         'in DB schreiben
@@ -149,8 +150,8 @@ Public Class Form_EinstellungenProf
             Exit Sub
         End Try
         Try
-            db_ExecuteNonQuery("UPDATE Daten SET lon_zahl=" & txtilogoBreite.Tag.ToString & " WHERE int_lfdNr=67", oDB.Conn)
-            db_ExecuteNonQuery("UPDATE Daten SET lon_zahl=" & txtilogoHoehe.Tag.ToString & " WHERE int_lfdNr=68", oDB.Conn)
+            db_ExecuteNonQuery("UPDATE Daten SET lon_zahl=" & logoBreite.ToString & " WHERE int_lfdNr=67", oDB.Conn)
+            db_ExecuteNonQuery("UPDATE Daten SET lon_zahl=" & logoHoehe.ToString & " WHERE int_lfdNr=68", oDB.Conn)
         Catch ex As Exception
             Fehler(ex, "Fehler beim Speichern der Logogröße u. Position aufgetreten")
         End Try
