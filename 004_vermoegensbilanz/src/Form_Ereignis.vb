@@ -355,6 +355,7 @@ Public Class Form_Ereignis
                 ' characters, or all of it if shorter.
                 If txt_sText.Text = "" And txt_Memo.Text <> "" Then
                     txt_sText.Text = Strings.Left(txt_Memo.Text, 200)
+                    txt_sText.Tag = txt_sText.Text
                 End If
             End If
             If .Pruefe_Text(txt_sText, True, 1, 255) <> "" Then Exit Function
