@@ -10,6 +10,7 @@ Public Class Form_Ereignisse
     Private start As Boolean = True
     Private oForm As New Class_Fenster(Me)
     Private AlleKunden As Boolean = False
+    Private TT_Hinweis As New ToolTip
 
     Public Sub New()
         ' Dieser Aufruf ist für den Designer erforderlich.
@@ -465,7 +466,7 @@ Public Class Form_Ereignisse
         If aend <> eAenderArt.Neu Then
             IDAend = oForm.DGV_GewaehlteZeile_ID(DGV)
             If IDAend = Guid.Empty Then
-                Dim TT As New ToolTip
+                Dim TT As ToolTip = TT_Hinweis
                 TT.ToolTipTitle = "Keine Zeile markiert"
                 TT.ToolTipIcon = ToolTipIcon.Warning
                 TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
@@ -573,7 +574,7 @@ Public Class Form_Ereignisse
         Dim neueZeileNr As Integer = 0
         IDTermin = oForm.DGV_GewaehlteZeile_ID(DGV)
         If IDTermin = Guid.Empty Then
-            Dim TT As New ToolTip
+            Dim TT As ToolTip = TT_Hinweis
             TT.ToolTipTitle = "Keine Zeile markiert"
             TT.ToolTipIcon = ToolTipIcon.Warning
             TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
@@ -662,6 +663,10 @@ Public Class Form_Ereignisse
         End If
 
 
+    End Sub
+
+    Private Sub Form_Ereignisse_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        TT_Hinweis.Dispose()
     End Sub
 
     Private Sub Form_Ereignisse_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
