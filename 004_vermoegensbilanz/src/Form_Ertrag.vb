@@ -282,7 +282,7 @@ Friend Class Form_Ertrag
                         End If
                      End If
                End Select
-            Case 105030100 To 105039999
+            Case 105030000 To 105039999
                If oAktie.Auslandsdepot Then
                   .Art = 32
                End If
