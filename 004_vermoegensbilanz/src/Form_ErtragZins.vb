@@ -30,7 +30,7 @@ Public Class Form_ErtragZins
         Me.lbl_Bezeichnung.Text = Bezeichnung
         ' An empty currency or EUR hides the foreign-currency group. Saving then stores an empty
         ' currency and Double.MinValue for the amount and rate.
-        If waehrung = "" Or waehrung.ToUpper = "EUR" Then
+        If waehrung = "" OrElse waehrung.ToUpper = "EUR" Then
             Me.GroupControlWHRG.Visible = False
         Else
             Me.GroupControlWHRG.Visible = True
