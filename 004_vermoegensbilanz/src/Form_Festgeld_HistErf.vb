@@ -17,6 +17,7 @@ Public Class Form_Festgeld_HistErf
     Dim Waehrung As String
     Dim jnW As Boolean
     Dim jnAuslandsbank As Boolean = False
+    Dim SpeichernOK As Boolean = False
 
     ''' <summary>
     ''' jnW is true for any currency other than "EUR". It is set here from WHRG, but when a stored
@@ -156,6 +157,7 @@ Public Class Form_Festgeld_HistErf
             If Not Validierung() Then Exit Sub
         End If
         Daten_Speichern()
+        If Not SpeichernOK Then Exit Sub
         Me.result = Me.AenderArt
         ' Hide rather than Close keeps the form alive, so the caller can still read Get_Result and
         ' oEA.
@@ -210,6 +212,7 @@ Public Class Form_Festgeld_HistErf
         Return Ergebnis1
     End Function
     Private Sub Daten_Speichern()
+        SpeichernOK = False
         Try
 
 
@@ -267,6 +270,7 @@ Public Class Form_Festgeld_HistErf
                 If .sonstiges.Length > 100 Then Class_Fehler.Fehler("Speicherstring zu lang > 100") : Exit Sub
                 .jahrBetrag = .JahrBetrag_setzen()
                 If AenderArt = eAenderArt.Loeschen Then Me.oEA.Aenderart_EA = AenderArt
+                SpeichernOK = True
             End With
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form_TG_Ertraege > Daten_Speichern")
