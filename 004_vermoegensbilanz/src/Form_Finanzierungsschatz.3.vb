@@ -167,10 +167,13 @@ ControlChars.NewLine &
         oFS.oZP.Vorgaben_Setzen(False, False, False, False, 0, 0, 2000, 0)
         ' The payment plan is built before validation, the same way Ende does it.
         Zahlungsplan()
+        '--- Tag = Text, falls das Ende-Datum manuell geändert wurde.
+        oForm.STEtoTag()
 
         If Not Validierung() Then Exit Sub
 
         DatenSpeichernInDB()
+        If bDepotLesenFehler Then Exit Sub
 
         ' After the first save the dialog stays open in change mode, so a further save updates
         ' instead of inserting again.
@@ -213,6 +216,7 @@ ControlChars.NewLine &
         End If
 
         DatenSpeichernInDB()
+        If bDepotLesenFehler Then Exit Sub
         ' oFS is released after this, so the form cannot save again.
         Me.Result = AenderArt
 
@@ -300,12 +304,16 @@ Ende:
 #End Region
 
 #Region "Datenspeicherung | formdaten2obj()"
+    Private bDepotLesenFehler As Boolean
+
     Private Sub DatenSpeichernInDB()
 
+        bDepotLesenFehler = False
         ' On delete the form data is not copied, only the delete is passed to
         ' Projektdaten_Speichern.
         If AenderArt <> eAenderArt.Loeschen Then
             DatenFromFormToObj()
+            If bDepotLesenFehler Then Exit Sub
             oFS.Anlagedauer_und_Liquiditaet_ermitteln()
         End If
 
@@ -339,6 +347,7 @@ Ende:
 
         Catch ex As Exception
             Fehler(ex, "Form_Finanzierungsschatz > DatenSpeichernInDB (1)")
+            bDepotLesenFehler = True
             Exit Sub
         End Try
 
