@@ -103,6 +103,11 @@ Partial Public Class Form_Finanzierungsschatz
     End Sub
     Private Sub ChZP_einbetten()
         'Chart einbetten
+        If Me.fDiaZP IsNot Nothing Then
+            RemoveHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
+            Me.PanelDiaZP.Controls.Remove(Me.fDiaZP)
+            Me.fDiaZP.Dispose()
+        End If
         Me.fDiaZP = New Form_ChartZP(Me.oFS.oZP)
         ' A tax switch in the chart stores the chart selection and recalculates the plan.
         AddHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
