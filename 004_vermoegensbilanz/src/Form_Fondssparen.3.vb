@@ -188,7 +188,7 @@ Partial Public Class Form_Fondssparen
 
                 fWPDaten.txtwSteuerpflAnteil.Tag = .SteuerpflichtigerAnteil
             End If
-            Me.txt_Memo.Text = .Notizen
+            fWPDaten.txt_Memo.Text = .Notizen
             fWPDaten.txtswpkz1.Tag = .WPKZ1
             fWPDaten.txtswpkz2.Tag = .WPKZ2
             fWPDaten.txtswpkz3.Tag = .WPKZ3
@@ -200,7 +200,7 @@ Partial Public Class Form_Fondssparen
             WP_Infos1 = WP_Infos1.Replace("#symbol1#", .WPKZ1)
             WP_Infos1 = WP_Infos1.Replace("#symbol2#", .WPKZ2)
 
-            fWPDaten.Txt_UrlKursAkt.Tag = WP_Infos1
+            fWPDaten.Txt_UrlWPInfo.Tag = WP_Infos1
         End With
 
         fWPDaten.oForm.TagToSTE()
@@ -398,6 +398,10 @@ chk_VL.CheckedChanged
             If Not IsDBNull(ID_VertragO) Then lbl_Fondsgesellschaft.Text = ID_VertragO.ToString Else lbl_Fondsgesellschaft.Text = ""
             dr.Close()
         Catch ex As Exception
+            Class_Fehler.Fehler(ex, "Form Fondssparen, DepotDatenLesen")
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If M_Prog.oDB.Conn.State = ConnectionState.Open Then M_Prog.oDB.Conn.Close()
         End Try
     End Sub
 
