@@ -233,7 +233,8 @@ Partial Public Class Form_Fondssparen
                 fWPDaten.lblwErtragEuroGesamt.Text = "0,00"
             End If
         Catch ex As Exception
-            fWPDaten.lblwErtragEuro.Text = "" : fWPDaten.lblwErtragEuro.Tag = 0
+            fWPDaten.lblwErtragEuroGesamt.Tag = 0
+            fWPDaten.lblwErtragEuroGesamt.Text = "0,00"
         End Try
         Try
             If IsNumeric(txt5Nominalbetrag.Text) Then
@@ -284,6 +285,7 @@ Partial Public Class Form_Fondssparen
         sForm.Dispose()
 
         For Each tstr As Object In oFS.ListEinAus
+            If CType(tstr, cEinAus).Aenderart_EA = M_Prog.eAenderArt.Loeschen Then Continue For
             ' Every instalment must end on or before the closing date; an open end is allowed only
             ' where ArtBerechnung is 3.
             If CType(tstr, cEinAus).Bis > AufloesDat Or (CType(tstr, cEinAus).Bis = Nothing And CType(tstr, cEinAus).ArtBerechnung <> 3) Then
