@@ -21,7 +21,7 @@ Partial Public Class Form_Fondssparen
             o = DB_Scalar(SQLString, oDB.Conn)
             ' IDKonto is never assigned, so a missing depot bank row leaves IDDepotbank at the
             ' default Guid.
-            IDDepotbank = If(o Is Nothing, IDKonto, CType(o, Guid))
+            IDDepotbank = If(o Is Nothing OrElse IsDBNull(o), IDKonto, CType(o, Guid))
 
 
             SQLString = "SELECT EinAus.ID__KONTONR FROM (Vertrag INNER JOIN EinAus ON Vertrag.ID = EinAus.ID__VERTRAG) WHERE Vertrag.ID = {Guid {" & IDDepot.ToString & "}}"
