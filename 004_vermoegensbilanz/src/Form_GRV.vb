@@ -198,12 +198,13 @@ Public Class Form_GRV
 
 
     Private Sub but_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_loeschen.Click
+        Dim AltArt As eAenderArt = AenderArt
         AenderArt = eAenderArt.Loeschen
         'ARt merken und damit von OK unterscheiden
         Dim ioBox As System.Windows.Forms.DialogResult = MessageBox.Show("Wirklich alle Daten dieses Vertrages mit Einnahme / Ausgabe unwiderrufbar löschen?", "Löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
         ' MessageBoxDefaultButton.Button2 makes No the default answer; Yes goes through the OK
         ' path, which for Loeschen skips validation and saves with the delete mode.
-        If ioBox = Windows.Forms.DialogResult.Yes Then but_OK_Click(sender, e)
+        If ioBox = Windows.Forms.DialogResult.Yes Then but_OK_Click(sender, e) Else AenderArt = AltArt
     End Sub
 
     Private Sub but_Abbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Abbrechen.Click
