@@ -1,5 +1,10 @@
 Public Class Form_Gesamtdokument
     Private oReport As New Class_Report
+    Private ttSetGeloescht As New System.Windows.Forms.ToolTip()
+
+    Private Sub Form_Gesamtdokument_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ttSetGeloescht.Dispose()
+    End Sub
 
     Public Sub New()
 
@@ -643,7 +648,7 @@ Neu:
             Class_DBCmd.db_ExecuteNonQuery("DELETE FROM Benutzereinstellungen WHERE txt_Art = 'Reportset' AND txt_Bezeichnung = '" & Me.Com_DocWahl.Text.Replace("'", "''") & "'", oDB.Conn)
             Call SetWahlFuellen()
 
-            Dim tt As New System.Windows.Forms.ToolTip()
+            Dim tt As System.Windows.Forms.ToolTip = ttSetGeloescht
             tt.ToolTipTitle = "Set wurde gelöscht"
             tt.ToolTipIcon = ToolTipIcon.Info
             ' ToolTip shows nothing for empty text, so a single space is passed and the title
