@@ -58,6 +58,7 @@ Public Class Form_Giro_Umsatz
 
             End If
 
+            Try
             If lbl_BLZ.Text <> "" Then
 
                 Dim rValue As Object
@@ -76,6 +77,9 @@ Public Class Form_Giro_Umsatz
 
 
             End If
+            Finally
+                DB.Conn.Close()
+            End Try
 
             ' *********************************************************
             ' Datenbank schließen:
