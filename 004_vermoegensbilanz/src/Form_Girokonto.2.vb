@@ -404,7 +404,6 @@ Partial Public Class Form_Girokonto
 
                     comiIntervallAllMonHZ.Tag = .Intervallallmon
                     DTP_FaelligHZ.Tag = .Faellig
-                    lblwHabenZins.Tag = .Betrag
                     ' Likewise, the credit yield needs a balance of at least 10.
                     If oGK.oVermVerb.WertAktuell >= 10 Then lblpRenditeHaben.Tag = oGK.oVermVerb.Rendite
                     TxtpQSteuerP.Tag = .Quellensteuersatz
