@@ -194,8 +194,13 @@ Partial Public Class Form_Girokonto
 
                     monthcounter = 0
                     Do
-                        monthcounter = monthcounter + btIntervall
-                        dates = dates1.AddMonths(monthcounter)
+                        If btIntervall = 13 Then  'Woche
+                            monthcounter = monthcounter + 7
+                            dates = dates1.AddDays(monthcounter)
+                        Else
+                            monthcounter = monthcounter + btIntervall
+                            dates = dates1.AddMonths(monthcounter)
+                        End If
                         .Hinzu(dates, decSollZinsGes)
                     Loop Until dates.CompareTo(dates1.AddYears(1)) >= 0
                     .Hinzu(dates1.AddYears(1), decKtoStand * -1)
@@ -318,7 +323,11 @@ Berechnen:  'Habenzinsen berechnen
             ' Annual rate / 1200 gives one month's interest, multiplied by the months per
             ' interval. Example: 2000 at 1.5 % every three months gives 2.50 * 3 = 7.50.
             decDime = decKtoStand * dblHabenzins / 1200
-            decDime = decDime * btIntervall
+            If btIntervall = 13 Then  'Woche
+                decDime = decDime / 30 * 7
+            Else
+                decDime = decDime * btIntervall
+            End If
             lblwHabenZins.Text = FormatNumber(decDime, , , , )
             ' The Tag keeps the unrounded value; the text is only for display.
             lblwHabenZins.Tag = decDime
@@ -329,7 +338,7 @@ Berechnen:  'Habenzinsen berechnen
             Dim _bytIntervallNr As Byte = CByte(comiIntervallAllMonHZ.SelectedValue)
             Select Case _bytIntervallNr
                 Case 13       'Woche
-                    lblwMonBetragHZi.Text = FormatNumber(Math.Round(decHabenZinsES * 4, 2), , , , )
+                    lblwMonBetragHZi.Text = FormatNumber(Math.Round(decHabenZinsES / 7 * 30, 2), , , , )
                 Case 0
                     lblwMonBetragHZi.Text = "0,00"                           'Einmalzahlung
                 Case Else
@@ -347,8 +356,13 @@ Berechnen:  'Habenzinsen berechnen
                     .Start(dates1, decKtoStand) 'Start(Datum, Saldo)
                     monthcounter = 0
                     Do
-                        monthcounter = monthcounter + btIntervall
-                        dates = dates1.AddMonths(monthcounter)
+                        If btIntervall = 13 Then  'Woche
+                            monthcounter = monthcounter + 7
+                            dates = dates1.AddDays(monthcounter)
+                        Else
+                            monthcounter = monthcounter + btIntervall
+                            dates = dates1.AddMonths(monthcounter)
+                        End If
                         ' The interest is read back from the formatted label, so the yield uses
                         ' the rounded displayed amount.
                         .Hinzu(dates, CDbl(lblwHabenZins.Text))
@@ -464,21 +478,21 @@ Berechnen:  'Habenzinsen berechnen
             Dim Aufl As New Form_Vertragsaufloesung(1)
             Aufl.ShowDialog()
             dat = Aufl.dtp_aufloesungsdatum.Value
+            Dim bAbgebrochen As Boolean = (Aufl.Result = M_Prog.eAenderArt.Abbruch)
+            Aufl.Dispose()
             ' Refreshes TxtdBis.Tag from the text before comparing; Date.MinValue there means no
             ' end date.
             oForm.ValiDatum(TxtdBis)
 
             ' A closing date before the entered end date is refused and nothing is changed.
-            If TxtdBis.Tag <> Date.MinValue AndAlso dat < TxtdBis.Tag Then
+            If Not bAbgebrochen AndAlso TxtdBis.Tag <> Date.MinValue AndAlso dat < TxtdBis.Tag Then
                 Call MessageBox.Show("Das Auflösungsdatum liegt vor dem Ende der Geldanlage." & vbCrLf & _
                       "Ändern Sie ggf. das Ablaufdatum der Geldanlage.", _
                       "Kontoauflösung", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            If Aufl.Result = M_Prog.eAenderArt.Abbruch Then
+            If bAbgebrochen Then
                 Exit Sub
-            Else
-                Aufl.Dispose()
             End If
             ' The closing date becomes the end of the contract and of the fee and debit-interest
             ' flows.
