@@ -116,9 +116,8 @@ Partial Public Class Form_Girokonto
         End If
 
         If Not rad_SollZinsKein.Checked Then
-            ' ZinsBerechnungMoeglich still holds the value derived from the fee amount here. It is
-            ' only recomputed from the credit interest rate further down.
-            If oV.Pruefe_comi(comiIntervallAllMonSZ, ZinsBerechnungMoeglich) <> "" Then Exit Function
+            ' Flat or calculated debit interest always needs its interval.
+            If oV.Pruefe_comi(comiIntervallAllMonSZ, True) <> "" Then Exit Function
         End If
         ' SollZinsRechnen must run after the rate and balance fields are parsed into their Tags.
         ' The result labels checked next are only filled by this call.
