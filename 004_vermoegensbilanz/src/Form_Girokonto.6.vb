@@ -116,7 +116,7 @@ Partial Public Class Form_Girokonto
 
             oTabUmsatz = New Class_DBTabelle("Umsaetze", M_Prog.oDB.Conn)
             ' The ORDER BY is required; the running sum is only correct in chronological order.
-            oTabUmsatz.DT_aus_DB_fuellen("SELECT * FROM Umsaetze WHERE id__idKonto = {Guid {" & ID_Vertrag.ToString & "}} ORDER BY dat_Datum", False)
+            oTabUmsatz.DT_aus_DB_fuellen("SELECT * FROM Umsaetze WHERE id__idKonto = {Guid {" & ID_Vertrag.ToString & "}} ORDER BY dat_Datum, ID", False)
 
             For i As Integer = 0 To oTabUmsatz.Get_DT.Rows.Count - 1
                 If oTabUmsatz.Get_DT.Rows(i)("byt_tmpKZ") IsNot DBNull.Value AndAlso oTabUmsatz.Get_DT.Rows(i)("byt_tmpKZ") = 1 Then
