@@ -340,7 +340,7 @@ Public Class Form_Grundpfandrecht
         If oVali.Pruefe_Betrag(txtwBetrag, True, 2, 0, 0) <> "" Then Exit Function
         If oVali.Pruefe_Datum(txtdDatumEintrag, True, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
         If oVali.Pruefe_Text(lbl_Vertragspartner, True, 2, 50) <> "" Then Exit Function
-        If comiArt.Tag = 3 Then
+        If comiArt.Tag = 23 Then
             If oVali.Pruefe_Text(lbl_Vertragspartner1, True, 2, 50) <> "" Then Exit Function
         Else
             If oVali.Pruefe_Text(lbl_Vertragspartner1, False, 2, 50) <> "" Then Exit Function
