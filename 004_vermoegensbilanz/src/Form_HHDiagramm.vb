@@ -63,7 +63,11 @@ Public Class Form_HHDiagramm
         chk_KatNeb.Visible = True
 
         With Chart1
-            .Stacked = SoftwareFX.ChartFX.[Lite].Stacked.Normal
+            If chk_KatNeb.Checked Then
+                .Stacked = SoftwareFX.ChartFX.[Lite].Stacked.No
+            Else
+                .Stacked = SoftwareFX.ChartFX.[Lite].Stacked.Normal
+            End If
             .Series(0).Color = System.Drawing.Color.FromArgb(128, 177, 211)
 
             If chk_3D.Checked = True Then
@@ -116,7 +120,11 @@ Public Class Form_HHDiagramm
         chk_KatNeb.Visible = True
 
         With Chart1
-            .Stacked = SoftwareFX.ChartFX.[Lite].Stacked.Normal
+            If chk_KatNeb.Checked Then
+                .Stacked = SoftwareFX.ChartFX.[Lite].Stacked.No
+            Else
+                .Stacked = SoftwareFX.ChartFX.[Lite].Stacked.Normal
+            End If
             .Series(0).Color = System.Drawing.Color.FromArgb(128, 177, 211)
 
             If chk_3D.Checked = True Then
@@ -199,8 +207,8 @@ Public Class Form_HHDiagramm
                 datum = datum.AddMonths(1)
             Next
 
-            .SerLeg(0) = "Ausgabe"
-            .SerLeg(1) = "Einnahme"
+            .SerLeg(0) = "Einnahme"
+            .SerLeg(1) = "Ausgabe"
 
             .SerLegBox = False
             .CloseData(SoftwareFX.ChartFX.[Lite].COD.Values)
