@@ -374,7 +374,7 @@ Partial Class Form_HHEinAus
         Me.Panel4.Controls.Add(Me.but_neueEinnahmen)
         Me.Panel4.Controls.Add(Me.but_LLPrint)
         Me.Panel4.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.HelpProvider1.SetHelpKeyword(Me.Panel4, "hheinaus")
+        Me.HelpProvider1.SetHelpKeyword(Me.Panel4, "hheinaus.htm")
         Me.HelpProvider1.SetHelpNavigator(Me.Panel4, System.Windows.Forms.HelpNavigator.Topic)
         Me.Panel4.Location = New System.Drawing.Point(0, 621)
         Me.Panel4.Name = "Panel4"
