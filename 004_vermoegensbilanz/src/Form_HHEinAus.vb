@@ -307,6 +307,8 @@ Public Class Form_HHEinAus
         Else
             Frm_EA.Create(ID, AendArt, Abs)
         End If
+        ' A new entry is selected by the ID it was saved under.
+        If AendArt = eAenderArt.Neu Then ID = Frm_EA.ID
 
         ' Result is read only after Create or CreateNew has returned; on Abbruch nothing is
         ' reloaded.
