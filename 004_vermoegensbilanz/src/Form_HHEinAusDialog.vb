@@ -20,6 +20,7 @@ Public Class Form_HHEinAusDialog
 
    Private Absender As M_Prog.eAbsender
    Private boStart As Boolean = True
+   Private boSpeicherFehler As Boolean
 
    Sub New()
       MyBase.New()
@@ -185,6 +186,7 @@ Public Class Form_HHEinAusDialog
       End If
 
       DatenSpeichernInDB()
+      If boSpeicherFehler Then Exit Sub
 
       ' Buttons are told apart by control name, so renaming but_OKundWeiter turns it into a plain
       ' OK. The delete button also lands in the Else branch and closes.
@@ -240,6 +242,7 @@ Public Class Form_HHEinAusDialog
 
    Private Sub DatenSpeichernInDB()
 
+      boSpeicherFehler = False
       Try
          With oHH
             ' Rebuilding from year, month and day drops the time of day, e.g. 5 Mar 2024 14:30
@@ -261,9 +264,11 @@ Public Class Form_HHEinAusDialog
             .idKunde = IDKunde
 
             .DatenSpeichernInDB(AenderArt)
+            ID = .ID
 
          End With 'oHH
       Catch ex As Exception
+         boSpeicherFehler = True
          Fehler(ex, "Form HHEinAusDialog > DatenSpeichernInnDB")
       End Try
 
@@ -362,6 +367,7 @@ Public Class Form_HHEinAusDialog
    End Sub
 
    Private Sub LiB_Art_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LiB_Art.SelectedIndexChanged
+      If LiB_Art.SelectedItem Is Nothing Then Exit Sub
       Try
          txt_Bezeichnung.Text = LiB_Art.SelectedItem.ToString
          txtwBetrag.Focus()
@@ -383,7 +389,7 @@ Public Class Form_HHEinAusDialog
       Text = Text & "Bei Gebrauchtsachen: 12 Monate. Beweispflicht liegt die ersten 6 Monate beim Verkäufer, dann beim Käufer. "
       Text = Text & "Ist der Verkäufer eine Privatperson, kann die Gewährleistung vertraglich ausgeschlossen werden."
       Text = Text & vbNewLine & vbNewLine & "Diese Angaben erfolgen ohne Gewähr. "
-      oForm.FeldInfo("Gewährleistung", Text, chk_keinDSchnittRechnen)
+      oForm.FeldInfo("Gewährleistung", Text, txtbGewLstMon)
    End Sub
 
    Public Sub ListeInListBoxLaden(ByVal com As ListBox, ByVal sSQL As String, ByVal Leereintrag As Boolean)
