@@ -285,12 +285,16 @@ Partial Public Class Form_ImmoAnnuDarlehen
         ' changes.
         AenderArt = eAenderArt.Aendern
 
+        If SpeichernToolTip IsNot Nothing Then SpeichernToolTip.Dispose()
         Dim ToolTip As New ToolTip
+        SpeichernToolTip = ToolTip
         ToolTip.ToolTipTitle = "Darlehen wurde gespeichert"
         ToolTip.ToolTipIcon = ToolTipIcon.Info
         ' The confirmation tooltip appears above the button and disappears after 1500 ms.
         ToolTip.Show(" ", but_Speichern, -20, -60, 1500)
     End Sub
+
+    Private SpeichernToolTip As ToolTip
 
     Private Sub Ende()
         Dim DarlAmRanderfassen As Boolean
