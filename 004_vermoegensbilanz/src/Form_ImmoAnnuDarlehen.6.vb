@@ -347,7 +347,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
 
     Private Sub TabPageKreditsicherheiten_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPageKreditsicherheiten.Leave
         Try
-            Me.TabPageKreditsicherheiten.Controls.Remove(FDoc)
+            Me.TabPageKreditsicherheiten.Controls.Remove(SDoc)
             SDoc.Close()
             SDoc.Dispose()
             SDoc = Nothing
