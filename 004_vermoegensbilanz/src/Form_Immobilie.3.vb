@@ -7,6 +7,9 @@ Imports System.IO
 Partial Public Class Form_Immobilie
     Inherits System.Windows.Forms.Form
 
+    ' Set by DatenFromFormToObj when copying the form values into the objects failed.
+    Private mbDatenUebernahmeFehler As Boolean
+
     Private Sub BetragMonatlichRechnen()
         ' wBetrag monatlich rechnen:
         Dim decWert As Decimal
@@ -102,6 +105,7 @@ Partial Public Class Form_Immobilie
         ' Bilddatei.
         Bild_Speichern()
         DatenFromFormToObj()
+        If mbDatenUebernahmeFehler And AenderArt <> M_Prog.eAenderArt.Loeschen Then Exit Sub
         oImmo.Projektdaten_Speichern(AenderArt)
 
         ' Ein- und Auszahlungen Hauptobjekt samt 2 untergeordneten aktualisieren
@@ -142,7 +146,9 @@ Partial Public Class Form_Immobilie
 
         Bild_Speichern()
         DatenFromFormToObj()
+        If mbDatenUebernahmeFehler Then Exit Sub
         oImmo.Projektdaten_Speichern(AenderArt)
+        altesBild = neuesBild
 
         If AenderArt = M_Prog.eAenderArt.Neu Then
             ID_VermVerb = oImmo.oVermVerb.ID
@@ -277,8 +283,9 @@ Partial Public Class Form_Immobilie
         Dim intZaehler As Integer
         Dim datNow As Date
 
-        ' Exceptions are reported through Class_Fehler.Fehler and not rethrown, so Ende and
-        ' but_speichern_Click still go on to save.
+        ' Exceptions are reported through Class_Fehler.Fehler and not rethrown. The flag
+        ' mbDatenUebernahmeFehler tells Ende and but_speichern_Click not to save.
+        mbDatenUebernahmeFehler = False
         Try
 
             With oImmo.oVermVerb                                                                             ' 2
@@ -492,6 +499,7 @@ Partial Public Class Form_Immobilie
 
             End If
         Catch ex As Exception
+            mbDatenUebernahmeFehler = True
             Class_Fehler.Fehler(ex, "Form_Immobilie > DatenFromFormToObj")
         End Try
     End Sub
