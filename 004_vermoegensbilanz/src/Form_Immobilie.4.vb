@@ -213,7 +213,9 @@ Partial Public Class Form_Immobilie
             Exit Sub
         End If
         Try
+            Dim altBild As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = New System.Drawing.Bitmap(BildPfadDateiUrsprung)
+            If altBild IsNot Nothing Then altBild.Dispose()
             ' Only the file name is kept here. The full source path stays in
             ' BildPfadDateiUrsprung.
             neuesBild = System.IO.Path.GetFileName(BildPfadDateiUrsprung)
@@ -231,7 +233,9 @@ Partial Public Class Form_Immobilie
             Exit Sub
         End If
         Try
+            Dim altBild As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = Nothing
+            If altBild IsNot Nothing Then altBild.Dispose()
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Bilddatei konnte nicht gelöscht werden.")
         End Try
