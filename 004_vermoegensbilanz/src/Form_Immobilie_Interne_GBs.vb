@@ -256,16 +256,24 @@ Partial Public Class Form_Immobilie
                 lvitem = New ListViewItem("")
                 lvitem.SubItems.Add(oRow.Item("byt_Rangstelle").ToString) 'Text, 0 Rang
                 lvitem.SubItems.Add(oRow.Item("txt_Text").ToString)
-                lvitem.SubItems.Add(FormatNumber(oRow.Item("wae_Betrag")))
-                lvitem.SubItems.Add(oRow.Item("txt_Firma1"))
+                If Not IsDBNull(oRow.Item("wae_Betrag")) Then
+                    lvitem.SubItems.Add(FormatNumber(oRow.Item("wae_Betrag")))
+                Else
+                    lvitem.SubItems.Add(" ")
+                End If
+                If Not IsDBNull(oRow.Item("txt_Firma1")) Then
+                    lvitem.SubItems.Add(oRow.Item("txt_Firma1"))
+                Else
+                    lvitem.SubItems.Add(" ")
+                End If
                 lvitem.Tag = oRow.Item("ID") ' in richtiger Reihenfolge einfügne (falls Feld später sortiert wird, kann hier Datum stehen)
                 LiV_A3.Items.Add(lvitem)
             Next
 
-            LiV_A3.EndUpdate()
-
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV_A3.EndUpdate()
         End Try
 
     End Sub
