@@ -598,7 +598,7 @@ Friend Class Form_KaufVerkauf
             Else
                 ' A new row carries only the close; open, high, low and volume stay NULL.
                 strSQL = " INSERT INTO Kurse (ID__IDWP, dat_Datum, dbl_Erster, dbl_Hoch, dbl_Tief, dbl_Schluss, lon_Anzahl)" _
-                       & " VALUES ({" & oWertpapier.oWP.ID.ToString & "}, " & Service.DatumInSQL(oKaufVerkauf.Datum.Date) & ", NULL, NULL, NULL, " & oKaufVerkauf.Kurs.ToString.Replace(",", ".") & ", NULL )"
+                       & " VALUES ({Guid {" & oWertpapier.oWP.ID.ToString & "}}, " & Service.DatumInSQL(oKaufVerkauf.Datum.Date) & ", NULL, NULL, NULL, " & oKaufVerkauf.Kurs.ToString.Replace(",", ".") & ", NULL )"
                 Class_DBCmd.db_ExecuteNonQuery(strSQL, M_Prog.oDB.Conn)
 
             End If
