@@ -35,6 +35,7 @@ Public Class Form_Kreditsicherheit
     Private Kreditbezeichnung As String
     Private KreditkontoNr As String
     Private Kreditgeber As String
+    Private DatenFehler As Boolean = False
 #End Region
 
     Friend Sub Aufruf(ByVal ID_VVKredit As System.Guid, ByVal id_Si As System.Guid, ByVal AenderArt_ As eAenderArt)
@@ -341,6 +342,7 @@ Public Class Form_Kreditsicherheit
         End If
 
         DatenSpeichernInDB()
+        If DatenFehler Then Exit Sub
         Result = AenderArt
 
         ' Clearing these makes oSich build fresh objects on the next load.
@@ -353,6 +355,7 @@ Public Class Form_Kreditsicherheit
 
     Private Sub DatenSpeichernInDB()
         If AenderArt <> eAenderArt.Loeschen Then DatenFromFormToObj()
+        If DatenFehler Then Exit Sub
 
         oSich.Projektdaten_Speichern(AenderArt)
     End Sub
@@ -387,6 +390,7 @@ Public Class Form_Kreditsicherheit
     End Function
 
     Private Sub DatenFromFormToObj()
+        DatenFehler = False
         Try
             ' Verweis TVA
             Dim oS As cSicherheiten
@@ -418,6 +422,7 @@ Public Class Form_Kreditsicherheit
             oS = Nothing
         Catch ex As Exception
             Fehler(ex, "Form_Kreditsicherheit > DatenFromFormToObj")
+            DatenFehler = True
         End Try
     End Sub
 
