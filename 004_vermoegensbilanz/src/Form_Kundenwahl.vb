@@ -219,9 +219,9 @@ Public Class Form_Kundenwahl
 
     Private Sub Kunde_aufrufen(ByVal AenderArt As eAenderArt)
 
-        ' Reset first so a failed or cancelled action does not leave the previous client selected
-        ' as the target.
-        KundenID = Guid.Empty
+        ' Start from the selected row so a failed or cancelled action leaves KundenID matching the
+        ' listed persons.
+        KundenID = DGV_GewaehlteZeile_IDx(DGV_KU)
 
         If AenderArt <> eAenderArt.Neu Then
             KundenID = oForm.DGV_GewaehlteZeile_ID(DGV_KU)
@@ -419,8 +419,9 @@ Public Class Form_Kundenwahl
         ' Mono's grid clears its selection while the form is disposed; nothing is read then.
         If Start Or Disposing Then Exit Sub
         ' When the selection is cleared, as the search does, KundenID becomes empty.
-        ' Personen_inDGV_einlesen then returns early and the previous persons stay listed.
+        ' The persons list is then emptied, as Personen_inDGV_einlesen returns early.
         KundenID = DGV_GewaehlteZeile_IDx(DGV_KU)
+        If KundenID = Guid.Empty Then oPersonen.Get_DT.Rows.Clear()
         Personen_inDGV_einlesen()
     End Sub
 
