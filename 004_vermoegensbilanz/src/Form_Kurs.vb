@@ -82,9 +82,10 @@ Public Class Form_Kurs
             ElseIf .Pruefe_DoubleZahl(Me.txtpSchluss, True, 1, 0.0, 0.0) <> "" Then
                 '  
             Else
-                ' Only a new quote is checked against existing quotes of the same security on that
-                ' date.
-                If Aenderart = M_Prog.eAenderArt.Neu Then
+                ' A new quote, or an edited quote whose date changed, is checked against existing
+                ' quotes of the same security on that date.
+                If Aenderart = M_Prog.eAenderArt.Neu OrElse _
+                   (Aenderart = M_Prog.eAenderArt.Aendern AndAlso Me.dtp_KursDatum.Value.Date <> oKu.Datum.Date) Then
                     SQL = New String() {"SELECT Count(*) FROM KURSE WHERE dat_Datum=", _
                                         Service.DatumInSQL(Me.dtp_KursDatum.Value.Date), " AND ID__IDWP={Guid {", _
                                         Me.IDWP.ToString, "}}"}
