@@ -83,8 +83,8 @@ Public Class Form_KurseManuell
     Private Sub Form_Me_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         Try
-            Me.Left = My.Computer.Screen.WorkingArea.Y
-            Me.Top = My.Computer.Screen.WorkingArea.X
+            Me.Left = My.Computer.Screen.WorkingArea.X
+            Me.Top = My.Computer.Screen.WorkingArea.Y
             Me.Height = My.Computer.Screen.WorkingArea.Size.Height
             ' Puts the cursor in the first row's entry cell, so typing can start at once.
             DGV.Rows(0).Cells("NeuerKurs").Selected = True
