@@ -208,12 +208,14 @@ Public Class Form_Kurserfassung
             ' Prüfen, ob der neue Stand eines Girokontos negativ ist. Dann zu den Krediten buchen.
 
             Dim aktVR As DataRowView = Nothing
+            Dim zeilen(Me.cVV.DV.Count - 1) As DataRowView
+            Me.cVV.DV.CopyTo(zeilen, 0)
 
             ' Runs before both save loops because they copy jn__VermFord, txt_Kategorie and
             ' byt_bKategorie from these rows. A negative current-account balance is rebooked as a
             ' loan, for example -1500 becomes 1500 under "sonstige Kredite und Darlehen".
-            For i = 0 To Me.cVV.DV.Count - 1
-                aktVR = Me.cVV.DV(i)
+            For i = 0 To zeilen.Length - 1
+                aktVR = zeilen(i)
                 If aktVR("txt_Bezeichnung").ToString.StartsWith("Girokonto") Then
                     ' Rows with an empty or non-numeric entry are skipped and keep their current
                     ' category.
@@ -295,6 +297,7 @@ Public Class Form_Kurserfassung
             Next
         Catch ex As Exception
             Fehler(ex, "Form_Schnellerfassung > OK")
+            Exit Sub
         End Try
 
 
