@@ -194,7 +194,8 @@ Partial Public Class Form_Lebensversicherung
         ' The loop stops at the first contribution that conflicts with the closing date. Nothing
         ' has been marked or changed at that point.
         For Each oEa In oLV.ListEinAus
-            If CType(oEa, cEinAus).Bis > dVerkaufDat Then
+            If CType(oEa, cEinAus).Bis > dVerkaufDat OrElse
+                (CType(oEa, cEinAus).Bis = CDate(Nothing) AndAlso CType(oEa, cEinAus).ArtBerechnung <> 3 AndAlso CType(oEa, cEinAus).Aenderart_EA <> M_Prog.eAenderArt.Loeschen) Then
                 MessageBox.Show("Bitte berichtigen Sie zuerst die 'bis incl.'-Daten der Beiträge!" + Chr(13) + Chr(10) + "Diese dürfen nicht nach dem Auflösungsdatum liegen oder unbefristet sein.", "Vertrag auflösen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
