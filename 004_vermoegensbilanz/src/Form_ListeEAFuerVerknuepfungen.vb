@@ -5,6 +5,7 @@ Imports Vermoegensbilanz.M_Prog
 Public Class Form_ListeEAFuerVerknuepfungen
     Private oEA As New Class_EinAus()
     Private dt As New DataTable
+    Private tol As New ToolTip
 
     Public EAGuids As New List(Of Guid)
 
@@ -194,7 +195,6 @@ Public Class Form_ListeEAFuerVerknuepfungen
     Private Sub but_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_OK.Click
         With DataGridView1
             If .SelectedRows.Count = 0 Then
-                Dim tol As New ToolTip
                 tol.ToolTipTitle = "Keine Zeile markiert"
                 tol.ToolTipIcon = ToolTipIcon.Info
                 tol.Show(" ", but_OK, -20, -50, 1300)
@@ -214,6 +214,10 @@ Public Class Form_ListeEAFuerVerknuepfungen
     Private Sub DataGridView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.DoubleClick
         ' A double click takes the same path as OK, including the hint when no row is selected.
         but_OK_Click(sender, e)
+    End Sub
+
+    Private Sub Form_ListeEAFuerVerknuepfungen_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        tol.Dispose()
     End Sub
 
     Friend ReadOnly Property Get_Result As M_Prog.eAenderArt
