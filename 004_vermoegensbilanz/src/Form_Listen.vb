@@ -100,7 +100,7 @@ Public Class Form_Listen
 
         Dim Fenster As IntPtr = DGV.Handle
         DGV.DataSource = MyBindingSource
-        DGV.Columns("lon_ID").Visible = False
+        DGV.Columns("lon_lID").Visible = False
         DGV.Columns("txt_Kategorie").Visible = False
         DGV.Columns("txt_K1").Visible = False
         DGV.Columns("txt_K2").Visible = False
@@ -303,6 +303,7 @@ Public Class Form_Listen
             dt.Daten_Speichern_in_DB()
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form_Listen > but_speichern_click")
+            Return
         End Try
 
         Result = "ok"
