@@ -16,6 +16,9 @@ Partial Public Class Form_Main
     Private boEnde As Boolean = False
 
     Private Panel1offen As Boolean = True
+
+    Private ttVermoegen As ToolTip
+    Private ttMenue As ToolTip
     Private oForm As Class_Fenster
 
     Public Sub New()
@@ -54,6 +57,8 @@ Partial Public Class Form_Main
                 Help.ShowHelp(Me, M_Prog.HilfePfad, "dpi.htm")
             End If
         End If
+
+        grf.Dispose()
 
         M_Prog.HauptfensterStartPosition = CType(My.Settings.HauptfensterStartPos, M_Prog.HauptfensterStartPosition1)
         If M_Prog.HauptfensterStartPosition = vermoegensbilanz.M_Prog.HauptfensterStartPosition1.Normal Then
@@ -376,7 +381,9 @@ Partial Public Class Form_Main
                                  "Bitte aktualisieren Sie in nächster Zeit die Kurse, Kontostände und Depotinhalte. " + ControlChars.NewLine + _
                                  "Das Programm wird beim Beenden nachfragen, ob die Daten gespeichert werden sollen." + ControlChars.NewLine + _
                                  " "
-            Dim ToolTip1 As New ToolTip()
+            If ttVermoegen IsNot Nothing Then ttVermoegen.Dispose()
+            ttVermoegen = New ToolTip()
+            Dim ToolTip1 As ToolTip = ttVermoegen
             ToolTip1.ToolTipTitle = "Vermögensentwicklung"
             ToolTip1.ToolTipIcon = ToolTipIcon.Info
             ' The tooltip's vertical offset depends on the menu layout: 120 when MenueOLR is 3,
@@ -494,7 +501,9 @@ Partial Public Class Form_Main
             Me.AuswahlmenueAusblendenToolStripMenuItem.Checked = True
             Me.Label_Auswahl_Menue.Text = ""
             If perKlick Then
-                Dim ToolTip1 As New ToolTip()
+                If ttMenue IsNot Nothing Then ttMenue.Dispose()
+                ttMenue = New ToolTip()
+                Dim ToolTip1 As ToolTip = ttMenue
                 ToolTip1.ToolTipTitle = ""
                 ToolTip1.ToolTipIcon = ToolTipIcon.None
                 ToolTip1.IsBalloon = True
