@@ -320,12 +320,15 @@ Partial Public Class Form_Main
             ' Verzeichnis Haupt löschen mit Unterverzeichnissen
             Try
                 Dim diTop As New IO.DirectoryInfo(PFad)
-                Dim diSub As IO.DirectoryInfo
-                ' GetDirectories with AllDirectories lists a parent before its subfolders, and
-                ' Delete without recursion removes only empty folders. The first folder that
-                ' cannot be removed ends this loop, and the error is ignored.
-                For Each diSub In diTop.GetDirectories("*", IO.SearchOption.AllDirectories)
-                    diSub.Delete()
+                Dim diSub() As IO.DirectoryInfo = diTop.GetDirectories("*", IO.SearchOption.AllDirectories)
+                ' GetDirectories lists a parent before its subfolders, so they are deleted from the
+                ' last to the first. Delete without recursion removes only empty folders; a folder
+                ' that still holds files, such as backups, stays, and the loop goes on.
+                For i = diSub.Length - 1 To 0 Step -1
+                    Try
+                        diSub(i).Delete()
+                    Catch ex As Exception
+                    End Try
                 Next
             Catch ex As Exception
             End Try
@@ -557,7 +560,7 @@ Partial Public Class Form_Main
         Try
             Form_so_Einstellungen_Aufruf()
         Catch ex As Exception
-
+            Class_Fehler.Fehler(ex, "Class_Main > Einstellungen konnten nicht geöffnet werden!")
         End Try
     End Sub
 
@@ -571,7 +574,7 @@ Partial Public Class Form_Main
             End If
             Form_so_PersDaten_Aufruf()
         Catch ex As Exception
-
+            Class_Fehler.Fehler(ex, "Class_Main > Persönliche Daten konnten nicht geöffnet werden!")
         End Try
     End Sub
 
@@ -592,6 +595,7 @@ Partial Public Class Form_Main
             ' Cancelling the dialog leaves the database unchanged.
             If FormPW.Result <> M_Prog.eAenderArt.OK Then
                 ' Abbruch
+                FormPW.Dispose()
                 Exit Sub
             End If
             ' Passwort wurde gesetzt
