@@ -138,9 +138,14 @@ Partial Public Class Form_Main
             FrmU.Show()
             FrmU.BringToFront()
         End With
-        ' DoEvents lets the new view paint before the old one is removed. It also dispatches any
-        ' queued input, so other sidebar clicks can run here.
-        System.Windows.Forms.Application.DoEvents()
+        ' DoEvents lets the new view paint before the old one is removed. The sidebar is disabled
+        ' meanwhile, so queued sidebar clicks cannot start another navigation here.
+        NavBarControl1.Enabled = False
+        Try
+            System.Windows.Forms.Application.DoEvents()
+        Finally
+            NavBarControl1.Enabled = True
+        End Try
         ' The old view closes only after the new one is docked and in front, so PanelF never shows
         ' empty in between. ActiveWindowAlt is the only remaining reference to the previous view
         ' at this point.
