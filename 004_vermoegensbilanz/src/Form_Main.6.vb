@@ -454,7 +454,9 @@ Partial Public Class Form_Main
     ''' </summary>
     Private Sub FensterSchliessen(ByVal FormAlt As System.Windows.Forms.Form)
         Dim f As System.Windows.Forms.Form
-        For Each f In PanelF.Controls
+        Dim aControls(PanelF.Controls.Count - 1) As Object
+        PanelF.Controls.CopyTo(aControls, 0)
+        For Each f In aControls
             If f.Name = "Form_Report_PDF" Or f.Name = "Form_Report_Einbettung" Then
                 f.Close()
                 f.Dispose()
@@ -474,11 +476,12 @@ Partial Public Class Form_Main
         On Error GoTo 0
     End Sub
     ''' <summary>
-    ''' Closes the current view and opens none. ActiveWindow1 is not set to Nothing.
+    ''' Closes the current view and opens none. ActiveWindow1 is set to Nothing afterwards.
     ''' </summary>
     Private Sub Form_keine_Aufruf()
         ActiveWindowAlt = ActiveWindow1
         FensterSchliessen(ActiveWindowAlt)
+        ActiveWindow1 = Nothing
     End Sub
     Public Sub Form_Dummy_Aufruf()
         If Not ActiveWindow1 Is Nothing Then
@@ -531,12 +534,12 @@ Partial Public Class Form_Main
 
     Private Sub DatenAktualisierenKundeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DatenAktualisierenKundeToolStripMenuItem.Click
         ' Runs only when a person is selected. Any exception from the refresh is caught and
-        ' discarded, so a failed refresh shows no message.
+        ' its message is shown to the user.
         If IDKunde <> Guid.Empty Then
             Try
                 oDBank.Daten_aktualisieren_ProPerson(0)
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
