@@ -75,15 +75,18 @@ Public Class Form_PW_User_Aendern
     End With
 
     oDB.Conn.Open()
-    Dim Anzahl As Integer = SQLcmd.ExecuteNonQuery()
-    If Anzahl > 0 Then
-      MessageBox.Show("Neues Passwort gespeichert")
-      Result = eAenderArt.OK
-    Else
-      MessageBox.Show("Neues Passwort wurde NICHT gespeichert")
-      Result = eAenderArt.Abbruch
-    End If
-    oDB.Conn.Close()
+    Try
+      Dim Anzahl As Integer = SQLcmd.ExecuteNonQuery()
+      If Anzahl > 0 Then
+        MessageBox.Show("Neues Passwort gespeichert")
+        Result = eAenderArt.OK
+      Else
+        MessageBox.Show("Neues Passwort wurde NICHT gespeichert")
+        Result = eAenderArt.Abbruch
+      End If
+    Finally
+      oDB.Conn.Close()
+    End Try
 
     cBN = Nothing
     cSS = Nothing
