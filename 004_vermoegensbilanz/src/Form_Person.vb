@@ -23,6 +23,8 @@ Public Class Form_Person
     '-- 0 = Kunde anlegen (bei db: 1), 1 = nur Kundenliste (db: 2), 2 = nur Selektion (db: 3)
     Private Art As Byte = 0
     Private oKu As New Class_Kunden
+    Private LeseFehler As Boolean = False
+    Private UebernahmeFehler As Boolean = False
 
     Friend Property get_Result() As eAenderArt
         Get
@@ -114,7 +116,7 @@ Public Class Form_Person
         '-- Adresse default auf wie Person 1, außer Person 1
         If PersNr > 1 And AenderArt = eAenderArt.Neu Then Me.chk_AdresseWiePers1.Checked = True
         If PersNr <> 2 Then Me.Panel1.Visible = False
-        Me.ShowDialog()
+        If Not LeseFehler Then Me.ShowDialog()
     End Sub
 
     ' Form wird aufgerufen beim Ändern,
@@ -181,7 +183,7 @@ Public Class Form_Person
         If PersNr = 1 Then Me.But_NameUebernehmen.Visible = False Else Me.But_NameUebernehmen.Visible = True
         '-- Button der Adresse von Pers 1 übernehmen in jeder Form außer 1.Person nicht möglich
         If PersNr = 1 Then Me.chk_AdresseWiePers1.Visible = False Else Me.chk_AdresseWiePers1.Visible = True
-        Me.ShowDialog()
+        If Not LeseFehler Then Me.ShowDialog()
 
     End Sub
 
@@ -264,8 +266,8 @@ Public Class Form_Person
             oForm.TagToSTE()
 
         Catch ex As Exception
-            ' A load error is reported, and the dialog still opens with whatever was filled in so
-            ' far.
+            ' A load error is reported, and the dialog is not opened.
+            LeseFehler = True
             Class_Fehler.Fehler(ex, "Form Personen, DatenEinlesen")
         End Try
 
@@ -330,6 +332,7 @@ Public Class Form_Person
         End If
 
         DatenSpeichernInDB()
+        If UebernahmeFehler Then Exit Sub
         '-- Result muss auf jeden Fall gesetzt werden, wg. Ändern/Neu
         Result = AenderArt
         ' The IDs are read from oKu after saving, which gives the caller the IDs of a newly
@@ -342,6 +345,7 @@ Public Class Form_Person
 
     Private Sub DatenSpeichernInDB()
         DatenFromFormToObj()
+        If UebernahmeFehler Then Exit Sub
         oKu.Projektdaten_Speichern(AenderArt, Art)
     End Sub
 
@@ -424,6 +428,7 @@ Public Class Form_Person
     End Function
 
     Private Sub DatenFromFormToObj()
+        UebernahmeFehler = False
         Try
             With oKu.oPersonen
                 .PersNr = PersNr
@@ -498,8 +503,8 @@ Public Class Form_Person
             End If
 
         Catch ex As Exception
-            ' Errors are reported and swallowed, so Projektdaten_Speichern still runs with
-            ' whatever was assigned before the failure.
+            ' Errors are reported, and Projektdaten_Speichern is then not run.
+            UebernahmeFehler = True
             Class_Fehler.Fehler(ex, "Form_Personen > DatenFromFormToObj")
         End Try
 
