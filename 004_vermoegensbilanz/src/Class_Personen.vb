@@ -1120,7 +1120,7 @@ TryAgain:
             End If
 
         Catch ex As Exception
-            oTa.Rollback()
+            If oTa.Connection IsNot Nothing Then oTa.Rollback()
             oDB.Conn.Close()
             Fehler(ex, "Beim Löschen eines Kunden ist ein Fehler aufgetreten. Person wurde nicht gelöscht.")
         End Try
