@@ -402,7 +402,7 @@ Partial Public Class Form_Girokonto
                 .Faellig = DTP_FaelligHZ.Tag
                 ' For this account type the start date is derived from the interval and due date,
                 ' so both must be set before this line.
-                If comiKontoTyp.SelectedValue = 102010200 Then
+                If comiKontoTyp.SelectedValue = 102010200 AndAlso .Intervallallmon > 0 Then
                     .Ab = oGK.StartAktHabenzinsZeitraum(.Intervallallmon, .Faellig)
                 Else
                     .Ab = TxtdAb.Tag
