@@ -34,4 +34,14 @@ Public Class Test_004_Rechnen
         Assert.Equal(Double.MinValue, eff.GetEffzinssatz)
     End Sub
 
+    <Fact>
+    Public Sub Kaufmaennisch_gerundet_wird_der_halbe_Cent_aufgerundet()
+        ' 1,005 und 2,675 liegen als Double knapp unter dem halben Cent; kaufmännisch gerundet
+        ' geben sie trotzdem 1,01 und 2,68 (ebenso im Minus)
+        Assert.Equal(1.01, Class_KfmRechnen.KfmRunden(1.005, 2))
+        Assert.Equal(2.68, Class_KfmRechnen.KfmRunden(2.675, 2))
+        Assert.Equal(-2.68, Class_KfmRechnen.KfmRunden(-2.675, 2))
+        Assert.Equal(1.13, Class_KfmRechnen.KfmRunden(1.125, 2))
+    End Sub
+
 End Class
