@@ -209,18 +209,21 @@ Public Class cBenutzer
         End If
         ' ab jetzt nur noch für Nicht-Transaktionen.
         If Not MitTR Then oDB.Conn.Open()
-        ' DB lösen.
-        Dim I As Integer = oCmd.ExecuteNonQuery
-        ' Wurde nicht genau 1 Datensatz geändert?
-        If I <> 1 Then
-            MessageBox.Show(I.ToString & " Datensätze geändert/aufgenommen/gelöscht in cBenutzer." & vbNewLine & _
-                            "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-            SchreibeInFehlerdatei(I.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & _
-                                  "cBenutzer" & vbNewLine & _
-                                  "ID: " & Me.ID.ToString)
-        End If
-        ' DB schließen (falls nötig)
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            ' DB lösen.
+            Dim I As Integer = oCmd.ExecuteNonQuery
+            ' Wurde nicht genau 1 Datensatz geändert?
+            If I <> 1 Then
+                MessageBox.Show(I.ToString & " Datensätze geändert/aufgenommen/gelöscht in cBenutzer." & vbNewLine & _
+                                "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+                SchreibeInFehlerdatei(I.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & _
+                                      "cBenutzer" & vbNewLine & _
+                                      "ID: " & Me.ID.ToString)
+            End If
+            ' DB schließen (falls nötig)
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 #End Region
