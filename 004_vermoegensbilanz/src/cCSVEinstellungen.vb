@@ -283,11 +283,14 @@ Public Class cCSVEinstellungen
 
         ' Command ausführen
         If Not MitTR Then oDB.Conn.Open()
-        Dim RowsChanged As Int32 = cmd.ExecuteNonQuery
-        ' A count other than 1 only shows a message and does not throw. For example, an update for
-        ' an ID that no longer exists reports "0 Datensätze ..." and the method returns normally.
-        If Not RowsChanged = 1 Then MsgBox(String.Concat(RowsChanged.ToString, " Datensätze geändert/aufgenommen/gelöscht"))
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Dim RowsChanged As Int32 = cmd.ExecuteNonQuery
+            ' A count other than 1 only shows a message and does not throw. For example, an update for
+            ' an ID that no longer exists reports "0 Datensätze ..." and the method returns normally.
+            If Not RowsChanged = 1 Then MsgBox(String.Concat(RowsChanged.ToString, " Datensätze geändert/aufgenommen/gelöscht"))
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class
