@@ -333,14 +333,17 @@ Public Class cDepottoepfe
 
         'SQL-Statement ausführen und auswerten
         If Not MitTR Then oDB.Conn.Open()
-        ' Without a transaction the connection is opened just before this and closed after it.
-        Dim nrows As Integer
-        nrows = cmd.ExecuteNonQuery()
-        ' Any count but 1 is only reported in a message box. A missing row, giving 0, does not
-        ' raise an error.
-        If nrows <> 1 Then _
-            MsgBox(nrows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            ' Without a transaction the connection is opened just before this and closed after it.
+            Dim nrows As Integer
+            nrows = cmd.ExecuteNonQuery()
+            ' Any count but 1 is only reported in a message box. A missing row, giving 0, does not
+            ' raise an error.
+            If nrows <> 1 Then _
+                MsgBox(nrows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class
