@@ -261,14 +261,17 @@ Public Class cDetailBausparvertrag
 
         'SQL-Statement ausführen und auswerten
         If Not MitTR Then oDB.Conn.Open()
-        ' Only without a transaction is the connection opened and closed around the statement.
-        Dim nrows As Integer
-        nrows = cmd.ExecuteNonQuery()
-        ' A count other than 1 only shows a message and does not stop the save. For example,
-        ' updating an ID with no row shows "0 Datensätze geändert/aufgenommen/gelöscht".
-        If nrows <> 1 Then _
-            MsgBox(nrows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            ' Only without a transaction is the connection opened and closed around the statement.
+            Dim nrows As Integer
+            nrows = cmd.ExecuteNonQuery()
+            ' A count other than 1 only shows a message and does not stop the save. For example,
+            ' updating an ID with no row shows "0 Datensätze geändert/aufgenommen/gelöscht".
+            If nrows <> 1 Then _
+                MsgBox(nrows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class
