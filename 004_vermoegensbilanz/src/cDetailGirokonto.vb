@@ -264,15 +264,18 @@ Public Class cDetailGirokonto
         End If
 
         If Not MitTR Then oDB.Conn.Open()
-        Dim CntRows As Integer = DBCom.ExecuteNonQuery
+        Try
+            Dim CntRows As Integer = DBCom.ExecuteNonQuery
 
-        ' A count other than one is only shown to the user, not thrown. For example, an update for
-        ' an ID without a row shows "0 Datensätze ...", and inside a transaction nothing is rolled
-        ' back here.
-        If CntRows <> 1 Then
-            MsgBox(CntRows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+            ' A count other than one is only shown to the user, not thrown. For example, an update for
+            ' an ID without a row shows "0 Datensätze ...", and inside a transaction nothing is rolled
+            ' back here.
+            If CntRows <> 1 Then
+                MsgBox(CntRows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class
