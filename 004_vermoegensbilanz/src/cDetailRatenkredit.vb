@@ -255,14 +255,17 @@ Public Class cDetailRatenkredit
         End If
 
         If Not MitTR Then oDB.Conn.Open()
-        Dim CntRows As Integer = DBCom.ExecuteNonQuery
+        Try
+            Dim CntRows As Integer = DBCom.ExecuteNonQuery
 
-        ' A count other than one only shows a message. For example, deleting an ID with no row
-        ' reports "0 Datensätze ..." and the call still returns normally.
-        If CntRows <> 1 Then
-            MsgBox(CntRows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+            ' A count other than one only shows a message. For example, deleting an ID with no row
+            ' reports "0 Datensätze ..." and the call still returns normally.
+            If CntRows <> 1 Then
+                MsgBox(CntRows.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class
