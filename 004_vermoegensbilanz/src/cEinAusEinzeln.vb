@@ -335,17 +335,20 @@ Public Class cEinAusEinzeln
 
         ' Without a transaction, the connection is opened and closed around this one command.
         If Not MitTR Then oDB.Conn.Open()
+        Try
 
-        ' Exceptions are not caught here and reach the caller.
-        Changes = Cmd.ExecuteNonQuery
-        ' Exactly one affected row is expected. Any other count, such as 0 when the ID no longer
-        ' exists, is shown and logged but not thrown, and the method finishes normally.
-        If Changes <> 1 Then
-            MessageBox.Show(Changes.ToString & " Datensätze geändert/aufgenommen/gelöscht in cEinAusEinzeln." & vbCrLf & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-            Class_Fehler.SchreibeInFehlerdatei(Changes.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & "cEinAusEinzeln" & vbCrLf & "ID: " & _ID.ToString)
-        End If
+            ' Exceptions are not caught here and reach the caller.
+            Changes = Cmd.ExecuteNonQuery
+            ' Exactly one affected row is expected. Any other count, such as 0 when the ID no longer
+            ' exists, is shown and logged but not thrown, and the method finishes normally.
+            If Changes <> 1 Then
+                MessageBox.Show(Changes.ToString & " Datensätze geändert/aufgenommen/gelöscht in cEinAusEinzeln." & vbCrLf & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+                Class_Fehler.SchreibeInFehlerdatei(Changes.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & "cEinAusEinzeln" & vbCrLf & "ID: " & _ID.ToString)
+            End If
 
-        If Not MitTR Then oDB.Conn.Close()
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 
