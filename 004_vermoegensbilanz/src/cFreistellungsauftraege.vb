@@ -159,11 +159,14 @@ Public Class cFreistellungsauftraege
             End With
         End If
         If Not MitTR Then oDB.Conn.Open()
-        Dim i As Integer = CMD.ExecuteNonQuery
-        ' A count other than 1, for example 0 when no row has this ID, only shows a message and
-        ' does not throw.
-        If Not i = 1 Then MsgBox(i.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Dim i As Integer = CMD.ExecuteNonQuery
+            ' A count other than 1, for example 0 when no row has this ID, only shows a message and
+            ' does not throw.
+            If Not i = 1 Then MsgBox(i.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class
