@@ -360,17 +360,20 @@ Public Class cKaufVerkauf
 		' Without a transaction, the connection is opened only for this one statement and closed
 		' again afterwards.
 		If Not MitTR Then oDB.Conn.Open()
+		Try
 
-		REC = Befehl.ExecuteNonQuery()
+			REC = Befehl.ExecuteNonQuery()
 
-		' A row count other than 1, such as 0 when the ID no longer exists, raises no exception.
-		' It is only shown and logged, and any transaction is left for the caller to finish.
-		If REC <> 1 Then
-			' KEIN FEHLER MEHR --> SQL HATTE KEINE AUSWIRKUNG AUF DB UND BLIEB EBENFALLS OHNE FEHLER
-			MessageBox.Show(REC.ToString & " Datensätze geändert/aufgenommen/gelöscht in cKaufVerkauf." & vbCrLf & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-			SchreibeInFehlerdatei(REC.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & "cKaufVerkauf" & vbCrLf & "ID: " & _ID.ToString)
-		End If
+			' A row count other than 1, such as 0 when the ID no longer exists, raises no exception.
+			' It is only shown and logged, and any transaction is left for the caller to finish.
+			If REC <> 1 Then
+				' KEIN FEHLER MEHR --> SQL HATTE KEINE AUSWIRKUNG AUF DB UND BLIEB EBENFALLS OHNE FEHLER
+				MessageBox.Show(REC.ToString & " Datensätze geändert/aufgenommen/gelöscht in cKaufVerkauf." & vbCrLf & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+				SchreibeInFehlerdatei(REC.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & "cKaufVerkauf" & vbCrLf & "ID: " & _ID.ToString)
+			End If
 
-		If Not MitTR Then oDB.Conn.Close()
+		Finally
+			If Not MitTR Then oDB.Conn.Close()
+		End Try
 	End Sub
 End Class
