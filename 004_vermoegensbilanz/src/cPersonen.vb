@@ -533,11 +533,14 @@ Public Class cPersonen
         ' Without a transaction, the shared connection is opened and closed around this one
         ' statement, so it must be closed on entry.
         If Not MitTR Then oDB.Conn.Open()
-        Dim AnzRec As Integer = Cmd.ExecuteNonQuery
-        ' A row count other than 1 is only shown to the user, not raised. For example, an UPDATE
-        ' or DELETE whose ID matches no row reports 0.
-        If AnzRec <> 1 Then MsgBox(AnzRec.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Dim AnzRec As Integer = Cmd.ExecuteNonQuery
+            ' A row count other than 1 is only shown to the user, not raised. For example, an UPDATE
+            ' or DELETE whose ID matches no row reports 0.
+            If AnzRec <> 1 Then MsgBox(AnzRec.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 
