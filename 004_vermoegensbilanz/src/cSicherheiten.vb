@@ -249,12 +249,15 @@ Public Class cSicherheiten
       objCommand.Parameters.Add("@ID", System.Data.OleDb.OleDbType.Guid).Value = ID
     End If
     If Not MitTR Then oDB.Conn.Open()
-    Dim RecordsAffected As Integer = objCommand.ExecuteNonQuery
-    ' Any count other than one, such as 0 when the ID no longer exists, is only shown in a message
-    ' box. No exception is raised, so the caller gets no signal.
-    If RecordsAffected <> 1 Then
-      MsgBox(RecordsAffected.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-    End If
-    If Not MitTR Then oDB.Conn.Close()
+    Try
+      Dim RecordsAffected As Integer = objCommand.ExecuteNonQuery
+      ' Any count other than one, such as 0 when the ID no longer exists, is only shown in a message
+      ' box. No exception is raised, so the caller gets no signal.
+      If RecordsAffected <> 1 Then
+        MsgBox(RecordsAffected.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+      End If
+    Finally
+      If Not MitTR Then oDB.Conn.Close()
+    End Try
   End Sub
 End Class
