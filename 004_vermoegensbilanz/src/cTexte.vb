@@ -264,14 +264,17 @@ Public Class cTexte
 
         'Ausführen
         If Not MitTR Then oDB.Conn.Open()
-        Dim ErgInt As Integer = Cmd.ExecuteNonQuery
-        ' Any count other than one, such as 0 when no row has this ID, is shown to the user and
-        ' logged but not thrown. The caller carries on as if the write succeeded.
-        If ErgInt <> 1 Then
-            System.Windows.Forms.MessageBox.Show(ErgInt.ToString & " Datensätze geändert/aufgenommen/gelöscht in cTexte." & vbNewLine & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-            Class_Fehler.SchreibeInFehlerdatei(ErgInt.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & "cTexte" & vbNewLine & "ID: " & _ID.ToString)
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Dim ErgInt As Integer = Cmd.ExecuteNonQuery
+            ' Any count other than one, such as 0 when no row has this ID, is shown to the user and
+            ' logged but not thrown. The caller carries on as if the write succeeded.
+            If ErgInt <> 1 Then
+                System.Windows.Forms.MessageBox.Show(ErgInt.ToString & " Datensätze geändert/aufgenommen/gelöscht in cTexte." & vbNewLine & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+                Class_Fehler.SchreibeInFehlerdatei(ErgInt.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & "cTexte" & vbNewLine & "ID: " & _ID.ToString)
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 #End Region
