@@ -223,14 +223,17 @@ Public Class cVermEntwicklung
         End If
         ' ab jetzt nur noch für Nicht-Transaktionen.
         If Not MitTR Then oDB.Conn.Open()
-        ' DB lösen.
-        Dim I As Integer = oCmd.ExecuteNonQuery
-        ' Wurde nicht genau 1 Datensatz geändert?
-        If I <> 1 Then
-            MsgBox(I.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        End If
-        ' DB schließen (falls nötig)
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            ' DB lösen.
+            Dim I As Integer = oCmd.ExecuteNonQuery
+            ' Wurde nicht genau 1 Datensatz geändert?
+            If I <> 1 Then
+                MsgBox(I.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+            End If
+            ' DB schließen (falls nötig)
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 #End Region
