@@ -215,14 +215,17 @@ Public Class cDetailVersicherung
         ' Without a transaction this call opens and closes the shared connection itself. The
         ' connection must therefore be closed on entry.
         If Not MitTR Then oDB.Conn.Open()
-        Dim iret As Integer = CMD.ExecuteNonQuery
-        ' A row count other than 1, for example 0 on an update of an unknown ID, only shows a
-        ' message. Nothing is thrown, so an enclosing transaction is not rolled back because of
-        ' it.
-        If Not iret = 1 Then
-            MsgBox(iret.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Dim iret As Integer = CMD.ExecuteNonQuery
+            ' A row count other than 1, for example 0 on an update of an unknown ID, only shows a
+            ' message. Nothing is thrown, so an enclosing transaction is not rolled back because of
+            ' it.
+            If Not iret = 1 Then
+                MsgBox(iret.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
 
     End Sub
 
@@ -616,14 +619,17 @@ Public Class cVersicherung
         ' Without a transaction this call opens and closes the shared connection itself. With a
         ' transaction the caller must have opened it already and closes it later.
         If Not MitTR Then oDB.Conn.Open()
-        Dim iret As Integer = CMD.ExecuteNonQuery
-        ' A count other than 1 is shown to the user and written to the error file, but no
-        ' exception is raised. A caller's transaction goes on as if the statement had succeeded.
-        If Not iret = 1 Then
-            MessageBox.Show(iret.ToString & " Datensätze geändert/aufgenommen/gelöscht in cVersicherung." & ControlChars.NewLine & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-            Class_Fehler.SchreibeInFehlerdatei(iret.ToString & " Datensätze geändert/aufgenommen/gelöscht" & ControlChars.NewLine & "cVersicherung" & ControlChars.NewLine & "ID: " & _ID.ToString)
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Dim iret As Integer = CMD.ExecuteNonQuery
+            ' A count other than 1 is shown to the user and written to the error file, but no
+            ' exception is raised. A caller's transaction goes on as if the statement had succeeded.
+            If Not iret = 1 Then
+                MessageBox.Show(iret.ToString & " Datensätze geändert/aufgenommen/gelöscht in cVersicherung." & ControlChars.NewLine & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+                Class_Fehler.SchreibeInFehlerdatei(iret.ToString & " Datensätze geändert/aufgenommen/gelöscht" & ControlChars.NewLine & "cVersicherung" & ControlChars.NewLine & "ID: " & _ID.ToString)
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
 
 
     End Sub
