@@ -349,12 +349,15 @@ Public Class cVersicherungsangebote
 
         'Ausführen
         If Not MitTR Then oDB.Conn.Open()
-        Dim ErgInt As Integer = Cmd.ExecuteNonQuery
-        ' Any count other than one, such as 0 when no row has this ID, only produces a message
-        ' box. Unlike cTexte, nothing is written to the error file and nothing is thrown, so the
-        ' caller carries on.
-        If ErgInt <> 1 Then MsgBox(ErgInt.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            Dim ErgInt As Integer = Cmd.ExecuteNonQuery
+            ' Any count other than one, such as 0 when no row has this ID, only produces a message
+            ' box. Unlike cTexte, nothing is written to the error file and nothing is thrown, so the
+            ' caller carries on.
+            If ErgInt <> 1 Then MsgBox(ErgInt.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 #End Region
