@@ -365,18 +365,21 @@ Public Class cVertrag
 
 
         If Not MitTR Then oDB.Conn.Open()
+        Try
 
-        ' There is no Try here. A failing statement throws to the caller, and the Close below is
-        ' then skipped.
-        rowsaffected = CMD.ExecuteNonQuery()
+            ' A failing statement throws to the caller; the Finally below still closes the
+            ' connection.
+            rowsaffected = CMD.ExecuteNonQuery()
 
-        ' A count other than 1 is shown and logged but not thrown, so the caller carries on. For
-        ' example, an UPDATE or DELETE finds 0 rows when no row has this ID.
-        If Not (rowsaffected = 1) Then
-            System.Windows.Forms.MessageBox.Show(rowsaffected.ToString & " Datensätze geändert/aufgenommen/gelöscht in cVertrag." & vbCrLf & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-            Class_Fehler.SchreibeInFehlerdatei(rowsaffected.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & "cVertrag" & vbCrLf & "ID: " & _ID.ToString)
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+            ' A count other than 1 is shown and logged but not thrown, so the caller carries on. For
+            ' example, an UPDATE or DELETE finds 0 rows when no row has this ID.
+            If Not (rowsaffected = 1) Then
+                System.Windows.Forms.MessageBox.Show(rowsaffected.ToString & " Datensätze geändert/aufgenommen/gelöscht in cVertrag." & vbCrLf & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+                Class_Fehler.SchreibeInFehlerdatei(rowsaffected.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & "cVertrag" & vbCrLf & "ID: " & _ID.ToString)
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class
