@@ -272,18 +272,21 @@ Public Class cVertragspartner
         End If
 
         If Not MitTR Then oDB.Conn.Open()
-        AnzZeilen = CMD.ExecuteNonQuery()
-        ' Any count other than one row is reported to the user and written to the error file, but
-        ' no exception is raised. For example, a change or delete for an ID that is not in the
-        ' table gives 0.
-        If Not AnzZeilen = 1 Then
-            MessageBox.Show(AnzZeilen.ToString & " Datensätze geändert/aufgenommen/gelöscht in cVertragspartner." & vbCrLf & _
-                "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-            SchreibeInFehlerdatei(AnzZeilen.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & _
-                "cVertragspartner" & vbCrLf & _
-                "ID: " & _ID.ToString)
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            AnzZeilen = CMD.ExecuteNonQuery()
+            ' Any count other than one row is reported to the user and written to the error file, but
+            ' no exception is raised. For example, a change or delete for an ID that is not in the
+            ' table gives 0.
+            If Not AnzZeilen = 1 Then
+                MessageBox.Show(AnzZeilen.ToString & " Datensätze geändert/aufgenommen/gelöscht in cVertragspartner." & vbCrLf & _
+                    "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+                SchreibeInFehlerdatei(AnzZeilen.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbCrLf & _
+                    "cVertragspartner" & vbCrLf & _
+                    "ID: " & _ID.ToString)
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 #End Region
 
