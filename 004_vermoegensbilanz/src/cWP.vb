@@ -1209,22 +1209,25 @@ Public Class cWP
         ' transaction is on another connection. Without a transaction, TR is ignored and the
         ' connection is opened and closed around this single command.
         If Not MitTR Then oDB.Conn.Open()
-        recAffect = cmd.ExecuteNonQuery
-        ' Exactly one row is expected for every kind of change. For example, an Aendern or
-        ' Loeschen whose ID is not in WP affects 0 rows and shows "0 Datensätze
-        ' geändert/aufgenommen/gelöscht in cWP." No exception is raised, so inside a transaction
-        ' the caller still decides on commit or rollback.
-        If Not recAffect = 1 Then
-            System.Windows.Forms.MessageBox.Show(recAffect.ToString & " Datensätze geändert/aufgenommen/gelöscht in cWP." & vbNewLine & _
-                    "Bitte informieren Sie den Softwaresupport.", _
-                    "Es ist ein Fehler aufgetreten.")
-            ' For Neu, _ID already holds the newly generated key by the time it is written to the
-            ' log.
-            Class_Fehler.SchreibeInFehlerdatei(recAffect.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & _
-                    "cWP" & vbNewLine & _
-                    "ID: " & _ID.ToString)
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            recAffect = cmd.ExecuteNonQuery
+            ' Exactly one row is expected for every kind of change. For example, an Aendern or
+            ' Loeschen whose ID is not in WP affects 0 rows and shows "0 Datensätze
+            ' geändert/aufgenommen/gelöscht in cWP." No exception is raised, so inside a transaction
+            ' the caller still decides on commit or rollback.
+            If Not recAffect = 1 Then
+                System.Windows.Forms.MessageBox.Show(recAffect.ToString & " Datensätze geändert/aufgenommen/gelöscht in cWP." & vbNewLine & _
+                        "Bitte informieren Sie den Softwaresupport.", _
+                        "Es ist ein Fehler aufgetreten.")
+                ' For Neu, _ID already holds the newly generated key by the time it is written to the
+                ' log.
+                Class_Fehler.SchreibeInFehlerdatei(recAffect.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & _
+                        "cWP" & vbNewLine & _
+                        "ID: " & _ID.ToString)
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 
 End Class 'cWP
