@@ -230,6 +230,51 @@ Public Class Test_004_Produkte
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Bausparvertrag_mit_unbefristetem_Beitrag_wird_nicht_aufgeloest()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
+        Assert.Equal("", Liste_Neu(Of Form_Bausparvertrag)(Liste, "Bausparvertrag", "",
+                                                          Sub(d)
+                                                              d.txtsVertragsnummer.Text = "BV 4712"
+                                                              d.lbl_Vertragspartner.Text = "Bausparkasse"
+                                                              d.txt_Tarif.Text = "Classic"
+                                                              d.txtpMindestguthaben.Text = "40,00"
+                                                              d.txtlMindestsparzeit.Text = "84"
+                                                              d.txtwNominalbetrag.Text = "50.000,00"
+                                                              d.txtdVertragsbeginn.Text = "01.01.2020"
+                                                              d.txtpGuthabenzinssatz.Text = "0,50"
+                                                              d.txtwWertAktuell.Text = "5.000,00"
+                                                              d.txtdWertdatum.Text = "01.12.2026"
+                                                              d.but_ok.PerformClick()
+                                                          End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Dim ID As Guid = CType(Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'BV 4712'"), Guid)
+
+        ' a monthly contribution without end date runs on past the closing date: closing is refused
+        Dim Beitrag As String = "x", Aufloesung As String = "x"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Bausparvertrag)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
+            Sub(d)
+                Beitrag = Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                        Sub(b)
+                                                                            b.txtdAb.Text = "01.01.2020"
+                                                                            b.txtwBetrag.Text = "50,00"
+                                                                            b.but_ok.PerformClick()
+                                                                        End Sub)
+                Aufloesung = Test_004_Formulare.Bedienen(Of Form_Vertragsaufloesung)(Sub() d.but_KontoAufloesen.PerformClick(),
+                                                                                    Sub(a)
+                                                                                        a.dtp_aufloesungsdatum.Value = CDate("31.12.2025")
+                                                                                        a.but_OK.PerformClick()
+                                                                                    End Sub)
+                If d.Visible Then d.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.Equal("", Beitrag)
+        Assert.Equal("", Aufloesung)
+        Assert.StartsWith("Vertrag auflösen: Bitte berichtigen Sie zuerst die 'bis incl.'-Daten der Beiträge!", Meldungen.Abholen())
+        Assert.False(CBool(Test_004_Formulare.Sql("SELECT jn__geloescht FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}")))
+        f.Dispose()
+    End Sub
+
     ''' <summary>Selects the list row of the given name in the list of assets.</summary>
     Private Shared Sub Zeile_waehlen(ByVal v As Form_Verm, ByVal Name As String)
         v.LiV_Vermoegen.SelectedItems.Clear()
