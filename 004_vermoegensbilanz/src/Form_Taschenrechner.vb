@@ -61,7 +61,6 @@ Public Class Form_Taschenrechner
         g.DrawLine(myPen, 0, 0, 0, Me.Height) 'links
         g.DrawLine(myPen, Me.Width - 1, 0, Me.Width - 1, Me.Height - 1) 'rechts
         g.DrawLine(myPen, 0, Me.Height - 1, Me.Width - 1, Me.Height - 1) 'unten
-        g.Dispose()
     End Sub
 
     Private Sub But_Zahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_9.Click, But_8.Click, But_7.Click, But_6.Click, But_5.Click, But_4.Click, But_3.Click, But_2.Click, But_0.Click, But_1.Click, But_komma.Click
