@@ -143,7 +143,7 @@ Public Class Form_VersAngDialog
         Catch ex As Exception
             Fehler(ex, "Class_Fenster, ListeInComboLaden")
         End Try
-        myReader.Close()
+        If myReader IsNot Nothing Then myReader.Close()
 
     End Sub
 
