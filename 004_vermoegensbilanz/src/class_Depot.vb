@@ -389,7 +389,7 @@ Public Class class_Depot
                 ' rounded to one decimal and then stored as a fraction. Example: 150 / 1200 * 100
                 ' = 12.5, which is stored as 0.125. A 0/0 gives NaN, which is shown as 0.
                 Dim db As Double = Math.Round(db_Neu * 100 / dr("wae_invest"), 1)
-                If Double.IsNaN(db) = True Then db = 0
+                If Double.IsNaN(db) = True OrElse Double.IsInfinity(db) = True Then db = 0
                 dr("dbl_GVp") = db / 100
                 '
                 ' Je nach Grundeinstellung soll ein anderer Wert angezeigt werden.
