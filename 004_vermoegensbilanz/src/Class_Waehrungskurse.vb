@@ -131,7 +131,7 @@ Public Class Class_Waehrungskurse
 
                                 If attrName = "time" Then Datum = CDate(attrValue)
                                 If attrName = "currency" Then Kuerzel = Trim(attrValue)
-                                If attrName = "rate" Then Kurs = Double.Parse(attrValue.Replace(".", ","))
+                                If attrName = "rate" Then Kurs = Double.Parse(attrValue, Globalization.CultureInfo.InvariantCulture)
 
                             Loop While reader.MoveToNextAttribute()
 
