@@ -38,16 +38,19 @@ Public Class Form_Kapitalertraege
         Cursor = Cursors.WaitCursor
         M_Prog.MainForm.Enabled = False
         Me.Enabled = False
-        oUebs.Umsaetze_ermitteln(CInt(NUD_Jahr.Value), 0, "", False, 1, True, True)
-        dt = oUebs.Get_DT_Umsaetze
-        ' Works on a copy, so the added KIuName column and the removed rows do not change the
-        ' table held by oUebs.
-        dtFStA = oUebs.Get_DT_FStA.Copy
-        ' Keeps a reference to the same table, not a copy, so the sName column added below also
-        ' appears in dt_KE.
-        dt_KE = dt
-        M_Prog.MainForm.Enabled = True
-        Me.Enabled = True
+        Try
+            oUebs.Umsaetze_ermitteln(CInt(NUD_Jahr.Value), 0, "", False, 1, True, True)
+            dt = oUebs.Get_DT_Umsaetze
+            ' Works on a copy, so the added KIuName column and the removed rows do not change the
+            ' table held by oUebs.
+            dtFStA = oUebs.Get_DT_FStA.Copy
+            ' Keeps a reference to the same table, not a copy, so the sName column added below also
+            ' appears in dt_KE.
+            dt_KE = dt
+        Finally
+            M_Prog.MainForm.Enabled = True
+            Me.Enabled = True
+        End Try
         ' sName must exist before DataGridView_KE_einrichten, which looks the column up by name.
         dt.Columns.Add("sName", GetType(String))
         For Each Row In dt.Rows
