@@ -96,37 +96,39 @@ Public Class Form_EinAus_Umsatzliste2
         M_Prog.MainForm.Enabled = False
         Enabled = False
 
-        ' Jahre übernehmen
-        Dim von% = ComivonJahr.SelectedItem
-        Dim bis% = ComibisJahr.SelectedItem
+        Try
+            ' Jahre übernehmen
+            Dim von% = ComivonJahr.SelectedItem
+            Dim bis% = ComibisJahr.SelectedItem
 
-        ' On a reversed range the current table and list stay unchanged.
-        If bis < von Then
-            Class_Fehler.ValidierungsFehler(ComibisJahr, 1, "bis Jahr", "'bis Jahr' liegt vor 'von Jahr'!")
-        Else
-            If von = bis Then
-                Umsatz = New Class_EinAus_Umsaetze
-                Umsatz.Umsaetze_ermitteln(von, getPersNr, "", Not chk_ohneVarEA.Checked, 0, False, False)
-                MyTableEinAusReal = Umsatz.Get_DT_Umsaetze
+            ' On a reversed range the current table and list stay unchanged.
+            If bis < von Then
+                Class_Fehler.ValidierungsFehler(ComibisJahr, 1, "bis Jahr", "'bis Jahr' liegt vor 'von Jahr'!")
             Else
-                For i% = von To bis
+                If von = bis Then
                     Umsatz = New Class_EinAus_Umsaetze
-                    Umsatz.Umsaetze_ermitteln(i, getPersNr, "", Not chk_ohneVarEA.Checked, 0, False, False)
-                    ' The first year replaces the table and each later year is merged into it.
-                    If i = von Then
-                        MyTableEinAusReal = Umsatz.Get_DT_Umsaetze
-                    Else
-                        MyTableEinAusReal.Merge(Umsatz.Get_DT_Umsaetze)
-                    End If
-                Next
+                    Umsatz.Umsaetze_ermitteln(von, getPersNr, "", Not chk_ohneVarEA.Checked, 0, False, False)
+                    MyTableEinAusReal = Umsatz.Get_DT_Umsaetze
+                Else
+                    For i% = von To bis
+                        Umsatz = New Class_EinAus_Umsaetze
+                        Umsatz.Umsaetze_ermitteln(i, getPersNr, "", Not chk_ohneVarEA.Checked, 0, False, False)
+                        ' The first year replaces the table and each later year is merged into it.
+                        If i = von Then
+                            MyTableEinAusReal = Umsatz.Get_DT_Umsaetze
+                        Else
+                            MyTableEinAusReal.Merge(Umsatz.Get_DT_Umsaetze)
+                        End If
+                    Next
+                End If
+
+                Application.DoEvents()
+                UmsatzListeAnzeigen()
             End If
-
-            Application.DoEvents()
-            UmsatzListeAnzeigen()
-        End If
-
-        M_Prog.MainForm.Enabled = True
-        Enabled = True
+        Finally
+            M_Prog.MainForm.Enabled = True
+            Enabled = True
+        End Try
     End Sub
 
     Sub UmsatzListeAnzeigen()
