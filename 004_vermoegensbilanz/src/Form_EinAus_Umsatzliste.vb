@@ -72,38 +72,40 @@ Public Class Form_EinAus_Umsatzliste
         ' second load.
         Me.Enabled = False
         '
-        Dim m_LowYear As Integer
-        Dim m_UpYear As Integer
-        Dim oea As New Class_EinAus_Umsaetze
-        '
-        Select Case Today.Month
-            ' In January and February the window is the previous and current year, and from March
-            ' it is the current and next year. The two years therefore always differ.
-            Case 2, 1
-                m_LowYear = Today.Year - 1
-                m_UpYear = Today.Year
-            Case 3 To 12
-                m_LowYear = Today.Year
-                m_UpYear = Today.Year + 1
-        End Select
-        '
-        If m_LowYear = m_UpYear Then
-            oea.Umsaetze_ermitteln(m_LowYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
-            MyTableEinAusReal = oea.Get_DT_Umsaetze
-        Else
-            'Erst im Vorjahr suchen
-            oea.Umsaetze_ermitteln(m_LowYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
-            MyTableEinAusReal = oea.Get_DT_Umsaetze
+        Try
+            Dim m_LowYear As Integer
+            Dim m_UpYear As Integer
+            Dim oea As New Class_EinAus_Umsaetze
             '
-            'Jetzt nach dem aktuellen Jahr suchen !!!!
-            Dim nedv As New Class_EinAus_Umsaetze
-            nedv.Umsaetze_ermitteln(m_UpYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
+            Select Case Today.Month
+                ' In January and February the window is the previous and current year, and from March
+                ' it is the current and next year. The two years therefore always differ.
+                Case 2, 1
+                    m_LowYear = Today.Year - 1
+                    m_UpYear = Today.Year
+                Case 3 To 12
+                    m_LowYear = Today.Year
+                    m_UpYear = Today.Year + 1
+            End Select
             '
-            MyTableEinAusReal.Merge(nedv.Get_DT_Umsaetze)
-        End If
-        '
-        M_Prog.MainForm.Enabled = True
-        Me.Enabled = True
+            If m_LowYear = m_UpYear Then
+                oea.Umsaetze_ermitteln(m_LowYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
+                MyTableEinAusReal = oea.Get_DT_Umsaetze
+            Else
+                'Erst im Vorjahr suchen
+                oea.Umsaetze_ermitteln(m_LowYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
+                MyTableEinAusReal = oea.Get_DT_Umsaetze
+                '
+                'Jetzt nach dem aktuellen Jahr suchen !!!!
+                Dim nedv As New Class_EinAus_Umsaetze
+                nedv.Umsaetze_ermitteln(m_UpYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
+                '
+                MyTableEinAusReal.Merge(nedv.Get_DT_Umsaetze)
+            End If
+        Finally
+            M_Prog.MainForm.Enabled = True
+            Me.Enabled = True
+        End Try
         '
         '
     End Sub
