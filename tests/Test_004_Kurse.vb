@@ -162,6 +162,35 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
+    ''' D12: "Kurse aktualisieren @" pressed twice in the currency list, the server's rates having changed in
+    ''' between: the list shows the rates of the second fetch, the ones that are stored.
+    ''' </summary>
+    <Fact>
+    Public Sub Devisenkurse_zweimal_aktualisiert_zeigen_die_neuen_Kurse()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim Adresse As String = vermoegensbilanz.My.Settings.URL_Devisenkurse
+        Dim Kurs As String = "1.0823", Gezeigt As Object = Nothing
+        Using s As New Server(Function(Pfad) "<?xml version=""1.0"" encoding=""UTF-8""?><gesmes:Envelope xmlns:gesmes=""http://www.gesmes.org/xml/2002-08-01"" xmlns=""http://www.ecb.int/vocabulary/2002-08-01/eurofxref"">" &
+                                             "<Cube><Cube time='" & Today.ToString("yyyy-MM-dd") & "'><Cube currency='USD' rate='" & Kurs & "'/></Cube></Cube></gesmes:Envelope>")
+            vermoegensbilanz.My.Settings.URL_Devisenkurse = "http://127.0.0.1:" & Test_004_Wertpapier.Port & "/eurofxref-daily.xml"
+            Try
+                f.WaehrungenToolStripMenuItem.PerformClick()
+                Dim Liste As Form_Devisenkurse_auto = f.PanelF.Controls.OfType(Of Form_Devisenkurse_auto).Single
+                Liste.but_KurseAktualisieren.PerformClick()
+                Kurs = "1.0900"
+                Liste.but_KurseAktualisieren.PerformClick()
+                Gezeigt = Liste.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("WHRG").Value) = "USD").Cells("NeuerKurs").Value
+            Finally
+                vermoegensbilanz.My.Settings.URL_Devisenkurse = Adresse
+            End Try
+            Assert.Equal(2, s.Gefragt.Count)
+        End Using
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1.09, CDbl(Test_004_Formulare.Sql("SELECT KursBrief FROM Laender WHERE Whrg = 'USD'")))
+        Assert.Equal(1.09, CDbl(Gezeigt))
+    End Sub
+
+    ''' <summary>
     ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
     ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse, for USD and
     ''' then for all currencies ("alle Währungen laden"); a rate is changed and one deleted; the chart shows the USD rates.
