@@ -134,6 +134,42 @@ Public Class Test_004_Darlehen
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The calculation dialog of an annuity loan: a disagio of 2 % entered for 100.000,00, then the amount
+    ''' changed to 200.000,00; on leaving the amount the disagio follows its percentage and is taken over.
+    ''' </summary>
+    <Fact>
+    Public Sub Darlehensrechnung_rechnet_das_Disagio_zum_neuen_Betrag()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Try
+            Dim Disagio As String = ""
+            Dim Offen As String = Neu(Of Form_ImmoAnnuDarlehen)(f, "Immobiliendarlehen", "Annuitätendarlehen",
+                Sub(d)
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DarlehenBerechnen)(Sub() d.But_Darlehen_berechnen.PerformClick(),
+                        Sub(b)
+                            b.txtwStartwert.Text = "100.000,00"
+                            b.txtpStartzinssatz.Text = "3,00"
+                            b.txtwStartAnnuitaet.Text = "1.000,00"
+                            b.txtdfaellig1.Text = "28.02.2020"
+                            b.txtpDisagioP.Focus()
+                            b.txtpDisagioP.Text = "2,000"
+                            b.txtpDisagioP.Modified = True
+                            b.txtwStartwert.Focus()
+                            b.txtwStartwert.Text = "200.000,00"
+                            b.but_OK.Focus()
+                            b.but_OK.PerformClick()
+                        End Sub))
+                    Disagio = d.lblwDisagio.Text
+                    d.but_Abbrechen.PerformClick()
+                End Sub)
+            Assert.Equal("", Offen)
+            Assert.Equal("", Meldungen.Abholen())
+            Assert.Equal("4.000,00", Disagio)
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Annuitaetendarlehen_rechnet_den_Tilgungsplan_und_fuehrt_Aenderungen()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
