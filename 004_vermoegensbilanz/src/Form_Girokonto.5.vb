@@ -238,7 +238,7 @@ Partial Public Class Form_Girokonto
         ' Both bounds are inclusive. Dates are formatted by Service.DatumInSQL.
         MySQL = MySQL & " AND dat_Datum >= " & Service.DatumInSQL(dtp_Ab.Value)
         MySQL = MySQL & " AND dat_Datum  <= " & Service.DatumInSQL(dtp_Bis.Value)
-        MySQL = MySQL & " ORDER BY dat_Datum "
+        MySQL = MySQL & " ORDER BY dat_Datum, ID "
 
         ot.DT_aus_DB_fuellen(MySQL)
         ' Mono's grid binds anew when its window is made, dropping the columns laid out below, so
