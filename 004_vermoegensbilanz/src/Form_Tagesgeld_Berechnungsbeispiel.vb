@@ -202,6 +202,11 @@ Public Class Form_Tagesgeld_Berechnungsbeispiel
     End Sub
 
     Private Sub ChZP_einbetten()
+        If fDiaZP IsNot Nothing Then
+            RemoveHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
+            PanelDiaZP.Controls.Remove(fDiaZP)
+            fDiaZP.Dispose()
+        End If
         'Formular einbetten
         fDiaZP = New Form_ChartZP(oGK.oZP)
         ' A tax toggle in the chart form re-runs the calculation with the chosen view and tax
