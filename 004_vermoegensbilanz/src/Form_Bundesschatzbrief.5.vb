@@ -415,6 +415,11 @@ Partial Public Class Form_Bundesschatzbrief
         Zahlungsplan_berechnen_1(False)
     End Sub
     Private Sub ChZP_einbetten()
+        If fDiaZP IsNot Nothing Then
+            RemoveHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
+            PanelDiaZP.Controls.Remove(fDiaZP)
+            fDiaZP.Dispose()
+        End If
 
         fDiaZP = New Form_ChartZP(oBUSCH.oZP)
         AddHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
