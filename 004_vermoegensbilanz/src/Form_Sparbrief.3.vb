@@ -541,6 +541,11 @@ Partial Public Class Form_Sparbrief
     End Sub
 
     Private Sub ChZP_einbetten()
+        If fDiaZP IsNot Nothing Then
+            RemoveHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
+            PanelDiaZP.Controls.Remove(fDiaZP)
+            fDiaZP.Dispose()
+        End If
         fDiaZP = New Form_ChartZP(oSpBr.oZP)
         ' A tax option change in the chart recomputes the plan with the chosen display option and
         ' tax flag.
