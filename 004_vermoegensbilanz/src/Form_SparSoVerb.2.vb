@@ -533,6 +533,11 @@ Partial Public Class Form_SparSoVerb
     End Sub
 
     Private Sub ChZP_einbetten()
+        If fDiaZP IsNot Nothing Then
+            RemoveHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
+            PanelDiaZP.Controls.Remove(fDiaZP)
+            fDiaZP.Dispose()
+        End If
 
         fDiaZP = New Form_ChartZP(oSp.oZP)
         ' Changing the chart or the tax option in the chart form recalculates the plan through
