@@ -15,6 +15,11 @@ Partial Public Class Form_Sparkonto
     ''' SteuerChanged from the chart recomputes the plan.
     ''' </summary>
     Private Sub ChZP_einbetten()
+        If fDiaZP IsNot Nothing Then
+            RemoveHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
+            PanelDiaZP.Controls.Remove(fDiaZP)
+            fDiaZP.Dispose()
+        End If
         fDiaZP = New Form_ChartZP(oSp.oZP)
         AddHandler fDiaZP.SteuerChanged, AddressOf Zahlungsplan_berechnen
         With fDiaZP
