@@ -75,6 +75,7 @@ Partial Public Class Form_VEA
     End Sub
 
     Private Sub but_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_loeschen.Click
+        Dim AltArt As M_Prog.eAenderArt = AenderArt
         AenderArt = M_Prog.eAenderArt.Loeschen
         Dim dr As System.Windows.Forms.DialogResult
         dr = MessageBox.Show( _
@@ -88,6 +89,7 @@ Partial Public Class Form_VEA
             Me.but_OK_Click(sender, e)
             Exit Sub
         End If
+        AenderArt = AltArt
 
     End Sub
 
