@@ -325,11 +325,14 @@ Public Class Form_gesetzlAE
         End Try
     End Sub
     Private Sub but_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_loeschen.Click
+        Dim AltArt As eAenderArt = AenderArt
         AenderArt = eAenderArt.Loeschen
         Dim Result1 As Windows.Forms.DialogResult = MessageBox.Show("Wirklich alle Daten dieser Einnahme / Ausgabe unwiderrufbar löschen?", "Löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
         ' Yes goes through the same path as OK, with AenderArt already set to Loeschen.
         If Result1 = DialogResult.Yes Then
             but_OK_Click(sender, e)
+        Else
+            AenderArt = AltArt
         End If
     End Sub
 
