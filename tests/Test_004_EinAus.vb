@@ -220,6 +220,41 @@ Public Class Test_004_EinAus
         End Try
     End Sub
 
+    ''' <summary>F7: after a new expense the list marks that expense, also when another row was opened before.</summary>
+    <Fact>
+    Public Sub Haushaltsbuch_markiert_die_neue_Ausgabe()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim h As Form_HHEinAus = Ansicht(Of Form_HHEinAus)(f, "Form_HH_EinAus_Aufruf")
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_HHEinAusDialog)(Sub() h.but_NeuAusgabe.PerformClick(),
+                Sub(d)
+                    d.Lib_Kategorie.SelectedIndex = 0
+                    d.txt_Bezeichnung.Text = "Miete"
+                    d.txtwBetrag.Text = "500,00"
+                    d.but_OK.PerformClick()
+                End Sub))
+            ' the expense opened and saved again; its ID is the one the list last marked
+            Application.DoEvents()
+            h.DGV_Ausgaben.ClearSelection()
+            h.DGV_Ausgaben.Rows(0).Selected = True
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_HHEinAusDialog)(Sub() h.AnzeigenBearbeitenToolStripMenuItem1.PerformClick(),
+                Sub(d) d.but_OK.PerformClick()))
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_HHEinAusDialog)(Sub() h.but_NeuAusgabe.PerformClick(),
+                Sub(d)
+                    d.Lib_Kategorie.SelectedIndex = 0
+                    d.txt_Bezeichnung.Text = "Markt"
+                    d.txtwBetrag.Text = "40,00"
+                    d.but_OK.PerformClick()
+                End Sub))
+            Application.DoEvents()
+            Assert.Equal(2, h.DGV_Ausgaben.Rows.Count)
+            Assert.Contains("Markt", h.DGV_Ausgaben.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("txt_Bezeichnung").Value)))
+            Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Haushaltsbuch_erfasst_Ausgaben_und_Einnahmen_und_wertet_sie_aus()
         Dim f As Form_Main = Hauptfenster_mit_Bank()

@@ -123,4 +123,25 @@ Public Class Test_004_Termine
         End Try
     End Sub
 
+    ''' <summary>J1: a new appointment with only a note takes the note as its description, as the dialog says.</summary>
+    <Fact>
+    Public Sub Termin_nur_mit_Notiz_erhaelt_die_Notiz_als_Beschreibung()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Try
+            Meldungen.Abholen()
+            Hauptfenster.Aufrufen(f, "Form_AL_Ereignis_Aufruf")
+            Dim l As Form_Ereignisse = f.PanelF.Controls.OfType(Of Form_Ereignisse).Single
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Ereignis)(Sub() l.but_Neu.PerformClick(),
+                Sub(d)
+                    d.dtp_Datum.Value = Today.AddDays(3)
+                    d.txt_Memo.Text = "Unterlagen sammeln"
+                    d.but_OK.PerformClick()
+                End Sub))
+            Assert.Equal("", Meldungen.Abholen())
+            Assert.Equal("Unterlagen sammeln", CStr(Test_004_Formulare.Sql("SELECT txt_sText FROM Termine WHERE mem_Memo = 'Unterlagen sammeln'")))
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
 End Class
