@@ -550,7 +550,7 @@ Partial Public Class Form_Ratenkredit
 
         Try
 
-            Me.TabPageKreditsicherheiten.Controls.Remove(FDoc)
+            Me.TabPageKreditsicherheiten.Controls.Remove(SDoc)
             ' The page is rebuilt on every Enter, so the hosted form is closed and released on
             ' every Leave.
             SDoc.Close()
