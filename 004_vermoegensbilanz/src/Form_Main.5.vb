@@ -169,7 +169,12 @@ Partial Public Class Form_Main
             frmE.Aufruf()
             frmE.BringToFront()
         End With
-        System.Windows.Forms.Application.DoEvents()
+        NavBarControl1.Enabled = False
+        Try
+            System.Windows.Forms.Application.DoEvents()
+        Finally
+            NavBarControl1.Enabled = True
+        End Try
         FensterSchliessen(ActiveWindowAlt)
         Me.Activate()
     End Sub
@@ -188,7 +193,12 @@ Partial Public Class Form_Main
             frmS.Show()
             frmS.BringToFront()
         End With
-        System.Windows.Forms.Application.DoEvents()
+        NavBarControl1.Enabled = False
+        Try
+            System.Windows.Forms.Application.DoEvents()
+        Finally
+            NavBarControl1.Enabled = True
+        End Try
         FensterSchliessen(ActiveWindowAlt)
         Me.Activate()
     End Sub
