@@ -598,7 +598,9 @@ Partial Public Class Form_Vermoegenswerte
         End If
 
         Try
+            Dim altBild As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = New Bitmap(BildPfadDateiUrsprung)
+            If altBild IsNot Nothing Then altBild.Dispose()
             ' Only the file name is kept here. The copy in Bild_Speichern uses the full path from
             ' BildPfadDateiUrsprung.
             neuesBild = Path.GetFileName(BildPfadDateiUrsprung)
@@ -621,7 +623,9 @@ Partial Public Class Form_Vermoegenswerte
         Try
             ' Only the display and the name are cleared here. The old file is deleted later by
             ' Bild_Speichern.
+            Dim altBild As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = Nothing
+            If altBild IsNot Nothing Then altBild.Dispose()
         Catch ex As Exception
             Fehler(ex, "Bilddatei konnte nicht gelöscht werden.")
         End Try
