@@ -322,6 +322,40 @@ Public Class Test_004_Kurse
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>D7: a price changed to the date of another price of the security is refused as a new one is; the dialog stays open.</summary>
+    <Fact>
+    Public Sub Geaenderter_Kurs_auf_belegtem_Datum_wird_abgewiesen()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
+        Dim Offen As Boolean = False
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern),
+            Sub(w)
+                w.TabControl1.SelectedTab = w.TabPageKurse
+                Application.DoEvents()
+                For Each Tage As Integer In {-5, -10}
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurs)(Sub() w.but_KursNeu.PerformClick(),
+                        Sub(k)
+                            k.dtp_KursDatum.Value = Today.AddDays(Tage)
+                            k.txtpSchluss.Text = "52,00"
+                            k.but_OK.PerformClick()
+                        End Sub))
+                Next
+                Kurs_markieren(w, Today.AddDays(-5))
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurs)(Sub() w.but_KursAendern.PerformClick(),
+                    Sub(k)
+                        k.dtp_KursDatum.Value = Today.AddDays(-10)
+                        k.but_OK.PerformClick()
+                        Offen = k.Visible
+                        k.but_Abbrechen.PerformClick()
+                    End Sub))
+                w.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.StartsWith("Kurs anlegen: Ein Kurs mit diesem Datum wurde bereits erfasst.", Meldungen.Abholen())
+        Assert.True(Offen)
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-10)))))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     ''' <summary>
     ''' D8: the import settings for historical prices are made by hand (date in column 1, closing price in 2,
     ''' volume in 3, a heading line, decimal comma), then "hist. Kursimport" reads a CSV file chosen in the file
