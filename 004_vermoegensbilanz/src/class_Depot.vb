@@ -66,6 +66,7 @@ Public Class class_Depot
         M_Prog.oDB.Conn.Open()
         Dim transx As OleDb.OleDbTransaction
         transx = M_Prog.oDB.Conn.BeginTransaction
+        Try
         If AenderArt = M_Prog.eAenderArt.Aendern Then
             '            
             If Byt_VertragseignerALT <> oVertrag.Vertragseigner Then
@@ -143,7 +144,6 @@ Public Class class_Depot
         End If
         '
         '
-        Try
             ' When creating, VermVerb is saved first, then the contract that points to
             ' VermVerb.ID, and then EinAus, which points to the contract ID.
             If AenderArt = M_Prog.eAenderArt.Neu Then
