@@ -92,4 +92,44 @@ Public Class Test_004_Import
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>C5: the last line of a file that does not end with a line break is imported too.</summary>
+    <Fact>
+    Public Sub Letzte_Zeile_ohne_Zeilenende_wird_importiert()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim ID As Guid = Test_004_Umsaetze.Girokonto(f)
+        Dim Ordner As String = Path.Combine(Path.GetTempPath, "Test_004_Import_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Ordner)
+        File.WriteAllText(Path.Combine(Ordner, "umsaetze.csv"), "Datum;Vorgang;Betrag" & vbLf &
+                          Today.AddDays(-7).ToString("dd.MM.yyyy") & ";Gutschrift;2.400,00" & vbLf &
+                          Today.AddDays(-3).ToString("dd.MM.yyyy") & ";Überweisung;-1.250,50", System.Text.Encoding.UTF8)
+        Dim Einstellung As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO CSVEinstellungen (ID, txt_Art, txt_Bezeichnung, txt_Textencoding, jn__DecimalKomma, txt_Spaltentrennzeichen, txt_Texterkennungszeichen, int_EinlesenAbZeile, jn__FeldbezIn1Zeile, txt_Importverzeichnis, txt_Importdatei, txt_Feldzuordnung) VALUES ({Guid {" &
+                               Einstellung.ToString & "}}, 'umsatz', 'Testbank CSV', 'UTF-8', True, ';', '""', 1, True, '" & Ordner & "', 'umsaetze.csv', 'dat_Datum=0|txt_Vorgang=1|wae_Betrag=2')")
+        Assert.Equal(1, Class_DBCmd.db_ExecuteNonQuery("UPDATE DetailGirokonto SET id__idUmsatzImportEinstellung = {Guid {" & Einstellung.ToString & "}} WHERE ID IN (SELECT ID__Vertragsdetails FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}})", M_Prog.oDB.Conn))
+        Assert.Equal("", Meldungen.Abholen())
+
+        Dim Vorschau As Integer = -1, Import As String = "x"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
+            Sub(d)
+                d.TabControl1.SelectedTab = d.TabPageKontoumsaetze
+                Application.DoEvents()
+                Import = Test_004_Formulare.Bedienen(Of Form_CSVDateiImport)(Sub() d.But_Kontoumsatzimport.PerformClick(),
+                    Sub(i)
+                        Dateiwahl_bestaetigen()
+                        Import = Test_004_Formulare.Bedienen(Of Form_Umsaetze1)(Sub() i.but_DateiWaehlen.PerformClick(),
+                            Sub(u)
+                                Vorschau = u.DGV.Rows.Count
+                                u.but_OK.PerformClick()
+                            End Sub)
+                    End Sub) & Import
+                d.lbl_Vertragspartner.Text = "Testbank"
+                d.but_ok.PerformClick()
+            End Sub))
+        Assert.Equal("", Import)
+        Assert.Equal("Umsatzimport: Umsätze wurden importiert.", Meldungen.Abholen())
+        Assert.Equal(2, Vorschau)
+        Assert.Equal(-1250.5D, CDec(Test_004_Formulare.Sql("SELECT wae_Betrag FROM Umsaetze WHERE txt_Vorgang = 'Überweisung' AND id__idKonto = {Guid {" & ID.ToString & "}}")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
