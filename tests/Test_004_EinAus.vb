@@ -93,6 +93,26 @@ Public Class Test_004_EinAus
         End Try
     End Sub
 
+    ''' <summary>F4: an amount raised by a rate from a start date, with no end date, still appears in every month.</summary>
+    <Fact>
+    Public Sub Dynamischer_Betrag_ohne_Enddatum_erscheint_in_Kontobewegungen()
+        Dim f As Form_Main = Hauptfenster_mit_Bank()
+        Try
+            Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
+            Dim Jahr As Integer = Today.Year
+            Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_VEA)(Sub() e.but_NeuEin.PerformClick(), "sonstige Einkommen", "sonstige Einnahme", Sub(d) Monatlich(d, "Untermiete", Jahr, "750,00", "Untermietvertrag")))
+            Meldungen.Abholen()
+            ' 750,00 from January, 2 % more from July on
+            Test_004_Formulare.Sql("UPDATE EinAus SET Byt_ArtBerechnung = 1, Dat_DynStart = " & Service.DatumInSQL(New Date(Jahr, 7, 1)) & ", wae_DynStartBetrag = 750, DBL_DynProz = 2, Byt_DynIntervall = 12, DAT_BIS = NULL WHERE txt_Bezeichnung = 'Untermiete'")
+
+            Dim k As Form_EinAus_Umsatzliste = Ansicht(Of Form_EinAus_Umsatzliste)(f, "Form_EA_Kontoumsaetze_Aufruf")
+            Assert.Equal(12, Texte(k.LiV_Umsaetze).Count(Function(t) t.Contains("Untermiete") AndAlso t.Contains("." & Jahr)))
+            Assert.Equal("", Meldungen.Abholen())
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
     ''' <summary>The rows of the contract ID: the contract, its income and expenses and its reminders.</summary>
     Private Shared Function Zeilen(ByVal ID As Object) As String
         Return String.Join("|", {"Vertrag WHERE ID", "EinAus WHERE ID__VERTRAG", "Termine WHERE ID__idVertrag"}.Select(Function(t) CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM " & t & " = {Guid {" & ID.ToString & "}}")).ToString))
