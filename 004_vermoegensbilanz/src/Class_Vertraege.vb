@@ -505,6 +505,7 @@ Public Class Class_Vertraege
                 Dim fPReport As New Form_Druckvorschau(Report_Vertraege, True, False)
                 fPReport.ShowDialog()
                 fPReport.Close()
+                fPReport.Dispose()
                 Return Nothing
 
             Case 3 ' Reportobjekt zurückgeben
@@ -574,6 +575,7 @@ Public Class Class_Vertraege
             Dim fPReport As New Form_Druckvorschau(Report_Versicherungen, True, False)
             fPReport.ShowDialog()
             fPReport.Close()
+            fPReport.Dispose()
             Return Nothing
         End If
 
@@ -817,6 +819,7 @@ Public Class Class_Vertraege
                 Dim fPReport As New Form_Druckvorschau(Report_Vertraege_Details, True, False)
                 fPReport.ShowDialog()
                 fPReport.Close()
+                fPReport.Dispose()
                 Return Nothing
 
             Case 3 ' Reportobjekt zurückgeben
