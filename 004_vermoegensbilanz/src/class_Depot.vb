@@ -647,6 +647,7 @@ Public Class class_Depot
             revue = New Form_Druckvorschau(report, True, False)
             revue.ShowDialog()
             revue.Close()
+            revue.Dispose()
         End If
     End Sub
 
