@@ -559,6 +559,7 @@ Public Class Class_EinAus
             Dim DV As New Form_Druckvorschau(Rep_Einnahmen, True, False)
             DV.ShowDialog()
             DV.Close()
+            DV.Dispose()
 
             Return Nothing
 
