@@ -71,6 +71,7 @@ Public Class Class_Report
             Dim nFormReport As New Form_Druckvorschau(XR, False, False)
             nFormReport.ShowDialog()
             nFormReport.Close()
+            nFormReport.Dispose()
         End If
 
         Return Anz
