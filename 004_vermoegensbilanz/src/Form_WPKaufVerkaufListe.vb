@@ -280,6 +280,7 @@ Public Class Form_WPKaufVerkaufListe
             Dim Dr As New Form_Druckvorschau(rep, True, False)
             Dr.ShowDialog()
             Dr.Close()
+            Dr.Dispose()
         End If
     End Sub
 End Class
