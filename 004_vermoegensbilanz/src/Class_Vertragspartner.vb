@@ -106,6 +106,7 @@ Public Class Class_Vertragspartner
                 Dim PVorschau As New Form_Druckvorschau(Report, True, False)
                 PVorschau.ShowDialog()
                 PVorschau.Close()
+                PVorschau.Dispose()
                 Return Nothing
             End If
 
