@@ -223,6 +223,7 @@ Public Class Class_VVProdukte
             Dim Dialog1 As New Form_Druckvorschau(myRep, True, False)
             Dialog1.ShowDialog()
             Dialog1.Close()
+            Dialog1.Dispose()
         End If
         Return Nothing
     End Function
