@@ -1299,6 +1299,7 @@ Public Class Class_VermVerb
             Dialog1 = New Form_Druckvorschau(myRep, True, False)
             Dialog1.ShowDialog()
             Dialog1.Close()
+            Dialog1.Dispose()
             Return Nothing
         End If
 
@@ -1432,6 +1433,7 @@ Public Class Class_VermVerb
             Dialog1 = New Form_Druckvorschau(myRep, True, False)
             Dialog1.ShowDialog()
             Dialog1.Close()
+            Dialog1.Dispose()
             Return Nothing
         End If
 
