@@ -2615,6 +2615,7 @@ Public Class Class_Wertpapier
             Dim frm1 As New Form_Druckvorschau(report1, True, False)
             frm1.ShowDialog()
             frm1.Close()
+            frm1.Dispose()
         End If
     End Sub
 
@@ -2714,6 +2715,7 @@ Public Class Class_Wertpapier
             Dim frm1 As New Form_Druckvorschau(report1, True, False)
             frm1.ShowDialog()
             frm1.Close()
+            frm1.Dispose()
         End If
     End Sub
 
