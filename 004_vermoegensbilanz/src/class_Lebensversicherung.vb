@@ -160,7 +160,7 @@ Public Class class_Lebensversicherung
             ' The error is reported and the transaction rolled back, but nothing is rethrown, so
             ' the caller cannot tell that the save failed.
             Class_Fehler.Fehler(ex, "cLV > LV_Projektdaten_Speichern")
-            Tr.Rollback()
+            If Tr.Connection IsNot Nothing Then Tr.Rollback()
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
         End Try
     End Sub
