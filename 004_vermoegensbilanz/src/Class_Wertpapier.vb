@@ -1050,7 +1050,7 @@ Public Class Class_Wertpapier
                     ' The coupon schedule is anchored on the maturity's month and day two years
                     ' before the purchase year. The first generated dates therefore fall before
                     ' dat_Start and are skipped by the range check.
-                    Dim dat_Temp_Ertrag_von As New Date(dat_temp.Year - 2, oVermVerb.Enddatum.Month, oVermVerb.Enddatum.Day)
+                    Dim dat_Temp_Ertrag_von As Date = oVermVerb.Enddatum.Date.AddYears(dat_temp.Year - 2 - oVermVerb.Enddatum.Year)
 
                     Zinstage = 0
                     Zins_gesamt = 0
@@ -1104,7 +1104,7 @@ Public Class Class_Wertpapier
                     oEffzins.Start(dat_Start, DV_FiFo(i).Item("wae_KaufGesamt"))
 
                     dat_temp = CDate(DV_FiFo(i).Item("dat_Kaufdatum"))
-                    Dim dat_Temp_Ertrag_von As New Date(dat_temp.Year - 2, oVermVerb.Enddatum.Month, oVermVerb.Enddatum.Day)
+                    Dim dat_Temp_Ertrag_von As Date = oVermVerb.Enddatum.Date.AddYears(dat_temp.Year - 2 - oVermVerb.Enddatum.Year)
 
                     Zinstage = 0
                     Zins_gesamt = 0
@@ -1249,7 +1249,7 @@ Public Class Class_Wertpapier
                         oEffzins.Start(dat_Start, DV_FiFo(i).Item("wae_KaufGesamt"))
 
                         dat_temp = CDate(DV_FiFo(i).Item("dat_Kaufdatum"))
-                        Dim dat_Temp_Ertrag_von As New Date(dat_temp.Year - 2, oVermVerb.Enddatum.Month, oVermVerb.Enddatum.Day)
+                        Dim dat_Temp_Ertrag_von As Date = oVermVerb.Enddatum.Date.AddYears(dat_temp.Year - 2 - oVermVerb.Enddatum.Year)
 
                         Zinstage = 0
                         Zins_gesamtLfz = 0
@@ -1287,7 +1287,7 @@ Public Class Class_Wertpapier
                         oEffzins.Start(dat_Start, DV_FiFo(i).Item("wae_KaufGesamt"))
 
                         dat_temp = CDate(DV_FiFo(i).Item("dat_Kaufdatum"))
-                        Dim dat_Temp_Ertrag_von As New Date(dat_temp.Year - 2, oVermVerb.Enddatum.Month, oVermVerb.Enddatum.Day)
+                        Dim dat_Temp_Ertrag_von As Date = oVermVerb.Enddatum.Date.AddYears(dat_temp.Year - 2 - oVermVerb.Enddatum.Year)
 
                         Zinstage = 0
                         Zins_gesamtLfz = 0
