@@ -127,7 +127,7 @@ Public Class c_V_EA
                     oTermine4.idVertrag = System.Guid.Empty
                     oTermine4.intern = True
                     oTermine4.erledigt = True
-                    oTermine4.DatenSpeichernInDB(eAenderArt.Loeschen, oTransaction)
+                    oTermine4.DatenSpeichernInDB(eAenderArt.Aendern, oTransaction)
                 End If
 
                 If Trim(oTermine3.Memo).Length = 0 Then
@@ -136,7 +136,7 @@ Public Class c_V_EA
                     oTermine3.idVertrag = System.Guid.Empty
                     oTermine3.intern = True
                     oTermine3.erledigt = True
-                    oTermine3.DatenSpeichernInDB(eAenderArt.Loeschen, oTransaction)
+                    oTermine3.DatenSpeichernInDB(eAenderArt.Aendern, oTransaction)
                 End If
 
                 If Trim(oTermine2.Memo).Length = 0 Then
@@ -145,7 +145,7 @@ Public Class c_V_EA
                     oTermine2.idVertrag = System.Guid.Empty
                     oTermine2.intern = True
                     oTermine2.erledigt = True
-                    oTermine2.DatenSpeichernInDB(eAenderArt.Loeschen, oTransaction)
+                    oTermine2.DatenSpeichernInDB(eAenderArt.Aendern, oTransaction)
                 End If
 
                 If Trim(oTermine1.Memo).Length = 0 Then
@@ -154,7 +154,7 @@ Public Class c_V_EA
                     oTermine1.idVertrag = System.Guid.Empty
                     oTermine1.intern = True
                     oTermine1.erledigt = True
-                    oTermine1.DatenSpeichernInDB(eAenderArt.Loeschen, oTransaction)
+                    oTermine1.DatenSpeichernInDB(eAenderArt.Aendern, oTransaction)
                 End If
             End If
 
