@@ -351,13 +351,13 @@ Partial Public Class Class_DB_aktualisieren
         Class_Fehler.SchreibeInFehlerdatei("DB-Update von Vers. 13 auf Vers. 14 Teil 2 erfolgreich durchgeführt." & vbCrLf & oDB.Get_DBPfadDatei)
         oDB.Conn.Open()
         tran = oDB.Conn.BeginTransaction
+        Dim oConn_o As Object = Nothing
         Try
 
             ' Allow Zero Length is a Jet provider column property. It is set here through ADOX on
             ' a separate ADODB connection opened with the same connection string. The transaction
             ' on oDB.Conn does not cover this change.
             Dim oCatalog As New ADOX.Catalog
-            Dim oConn_o As Object
             oConn_o = CreateObject("ADODB.Connection")
             oConn_o.ConnectionString = oDB.Conn.ConnectionString
             oConn_o.Open()
@@ -380,6 +380,7 @@ Partial Public Class Class_DB_aktualisieren
             Class_Fehler.SchreibeInFehlerdatei("DB-Update von Vers. 13 auf Vers. 14 Teil 3 ADOX erfolgreich durchgeführt." & vbCrLf & oDB.Get_DBPfadDatei)
 
         Catch ex As Exception
+            If oConn_o IsNot Nothing AndAlso oConn_o.State <> 0 Then oConn_o.Close()
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
             Class_Fehler.Fehler(ex, "Fehler bei der Aktualisierung der Datenbank aufgetreten, Vers. 13 auf 14 (3)")
             Fehler = True
