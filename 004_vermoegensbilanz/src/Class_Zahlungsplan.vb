@@ -897,6 +897,7 @@ Public Class Class_Zahlungsplan
                         dv(i)("Zins_gesamt") = drv0("Zins_gesamt") + dv(i)("aufgZins")
                         dv(i)("Zins_gesamt") = KfmRunden(dv(i)("Zins_gesamt"), 2)
                         dv(i)("Liquiditaet") = dv(i)("Kapital")
+                        dv(i)("aufgZins") = 0
 
 
                     Case 10
