@@ -106,6 +106,32 @@ Public Class Test_004_Produkte
         f.Dispose()
     End Sub
 
+    ''' <summary>A savings bond ending on 29 February: its coupons fall on 28 February of the years before.</summary>
+    <Fact>
+    Public Sub Sparbrief_mit_Ende_am_29_Februar_rechnet_seine_Zinsen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
+        Dim Zins As String = ""
+        Assert.Equal("", Liste_Neu(Of Form_Sparbrief)(Liste, "Bankguthaben", "Sparbrief",
+                                                      Sub(d)
+                                                          d.txt_Bezeichnung.Text = "Sparbrief Schaltjahr"
+                                                          d.chk_effStuecke.Checked = True
+                                                          d.txtpZinssatz1.Text = "3,00"
+                                                          d.txtdZinslaufAb.Text = "01.03.2024"
+                                                          d.txtdEnddatum.Text = "29.02.2028"
+                                                          d.txtdStartdatum.Text = "01.03.2024"
+                                                          d.txtwNominalbetrag.Text = "10.000,00"
+                                                          d.txtpZinssatz2.Text = "100,00"
+                                                          d.but_berechnen.PerformClick()
+                                                          Zins = d.lblwZinsGesamtoStZi.Text
+                                                          d.but_ok.PerformClick()
+                                                      End Sub))
+        ' four coupons of 3 % on 10.000, on 28 February 2025 to 2028
+        Assert.Equal("1.200,00", Zins)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Dispose()
+    End Sub
+
     ''' <summary>A Typ A bought in the depot: the values shown after "berechnen", the stored interest row and current value.</summary>
     Private Function Bundesschatzbrief_Typ_A(ByVal Zinslauf As String) As String
         Dim f As Form_Main = Hauptfenster.Oeffnen()

@@ -59,6 +59,25 @@ Public Class Test_004_Versicherung
         Assert.Equal(1, Beitraege)
     End Sub
 
+    ''' <summary>Deleting an insurance keeps its reminder that holds a memo: detached from the contract, as an internal one.</summary>
+    <Fact>
+    Public Sub Versicherung_loeschen_behaelt_den_Termin_mit_Notiz()
+        Test_004_Formulare.Starten()
+        Assert.Equal("", Haftpflicht_anlegen())
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'HV 4711' AND lon_VArt = 601080000 AND byt_Dialog = 23")
+        Test_004_Formulare.Sql("UPDATE Termine SET mem_Memo = 'Police im Ordner' WHERE ID__idVertrag = {Guid {" & ID.ToString & "}} AND byt_lfdNr = 1")
+        ' "löschen" asks first; the watcher answers "Ja"
+        Meldungen.Knopf = 0
+        Try
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Versicherung)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                               Sub(d) d.but_loeschen.PerformClick()))
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertrag WHERE ID = {Guid {" & ID.ToString & "}}")))
+        Assert.True(CBool(Test_004_Formulare.Sql("SELECT jn__intern FROM Termine WHERE mem_Memo = 'Police im Ordner'")))
+    End Sub
+
     <Fact>
     Public Sub Lebensversicherung_mit_Beitrag_wird_gespeichert_und_wieder_gelesen()
         Test_004_Formulare.Starten()
