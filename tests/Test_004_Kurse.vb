@@ -162,6 +162,35 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
+    ''' D12: "Kurse aktualisieren @" pressed twice in the currency list, the server's rates having changed in
+    ''' between: the list shows the rates of the second fetch, the ones that are stored.
+    ''' </summary>
+    <Fact>
+    Public Sub Devisenkurse_zweimal_aktualisiert_zeigen_die_neuen_Kurse()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim Adresse As String = vermoegensbilanz.My.Settings.URL_Devisenkurse
+        Dim Kurs As String = "1.0823", Gezeigt As Object = Nothing
+        Using s As New Server(Function(Pfad) "<?xml version=""1.0"" encoding=""UTF-8""?><gesmes:Envelope xmlns:gesmes=""http://www.gesmes.org/xml/2002-08-01"" xmlns=""http://www.ecb.int/vocabulary/2002-08-01/eurofxref"">" &
+                                             "<Cube><Cube time='" & Today.ToString("yyyy-MM-dd") & "'><Cube currency='USD' rate='" & Kurs & "'/></Cube></Cube></gesmes:Envelope>")
+            vermoegensbilanz.My.Settings.URL_Devisenkurse = "http://127.0.0.1:" & Test_004_Wertpapier.Port & "/eurofxref-daily.xml"
+            Try
+                f.WaehrungenToolStripMenuItem.PerformClick()
+                Dim Liste As Form_Devisenkurse_auto = f.PanelF.Controls.OfType(Of Form_Devisenkurse_auto).Single
+                Liste.but_KurseAktualisieren.PerformClick()
+                Kurs = "1.0900"
+                Liste.but_KurseAktualisieren.PerformClick()
+                Gezeigt = Liste.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("WHRG").Value) = "USD").Cells("NeuerKurs").Value
+            Finally
+                vermoegensbilanz.My.Settings.URL_Devisenkurse = Adresse
+            End Try
+            Assert.Equal(2, s.Gefragt.Count)
+        End Using
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal(1.09, CDbl(Test_004_Formulare.Sql("SELECT KursBrief FROM Laender WHERE Whrg = 'USD'")))
+        Assert.Equal(1.09, CDbl(Gezeigt))
+    End Sub
+
+    ''' <summary>
     ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
     ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse, for USD and
     ''' then for all currencies ("alle Währungen laden"); a rate is changed and one deleted; the chart shows the USD rates.
@@ -290,6 +319,40 @@ Public Class Test_004_Kurse
         Assert.Equal(26.5, CDbl(Test_004_Formulare.Sql("SELECT dbl_Schluss FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-5)))))
         Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM Kurse WHERE dbl_Schluss < 30")))
         Assert.Equal(20 * 25.0, CDbl(Test_004_Formulare.Sql("SELECT dbl_Stueck * dbl_Kurs FROM KaufVerkauf WHERE dbl_Stueck = 20 AND ID__idVermVerb = {Guid {" & IDVV.ToString & "}}")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>D7: a price changed to the date of another price of the security is refused as a new one is; the dialog stays open.</summary>
+    <Fact>
+    Public Sub Geaenderter_Kurs_auf_belegtem_Datum_wird_abgewiesen()
+        Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
+        Dim IDVV As Guid = Test_004_Wertpapier.Depot_mit_zwei_Aktien()(1)
+        Dim Offen As Boolean = False
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wertpapier)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, IDVV, M_Prog.eAenderArt.Aendern),
+            Sub(w)
+                w.TabControl1.SelectedTab = w.TabPageKurse
+                Application.DoEvents()
+                For Each Tage As Integer In {-5, -10}
+                    Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurs)(Sub() w.but_KursNeu.PerformClick(),
+                        Sub(k)
+                            k.dtp_KursDatum.Value = Today.AddDays(Tage)
+                            k.txtpSchluss.Text = "52,00"
+                            k.but_OK.PerformClick()
+                        End Sub))
+                Next
+                Kurs_markieren(w, Today.AddDays(-5))
+                Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Kurs)(Sub() w.but_KursAendern.PerformClick(),
+                    Sub(k)
+                        k.dtp_KursDatum.Value = Today.AddDays(-10)
+                        k.but_OK.PerformClick()
+                        Offen = k.Visible
+                        k.but_Abbrechen.PerformClick()
+                    End Sub))
+                w.but_abbrechen.PerformClick()
+            End Sub))
+        Assert.StartsWith("Kurs anlegen: Ein Kurs mit diesem Datum wurde bereits erfasst.", Meldungen.Abholen())
+        Assert.True(Offen)
+        Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM Kurse WHERE dat_Datum = " & Service.DatumInSQL(Today.AddDays(-10)))))
         Hauptfenster.Schliessen(f)
     End Sub
 

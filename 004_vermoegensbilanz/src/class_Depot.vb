@@ -66,6 +66,7 @@ Public Class class_Depot
         M_Prog.oDB.Conn.Open()
         Dim transx As OleDb.OleDbTransaction
         transx = M_Prog.oDB.Conn.BeginTransaction
+        Try
         If AenderArt = M_Prog.eAenderArt.Aendern Then
             '            
             If Byt_VertragseignerALT <> oVertrag.Vertragseigner Then
@@ -143,7 +144,6 @@ Public Class class_Depot
         End If
         '
         '
-        Try
             ' When creating, VermVerb is saved first, then the contract that points to
             ' VermVerb.ID, and then EinAus, which points to the contract ID.
             If AenderArt = M_Prog.eAenderArt.Neu Then
@@ -389,7 +389,7 @@ Public Class class_Depot
                 ' rounded to one decimal and then stored as a fraction. Example: 150 / 1200 * 100
                 ' = 12.5, which is stored as 0.125. A 0/0 gives NaN, which is shown as 0.
                 Dim db As Double = Math.Round(db_Neu * 100 / dr("wae_invest"), 1)
-                If Double.IsNaN(db) = True Then db = 0
+                If Double.IsNaN(db) = True OrElse Double.IsInfinity(db) = True Then db = 0
                 dr("dbl_GVp") = db / 100
                 '
                 ' Je nach Grundeinstellung soll ein anderer Wert angezeigt werden.
@@ -647,6 +647,7 @@ Public Class class_Depot
             revue = New Form_Druckvorschau(report, True, False)
             revue.ShowDialog()
             revue.Close()
+            revue.Dispose()
         End If
     End Sub
 
