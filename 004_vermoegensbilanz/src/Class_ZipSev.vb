@@ -352,25 +352,17 @@ Wiederholung:               'Sprungmarke
 
         Else
             ' Without a progress dialog, the handle of the given TextBox is passed. Without a
-            ' TextBox, a handle of 0 is passed, so no progress output window is given.
+            ' TextBox, hdl stays 0, so no progress output window is given.
             If TxtProgress IsNot Nothing Then
                 hdl = TxtProgress.Handle
-                AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
-                                                     inSourceVerz, _
-                                                     "*.*", _
-                                                     unterverzeichnisse, _
-                                                     inPw, _
-                                                     vollVerz, _
-                                                     hdl.ToInt32)
-            Else
-                AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
-                                                     inSourceVerz, _
-                                                     "*.*", _
-                                                     unterverzeichnisse, _
-                                                     inPw, _
-                                                     vollVerz, _
-                                                     0)
             End If
+            AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
+                                                 inSourceVerz, _
+                                                 "*.*", _
+                                                 unterverzeichnisse, _
+                                                 inPw, _
+                                                 vollVerz, _
+                                                 hdl.ToInt32)
         End If
 
         Finally
