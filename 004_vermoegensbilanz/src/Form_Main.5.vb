@@ -138,19 +138,23 @@ Partial Public Class Form_Main
             FrmU.Show()
             FrmU.BringToFront()
         End With
-        ' DoEvents lets the new view paint before the old one is removed. The sidebar is disabled
-        ' meanwhile, so queued sidebar clicks cannot start another navigation here.
+        NeueAnsichtZeichnen()
+        ' The old view closes only after the new one is docked and in front, so PanelF never shows
+        ' empty in between. ActiveWindowAlt is the only remaining reference to the previous view
+        ' at this point.
+        FensterSchliessen(ActiveWindowAlt)
+        Me.Activate()
+    End Sub
+
+    ' DoEvents lets the new view paint before the old one is removed. The sidebar is disabled
+    ' meanwhile, so queued sidebar clicks cannot start another navigation here.
+    Private Sub NeueAnsichtZeichnen()
         NavBarControl1.Enabled = False
         Try
             System.Windows.Forms.Application.DoEvents()
         Finally
             NavBarControl1.Enabled = True
         End Try
-        ' The old view closes only after the new one is docked and in front, so PanelF never shows
-        ' empty in between. ActiveWindowAlt is the only remaining reference to the previous view
-        ' at this point.
-        FensterSchliessen(ActiveWindowAlt)
-        Me.Activate()
     End Sub
 
     Private Sub Form_AL_Ereignis_Aufruf()
@@ -169,12 +173,7 @@ Partial Public Class Form_Main
             frmE.Aufruf()
             frmE.BringToFront()
         End With
-        NavBarControl1.Enabled = False
-        Try
-            System.Windows.Forms.Application.DoEvents()
-        Finally
-            NavBarControl1.Enabled = True
-        End Try
+        NeueAnsichtZeichnen()
         FensterSchliessen(ActiveWindowAlt)
         Me.Activate()
     End Sub
@@ -193,12 +192,7 @@ Partial Public Class Form_Main
             frmS.Show()
             frmS.BringToFront()
         End With
-        NavBarControl1.Enabled = False
-        Try
-            System.Windows.Forms.Application.DoEvents()
-        Finally
-            NavBarControl1.Enabled = True
-        End Try
+        NeueAnsichtZeichnen()
         FensterSchliessen(ActiveWindowAlt)
         Me.Activate()
     End Sub
