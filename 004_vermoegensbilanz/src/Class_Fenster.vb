@@ -55,8 +55,8 @@ Public Class Class_Fenster
         NW
     End Enum
     Private MyTooltip As New ToolTip()
-    Private DGVTooltip As New ToolTip()
-    Private Shared DGVTooltip_S As New ToolTip()
+    ' One warning tooltip serves both DGV_GewaehlteZeile_ID and its shared copy.
+    Private Shared DGVTooltip As New ToolTip()
 #End Region
 
     'Meldet dem Aufrufer, wenn Inhalt im Form geändert wurde
@@ -474,7 +474,7 @@ Public Class Class_Fenster
         With DGV
             Try
                 If .SelectedRows.Count = 0 Then
-                    Dim toT As ToolTip = DGVTooltip_S
+                    Dim toT As ToolTip = DGVTooltip
                     toT.ToolTipTitle = "Keine Zeile markiert"
                     toT.ToolTipIcon = ToolTipIcon.Warning
 
@@ -483,7 +483,7 @@ Public Class Class_Fenster
                     Return Nothing
                 End If
                 If .SelectedRows.Count > 1 Then
-                    Dim toT As ToolTip = DGVTooltip_S
+                    Dim toT As ToolTip = DGVTooltip
                     toT.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
                     toT.ToolTipIcon = ToolTipIcon.Warning
 
