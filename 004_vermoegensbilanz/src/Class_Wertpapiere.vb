@@ -93,9 +93,10 @@ Public Class Class_Wertpapiere
             bui.Append("1")
             bui.Append(",")
             ' A name with a comma is quoted so that it stays within one field.
-            If InStr(Left(CStr(oRow("txt_bezeichnung")), 40), ",") > 0 Then bui.Append(Chr(34))
+            Dim MitKomma As Boolean = InStr(Left(CStr(oRow("txt_bezeichnung")), 40), ",") > 0
+            If MitKomma Then bui.Append(Chr(34))
             bui.Append(Left(CStr(oRow("txt_bezeichnung")), 40))
-            If InStr(Left(CStr(oRow("txt_bezeichnung")), 40), ",") > 0 Then bui.Append(Chr(34))
+            If MitKomma Then bui.Append(Chr(34))
             bui.Append(",")
             bui.Append("01.01.20")
             bui.Append(",")
