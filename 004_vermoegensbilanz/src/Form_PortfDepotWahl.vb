@@ -60,7 +60,7 @@ Public Class Form_PortfDepotWahl
                     While objResult.Read
                         ' Rows with blank portfolio names are skipped. DISTINCT compares untrimmed
                         ' values, so names differing only by surrounding spaces show up twice.
-                        If Trim(objResult.Item("txt_portfolio")) <> "" Then
+                        If Trim(objResult.Item("txt_portfolio").ToString) <> "" Then
                             ListViewItem1 = New ListViewItem(Trim(objResult.Item("txt_portfolio")))
                             ListViewItem1.Checked = False
                             ListViewItem1.Tag = Trim(objResult.Item("txt_portfolio"))
@@ -69,6 +69,7 @@ Public Class Form_PortfDepotWahl
                     End While
                 End Using
             Catch exc As Exception
+                MessageBox.Show(exc.Message)
             Finally
                 ' The shared connection is closed here even if it was already open before this
                 ' method ran.
@@ -91,7 +92,7 @@ Public Class Form_PortfDepotWahl
                 Using objResult
                     While objResult.Read
                         ListViewItem1 = New ListViewItem(Trim(objResult.Item("txt_Vertragsnummer")))
-                        ListViewItem1.SubItems.Add(objResult.Item("txt_Firma1"))
+                        ListViewItem1.SubItems.Add(objResult.Item("txt_Firma1").ToString)
                         ListViewItem1.SubItems.Add(oPersonen.Get_Name(objResult.Item("Inhaber")))
                         ' The Tag holds Vertrag.ID, which but_OK_Click copies into Depots.
                         ListViewItem1.Tag = objResult.Item("ID")
