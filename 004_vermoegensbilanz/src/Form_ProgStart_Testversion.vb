@@ -126,8 +126,11 @@ Public Class Form_ProgStart_Testversion
                                  ByVal e As System.Windows.Forms.PaintEventArgs) _
                                  Handles PanelLinks.Paint
 
-    DrawTextV("elrador", e.Graphics, Color.DarkGray, New Font("Verdana", 20, System.Drawing.FontStyle.Bold), 7, 115)
-    DrawTextV("Software", e.Graphics, Color.DarkGray, New Font("Verdana", 20, System.Drawing.FontStyle.Regular), 7, 240)
+    Using oFontBold As New Font("Verdana", 20, System.Drawing.FontStyle.Bold), _
+          oFontRegular As New Font("Verdana", 20, System.Drawing.FontStyle.Regular)
+      DrawTextV("elrador", e.Graphics, Color.DarkGray, oFontBold, 7, 115)
+      DrawTextV("Software", e.Graphics, Color.DarkGray, oFontRegular, 7, 240)
+    End Using
 
 
   End Sub
@@ -138,11 +141,13 @@ Public Class Form_ProgStart_Testversion
                  ByVal ForeColor As Color, _
                  ByVal oFont As Font, _
                  ByVal x As Single, ByVal y As Single)
-    Dim oStringFormat As New StringFormat
-    oStringFormat.FormatFlags = StringFormatFlags.DirectionVertical
-    oStringFormat.Alignment = StringAlignment.Far
-    Dim oBrush As New SolidBrush(ForeColor)
-    g.DrawString(sText, oFont, oBrush, x, y, oStringFormat)
+    Using oStringFormat As New StringFormat
+      oStringFormat.FormatFlags = StringFormatFlags.DirectionVertical
+      oStringFormat.Alignment = StringAlignment.Far
+      Using oBrush As New SolidBrush(ForeColor)
+        g.DrawString(sText, oFont, oBrush, x, y, oStringFormat)
+      End Using
+    End Using
 
   End Sub
   ''' <summary>
