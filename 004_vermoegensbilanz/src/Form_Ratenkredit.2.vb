@@ -266,9 +266,9 @@ Partial Public Class Form_Ratenkredit
         If IsDate(txtdAb.Text) And IsNumeric(txtiRatenanzahl.Text) And iIntervall > 0 Then
             dAb = txtdAb.Text
             ' The interval is a number of months, as the DateAdd("m") below shows. One interval of
-            ' 1 with 12 installments gives 1 * 12 - 1 = 11, so a start on 15.01 yields a last date
+            ' 1 with 12 installments gives 1 * (12 - 1) = 11, so a start on 15.01 yields a last date
             ' of 15.12.
-            Dim zahl = iIntervall * CInt(txtiRatenanzahl.Text) - 1
+            Dim zahl = iIntervall * (CInt(txtiRatenanzahl.Text) - 1)
             dBis = DateAdd("m", zahl, dAb)
             lbldbis.Text = dBis.ToShortDateString
         Else
@@ -287,7 +287,7 @@ Partial Public Class Form_Ratenkredit
         If Not radJRSBerAuto.Checked Then Exit Sub
         ' lbldbis.Text comes from Raten_berechnen, so that has to run first.
         ' but_NeuBerechnen_Click keeps this order.
-        If IsDate(txtdStartdatum.Text) And IsDate(txtdAb.Text) And IsDate(lbldbis.Text) And iIntervall > 0 Then
+        If IsDate(txtdStartdatum.Text) And IsDate(txtdAb.Text) And IsDate(lbldbis.Text) And iIntervall > 0 And IsNumeric(txtwBetrag.Text) Then
             'alles ok
             dAb = txtdAb.Text
             dBis = lbldbis.Text
@@ -340,7 +340,7 @@ Partial Public Class Form_Ratenkredit
                     dDat = dAb.AddMonths(CInt(iMonths))
                 Loop
                 ' A deviating last rate replaces one regular rate in the remaining sum.
-                If IsNumeric(txtwAbwLetzteRate.Text) Then
+                If IsNumeric(txtwAbwLetzteRate.Text) And dBis > Today Then
                     dSumme -= dRateBetrag
                     dSumme += CDbl(txtwAbwLetzteRate.Text)
                 End If
