@@ -96,7 +96,7 @@ Public Class Form_Rendite
                 tx = LSet(AusDB(DV.Item(RI).Row("txt_Kurzbezeichnung"), 5), 5)
                 Nodetext &= tx & "  "
 
-                If DV.Item(RI).Row("Rendite") Is Nothing Then
+                If IsDBNull(DV.Item(RI).Row("Rendite")) Then
                     Nodetext = Nodetext & "Rendite nicht ermittelt"
                 Else
                     Nodetext = Nodetext & "R:" & RSet(Format(AusDB(DV.Item(RI).Row("Rendite"), 4), "#0.00") & " %", 9)
@@ -269,13 +269,13 @@ Public Class Form_Rendite
         ' 1,000 at 2 % and 3,000 at 4 % gives (2,000 + 12,000) / 4,000 = 3.5 %.
         Rendite = CDbl(SummeRxB) / SummeBetrag
 
-        LabelRendite.Text = Format(Rendite, "#0.00") & "%"
-
-        ' With nothing checked, SummeBetrag is 0 and 0/0 gives NaN, so the gauge is given 0
-        ' instead.
+        ' With nothing checked, SummeBetrag is 0 and 0/0 gives NaN, so the label and the gauge
+        ' are given 0 instead.
         If Double.IsNaN(Rendite) Then
             Rendite = 0
         End If
+
+        LabelRendite.Text = Format(Rendite, "#0.00") & "%"
 
         CircularGauge2.Scales.Item(0).Value = Rendite
         CircularGauge2.Scales.Item(0).MaxValue = 10
