@@ -15,6 +15,7 @@ Public Class Form_SLK_Chart2
     ''' settings in Aufruf does not reload the data. It is cleared only at the end of Aufruf.
     ''' </summary>
     Dim start As Boolean = True
+    Dim tpHinweis As New ToolTip
 
     Public Sub New()
         InitializeComponent()
@@ -108,6 +109,10 @@ Public Class Form_SLK_Chart2
         AnzeigeImHeader()
     End Sub
 
+    Private Sub Form_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        tpHinweis.Dispose()
+    End Sub
+
     Private Function VerwendungszweckDepot() As Boolean
         For i = 0 To oVV.DV.Count - 1
             If oVV.DV(i)("lon_Art") = 702010001 AndAlso ( _
@@ -126,6 +131,7 @@ Public Class Form_SLK_Chart2
 
         Kategorien_inLVGroups_einlesen()
         Daten_einlesen_inListView()
+        Diagramm()
 
         Hinweis_Filter_Depot(2)
     End Sub
@@ -180,7 +186,7 @@ Public Class Form_SLK_Chart2
     Private Sub Aufruf_Vermoegenswert()
         If LiV.SelectedItems.Count = 0 Then
             'neues Tooltip
-            Dim tp As New ToolTip
+            Dim tp As ToolTip = tpHinweis
             tp.ToolTipTitle = "Sie haben keine Zeile gewählt."
             tp.ToolTipIcon = ToolTipIcon.Info
             tp.Show(" ", LiV, 20, 80, 2000)
@@ -207,7 +213,7 @@ Public Class Form_SLK_Chart2
     Private Sub AufrufVerwendungszweck()
         If LiV.SelectedItems.Count = 0 Then
             'neues Tooltip
-            Dim tp As New ToolTip
+            Dim tp As ToolTip = tpHinweis
             tp.ToolTipTitle = "Sie haben keine Zeile gewählt."
             tp.ToolTipIcon = ToolTipIcon.Info
             tp.Show(" ", LiV, 20, 80, 2000)
@@ -403,7 +409,7 @@ Public Class Form_SLK_Chart2
         ser.PointOptions.ValueNumericOptions.Precision = 0
 
         ' The lines above reset the value format to Number. Charttyp must run afterwards so that
-        ' bar mode gets its Percent format back.
+        ' each mode gets its own view and point options.
         If Rad_Kuchen.Checked Then
             Charttyp(1)
         End If
@@ -535,7 +541,7 @@ Public Class Form_SLK_Chart2
                 For Each s As Series In .Series
                     s.ChangeView(DevExpress.XtraCharts.ViewType.Bar)
                     s.PointOptions.PointView = DevExpress.XtraCharts.PointView.Values
-                    s.PointOptions.ValueNumericOptions.Format = DevExpress.XtraCharts.NumericFormat.Percent
+                    s.PointOptions.ValueNumericOptions.Format = DevExpress.XtraCharts.NumericFormat.Number
                     s.PointOptions.ValueNumericOptions.Precision = 0
 
                     s.Label.LineVisible = False
@@ -549,7 +555,7 @@ Public Class Form_SLK_Chart2
                     CType(CType(.Diagram, XYDiagram).AxisX, Axis).Tickmarks.Visible = False
                     CType(CType(.Diagram, XYDiagram).AxisX, Axis).Label.Font = New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Regular)
                     CType(CType(.Diagram, XYDiagram).AxisY, Axis).MinorCount = 1
-                    CType(CType(.Diagram, XYDiagram).AxisY, Axis).NumericOptions.Format = DevExpress.XtraCharts.NumericFormat.Percent
+                    CType(CType(.Diagram, XYDiagram).AxisY, Axis).NumericOptions.Format = DevExpress.XtraCharts.NumericFormat.Number
                     CType(CType(.Diagram, XYDiagram).AxisY, Axis).NumericOptions.Precision = 0
 
                     For Each sr As Series In .Series
