@@ -3,13 +3,13 @@ Public Class Form_SQL
 
     Private Sub But_Senden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_senden.Click
         Try
-            ' The whole statement is lowercased before it runs, so quoted values in the SQL are
-            ' lowercased as well.
-            sql = Trim(txt_SQL.Text).ToLower
+            ' The statement runs as typed. Only the leading keyword is compared without regard
+            ' to case.
+            sql = Trim(txt_SQL.Text)
 
             ' Only a statement beginning with "select" fills the grid. Anything else shows nothing
             ' and leaves the grid as it was.
-            If sql.StartsWith("select") Then
+            If sql.ToLower.StartsWith("select") Then
                 Dim Dt As New Class_DBTabelleZumAnzeigen("Vertrag", M_Prog.oDB.Conn)
                 Dt.DT_aus_DB_fuellen(sql)
                 DGV.DataSource = Dt.Get_DT
@@ -17,7 +17,7 @@ Public Class Form_SQL
 
             ' Statements starting with any other word fall through both checks and are silently
             ' ignored.
-            If sql.StartsWith("delete") Or sql.StartsWith("update") Or sql.StartsWith("insert") Then
+            If sql.ToLower.StartsWith("delete") Or sql.ToLower.StartsWith("update") Or sql.ToLower.StartsWith("insert") Then
                 Dim xAnzahl As Integer = Class_DBCmd.db_ExecuteNonQuery(sql, M_Prog.oDB.Conn)
                 txt_Antwort.Text = xAnzahl.ToString & " Datensätze geändert."
             End If
