@@ -31,13 +31,13 @@ Public Class Form_SQLausDatei
 
         Try
             For zaehler As Integer = 0 To zeilen.Length - 1
-                ' Lowercasing also changes quoted values inside the statement.
+                ' Lowercased only for the keyword check; the statement runs as written.
                 Dim wert As String = Trim(zeilen(zaehler)).ToLower
 
                 ' The words may appear anywhere in the line. Blank lines and lines without them
                 ' are skipped.
                 If wert.IndexOf("delete") > -1 Or wert.IndexOf("update") > -1 Or wert.IndexOf("insert") > -1 Then
-                    xAnzahl = Class_DBCmd.db_ExecuteNonQuery(wert, M_Prog.oDB.Conn, ts)
+                    xAnzahl = Class_DBCmd.db_ExecuteNonQuery(Trim(zeilen(zaehler)), M_Prog.oDB.Conn, ts)
                     ' The line number is zero-based, so the first line reports as "Zeile 0".
                     xAntwort &= "Zeile " & zaehler.ToString & ": " & xAnzahl.ToString & " Datensätze geändert." & vbCrLf
                     xC += xAnzahl
