@@ -843,7 +843,7 @@ Partial Class Form_Sonstiges
         'txtsMemo
         '
         Me.txtsMemo.AcceptsReturn = True
-        Me.txtsMemo.ContextMenuStrip = Me.ContextMenuStrip_E
+        Me.txtsMemo.ContextMenuStrip = Nothing
         Me.txtsMemo.Dock = System.Windows.Forms.DockStyle.Fill
         Me.txtsMemo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtsMemo.Location = New System.Drawing.Point(2, 20)
