@@ -7,6 +7,8 @@ Imports DevExpress.XtraTab
 Partial Public Class Form_Sparkonto
     Inherits System.Windows.Forms.Form
 
+    Private bDatenFehler As Boolean
+
 
     Private Sub txtdKuendAm_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdKuendAm.Validated
         Kuendigungsdaten()
@@ -106,6 +108,13 @@ Partial Public Class Form_Sparkonto
         dlgKa.ShowDialog()
         aufloesungsdat = dlgKa.dtp_aufloesungsdatum.Value
 
+        ' The cancel check runs before the date checks. Both paths dispose the dialog.
+        If dlgKa.result = M_Prog.eAenderArt.Abbruch Then
+            dlgKa.Dispose()
+            Exit Sub
+        End If
+        dlgKa.Dispose()
+
         oForm.ValiDatum(TxtdBis) ''Endedatum ist das Datum aus TxtdBis
         If TxtdBis.Tag <> Date.MinValue Then
             If aufloesungsdat < TxtdBis.Tag Then
@@ -123,13 +132,6 @@ Partial Public Class Form_Sparkonto
                 Exit Sub
             End If
         End If
-
-        ' The date checks above run before this cancel check. Both paths dispose the dialog.
-        If dlgKa.result = M_Prog.eAenderArt.Abbruch Then
-            dlgKa.Dispose()
-            Exit Sub
-        End If
-        dlgKa.Dispose()
 
         ' Set before Ende, because DatenFromFormToObj reads this box to keep Vertragsende and to
         ' set geloescht.
@@ -162,6 +164,7 @@ Partial Public Class Form_Sparkonto
             If Not Validierung(False) Then Exit Sub
         End If
         DatenSpeichernInDB()
+        If bDatenFehler Then Exit Sub
         Result = AenderArt
         oSp.oVertrag = Nothing
         oSp.oVP = Nothing
@@ -171,8 +174,10 @@ Partial Public Class Form_Sparkonto
     End Sub
 
     Private Sub DatenSpeichernInDB()
+        bDatenFehler = False
         If AenderArt <> M_Prog.eAenderArt.Loeschen Then
             DatenFromFormToObj()
+            If bDatenFehler Then Exit Sub
         End If
         oSp.Projektdaten_Speichern(AenderArt)
     End Sub
@@ -316,10 +321,9 @@ Partial Public Class Form_Sparkonto
                     ' DateDiff counts month boundaries crossed, not full months. From 31.01. to
                     ' 01.02. gives 1.
                     dauer = CInt(DateDiff(DateInterval.Month, Today.Date, Faelligkeittermin))
-                    ' A negative value, from a notice date in the past, matches no Case and leaves
-                    ' .Anlagedauer unchanged.
+                    ' A negative value, from a notice date in the past, counts as kurzfristig.
                     Select Case dauer
-                        Case 0 To 3 : .Anlagedauer = M_Prog.eAnlagedauer.kurzfristig '"kurzfristig bis 3 Monate"
+                        Case Is <= 3 : .Anlagedauer = M_Prog.eAnlagedauer.kurzfristig '"kurzfristig bis 3 Monate"
                         Case 4 To 12 : .Anlagedauer = M_Prog.eAnlagedauer.eineinhalbJahr '"4 bis 12 Monate"
                         Case 13 To 36 : .Anlagedauer = M_Prog.eAnlagedauer.mittelfristig '"1 bis 3 Jahre"
                         Case 37 To 72 : .Anlagedauer = M_Prog.eAnlagedauer.langfristig '"3 bis 6 Jahre"
@@ -429,6 +433,7 @@ Partial Public Class Form_Sparkonto
             End With
 
         Catch ex As Exception
+            bDatenFehler = True
             Class_Fehler.Fehler(ex, "Form_Sparkonto > DatenFromFormToObj")
         End Try
     End Sub
