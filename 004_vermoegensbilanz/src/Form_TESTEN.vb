@@ -198,11 +198,13 @@ Public Class Form_TESTEN
 
         Dim ff As New Form_KurzhinweisNEU(0, "Vermögensentwicklung", "Die Daten wurden gespeichert!", 2, 3)
         ff.ShowDialog()
+        ff.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Dim ff As New Form_KurzhinweisNEU(1, "Vermögensentwicklung", "Die Daten wurden gespeichert!", 2, 1)
         ff.ShowDialog()
+        ff.Dispose()
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
