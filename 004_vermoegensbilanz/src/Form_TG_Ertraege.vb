@@ -25,6 +25,7 @@ Class Form_TG_Ertraege
     Private ID_KI_VP As Guid
     Private sKontoNr As String
     Private Auslandsbank As Boolean
+    Private bSpeicherFehler As Boolean
 
 #End Region
 
@@ -184,10 +185,12 @@ Class Form_TG_Ertraege
         End If
 
         '========================================================
+        bSpeicherFehler = False
         Daten_Speichern()
 
-        ' Daten_Speichern reports its own exceptions, so this line runs and returns the mode even
-        ' when saving failed.
+        ' Daten_Speichern reports its own exceptions; when saving failed the form stays open and
+        ' the mode is not returned.
+        If bSpeicherFehler Then Exit Sub
         result = AenderArt
         ' Hide rather than Close keeps the form alive, so the caller can still read Get_Result.
         Me.Hide()
@@ -278,6 +281,7 @@ Class Form_TG_Ertraege
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form_TG_Ertraege > Daten_Speichern")
+            bSpeicherFehler = True
         End Try
 
     End Sub
