@@ -27,7 +27,7 @@ Public Class Form_Terminhinweis
 
     Public Sub Aufruf()
         oTermine.Termintabelle_Erstellen3(False)
-        oTermine.Termine_DataViewFilter(9999, TermineAktivTage, 0, False, "", "", 0)
+        oTermine.Termine_DataViewFilter(9999, TermineAktivTage, 0, Me.chk_erledigteAnzeigen.Checked, "", "", 0)
 
         ' Nothing to show: the form is disposed without ever appearing, and GetResult stays
         ' Abbruch.
@@ -42,7 +42,7 @@ Public Class Form_Terminhinweis
     End Sub
     Private Sub Einlesen()
         oTermine.Termintabelle_Erstellen3(False)
-        oTermine.Termine_DataViewFilter(9999, TermineAktivTage, 0, False, "", "", 0)
+        oTermine.Termine_DataViewFilter(9999, TermineAktivTage, 0, Me.chk_erledigteAnzeigen.Checked, "", "", 0)
 
         Me.DGV.DataSource = oTermine.DV_Termine
         DataGridView_Einrichten()
@@ -224,6 +224,7 @@ Public Class Form_Terminhinweis
         Next
 
         oDB_Termine.Daten_Speichern_in_DB()
+        Result = eAenderArt.Aendern
         Me.Close()
     End Sub
     Private Sub but_Abbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Abbrechen.Click
