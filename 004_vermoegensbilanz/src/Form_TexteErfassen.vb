@@ -230,9 +230,14 @@ Public Class Form_TexteErfassen
         Dim myTxt As New cTexte
         myTxt.Datum = Now()
         myTxt.User = ActiveUserName
-        ' New entries are always of kind analyse, even in a targets window.
-        myTxt.Art = "analyse"
+        ' New entries get the kind that this window lists.
+        If Me.Art = "ziele" Then
+            myTxt.Art = "Vorgabe1"
+        Else
+            myTxt.Art = "analyse"
+        End If
         myTxt.DatenSpeichernInDB(eAenderArt.neu)
+        Call Me.Daten_EinlesenInDGV()
         MessageBox.Show("Datensatz angelegt. Jetzt Text editieren!")
 
     End Sub
