@@ -29,6 +29,10 @@ Public Class Form_Uebersicht
         PanelAuswInnen.Visible = True
     End Sub
 
+    Private Sub Form_Uebersicht_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If PanelVertriebsPartner.BackgroundImage IsNot Nothing Then PanelVertriebsPartner.BackgroundImage.Dispose()
+    End Sub
+
     Private Sub chartControl1_ObjectHotTracked(ByVal sender As Object, ByVal e As HotTrackEventArgs) Handles ChartControlVV.ObjectHotTracked, ChartControlEA.ObjectHotTracked
         Dim point As SeriesPoint = TryCast(e.AdditionalObject, SeriesPoint)
         Try
@@ -114,11 +118,13 @@ Public Class Form_Uebersicht
 
             ' The logo is only loaded when lon_Zahl is -1 and logo.bld exists in the database
             ' folder.
-            If IsNumeric(LogoAnzeigen) And LogoAnzeigen = -1 Then
+            If IsNumeric(LogoAnzeigen) AndAlso LogoAnzeigen = -1 Then
                 Dim LogoExistiert As Boolean = False
                 LogoExistiert = System.IO.File.Exists(Path.Combine(oDBank.DBPfad, "logo.bld"))
                 If LogoExistiert = True Then
-                    PanelVertriebsPartner.BackgroundImage = New Bitmap(Path.Combine(oDBank.DBPfad, "logo.bld"))
+                    Using LogoDatei As New Bitmap(Path.Combine(oDBank.DBPfad, "logo.bld"))
+                        PanelVertriebsPartner.BackgroundImage = New Bitmap(LogoDatei)
+                    End Using
                     PanelVertriebsPartner.Cursor = Cursors.Default
                 End If
             End If
