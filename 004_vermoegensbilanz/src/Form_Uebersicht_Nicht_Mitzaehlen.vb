@@ -9,6 +9,12 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
 
     Private ovv As New Class_VV_Datenerhebung()
 
+    Private ToolTip1 As New ToolTip
+
+    Private Sub Form_Uebersicht_Nicht_Mitzaehlen_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        ToolTip1.Dispose()
+    End Sub
+
 #Region "Form & Controls"
 
     Private Sub Form_Uebersicht_Nicht_Mitzaehlen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -162,7 +168,6 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
         Next
         ' With nothing checked, the grid is left unchanged instead of every row being excluded.
         If intAusgewaehltInListe = 0 Then
-            Dim ToolTip1 As New ToolTip
             ToolTip1.ToolTipTitle = "Es wurde nichts gewählt."
             ToolTip1.ToolTipIcon = ToolTipIcon.Info
             ToolTip1.Show(" ", LiV, 0, 0, 2000)
@@ -212,10 +217,11 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
             oDB.Daten_Speichern_in_DB()
         Catch ex As Exception
             Call Class_Fehler.Fehler(ex, "Uebersicht Nicht Mitzaehlen > But_OK")
+            Exit Sub
         End Try
 
 
-        ' This is also reached after a save error, because the catch only reports it.
+        ' This is only reached when saving succeeded.
         Result = M_Prog.eAenderArt.OK
         Me.Close()
 
