@@ -8,5 +8,6 @@ Public Class Form_Update
         Dim Form As New Form_UpdateEinstellungen
         ' Modal; this dialog waits until settings close.
         Form.ShowDialog()
+        Form.Dispose()
     End Sub
 End Class
