@@ -304,10 +304,10 @@ Public Class Form_UpdateWizard
         ProgressBarControl1.PerformStep()
         ProgressBarControl1.Update()
 
+        Dim http_resp As Net.HttpWebResponse = Nothing
         Try
 
             Dim http_req As Net.HttpWebRequest
-            Dim http_resp As Net.HttpWebResponse
 
             http_req = Net.WebRequest.Create(DownloadFileURL)
 
@@ -340,6 +340,10 @@ Public Class Form_UpdateWizard
 
             Return True
         Catch e As Exception
+            If bw IsNot Nothing Then bw.Close()
+            If br IsNot Nothing Then br.Close()
+            If target_stream IsNot Nothing Then target_stream.Close()
+            If http_resp IsNot Nothing Then http_resp.Close()
             lbl_Download_action.Text = Chr(13) & Chr(10) & "Fehler beim Download aufgetreten: " & e.Message
             Txt_DownloadZielPfadDatei.Text = ""
             ProgressBarControl1.Visible = False
