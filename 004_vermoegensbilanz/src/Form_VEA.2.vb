@@ -102,7 +102,7 @@ Partial Public Class Form_VEA
         StartValidierung()
         ListenLaden()
         DatenLesen()
-        If comiEAArt.SelectedText = "" Then
+        If comiEAArt.SelectedValue Is Nothing Then
             'do nothing
         Else
             If Not comiEAArt.SelectedValue.ToString.EndsWith("99") Then
@@ -151,7 +151,7 @@ weiter:
             lbl_LoeschFrage.Visible = True
             oForm.ControlsSperren(True)
             but_WahlNeu.Enabled = False
-            but_Abbrechen.Focus()
+            ActiveControl = but_Abbrechen
         End If
         If AenderArt = M_Prog.eAenderArt.Anzeigen Then
             but_loeschen.Visible = False
