@@ -258,9 +258,10 @@ Partial Public Class Form_VEA
     End Sub
 
     Private Sub but_VP_loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_VP_loeschen.Click
-        ' Only the ID and the label are cleared. The other data already loaded in oVP stays as it
-        ' is.
+        ' The ID, the company name and the label are cleared. The other data already loaded in
+        ' oVP stays as it is.
         oVEA.oVP.ID = Guid.Empty
+        oVEA.oVP.Firma1 = ""
         lbl_Vertragspartner.Text = ""
         lbl_Vertragspartner.Tag = ""
     End Sub
@@ -471,7 +472,7 @@ Partial Public Class Form_VEA
             Dim Pos As System.Drawing.Point
             Pos = New System.Drawing.Point(110, 0)
             toolTip1.Show("(siehe Vertragsdaten)", txtdAb, Pos, 4000)
-        ElseIf CDate(txtdAb.Text) <> CDate(txtdVertragsbeginn.Text) Then
+        ElseIf IsDate(txtdVertragsbeginn.Text) AndAlso CDate(txtdAb.Text) <> CDate(txtdVertragsbeginn.Text) Then
             Dim toolTip1 As New ToolTip()
             toolTip1.ToolTipTitle = "Bitte überprüfen Sie auch den Vertragsbeginn."
             toolTip1.ToolTipIcon = ToolTipIcon.Info
@@ -494,7 +495,7 @@ Partial Public Class Form_VEA
             Dim Pos As System.Drawing.Point
             Pos = New System.Drawing.Point(110, 0)
             toolTip1.Show("(siehe Vertragsdaten)", txtdBis, Pos, 4000)
-        ElseIf CDate(txtdBis.Text) <> CDate(txtdVertragsende.Text) Then
+        ElseIf IsDate(txtdVertragsende.Text) AndAlso CDate(txtdBis.Text) <> CDate(txtdVertragsende.Text) Then
             Dim toolTip1 As New ToolTip()
             toolTip1.ToolTipTitle = "Bitte überprüfen Sie auch das Vertragsende."
             toolTip1.ToolTipIcon = ToolTipIcon.Info
@@ -516,7 +517,7 @@ Partial Public Class Form_VEA
             Dim Pos As System.Drawing.Point
             Pos = New System.Drawing.Point(110, 0)
             toolTip1.Show("(siehe Einnahmen / Ausgaben)", txtdVertragsbeginn, Pos, 4000)
-        ElseIf CDate(txtdAb.Text) <> CDate(txtdVertragsbeginn.Text) Then
+        ElseIf IsDate(txtdAb.Text) AndAlso CDate(txtdAb.Text) <> CDate(txtdVertragsbeginn.Text) Then
             Dim toolTip1 As New ToolTip()
             toolTip1.ToolTipTitle = "Bitte überprüfen Sie auch den Zahlungsbeginn (ab)."
             toolTip1.ToolTipIcon = ToolTipIcon.Info
@@ -538,7 +539,7 @@ Partial Public Class Form_VEA
             Dim Pos As System.Drawing.Point
             Pos = New System.Drawing.Point(110, 0)
             toolTip1.Show("(siehe Einnahmen / Ausgaben)", txtdVertragsende, Pos, 4000)
-        ElseIf CDate(txtdBis.Text) <> CDate(txtdVertragsende.Text) Then
+        ElseIf IsDate(txtdBis.Text) AndAlso CDate(txtdBis.Text) <> CDate(txtdVertragsende.Text) Then
             Dim toolTip1 As New ToolTip()
             toolTip1.ToolTipTitle = "Bitte überprüfen Sie auch das Zahlungsende (bis)."
             toolTip1.ToolTipIcon = ToolTipIcon.Info
