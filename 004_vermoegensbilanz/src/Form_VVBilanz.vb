@@ -189,7 +189,7 @@ Public Class Form_VVBilanz
                 End If
                 ' A life insurance entry with a current value of 0 shows an empty value cell
                 ' instead of 0.
-                If dv(i).Item("lon_Art") = eK_Art.Lebensversicherung AndAlso dv(i).Item("wae_WertAktuell") = 0 Then
+                If dv(i).Item("lon_Art") = eK_Art.Lebensversicherung AndAlso Not IsDBNull(dv(i).Item("wae_WertAktuell")) AndAlso dv(i).Item("wae_WertAktuell") = 0 Then
                     LiVeintrag.SubItems.Add(" ")
                 Else
                     If Not IsDBNull(dv(i).Item("wae_WertAktuell")) Then
@@ -213,9 +213,10 @@ Public Class Form_VVBilanz
                 LiVeintrag.Tag = dv(i).Item("ID")
                 LiV.Items.Add(LiVeintrag)
             Next
-            LiV.EndUpdate()
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV.EndUpdate()
         End Try
     End Sub
 
