@@ -270,7 +270,7 @@ Public Class Form_Verm
 
                     ' ***********************************  Stand/Wert  ***************************************
 
-                    If ovv.DV.Item(iZeile)("lon_Art") = 702010001 AndAlso ovv.DV.Item(iZeile)("wae_WertAktuell") = 0 Then
+                    If ovv.DV.Item(iZeile)("lon_Art") = 702010001 AndAlso Not IsDBNull(ovv.DV.Item(iZeile)("wae_WertAktuell")) AndAlso ovv.DV.Item(iZeile)("wae_WertAktuell") = 0 Then
                         ' For type 702010001, a value of zero shows as blank instead of 0,00.
                         ListItem.SubItems.Add(" ")
                     ElseIf Not IsDBNull(ovv.DV.Item(iZeile)("wae_WertAktuell")) Then
@@ -448,11 +448,11 @@ Public Class Form_Verm
     End Sub
 
     Private Sub Anzeigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnzeigenToolStripMenuItem.Click
-        If ZeileGewaehlt(LiV_Vermoegen) Then VVDetailsAufruf("2", M_Prog.eAbsender.Vermoegen)
+        If ZeileGewaehlt(LiV_Vermoegen) Then VVDetailsAufruf("2", IIf(verm1verb2 = 1, M_Prog.eAbsender.Vermoegen, M_Prog.eAbsender.Verbindlichkeiten))
     End Sub
 
     Private Sub LiV_Vermoegen_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LiV_Vermoegen.MouseDoubleClick
-        If ZeileGewaehlt(LiV_Vermoegen) Then VVDetailsAufruf("2", M_Prog.eAbsender.Vermoegen)
+        If ZeileGewaehlt(LiV_Vermoegen) Then VVDetailsAufruf("2", IIf(verm1verb2 = 1, M_Prog.eAbsender.Vermoegen, M_Prog.eAbsender.Verbindlichkeiten))
     End Sub
 
     Private Sub Neu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeuToolStripMenuItem.Click
@@ -518,7 +518,7 @@ Public Class Form_Verm
         ' because the old ListViewItems no longer exist.
         NeuEinlesen_Daten(True)
         NeuEinlesen_ListView()
-        oChart.Diagramm(2, True, ovv.DT_GL)
+        oChart.Diagramm(0, True, ovv.DT_GL)
         ZeileSelektieren(LiV_Vermoegen, LastdisplayedID, ID)
         LiV_Vermoegen.Cursor = Cursors.Default
     End Sub
