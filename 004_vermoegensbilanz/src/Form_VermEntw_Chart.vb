@@ -237,6 +237,7 @@ Public Class Form_VermEntw_Chart
                 ' as the positive liability values.
                 If Vermögen < 0 Then Vermögen = Vermögen * (-1)
             End If
+            If Chart.Diagram Is Nothing Then Exit Sub
             If chk_Startwert.Checked Then
                 'waagrechte Linie mit Startwert einblenden
                 ' Alle vorhandenen ChartLines löschen
