@@ -42,9 +42,9 @@ Public Class Form_VermEntw_DGV
         'Summenzeile fett machen
         Dim CellStyle As New DataGridViewCellStyle
         CellStyle.Font = New Font(DGV.Font, FontStyle.Bold)
-        ' An empty view makes this index -1 and throws. Otherwise the last row gets bold text, so
+        ' An empty view has no row to style. Otherwise the last row gets bold text, so
         ' the totals row must sort last.
-        DGV.Rows.Item(DGV.Rows.Count - 1).DefaultCellStyle = CellStyle
+        If DGV.Rows.Count > 0 Then DGV.Rows.Item(DGV.Rows.Count - 1).DefaultCellStyle = CellStyle
 
     End Sub
 
