@@ -195,6 +195,8 @@ Public Class Form_VermVerbChart
             ChartControlPie.SeriesTemplate.ChangeView(ViewType.Bar)
         End If
 
+        ChartControlPie.SeriesTemplate.TopNOptions.Enabled = False
+
         With ChartControlPie
             .DataSource = DT
             ' The label, rotation, overlap and percent helpers work on Series(0) only, so any
@@ -312,9 +314,9 @@ Public Class Form_VermVerbChart
             If verm1verb2 = 2 Then ChartControlPie.PaletteName = "Civic"
 
 
-            ' These TopN settings live on the shared SeriesTemplate and nothing in this form
-            ' resets them, so once a detail chart has been shown they also apply to later category
-            ' charts. Points under 1 % of the total are merged into one "andere " point; with a
+            ' These TopN settings live on the shared SeriesTemplate; the category charts switch
+            ' them off again before binding. Points under 1 % of the total are merged into one
+            ' "andere " point; with a
             ' total of 10,000 an item of 80 (0.8 %) is merged.
             ChartControlPie.SeriesTemplate.TopNOptions.Mode = TopNMode.ThresholdPercent
             ChartControlPie.SeriesTemplate.TopNOptions.ThresholdPercent = 1.0
