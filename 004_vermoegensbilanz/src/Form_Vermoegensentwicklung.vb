@@ -211,11 +211,11 @@ Public Class Form_Vermoegensentwicklung
             Exit Sub
         End If
 
-        ' Values of zero or less are refused only for entries that have both parts, so the split
-        ' above always works on a positive value.
+        ' A value of zero is refused only for entries that have both parts, so the split
+        ' below always works on a nonzero amount.
         If IsNumeric(WertA1) AndAlso IsNumeric(WertA2) Then
-            If CDbl(txtwWert.Text) <= 0 Then
-                MessageBox.Show("Bitte erfassen Sie einen Betrag größer als 0")
+            If CDbl(txtwWert.Text) = 0 Then
+                MessageBox.Show("Bitte erfassen Sie einen Betrag ungleich 0")
                 Exit Sub
             End If
         End If
@@ -234,8 +234,8 @@ Public Class Form_Vermoegensentwicklung
             WertA3 = Math.Round(WertA1 + WertA2, 2)
 
             If WertA3 > 0 Then
-                WertN1 = Wert * WertA1 / WertA3
-                WertN2 = Wert * WertA2 / WertA3
+                WertN1 = Math.Abs(Wert) * WertA1 / WertA3
+                WertN2 = Math.Abs(Wert) * WertA2 / WertA3
             Else
                 WertN1 = 0
                 WertN2 = 0
@@ -309,6 +309,7 @@ Public Class Form_Vermoegensentwicklung
             Dim f1 As New Form_KurzhinweisNEU( _
             1, "Bitte erst ein Datum markieren!", "Alle Daten löschen", 2, 2)
             f1.ShowDialog()
+            f1.Dispose()
             Exit Sub
         End If
 
