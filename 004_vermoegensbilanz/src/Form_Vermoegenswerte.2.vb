@@ -17,6 +17,7 @@ Partial Public Class Form_Vermoegenswerte
     Private neuesBild As String = ""
     Private BildPfadDateiUrsprung As String = ""
     Private oEAVerkn As New Class_EinAus
+    Private ToolTSpeichern As ToolTip
 
 #End Region
 
@@ -367,7 +368,8 @@ Partial Public Class Form_Vermoegenswerte
 
         ' The saved picture becomes the new reference for any later comparison.
         Me.altesBild = Me.neuesBild
-        Dim ToolT As New ToolTip
+        If ToolTSpeichern Is Nothing Then ToolTSpeichern = New ToolTip(Me.components)
+        Dim ToolT As ToolTip = ToolTSpeichern
         With ToolT
             .ToolTipTitle = "gespeichert"
             .ToolTipIcon = ToolTipIcon.Info
