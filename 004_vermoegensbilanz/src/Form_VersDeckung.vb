@@ -162,7 +162,7 @@ Public Class Form_VersDeckung
             Call Class_Fehler.Fehler(ex, "Class_Fenster, ListeInComboLaden")
         End Try
 
-        reader.Close()
+        If reader IsNot Nothing Then reader.Close()
 
     End Sub
 
@@ -210,7 +210,7 @@ Public Class Form_VersDeckung
     End Sub
 
     Private Sub Form_VersDeckung_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
-
+        Call PersSachPauschal()
     End Sub
 
     ''' <summary>
@@ -263,6 +263,7 @@ Public Class Form_VersDeckung
             .txt_Selbstbeteiligung.Visible = False
             .txtlprogression.Visible = False
             .txtwBeitrag.Visible = False
+            .GroupBoxGesRVDaten.Visible = False
 
 
         End With
@@ -317,7 +318,7 @@ Public Class Form_VersDeckung
                     .LabelIntervall.Visible = True
                     .txtwLeistung.Visible = True
                     .comsIntervall.Visible = True
-                    .comsIntervall.SelectedValue = 1
+                    .comsIntervall.SelectedIndex = 1
                     .comsIntervall.Enabled = False
                     .LabelTarif.Visible = True
                     .txt_Tarif.Visible = True
