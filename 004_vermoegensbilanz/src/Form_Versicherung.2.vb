@@ -72,12 +72,12 @@ Partial Public Class Form_Versicherung
 
         'Vertragsart aus VNR lesen'
         Dim objVertragsArt As Object = Class_DBCmd.DB_Scalar("SELECT txt_VBezeichnung From VNr WHERE lon_VNR=" & VNr.ToString, M_Prog.oDB.Conn)
-        ' Only the label is guarded against a missing VNr row.
+        ' The label is only set when a VNr row exists.
         If Not IsNothing(objVertragsArt) Then
             lbl_VertragsArt.Text = objVertragsArt.ToString
         End If
         'BEZEICHNUNG_Textbox VORBELEGEN
-        txtsVBezeichnung.Text = objVertragsArt.ToString
+        txtsVBezeichnung.Text = Convert.ToString(objVertragsArt)
 
         ' For this VNr the designation read from the VNr table is discarded and the field starts
         ' empty.
@@ -85,7 +85,7 @@ Partial Public Class Form_Versicherung
             txtsVBezeichnung.Text = ""
         End If
 
-        Me.GroupControlVersicherung.Text = objVertragsArt.ToString
+        Me.GroupControlVersicherung.Text = Convert.ToString(objVertragsArt)
         Je_nach_Art_einrichten()
         'NEU Tabpage Informationen noch versteckt'
         Me.TabControl1.TabPages.Remove(Me.TabPageInformationen)
