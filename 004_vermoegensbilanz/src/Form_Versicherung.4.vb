@@ -37,9 +37,10 @@ Partial Public Class Form_Versicherung
                 ' A missing, non-numeric or zero notice period leaves the notice date itself as
                 ' the start point.
                 If _konMonate > 0 Then
-                    ' DateSerial carries a month beyond 12 into the next year, e.g. 15 Nov 2023
-                    ' with 3 months notice gives 15 Feb 2024.
-                    _dtKuendiguntZumZeitpunkt = DateSerial(_dtKuendiguntZumZeitpunkt.Year, _dtKuendiguntZumZeitpunkt.Month + _konMonate, _dtKuendiguntZumZeitpunkt.Day)
+                    ' AddMonths carries a month beyond 12 into the next year, e.g. 15 Nov 2023
+                    ' with 3 months notice gives 15 Feb 2024, and keeps the day within a shorter
+                    ' target month.
+                    _dtKuendiguntZumZeitpunkt = _dtKuendiguntZumZeitpunkt.AddMonths(_konMonate)
                 End If
                 ' "taggenau" and any text not listed keep the date after the notice period
                 ' unchanged.
@@ -607,9 +608,9 @@ Partial Public Class Form_Versicherung
             For Each rO As DataRow In oT.Get_DT.Rows
                 IsvorhanDen = False
                 ' Presence is checked against all rows currently in otRisiken by their risk type
-                ' ID.
+                ' ID and coverage ID.
                 For Each rI As DataRow In otRisiken.Get_DT.Rows
-                    If rO("ID") = rI("id__idVersRisikoArt") Then
+                    If rO("ID") = rI("id__idVersRisikoArt") AndAlso rI("ID__idVersicherung").ToString = _IDVersicherung.ToString Then
                         IsvorhanDen = True
                         Exit For
                     End If
