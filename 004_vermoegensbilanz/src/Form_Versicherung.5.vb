@@ -4,6 +4,8 @@ Imports DevExpress.XtraTab
 Partial Public Class Form_Versicherung
     Inherits System.Windows.Forms.Form
 
+    Private yToolTip As ToolTip
+
     Private Sub grid_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DGV_R.CellValidating
 
         Dim sZ As String
@@ -154,7 +156,7 @@ Partial Public Class Form_Versicherung
             z.Aenderart_EA = M_Prog.eAenderArt.Leer
         Next
 
-        Dim yToolTip As New ToolTip()
+        If yToolTip Is Nothing Then yToolTip = New ToolTip(components)
         yToolTip.ToolTipTitle = "gespeichert"
         yToolTip.ToolTipIcon = ToolTipIcon.Info
         ' The tooltip appears above the save button (offset -10, -60) and disappears after 2000
