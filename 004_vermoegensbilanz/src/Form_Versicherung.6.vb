@@ -44,6 +44,12 @@ Partial Public Class Form_Versicherung
 #Region "Beiträge"
 
 #Region "Buttom Neu, Ändern, Löschen"
+    Private ReadOnly KeineZeileToolTip As New ToolTip
+
+    Private Sub KeineZeileToolTip_Freigeben(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        KeineZeileToolTip.Dispose()
+    End Sub
+
     Friend ReadOnly Property GetResult() As M_Prog.eAenderArt
         Get
             Return Result
@@ -80,7 +86,7 @@ Partial Public Class Form_Versicherung
                 AusgKategorieBeiNeuanlage = "Vorsorge, Sicherheit"
             ElseIf s = "Haus," Then
                 AusgKategorieBeiNeuanlage = "Wohnen"
-            ElseIf s = "KFZ" Then
+            ElseIf VB.Left(s, 3) = "KFZ" Then
                 AusgKategorieBeiNeuanlage = "Auto KFZ"
             ElseIf s = "Recht" Then
                 AusgKategorieBeiNeuanlage = "Vorsorge, Sicherheit"
@@ -117,7 +123,7 @@ Partial Public Class Form_Versicherung
         _Beitragsdaten = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As New ToolTip
+            Dim MyToolTip As ToolTip = KeineZeileToolTip
             MyToolTip.ToolTipTitle = "Keine Zeile markiert"
             MyToolTip.ToolTipIcon = ToolTipIcon.Warning
             ' The warning shows for 1500 ms, offset from the button.
@@ -135,7 +141,7 @@ Partial Public Class Form_Versicherung
         Dim _Beitragsdaten As cEinAus = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As New ToolTip
+            Dim MyToolTip As ToolTip = KeineZeileToolTip
             MyToolTip.ToolTipTitle = "Keine Zeile markiert"
             MyToolTip.ToolTipIcon = ToolTipIcon.Warning
             MyToolTip.Show(" ", but_Loeschen_DGV, -300, 50, 1500)
@@ -263,7 +269,7 @@ Partial Public Class Form_Versicherung
         Dim _Beitragsdaten As cEinAus = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV_E), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As New ToolTip
+            Dim MyToolTip As ToolTip = KeineZeileToolTip
             MyToolTip.ToolTipTitle = "Keine Zeile markiert"
             MyToolTip.ToolTipIcon = ToolTipIcon.Warning
             MyToolTip.Show(" ", but_E_Aendern3, -300, 50, 1500)
@@ -280,7 +286,7 @@ Partial Public Class Form_Versicherung
         Dim _Beitragsdaten As cEinAus = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV_E), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As New ToolTip
+            Dim MyToolTip As ToolTip = KeineZeileToolTip
             MyToolTip.ToolTipTitle = "Keine Zeile markiert"
             MyToolTip.ToolTipIcon = ToolTipIcon.Warning
             MyToolTip.Show(" ", but_E_Loeschen3, -300, 50, 1500)
