@@ -243,7 +243,7 @@ Public Class Form_Versicherungen
 
                 ' Shows a contract in red when its end date is before today and it does not renew
                 ' automatically.
-                If Not IsDBNull(DV(i_SB).Item("dat_Vertragsende")) AndAlso DV(i_SB).Item("dat_Vertragsende") < Today.Date And DV(i_SB).Item("jn__autoverlaengerung") = False Then
+                If Not IsDBNull(DV(i_SB).Item("dat_Vertragsende")) AndAlso DV(i_SB).Item("dat_Vertragsende") < Today.Date AndAlso (IsDBNull(DV(i_SB).Item("jn__autoverlaengerung")) OrElse DV(i_SB).Item("jn__autoverlaengerung") = False) Then
                     lvi.ForeColor = Color.Red
                 End If
 
@@ -299,11 +299,12 @@ Public Class Form_Versicherungen
             lvi.SubItems.Add("(mtl. " & FormatNumber(dblSum / 12) & ")")
 
             LiV.Items.Add(lvi)
+        Catch ex As Exception
+            Class_Fehler.Fehler(ex)
+        Finally
             LiV.EndUpdate()
 
             Me.Cursor = Cursors.Default
-        Catch ex As Exception
-            Class_Fehler.Fehler(ex)
         End Try
     End Sub
 
