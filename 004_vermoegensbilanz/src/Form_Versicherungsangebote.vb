@@ -125,7 +125,7 @@ Public Class Form_Versicherungsangebote
             If oDB.Conn.State = ConnectionState.Open Then oDB.Conn.Close()
         End Try
 
-        oRead.Close()
+        If Not oRead Is Nothing Then oRead.Close()
 
     End Sub
     Private Sub Daten_einlesen()
