@@ -254,7 +254,7 @@ Public Class Form_Vertragspartner
     End Sub
 
     Private Sub AnzeigenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnzeigenToolStripMenuItem.Click
-        Adresse_aufrufen(eAenderArt.Aendern)
+        Adresse_aufrufen(eAenderArt.Anzeigen)
     End Sub
 
     Private Sub but_Anzeigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Anzeigen.Click
@@ -337,8 +337,9 @@ Public Class Form_Vertragspartner
     End Sub
 
     Private Sub Ueberschrift_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PanelUEBS.Click, LabelUEBS.Click
-        ' The strip is toggled directly here, and its visibility is stored as the setting.
-        ToolStrip_Filter.Visible = Not ToolStrip_Filter.Visible
+        ' The checkbox is toggled here; its change event shows or hides the strip, and the
+        ' strip's visibility is stored as the setting.
+        chk_Filter.Checked = Not chk_Filter.Checked
         EinstellungenAnzeigen = ToolStrip_Filter.Visible
     End Sub
 
