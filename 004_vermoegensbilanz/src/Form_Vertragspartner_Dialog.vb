@@ -12,6 +12,7 @@ Public Class Form_Vertragspartner_Dialog
     Private AnzVertraege As Integer          ' AnzVertraege - Anzahl der zum Vertragspartner gefundenen Verträge
     Private oForm As New Class_Fenster(Me)
     Private oVP As New cVertragspartner
+    Private SpeicherFehler As Boolean
 
     Public Sub New()
         InitializeComponent()
@@ -202,7 +203,7 @@ Public Class Form_Vertragspartner_Dialog
         Class_InternetInfo.AmDesktopOeffnen(txt_Url.Text)
     End Sub
 
-    Private Sub txt_Url_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txt_Url_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txt_Url.Validating
         Dim httpTeil As String = ""
         If txt_Url.Text.StartsWith("www") Then
             httpTeil = "http://" & txt_Url.Text
@@ -253,6 +254,7 @@ Public Class Form_Vertragspartner_Dialog
             If Validierung() = False Then Exit Sub
         End If
         DatenSpeichernInDB()
+        If SpeicherFehler Then Exit Sub
         ' The new GUID is created during the save. It is copied back so the caller can find the
         ' new record.
         If AenderArt = eAenderArt.Neu Then ID = oVP.ID
@@ -268,7 +270,6 @@ Public Class Form_Vertragspartner_Dialog
         ' --------------------------------------------------------------------
         Dim AnzVertraege As Integer
         Dim Antwort As DialogResult
-        AenderArt = eAenderArt.Loeschen
         ' The count is queried again at click time for the same reason as in but_OK_Click.
         AnzVertraege = cVertragspartner.AnzahlVertraegeMitVertragspartner(ID)
         If AnzVertraege > 0 Then
@@ -281,7 +282,9 @@ Public Class Form_Vertragspartner_Dialog
                                     MessageBoxIcon.Warning)
             If Antwort = DialogResult.No Then Exit Sub
 
+            AenderArt = eAenderArt.Loeschen
             DatenSpeichernInDB()
+            If SpeicherFehler Then Exit Sub
             Me.Result = AenderArt
             Me.Hide()
         End If
@@ -323,6 +326,7 @@ Public Class Form_Vertragspartner_Dialog
         ' --------------------------------------------------------------------
         ' Zweck   : Vertragspartner speichern
         ' --------------------------------------------------------------------
+        SpeicherFehler = False
         Try
             With oVP
                 ' In delete mode STEtoTag is skipped, so these are the values DatenLesen loaded.
@@ -357,6 +361,7 @@ Public Class Form_Vertragspartner_Dialog
             ' The mode tells the data object which operation to perform, including the delete.
             oVP.DatenSpeichernInDB(AenderArt)
         Catch ex As System.Exception
+            SpeicherFehler = True
             Class_Fehler.Fehler(ex, "Form Vertragspartner_Dialog > DatenSpeichernInnDB")
         End Try
     End Sub
