@@ -273,6 +273,7 @@ Public Class Form_Vertragspartner_Liste
             If ZeileGewaehlt() = False Then Exit Sub
             Result = M_Prog.eAenderArt.OK
             Me.Hide()
+            oVP = Nothing
         End If
         ' Without selection mode, OK and double-click open the chosen partner in the Ändern dialog
         ' instead of closing the list.
@@ -281,7 +282,6 @@ Public Class Form_Vertragspartner_Liste
             but_Aendern_Click(sender, e)
         End If
 
-        oVP = Nothing
 
     End Sub
 
