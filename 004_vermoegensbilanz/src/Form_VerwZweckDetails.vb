@@ -263,8 +263,12 @@ Public Class Form_VerwZweckDetails
                 .Add("@Verw_ZielDatum", OleDbType.Date).Value = Service.VorN(cVV.Verw_ZielDatum)
                 .Add("@Verw_ZielBetrag", OleDbType.Currency).Value = Service.VorN(cVV.Verw_ZielBetrag)
             End With
-            M_Prog.oDB.Conn.Open() : Dim anz = Cmd.ExecuteNonQuery
-            If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then M_Prog.oDB.Conn.Close()
+            Dim anz As Integer
+            Try
+                M_Prog.oDB.Conn.Open() : anz = Cmd.ExecuteNonQuery
+            Finally
+                If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then M_Prog.oDB.Conn.Close()
+            End Try
 
             ' The notice appears only when at least one row was updated.
             If anz > 0 Then
