@@ -4,6 +4,7 @@ Public Class Form_WPDatenContainer
     Dim fWPDaten As New Form_Wertpapierdaten
     Dim oWP As New cWP
     Dim bWPArt As Byte
+    Dim bUebernahmeFehler As Boolean
 
 
     Public Sub Aufruf(ByVal IDWP As Guid)
@@ -270,6 +271,7 @@ Public Class Form_WPDatenContainer
         Else
 
             Call DatenFromFormToObj()
+            If bUebernahmeFehler Then Exit Sub
 
             'Schreiben der Daten aus objWP in db
             oWP.DatenSpeichernInDB(CType(2, eAenderArt))
@@ -321,6 +323,7 @@ Public Class Form_WPDatenContainer
         Dim pTemp As String
         Dim temp As String
 
+        bUebernahmeFehler = False
         Try
             With oWP
 
@@ -386,7 +389,7 @@ Public Class Form_WPDatenContainer
 
                 'Neu 20.03.09 Webabfrage akt
                 If fWPDaten.chk_KursAktualisierung.Checked Then
-                    .ArtKursAktu = 1
+                    If .ArtKursAktu = 0 OrElse .ArtKursAktu = Byte.MaxValue Then .ArtKursAktu = 1
                 Else
                     .ArtKursAktu = 0
                 End If
@@ -427,7 +430,7 @@ Public Class Form_WPDatenContainer
                     Else
                         .KursAktu2 = ""
                     End If
-                Else
+                ElseIf .ArtKursAktu = 0 Then
                     .KursAktu1 = ""
                     .KursAktu2 = ""
                 End If
@@ -465,6 +468,7 @@ Public Class Form_WPDatenContainer
             End With
 
         Catch ex As Exception
+            bUebernahmeFehler = True
             Class_Fehler.Fehler(ex, "Form_WPDatenContainer > DatenFromFormToObj")
         End Try
     End Sub
