@@ -78,9 +78,9 @@ Public Class Form_WPKaufVerkaufListe
     Private Sub Datei_einlesen()
         Dim Such As String = ""
         If DepotPortfolio Then
-            ' With no depots selected the method returns before querying, so odt and the grid keep
-            ' whatever they held before.
-            If Depots.Length = 0 Then Exit Sub
+            ' With no depots selected the filter matches only the empty GUID, so the query returns
+            ' no rows but odt and the grid columns are still set up.
+            If Depots.Length = 0 Then Such = " AND ((VermVerb.ID__idDepot = {Guid {" & System.Guid.Empty.ToString & "}})"
 
             For i As Integer = 0 To Depots.Length - 1
                 If i = 0 Then
@@ -281,6 +281,7 @@ Public Class Form_WPKaufVerkaufListe
             Dr.ShowDialog()
             Dr.Close()
             Dr.Dispose()
+            rep.Dispose()
         End If
     End Sub
 End Class
