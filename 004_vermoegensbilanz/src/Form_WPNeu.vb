@@ -172,11 +172,12 @@ Public Class Form_WPNeu
             ' SQL ausführen
             ScalarValue = Class_DBCmd.DB_Scalar(SQL, oDB.Conn)
             ' Without a contract the error is reported and the method falls back to Aktion 1.
-            ' ID_WP is not assigned on this path.
+            ' ID_WP is set to the security already linked to the depot.
             If ScalarValue Is Nothing Then
                 Class_Fehler.Fehler("Form_WPNeu > NeuWP_AktionWahl: ID_Vertrag nicht gefunden")
                 ' Standortdaten aus der Wertpapier-Datenbank laden
                 Aktion = 1
+                ID_WP = myGuid
                 Exit Sub
             End If
             ID_Vertrag = CType(ScalarValue, Guid)
