@@ -96,9 +96,9 @@ Public Class Form_WPSuche
 
             Catch ex As Exception
                 Class_Fehler.Fehler(ex)
+                Exit Sub
             End Try
-            ' This is also reached after an error caught above. Fields assigned before the error
-            ' keep their values.
+            ' This is reached only when no error was caught above.
             Result = "ok"
             ' Hide, not Close, keeps the form object alive so the caller can still read the public
             ' fields.
