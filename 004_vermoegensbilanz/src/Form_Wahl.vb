@@ -170,7 +170,7 @@ Public Class Form_Wahl
         lbl_Bemerkung.Text = ""
         ' Leaves DV filtered on the category's own row. When the category has no types, OK reads
         ' its dialog number from this row.
-        DV.RowFilter = s & " AND txt_text = '" & LiB_Kategorie.SelectedItem.ToString & "'"
+        DV.RowFilter = "(" & s & ") AND txt_text = '" & LiB_Kategorie.SelectedItem.ToString & "'"
         If DV.Count = 1 Then
             If Not IsDBNull(DV(0).Item("txt_Beschreibung")) Then
                 lbl_Bemerkung.Text = DV(0).Item("txt_Beschreibung")
