@@ -610,6 +610,7 @@ Partial Public Class Form_Wertpapier
     Private Sub but_HistKurs_ImportEinstellungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_HistKurs_ImportEinstellungen.Click
         Dim oFormCSVImportEinstellungen As New Form_CSVImportEinstellungen(Guid.Empty, "histkurse")
         oFormCSVImportEinstellungen.ShowDialog()
+        oFormCSVImportEinstellungen.Dispose()
     End Sub
 
     Private Sub but_KurseLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_KurseLoeschen.Click
