@@ -49,7 +49,7 @@ Partial Public Class Form_Wertpapier
         Dim Datum As Date = Date.MinValue
 
         ' With no transactions, DTDE stays empty and the layout is resumed before leaving.
-        If DV_KV.Table.Rows.Count = 0 Then
+        If DV_KV.Count = 0 Then
             ChartControl1.ResumeLayout()
             Exit Sub
         End If
@@ -254,7 +254,7 @@ Partial Public Class Form_Wertpapier
 
         Dim C As Integer
 
-        If dvKV.Table.Rows.Count = 0 Then
+        If dvKV.Count = 0 Then
             DTDE.Rows.Clear()
             Exit Sub
         End If
@@ -400,9 +400,9 @@ Partial Public Class Form_Wertpapier
             SE_Stock.ArgumentDataMember = "dat_Datum"
             SE_Stock.ValueScaleType = ScaleType.Numerical
 
-            ' The order high, low, open, close is the order the stock and candle views read their
+            ' The order low, high, open, close is the order the stock and candle views read their
             ' values in.
-            SE_Stock.ValueDataMembers.AddRange(New String() {"dbl_Hoch", "dbl_Tief", "dbl_Erster", "dbl_Schluss"})
+            SE_Stock.ValueDataMembers.AddRange(New String() {"dbl_Tief", "dbl_Hoch", "dbl_Erster", "dbl_Schluss"})
 
             SE_Stock = Nothing
             ' ***********************************
@@ -412,7 +412,7 @@ Partial Public Class Form_Wertpapier
             SE_Candle.ArgumentScaleType = ScaleType.DateTime
             SE_Candle.ArgumentDataMember = "dat_Datum"
             SE_Candle.ValueScaleType = ScaleType.Numerical
-            SE_Candle.ValueDataMembers.AddRange(New String() {"dbl_Hoch", "dbl_Tief", "dbl_Erster", "dbl_Schluss"})
+            SE_Candle.ValueDataMembers.AddRange(New String() {"dbl_Tief", "dbl_Hoch", "dbl_Erster", "dbl_Schluss"})
             SE_Candle = Nothing
             ' ***********************************
             ' RANGE (außen)
