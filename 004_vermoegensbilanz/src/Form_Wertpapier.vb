@@ -73,9 +73,9 @@ Partial Public Class Form_Wertpapier
     '''<summary>
     '''Dient der Win-API zur Positionierung des Formulars
     '''</summary>
-    Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Long, ByVal hWndInsertAfter As Long, _
-                                                        ByVal x As Long, ByVal y As Long, ByVal cx As Long, _
-                                                        ByVal cy As Long, ByVal wFlags As Long) As Long
+    Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As IntPtr, ByVal hWndInsertAfter As IntPtr, _
+                                                        ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, _
+                                                        ByVal cy As Integer, ByVal wFlags As Integer) As Integer
 
     ''' <summary>
     ''' Result is Private and AenderArt is Friend, so code elsewhere in the same assembly can read
