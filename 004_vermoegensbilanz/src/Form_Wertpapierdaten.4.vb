@@ -104,7 +104,7 @@ Partial Public Class Form_Wertpapierdaten
                        MessageBoxIcon.Warning) = Windows.Forms.DialogResult.No Then Exit Sub
 
         ' neuen Namen übergeben
-        Dim form_neueISIN As New Form_ISIN(oWP.ID, oWP.ISIN)
+        Using form_neueISIN As New Form_ISIN(oWP.ID, oWP.ISIN)
         form_neueISIN.ShowDialog()
 
         ' Only an OK result from Form_ISIN changes anything.
@@ -231,6 +231,7 @@ Partial Public Class Form_Wertpapierdaten
 
         form_neueISIN.Close()
         form_neueISIN.Dispose()
+        End Using
 
     End Sub
 
@@ -258,6 +259,7 @@ Partial Public Class Form_Wertpapierdaten
         ' 50.
         If Trim(NeueBez) = "" Then Exit Sub
         If Len(NeueBez) > 50 Then NeueBez = Strings.Left(NeueBez, 50)
+        Dim mywerte As Form_warten = Nothing
         Try
             ' Alle betroffenen Verträge ermitteln...
             Dim ssql As String = " Select Vertrag.ID, Vertrag.lon_VArt FROM (Vertrag INNER JOIN " & _
@@ -269,7 +271,7 @@ Partial Public Class Form_Wertpapierdaten
             ' Nun Durchlauf und jeden Vertrag ändern:
             Dim oWP As New Class_Wertpapier
             Dim oF_S As New Class_Fondssparen
-            Dim mywerte As New Form_warten("bitte warten ..", True)
+            mywerte = New Form_warten("bitte warten ..", True)
             mywerte.Show()
             Application.DoEvents()
             For Each row As DataRow In dt_Verträge.Get_DT.Rows
@@ -349,6 +351,7 @@ Partial Public Class Form_Wertpapierdaten
             mywerte.Ende()
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form Wertpapierdaten > but_WPBezeichnung_aendern: " & AlteBez & " > " & NeueBez)
+            If mywerte IsNot Nothing Then mywerte.Ende()
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
             Exit Sub
         End Try
@@ -398,6 +401,7 @@ Partial Public Class Form_Wertpapierdaten
         ' The number comes from oWP.WPArt2 and the text from the combo, so oWP must already hold
         ' the new type.
         NeueWPArtNr = oWP.WPArt2
+        Dim mywerte As Form_warten = Nothing
         ' Alle betroffenen Verträge ermitteln...
         Try
             Dim ssql As String = " Select Vertrag.ID, Vertrag.lon_VArt, Vertrag.byt_Dialog FROM (Vertrag INNER JOIN " & _
@@ -409,7 +413,7 @@ Partial Public Class Form_Wertpapierdaten
             ' Nun Durchlauf und jeden Vertrag ändern:
             Dim oWP As New Class_Wertpapier
             Dim oF_S As New Class_Fondssparen
-            Dim mywerte As New Form_warten("bitte warten ..", True)
+            mywerte = New Form_warten("bitte warten ..", True)
             mywerte.Show()
             Application.DoEvents()
             For Each row As DataRow In dt_Verträge.Get_DT.Rows
@@ -428,13 +432,14 @@ Partial Public Class Form_Wertpapierdaten
                         oF_S = New Class_Fondssparen
                         oF_S.Projektdaten_Laden(CType(2, eAenderArt), CType(row("ID"), Guid), Guid.Empty)
                         'VEREINFACHUNG: Bei FS-Verträgen in Kl. Fondssparen geht die neue Art 4 iVm der Wertpapierart 3 verloren.
-                        If NeueWPArtNr.ToString.Substring(4, 1) = "3" Then
-                            NeueWPArtNr = CLng(NeueWPArtNr.ToString.Remove(4, 1).Insert(4, "4"))
+                        Dim FS_WPArtNr As Long = NeueWPArtNr
+                        If FS_WPArtNr.ToString.Substring(4, 1) = "3" Then
+                            FS_WPArtNr = CLng(FS_WPArtNr.ToString.Remove(4, 1).Insert(4, "4"))
                         End If
                         ' In DB:Vertrag  VArt und Vertragsart1
-                        oF_S.oVermVerb.Art = NeueWPArtNr
+                        oF_S.oVermVerb.Art = FS_WPArtNr
                         oF_S.oVermVerb.Art2 = NeueWPArtText
-                        oF_S.oVertrag.VArt = NeueWPArtNr
+                        oF_S.oVertrag.VArt = FS_WPArtNr
                         oF_S.oVertrag.Vertragsart1 = NeueWPArtText
                         oF_S.oVertrag.Vertragsbezeichnung = Strings.Left(NeueWPArtText & ": " & oF_S.oWP.Bezeichnung, 50)
                         oF_S.oVermVerb.Bezeichnung = oF_S.oVertrag.Vertragsbezeichnung
@@ -483,6 +488,7 @@ Partial Public Class Form_Wertpapierdaten
             ' Each contract is saved on its own, so contracts saved before an exception keep the
             ' new type. The rest stay unchanged.
             Class_Fehler.Fehler(ex, "Form Wertpapierdaten > but_WPArt_aendern: " & NeueWPArtNr.ToString & " " & NeueWPArtText)
+            If mywerte IsNot Nothing Then mywerte.Ende()
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
             Exit Sub
         End Try
