@@ -16,6 +16,7 @@ Partial Public Class Form_Wertpapierdaten
             verlZiSchein = chk_verlZiSchein.Tag And _
             ZinslaufAb = txtdZinslaufAb.Tag And _
             ErsterZinstermin = txtdErsterZinstermin.Tag Then Exit Sub
+        Dim ofrm As Form_warten = Nothing
         Try
             Dim strSQL As String = " Select Vertrag.ID, Vertrag.lon_VArt, Vertrag.byt_Dialog" & _
             " FROM (Vertrag INNER JOIN  VermVerb ON Vertrag.ID__VermVerb = VermVerb.ID)" & _
@@ -23,7 +24,7 @@ Partial Public Class Form_Wertpapierdaten
             Dim odt As New Class_DBTabelleZumAnzeigen("Vertrag", oDB.Conn)
             odt.DT_aus_DB_fuellen(strSQL)
             Dim oEinAus As New Class_Wertpapier
-            Dim ofrm As New Form_warten("bitte warten ..", False)
+            ofrm = New Form_warten("bitte warten ..", False)
             With ofrm.ProgressBar1
                 .Step = 1
                 ' One step per contract row; with no rows the loop does nothing and the wait form
@@ -51,6 +52,7 @@ Partial Public Class Form_Wertpapierdaten
             ofrm.Ende()
         Catch ex As System.Exception
             Class_Fehler.Fehler(ex, "Form Wertpapierdaten > AnleiheZins_aendern: " & oWP.ID.ToString)
+            If ofrm IsNot Nothing Then ofrm.Ende()
             ' After an error the connection is closed so that it does not stay open.
             If Not oDB.Conn.State = ConnectionState.Closed Then oDB.Conn.Close()
             Exit Sub
@@ -76,6 +78,7 @@ Partial Public Class Form_Wertpapierdaten
             iA2 = oWP.iA2 And _
             iA3 = oWP.iA3 And _
             iA4 = oWP.iA4 Then Exit Sub
+        Dim ofrm As Form_warten = Nothing
         Try
             Dim strSQL As String = " Select Vertrag.ID, Vertrag.lon_VArt, Vertrag.byt_Dialog" & _
             " FROM (Vertrag INNER JOIN  VermVerb ON Vertrag.ID__VermVerb = VermVerb.ID)" & _
@@ -84,7 +87,7 @@ Partial Public Class Form_Wertpapierdaten
             odt.DT_aus_DB_fuellen(strSQL)
             Dim Class_Fond As Class_Fondssparen
             Dim oEinAus As Class_Wertpapier
-            Dim ofrm As New Form_warten("bitte warten ..", False)
+            ofrm = New Form_warten("bitte warten ..", False)
             With ofrm.ProgressBar1
                 .Step = 1
                 .Maximum = odt.Get_DT.Rows.Count
@@ -262,6 +265,7 @@ Partial Public Class Form_Wertpapierdaten
             ofrm.Ende()
         Catch ex As System.Exception
             Class_Fehler.Fehler(ex, "Form Wertpapierdaten > DividendeFondsertrag_geaendert: " & oWP.ID.ToString)
+            If ofrm IsNot Nothing Then ofrm.Ende()
             If Not oDB.Conn.State = ConnectionState.Closed Then oDB.Conn.Close()
             Exit Sub
         End Try
