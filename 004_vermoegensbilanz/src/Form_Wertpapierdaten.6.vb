@@ -37,7 +37,7 @@ Partial Public Class Form_Wertpapierdaten
                     txt_msg = "Das Feld » " & txt_msg & " « ist bei diesem Wertpapier nicht gefüllt (sh. Register ""Wertpapierdaten"")." & vbNewLine & _
                               " Diese Vorlage benötigt dieses Feld jedoch für die Kursaktualisierung und ist damit nicht möglich."
                     MessageBox.Show(txt_msg, "Vorlage für Kursaktalisierung setzen", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Exit Sub
+                    Exit Try
                 End If
                 ' Placeholders are filled in the same order Url_SetzePlatzhalter creates them.
                 url = url.Replace("#isin#", lbl_ISIN.Text)
