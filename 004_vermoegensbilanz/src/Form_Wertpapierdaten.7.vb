@@ -5,6 +5,8 @@ Partial Public Class Form_Wertpapierdaten
 
     Public Delegate Sub Waehrung_ChangedEventHandler(ByVal data As String)
 
+    Private tltpISIN As System.Windows.Forms.ToolTip
+
     '----------------------------------------------------------------
     Public Function Validierung(ByVal TabControl1 As TabControl, ByVal TabSeite As Byte) As Boolean
         ' Stays False until every check has passed. The first failing field ends the check, so the
@@ -285,7 +287,8 @@ Partial Public Class Form_Wertpapierdaten
         Try
             ' The trimmed ISIN is copied, so it matches the value checked in Validierung.
             Clipboard.SetDataObject(Trim(lbl_ISIN.Text))
-            Dim tltp As New System.Windows.Forms.ToolTip
+            If tltpISIN Is Nothing Then tltpISIN = New System.Windows.Forms.ToolTip(Me.components)
+            Dim tltp As System.Windows.Forms.ToolTip = tltpISIN
             tltp.ToolTipTitle = "ISIN wurde in die Zwischenablage kopiert"
             tltp.ToolTipIcon = ToolTipIcon.Info
             ' The message is carried by the title, and a single space is passed as text so that
