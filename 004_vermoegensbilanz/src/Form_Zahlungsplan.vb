@@ -176,7 +176,7 @@ Public Class Form_Zahlungsplan
     Private Sub Form_Zahlungsplan_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Try
             If DGV.RowCount > 0 Then
-                DGV.Columns(0).Selected = False
+                DGV.ClearSelection()
             End If
         Catch ex As Exception
 
