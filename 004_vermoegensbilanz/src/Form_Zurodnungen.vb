@@ -13,6 +13,9 @@ Public Class Form_Zurodnungen
     ''' </summary>
     Private Art As Byte = 0
 
+    ' Shared hint shown when a link already exists; released when the form closes.
+    Private ToolTip_Hinweis As System.Windows.Forms.ToolTip
+
 
     Public Sub Aufruf_Versicherungen()
         Art = 1
@@ -334,10 +337,10 @@ Public Class Form_Zurodnungen
                         ' loaded links of this type, not only the filtered view.
                         If zeileZ("lon_1") = DGV_Haupt.SelectedRows(0).Cells("lon_VNr").Value AndAlso _
                            zeileZ("lon_2") = Zeile.Cells("lon_VNr").Value Then
-                            Dim ToolTip1 As New System.Windows.Forms.ToolTip
-                            ToolTip1.ToolTipTitle = "Zuordnung besteht bereits"
-                            ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
-                            ToolTip1.Show(" ", DGV_Zuo, 30, 130, 1500)
+                            If ToolTip_Hinweis Is Nothing Then ToolTip_Hinweis = New System.Windows.Forms.ToolTip
+                            ToolTip_Hinweis.ToolTipTitle = "Zuordnung besteht bereits"
+                            ToolTip_Hinweis.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+                            ToolTip_Hinweis.Show(" ", DGV_Zuo, 30, 130, 1500)
                             ' Skips only this row. The remaining selected rows are still
                             ' processed.
                             GoTo NaechsteVersicherung
@@ -377,10 +380,10 @@ NaechsteVersicherung:
                         ' main number.
                         If ot2.DV(zz).Item("lon_1") = DGV_Haupt.SelectedRows(0).Cells("lon_VNr").Value AndAlso _
                            ot2.DV(zz).Item("ID__2") = Zeile.Cells("ID").Value Then
-                            Dim ToolTip1 As New System.Windows.Forms.ToolTip
-                            ToolTip1.ToolTipTitle = "Zuordnung besteht bereits"
-                            ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
-                            ToolTip1.Show(" ", DGV_Zuo, 30, 130, 1500)
+                            If ToolTip_Hinweis Is Nothing Then ToolTip_Hinweis = New System.Windows.Forms.ToolTip
+                            ToolTip_Hinweis.ToolTipTitle = "Zuordnung besteht bereits"
+                            ToolTip_Hinweis.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+                            ToolTip_Hinweis.Show(" ", DGV_Zuo, 30, 130, 1500)
                             GoTo NaechstesRisiko
                         End If
                     Next
@@ -443,6 +446,13 @@ NaechstesRisiko:
     ''' </summary>
     Private Sub But_Abbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Schliessen.Click
         Me.Close()
+    End Sub
+
+    Private Sub ToolTip_Hinweis_Freigeben(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If ToolTip_Hinweis IsNot Nothing Then
+            ToolTip_Hinweis.Dispose()
+            ToolTip_Hinweis = Nothing
+        End If
     End Sub
 
 End Class
