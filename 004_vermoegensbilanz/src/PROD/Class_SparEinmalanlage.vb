@@ -89,7 +89,7 @@ Namespace PROD
             For Each a_ID_EA In Liste
                 oEA = New cEinAus
                 oEA.DatenLesenAusDB_EinAus(a_ID_EA)
-                oEA.Aenderart_EA = CByte("")
+                oEA.Aenderart_EA = eAenderArt.Aendern
                 ListEinAus.Add(oEA)
             Next
             Liste = Nothing
@@ -98,8 +98,8 @@ Namespace PROD
         End Sub
 
         ''' <summary>
-        ''' Same one-transaction pattern as the savings account. Each list entry is saved with the
-        ''' contract-level AenderArt passed in.
+        ''' Same one-transaction pattern as the savings account. In change mode each list entry is
+        ''' saved with its own change mark; otherwise with the contract-level AenderArt passed in.
         ''' </summary>
         Friend Sub Projektdaten_Speichern(ByVal AenderArt As eAenderArt)
 
@@ -141,7 +141,7 @@ Namespace PROD
                     oEinAus.DatenSpeichernInDB_EinAus(AenderArt, lObjTrans)
                     Dim x As cEinAus
                     For Each x In ListEinAus
-                        x.DatenSpeichernInDB_EinAus(AenderArt, lObjTrans)
+                        x.DatenSpeichernInDB_EinAus(CType(x.Aenderart_EA, eAenderArt), lObjTrans)
                     Next
 
                 End If
