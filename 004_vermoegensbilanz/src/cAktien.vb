@@ -397,18 +397,21 @@ Public Class cAktien
             M_Prog.oDB.Conn.Open()
         End If
 
-        Dim zahl As Integer = cmd.ExecuteNonQuery()
+        Try
+            Dim zahl As Integer = cmd.ExecuteNonQuery()
 
-        ' Anything other than exactly one affected row is shown and written to the error file but
-        ' not thrown. The caller continues, and inside a transaction nothing is rolled back here.
-        If Not zahl = 1 Then
-            MessageBox.Show(zahl.ToString & " Datensätze geändert/aufgenommen/gelöscht in cAktien." & vbNewLine & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
-            Class_Fehler.SchreibeInFehlerdatei(zahl.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & "cAktien" & vbNewLine & "ID: " & _ID.ToString)
-        End If
+            ' Anything other than exactly one affected row is shown and written to the error file but
+            ' not thrown. The caller continues, and inside a transaction nothing is rolled back here.
+            If Not zahl = 1 Then
+                MessageBox.Show(zahl.ToString & " Datensätze geändert/aufgenommen/gelöscht in cAktien." & vbNewLine & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
+                Class_Fehler.SchreibeInFehlerdatei(zahl.ToString & " Datensätze geändert/aufgenommen/gelöscht" & vbNewLine & "cAktien" & vbNewLine & "ID: " & _ID.ToString)
+            End If
 
-        If Not MitTR Then
-            M_Prog.oDB.Conn.Close()
-        End If
+        Finally
+            If Not MitTR Then
+                M_Prog.oDB.Conn.Close()
+            End If
+        End Try
 
     End Sub
 #End Region '// DatenSpeichernInDB
