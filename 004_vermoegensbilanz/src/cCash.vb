@@ -238,7 +238,7 @@ Public Class cCash
 
         Finally
             oDB.Conn.Close()
-            l_DBReader.Close()
+            If l_DBReader IsNot Nothing Then l_DBReader.Close()
 
         End Try
 
@@ -354,7 +354,7 @@ Public Class cCash
 
         Finally
             oDB.Conn.Close()
-            l_DBReader.Close()
+            If l_DBReader IsNot Nothing Then l_DBReader.Close()
 
         End Try
 
@@ -490,7 +490,14 @@ Public Class cCash
 
         Dim l_ret As Integer
 
-        l_ret = l_DBCmd.ExecuteNonQuery
+        Try
+            l_ret = l_DBCmd.ExecuteNonQuery
+        Catch
+            If Not MitTR Then
+                oDB.Conn.Close()
+            End If
+            Throw
+        End Try
         ' Exactly one affected row is expected, and 0 means no row had this ID on update or
         ' delete. The count is shown and logged but nothing is thrown, so the caller carries on.
         If Not l_ret = 1 Then
