@@ -181,6 +181,7 @@ Public Class cDetailDarlehen
         Dim cmd As New OleDb.OleDbCommand(SQLtext, oDB.Conn)
         Dim dup As New OleDb.OleDbParameter("@ID", OleDb.OleDbType.Guid)
         Dim rdr As OleDb.OleDbDataReader = Nothing
+        Dim Geoeffnet As Boolean = False
 
         dup.Direction = ParameterDirection.Input
         dup.Value = Me._ID
@@ -191,6 +192,7 @@ Public Class cDetailDarlehen
             ' transaction. The error is then only reported, so do not load while the connection is
             ' in use.
             oDB.Conn.Open()
+            Geoeffnet = True
             rdr = cmd.ExecuteReader(CommandBehavior.SingleRow)
 
             If rdr.HasRows Then
@@ -277,7 +279,7 @@ Public Class cDetailDarlehen
         Catch ex As Exception
             Call Class_Fehler.Fehler(ex, "cDetailDarlehen > DatenLesenAusDB")
         Finally
-            oDB.Conn.Close()
+            If Geoeffnet Then oDB.Conn.Close()
             If rdr IsNot Nothing Then rdr.Close()
         End Try
     End Sub
@@ -374,13 +376,16 @@ Public Class cDetailDarlehen
 
         If MitTR = False Then oDB.Conn.Open()
 
+        Try
         AnzDS = cmd.ExecuteNonQuery()
         ' A count other than 1 only shows a message and does not throw. For example, an UPDATE for
         ' an ID with no row gives 0, and the caller carries on as if the save succeeded.
         If AnzDS <> 1 Then _
             MsgBox(AnzDS.ToString & " Datensätze geändert/aufgenommen/gelöscht")
 
-        If MitTR = False Then oDB.Conn.Close()
+        Finally
+            If MitTR = False Then oDB.Conn.Close()
+        End Try
     End Sub
 #End Region
 
