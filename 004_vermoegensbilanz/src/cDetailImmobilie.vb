@@ -221,13 +221,15 @@ End Property
 
         If MitTR = False Then oDB.Conn.Open()
 
-        AnzDS = cmd.ExecuteNonQuery()
-        ' A count other than 1, such as 0 for an unknown ID, only shows a message and does not
-        ' throw.
-        If AnzDS <> 1 Then _
-            MsgBox(AnzDS.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-
-        If MitTR = False Then oDB.Conn.Close()
+        Try
+            AnzDS = cmd.ExecuteNonQuery()
+            ' A count other than 1, such as 0 for an unknown ID, only shows a message and does not
+            ' throw.
+            If AnzDS <> 1 Then _
+                MsgBox(AnzDS.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If MitTR = False Then oDB.Conn.Close()
+        End Try
     End Sub
 #End Region
 
