@@ -424,6 +424,7 @@ Public Class cDetailSparprodukt
         If Not MitTR Then
             oDB.Conn.Open()
         End If
+        Try
         ' Runs exactly one statement per call. Inserting, updating or deleting several records
         ' together needs the transaction overload so they commit as one.
         Anzahl = DB_Command.ExecuteNonQuery()
@@ -432,9 +433,11 @@ Public Class cDetailSparprodukt
         If Anzahl <> 1 Then
             MsgBox(Anzahl.ToString & " Datensätze geändert/aufgenommen/gelöscht")
         End If
-        If Not MitTR Then
-            oDB.Conn.Close()
-        End If
+        Finally
+            If Not MitTR Then
+                oDB.Conn.Close()
+            End If
+        End Try
 
     End Sub
 End Class
