@@ -95,7 +95,7 @@ Partial Public Class cDetailWertpapier
             Call Class_Fehler.Fehler(ex, "cDetailWertpapier > DatenLesenAusDB1")
         Finally
             If MitTR = False Then oDB.Conn.Close()
-            oDR.Close()
+            If oDR IsNot Nothing Then oDR.Close()
         End Try
     End Sub
 
@@ -236,8 +236,13 @@ Partial Public Class cDetailWertpapier
         ' to TR.
         If MitTR = False Then oDB.Conn.Open()
         Dim i As Integer
-        ' Unlike reading, database errors are not caught here and reach the caller.
-        i = cmd.ExecuteNonQuery()
+        ' Unlike reading, database errors are passed on and reach the caller.
+        Try
+            i = cmd.ExecuteNonQuery()
+        Catch
+            If MitTR = False Then oDB.Conn.Close()
+            Throw
+        End Try
         ' Exactly one row must be affected. If the count is zero (for example, an update or delete
         ' whose ID is not in the table) or more than one, a message is shown and the log is
         ' written. No exception is raised, and an open transaction is neither committed nor rolled
