@@ -116,10 +116,13 @@ Public Class cDokumente
         End If
 
         If MitTR = False Then oDB.Conn.Open()
-        Dim lng As Integer = cmd.ExecuteNonQuery
-        ' A row count other than 1 is only shown to the user. Nothing is thrown, so a surrounding
-        ' transaction carries on.
-        If lng <> 1 Then MsgBox(lng.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If MitTR = False Then oDB.Conn.Close()
+        Try
+            Dim lng As Integer = cmd.ExecuteNonQuery
+            ' A row count other than 1 is only shown to the user. Nothing is thrown, so a surrounding
+            ' transaction carries on.
+            If lng <> 1 Then MsgBox(lng.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If MitTR = False Then oDB.Conn.Close()
+        End Try
     End Sub
 End Class
