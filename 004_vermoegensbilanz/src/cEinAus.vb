@@ -1037,8 +1037,8 @@ Partial Public Class cEinAus
             End If
         End If
 
-        ' A fixed amount every Intervallallmon months. An Intervallallmon of 0 never advances dAb,
-        ' so only the 2100 limit could end the loop.
+        ' A fixed amount every Intervallallmon months, or every week for 13. An Intervallallmon of 0
+        ' never advances dAb, so the loop stops after the first pass and gives 0.
         If ArtBerechnung = 0 Then
 
             Do
@@ -1047,13 +1047,18 @@ Partial Public Class cEinAus
                 End If
                 '''''____________________________________________________
                 ''''' Nächster Durchgang
-                LfdNr += Intervallallmon
-                ' AddMonths from _Ab each time: a 31 January start gives 28/29 February, then 31
-                ' March.
-                dAb = _Ab.AddMonths(LfdNr)
+                If Intervallallmon = 13 Then 'Wochen
+                    LfdNr += 1
+                    dAb = _Ab.AddDays(7 * LfdNr)
+                Else
+                    LfdNr += Intervallallmon
+                    ' AddMonths from _Ab each time: a 31 January start gives 28/29 February, then 31
+                    ' March.
+                    dAb = _Ab.AddMonths(LfdNr)
+                End If
 
-            Loop Until dAb > dBis_modifizieren Or dAb.Year > 2100
-            If dAb.Year > 2100 Then
+            Loop Until dAb > dBis_modifizieren Or dAb.Year > 2100 Or Intervallallmon = 0
+            If dAb.Year > 2100 Or Intervallallmon = 0 Then
                 Sum = 0   ''Fehler abfangen
             End If
 
@@ -1081,8 +1086,8 @@ Partial Public Class cEinAus
                 ' which clamps to the month end.
                 dAb = DateSerial(_Ab.Year, _Ab.Month + LfdNr, _Ab.Day)
 
-            Loop Until dAb > dBis_modifizieren Or dAb.Year > 2100
-            If dAb.Year > 2100 Then
+            Loop Until dAb > dBis_modifizieren Or dAb.Year > 2100 Or Intervallallmon = 0
+            If dAb.Year > 2100 Or Intervallallmon = 0 Then
                 Sum = 0 ''Fehler abfangen
             End If
             ' The list is discarded here, so GetDynBeitragAm works only between building the list
@@ -1136,8 +1141,10 @@ Partial Public Class cEinAus
             ''''' dynamische Beträge
 
             ListeErstellenDynBetraege()
-            ' Looked up on today's date. Before Ab this gives 0.
-            Betraege += GetDynBeitragAm(Today())
+            ' Looked up on today's date. Before Ab or after a set Bis this gives 0.
+            If dBis = Nothing OrElse dBis >= Today() Then
+                Betraege += GetDynBeitragAm(Today())
+            End If
             '''''________________________________________
             ''''' Beitragsliste im Dictionary wird wieder gelöscht, gem. eingänglicher Konzeption
             Beitragsliste.Clear()  '59f
@@ -1200,7 +1207,7 @@ Partial Public Class cEinAus
         ' AktuellenBeitrag_setzen_beiDynamisierung follows.
         DynStartBetrag += ((DynStartBetrag * _DynProz) / 100)
         DynStartBetrag = Class_KfmRechnen.KfmRunden(DynStartBetrag, 2)
-        Beitragsliste.Add(Dynstart, DynStartBetrag)
+        Beitragsliste(Dynstart) = DynStartBetrag
         Do
             ' Each step moves DynIntervall months on from _DynStart. A DynIntervall of 0 repeats
             ' the DynStart key and makes Add throw.
