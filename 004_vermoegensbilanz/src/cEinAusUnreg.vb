@@ -302,7 +302,7 @@ Public Class cEinAusUnreg
             Fehler(ex, "cEinAusUnreg > DatenLesenAusDB1")
         Finally
             oDB.Conn.Close()
-            OR_.Close()
+            If OR_ IsNot Nothing Then OR_.Close()
         End Try
     End Sub
 
@@ -389,12 +389,15 @@ Public Class cEinAusUnreg
         If Not MitTR Then
             oDB.Conn.Open()
         End If
-        DSzahl = cmd.ExecuteNonQuery
-        ' Any count other than one, including 0 when the ID matches no row, only shows a message.
-        ' Nothing is thrown, and the transaction is left to the caller.
-        If Not DSzahl = 1 Then
-            MsgBox(DSzahl.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        End If
-        If Not MitTR Then oDB.Conn.Close()
+        Try
+            DSzahl = cmd.ExecuteNonQuery
+            ' Any count other than one, including 0 when the ID matches no row, only shows a message.
+            ' Nothing is thrown, and the transaction is left to the caller.
+            If Not DSzahl = 1 Then
+                MsgBox(DSzahl.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+            End If
+        Finally
+            If Not MitTR Then oDB.Conn.Close()
+        End Try
     End Sub
 End Class
