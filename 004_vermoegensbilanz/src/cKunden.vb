@@ -245,7 +245,7 @@ Public Class cKunden
             If Not MitTR Then
                 oDB.Conn.Close()
             End If
-            l_DBReader.Close()
+            If l_DBReader IsNot Nothing Then l_DBReader.Close()
 
         End Try
 
@@ -377,6 +377,7 @@ Public Class cKunden
         If Not MitTR Then
             oDB.Conn.Open()
         End If
+        Try
 
         Dim l_ret As Integer
 
@@ -391,9 +392,11 @@ Public Class cKunden
                                 "ID: " & Me.ID.ToString)
         End If
 
+        Finally
         If Not MitTR Then
             oDB.Conn.Close()
         End If
+        End Try
 
     End Sub
 
