@@ -203,6 +203,8 @@ Public Class cKurse
             oDB.Conn.Open()
         End If
 
+        Try
+
         Dim AnzDS As Integer = objCommand.ExecuteNonQuery
 
         ' A count other than 1 is shown and logged but not thrown, so a transaction in progress is
@@ -216,9 +218,11 @@ Public Class cKurse
                                         "ID: " & _ID.ToString)
         End If
 
+        Finally
         If Not MitTR Then
             oDB.Conn.Close()
         End If
+        End Try
 
     End Sub
 #End Region
