@@ -40,6 +40,7 @@ Public Class cListen
         ' Select filter.
         Dim SR As DataRow() = DT.Select("txt_Kategorie = " & "'" & Replace(sKategorie, "'", "''") & "'", "byt_Nr")
         Dim R As DataRow
+        If com.DataSource IsNot Nothing Then com.DataSource = Nothing
         If com.Items.Count > 0 Then com.Items.Clear()
         Dim Array As ArrayList
         Dim Art As Integer
