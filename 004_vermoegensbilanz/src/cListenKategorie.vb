@@ -90,6 +90,7 @@ Public Class cListenKategorie
 
         Else
             Try
+                com.Items.Clear()
                 If mitLeerzeile Then
                     com.Items.Add("")
                 End If
