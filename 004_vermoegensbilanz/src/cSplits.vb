@@ -165,15 +165,17 @@ Public Class cSplits
             oDB.Conn.Open()
         End If
 
-        Dim AnzDS As Integer = objCommand.ExecuteNonQuery
+        Try
+            Dim AnzDS As Integer = objCommand.ExecuteNonQuery
 
-        ' Only a message box: unlike cKurse and cWKurse nothing goes to the error file, and
-        ' nothing is thrown.
-        If Not AnzDS = 1 Then MsgBox(AnzDS.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-
-        If Not MitTR Then
-            oDB.Conn.Close()
-        End If
+            ' Only a message box: unlike cKurse and cWKurse nothing goes to the error file, and
+            ' nothing is thrown.
+            If Not AnzDS = 1 Then MsgBox(AnzDS.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If Not MitTR Then
+                oDB.Conn.Close()
+            End If
+        End Try
 
     End Sub
 #End Region
