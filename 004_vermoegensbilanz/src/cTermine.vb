@@ -348,9 +348,9 @@ Public Class cTermine
                 .Add("@erledigt", OleDb.OleDbType.Boolean).Value = Service.VorN(Me.erledigt)
                 .Add("@Betrag", OleDb.OleDbType.Currency).Value = Service.VorN(Me.Betrag)
                 .Add("@sText", OleDb.OleDbType.VarChar).Value = Service.VorN(Me.sText)
-                .Add("@lfdNr", OleDb.OleDbType.TinyInt).Value = Service.VorN(Me.lfdNr)
+                .Add("@lfdNr", OleDb.OleDbType.UnsignedTinyInt).Value = Service.VorN(Me.lfdNr)
                 .Add("@idKunde", OleDb.OleDbType.Guid).Value = Service.VorN(Me.idKunde)
-                .Add("@PersNr", OleDb.OleDbType.TinyInt).Value = Service.VorN(Me.PersNr)
+                .Add("@PersNr", OleDb.OleDbType.UnsignedTinyInt).Value = Service.VorN(Me.PersNr)
                 .Add("@intern", OleDb.OleDbType.Boolean).Value = Service.VorN(Me.intern)
                 .Add("@Anlass", OleDb.OleDbType.VarChar).Value = Service.VorN(Me.Anlass)
                 .Add("@Aktion", OleDb.OleDbType.VarChar).Value = Service.VorN(Me.Aktion)
@@ -359,6 +359,7 @@ Public Class cTermine
         End If
 
         If Not MitTR Then M_Prog.oDB.Conn.Open()
+        Try
         Val = SCM.ExecuteNonQuery
         ' Any count other than 1 is shown and logged but not raised. For example, 0 after an
         ' update or delete means no row had this ID, and the caller carries on.
@@ -369,7 +370,9 @@ Public Class cTermine
                 "cTermine" & vbNewLine & _
                 "ID: " & Me.ID.ToString)
         End If
-        If Not MitTR Then M_Prog.oDB.Conn.Close()
+        Finally
+            If Not MitTR Then M_Prog.oDB.Conn.Close()
+        End Try
     End Sub
 #End Region
 
