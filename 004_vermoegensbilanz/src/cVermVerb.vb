@@ -764,7 +764,11 @@ Public Class cVermVerb
         ' committing or rolling back is left to the caller. Exceptions from ExecuteNonQuery are
         ' not caught here and reach the caller.
         If MitTR = False Then M_Prog.oDB.Conn.Open()
-        anz = Cmd.ExecuteNonQuery
+        Try
+            anz = Cmd.ExecuteNonQuery
+        Finally
+            If MitTR = False Then M_Prog.oDB.Conn.Close()
+        End Try
         ' Every statement is expected to affect exactly one row. Any other count only shows a
         ' message and writes to the error file. That includes 0 when updating or deleting an ID
         ' that no longer exists. Nothing is thrown and no transaction is rolled back here.
@@ -772,7 +776,6 @@ Public Class cVermVerb
             MessageBox.Show(anz.ToString & " Datensätze geändert/aufgenommen/gelöscht in cVermVerb." & Chr(13) & Chr(10) & "Bitte informieren Sie den Softwaresupport.", "Es ist ein Fehler aufgetreten.")
             Class_Fehler.SchreibeInFehlerdatei(anz.ToString & " Datensätze geändert/aufgenommen/gelöscht" & Chr(13) & Chr(10) & "cVermVerb" & Chr(13) & Chr(10) & "ID: " & _ID.ToString)
         End If
-        If MitTR = False Then M_Prog.oDB.Conn.Close()
     End Sub
 
     ''' <summary>
