@@ -118,9 +118,12 @@ Public Class cVersRisiko
         End If
 
         If MitTR = False Then oDB.Conn.Open()
-        Dim lng As Integer = cmd.ExecuteNonQuery
-        ' A count other than 1 is only reported in a message box. No exception is raised.
-        If lng <> 1 Then MsgBox(lng.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If MitTR = False Then oDB.Conn.Close()
+        Try
+            Dim lng As Integer = cmd.ExecuteNonQuery
+            ' A count other than 1 is only reported in a message box. No exception is raised.
+            If lng <> 1 Then MsgBox(lng.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If MitTR = False Then oDB.Conn.Close()
+        End Try
     End Sub
 End Class
