@@ -107,10 +107,13 @@ Public Class cVersRisikoArt
         End If
 
         If MitTR = False Then oDB.Conn.Open()
-        Dim lng As Integer = cmd.ExecuteNonQuery
-        ' Unexpected row counts, including 0 when the ID no longer exists, only raise a message
-        ' box.
-        If lng <> 1 Then MsgBox(lng.ToString & " Datensätze geändert/aufgenommen/gelöscht")
-        If MitTR = False Then oDB.Conn.Close()
+        Try
+            Dim lng As Integer = cmd.ExecuteNonQuery
+            ' Unexpected row counts, including 0 when the ID no longer exists, only raise a message
+            ' box.
+            If lng <> 1 Then MsgBox(lng.ToString & " Datensätze geändert/aufgenommen/gelöscht")
+        Finally
+            If MitTR = False Then oDB.Conn.Close()
+        End Try
     End Sub
 End Class
