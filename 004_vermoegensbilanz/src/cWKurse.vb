@@ -152,6 +152,7 @@ Public Class cWKurse
             oDB.Conn.Open()
         End If
 
+        Try
         Dim AnzDS As Integer = objCommand.ExecuteNonQuery
 
         ' Shown and logged only; nothing is thrown and the caller's transaction is not rolled back
@@ -165,9 +166,11 @@ Public Class cWKurse
                                         "ID: " & _ID.ToString)
         End If
 
+        Finally
         If Not MitTR Then
             oDB.Conn.Close()
         End If
+        End Try
 
     End Sub
 #End Region
