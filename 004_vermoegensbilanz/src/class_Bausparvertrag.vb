@@ -68,11 +68,15 @@ Public Class class_Bausparvertrag
         ' The IDs are collected and the connection closed first, so no reader stays open on the
         ' shared connection while each entry loads.
         M_Prog.oDB.Conn.Open()
-        DR = cmd.ExecuteReader
-        Do While DR.Read
-            ListGuid.Add(DR.Item("ID"))
-        Loop
-        M_Prog.oDB.Conn.Close()
+        Try
+            DR = cmd.ExecuteReader
+            Do While DR.Read
+                ListGuid.Add(DR.Item("ID"))
+            Loop
+        Finally
+            If DR IsNot Nothing Then DR.Close()
+            M_Prog.oDB.Conn.Close()
+        End Try
 
         For Each ID_EA In ListGuid
             oEA = New cEinAus
@@ -182,7 +186,7 @@ Public Class class_Bausparvertrag
             ' Errors are reported and not rethrown, so the caller gets no exception after a failed
             ' save.
             Class_Fehler.Fehler(ex, "cBV > BV_Projektdaten_Speichern")
-            Transakt.Rollback()
+            If Transakt.Connection IsNot Nothing Then Transakt.Rollback()
             If M_Prog.oDB.Conn.State <> ConnectionState.Closed Then
                 M_Prog.oDB.Conn.Close()
             End If
@@ -507,7 +511,11 @@ Public Class class_Bausparvertrag
         Try
             ' The interest amount is PGuthabenzins percent of the current value, for example 0.5 %
             ' of 10,000 gives 50.00.
-            oEinAus.Betrag = Math.Round(oDetail.PGuthabenzins * oVermVerb.WertAktuell / 100, 2)
+            If oDetail.PGuthabenzins > Double.MinValue Then
+                oEinAus.Betrag = Math.Round(oDetail.PGuthabenzins * oVermVerb.WertAktuell / 100, 2)
+            Else
+                oEinAus.Betrag = 0
+            End If
             oVermVerb.RenditeAktuell = Effektivzins_ermitteln(oVermVerb.Wertdatum, oVermVerb.WertAktuell)
             oVermVerb.Rendite = oVermVerb.RenditeAktuell
         Catch ex As Exception
