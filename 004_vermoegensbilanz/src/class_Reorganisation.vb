@@ -91,11 +91,15 @@ Public Class class_Reorganisation
 
         Dim nanz As Integer
         Dim sSQLString As String = " SELECT * FROM Vertragspartner" & _
-                " WHERE Vertragspartner.ID NOT IN (SELECT ID__Vertragspartner From Vertrag) " & _
-                " AND Vertragspartner.ID NOT IN (SELECT ID__VP From Freistellungsauftraege)" & _
-                " AND Vertragspartner.ID NOT IN (SELECT ID__idKI From EinAusEinzeln)" & _
-                " AND Vertragspartner.ID NOT IN (SELECT ID__GSGlaeubiger From Grundbuch)" & _
-                " AND Vertragspartner.ID NOT IN (SELECT ID__GSGlaeubiger1 From Grundbuch)"
+                " WHERE Vertragspartner.ID NOT IN (SELECT ID__Vertragspartner From Vertrag WHERE ID__Vertragspartner IS NOT NULL) " & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__VP From Freistellungsauftraege WHERE ID__VP IS NOT NULL)" & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__idKI From EinAusEinzeln WHERE ID__idKI IS NOT NULL)" & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__GSGlaeubiger From Grundbuch WHERE ID__GSGlaeubiger IS NOT NULL)" & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__GSGlaeubiger1 From Grundbuch WHERE ID__GSGlaeubiger1 IS NOT NULL)" & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__Depotbank From Vertrag WHERE ID__Depotbank IS NOT NULL)" & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__idVertragspartner From Versicherungsangebote WHERE ID__idVertragspartner IS NOT NULL)" & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__Vertragspartner From Sicherheiten WHERE ID__Vertragspartner IS NOT NULL)" & _
+                " AND Vertragspartner.ID NOT IN (SELECT ID__idKI From Depottoepfe WHERE ID__idKI IS NOT NULL)"
 
         Dim oTabDoks As New Class_DBTabelle("Vertragspartner", M_Prog.oDB.Conn)          'Tabelle mit allen ungenutzten Vertragspartnern
         oTabDoks.DT_aus_DB_fuellen(sSQLString, False)
