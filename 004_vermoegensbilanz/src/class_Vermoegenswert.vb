@@ -147,7 +147,7 @@ Public Class class_Vermoegenswert
         Try
             ' Cash flows are unlinked by setting the empty Guid, not deleted. This runs outside
             ' any transaction.
-            Str_sql = "Update EinAus Set ID__LV_VermVerb=" & Guid.Empty.ToString & _
+            Str_sql = "Update EinAus Set ID__LV_VermVerb={Guid {" & Guid.Empty.ToString & "}}" & _
                      " Where ID__LV_VermVerb={Guid {" & oVermVerb.ID.ToString & "}}"
 
             Ergebnis = Class_DBCmd.db_ExecuteNonQuery(Str_sql, oDB.Conn)
