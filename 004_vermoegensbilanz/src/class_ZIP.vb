@@ -42,6 +42,7 @@ Public Class Class_ZIP
     Dim zipStream As GZipStream
 
     Dim alte_Datei_FS As New FileStream(zippfaddatei, FileMode.Open)
+    Try
 
     zipStream = New GZipStream(alte_Datei_FS, CompressionMode.Decompress)
 
@@ -53,7 +54,9 @@ Public Class Class_ZIP
 
     zipStreamReader.Close()
 
+    Finally
     alte_Datei_FS.Close()
+    End Try
 
   End Sub
 
