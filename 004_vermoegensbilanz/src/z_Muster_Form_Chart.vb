@@ -91,6 +91,8 @@ Partial Public Class z_Muster_Form_Chart
 
         Chart_Daten(True)
 
+        Startwertlinie_setzen(255)
+
 
     End Sub
 
@@ -117,8 +119,8 @@ Partial Public Class z_Muster_Form_Chart
                 Chart.Series.Clear()
                 .DataSource = Nothing
 
-                Dim vmg As New DevExpress.XtraCharts.Series("Vermögen", DevExpress.XtraCharts.ViewType.Bar)
-                Dim vbl As New DevExpress.XtraCharts.Series("Verbindlichkeiten", DevExpress.XtraCharts.ViewType.Bar)
+                Dim vmg As New DevExpress.XtraCharts.Series("Vermögen", If(rad_Balken.Checked, DevExpress.XtraCharts.ViewType.Bar, DevExpress.XtraCharts.ViewType.Area))
+                Dim vbl As New DevExpress.XtraCharts.Series("Verbindlichkeiten", If(rad_Balken.Checked, DevExpress.XtraCharts.ViewType.Bar, DevExpress.XtraCharts.ViewType.Area))
                 Dim rvmg As New DevExpress.XtraCharts.Series("Reinvermögen", DevExpress.XtraCharts.ViewType.Line)
 
                 For Each zeile As DataRow In oVE.DT_Chart.Rows
@@ -152,7 +154,7 @@ Partial Public Class z_Muster_Form_Chart
 
             With .SeriesTemplate
                 .View = New DevExpress.XtraCharts.StackedBarSeriesView
-                .ChangeView(DevExpress.XtraCharts.ViewType.StackedBar)
+                .ChangeView(If(rad_Balken.Checked, DevExpress.XtraCharts.ViewType.StackedBar, DevExpress.XtraCharts.ViewType.StackedArea))
                 .PointOptions.ValueNumericOptions.Format = DevExpress.XtraCharts.NumericFormat.Number
                 ' Only the last of these repeated assignments takes effect. The template ends with
                 ' percent format, precision 0 and the pattern "{S}: {V}".
@@ -200,6 +202,11 @@ Partial Public Class z_Muster_Form_Chart
                 End With
 
             Next
+        End With
+    End Sub
+
+    Private Sub Startwertlinie_setzen(ByVal ChartArt As Byte)
+        With Chart
             ' For chart type 2, a negative start value is turned positive, e.g. -1500 becomes
             ' 1500.
             If ChartArt = 2 Then
