@@ -80,9 +80,9 @@ Public Class z_Muster_Form_DataGridView
                 .Width = 50
                 .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
                 .HeaderText = "PLZ"
-                ' Custom format "#####" drops leading zeros, e.g. 1067 stays "1067" and is never
+                ' Custom format "00000" keeps leading zeros, e.g. 1067 is
                 ' shown as "01067".
-                .DefaultCellStyle.Format = "#####"
+                .DefaultCellStyle.Format = "00000"
             End With
 
             With .Columns("wae_Gehalt")
