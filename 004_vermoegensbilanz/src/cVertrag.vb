@@ -57,7 +57,7 @@ Public Class cVertrag
     End Sub
     Public Sub DatenLesenAusDB(ID As System.Guid, Optional ByRef sFehler As String = "")
         ' Den Fehler der Funktion in sFehler reinschreiben 
-        MysFehler = sFehler
+        MysFehler = ""
 
         'Daten in Vars mappn
         Me._ID = ID
