@@ -619,7 +619,7 @@ Public Class class_Depot
         o = dcWP.Compute("SUM(wae_Invest)", "")
         If IsNumeric(o) Then dblInvestiert = o
         Try
-            dblGVgproz = dblgvg / dblInvestiert
+            If dblInvestiert <> 0 Then dblGVgproz = dblgvg / dblInvestiert Else dblGVgproz = 0
         Catch ex As Exception
             dblGVgproz = 0
         End Try
@@ -700,7 +700,7 @@ Public Class class_Depot
         If IsNumeric(o) Then dblSum_GV_gesamt = o
 
         Try
-            dblSum_GV_Ges_prozent = dblSum_GV / dblSum_Investiert
+            If dblSum_Investiert <> 0 Then dblSum_GV_Ges_prozent = dblSum_GV / dblSum_Investiert Else dblSum_GV_Ges_prozent = 0
         Catch ex As Exception
             dblSum_GV_Ges_prozent = 0
         End Try
