@@ -55,11 +55,14 @@ Public Class class_Lebensversicherung
 
         ' IDs are collected and the connection closed before each entry is loaded, so the reader
         ' is not open during those loads.
-        RdrZ = CmdZ.ExecuteReader()
-        Do While RdrZ.Read
-            IDs.Add(RdrZ("ID"))
-        Loop
-        oDB.Conn.Close()
+        Try
+            RdrZ = CmdZ.ExecuteReader()
+            Do While RdrZ.Read
+                IDs.Add(RdrZ("ID"))
+            Loop
+        Finally
+            oDB.Conn.Close()
+        End Try
 
         For Each ID_EA In IDs
             Dim oEA As New cEinAus
