@@ -183,11 +183,14 @@ Public Class Class_Fondssparen
         ' All IDs are collected and the connection closed before each entry loads its own data.
         Dim ArrID As New ArrayList
         oDB.Conn.Open()
-        Reader = Cmd.ExecuteReader
-        While Reader.Read
-            ArrID.Add(Reader("ID"))
-        End While
-        oDB.Conn.Close()
+        Try
+            Reader = Cmd.ExecuteReader
+            While Reader.Read
+                ArrID.Add(Reader("ID"))
+            End While
+        Finally
+            oDB.Conn.Close()
+        End Try
         For Each ID In ArrID
             oEinAus = New cEinAus
             oEinAus.DatenLesenAusDB_EinAus(ID)
