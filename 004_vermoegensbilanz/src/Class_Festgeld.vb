@@ -75,11 +75,14 @@ Public Class Class_Festgeld
         Dim drEa As OleDbDataReader = Nothing
         Dim zzListenID_EA As New ArrayList
         oDB.Conn.Open()
-        drEa = cmdEa.ExecuteReader
-        While drEa.Read
-            zzListenID_EA.Add(drEa.Item("ID"))
-        End While
-        oDB.Conn.Close()
+        Try
+            drEa = cmdEa.ExecuteReader
+            While drEa.Read
+                zzListenID_EA.Add(drEa.Item("ID"))
+            End While
+        Finally
+            oDB.Conn.Close()
+        End Try
 
         For Each ID_EA In zzListenID_EA
             oEA = New cEinAus
