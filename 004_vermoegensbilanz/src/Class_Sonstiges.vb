@@ -57,11 +57,14 @@ Public Class Class_Sonstiges
         Dim List As New ArrayList
         ' The IDs are collected and the connection closed before any entry loads itself.
         oDB.Conn.Open()
-        result = Cmd.ExecuteReader()
-        Do While result.Read()
-            List.Add(result.Item("ID"))
-        Loop
-        oDB.Conn.Close()
+        Try
+            result = Cmd.ExecuteReader()
+            Do While result.Read()
+                List.Add(result.Item("ID"))
+            Loop
+        Finally
+            oDB.Conn.Close()
+        End Try
         For Each id As Guid In List
             Dim oEinAus As New cEinAus
             oEinAus.DatenLesenAusDB_EinAus(id)
