@@ -63,11 +63,14 @@ Public Class Class_Versicherung
         ' The reader is drained into a list and the connection closed before the per-entry reads,
         ' so no reader stays open on oDB.Conn while they run.
         oDB.Conn.Open()
-        oDataRead = oCmd.ExecuteReader()
-        Do While oDataRead.Read()
-            ListID_EA.Add(oDataRead.Item("ID"))
-        Loop
-        oDB.Conn.Close()
+        Try
+            oDataRead = oCmd.ExecuteReader()
+            Do While oDataRead.Read()
+                ListID_EA.Add(oDataRead.Item("ID"))
+            Loop
+        Finally
+            oDB.Conn.Close()
+        End Try
         For Each ID_EA In ListID_EA
             oEinAus = New cEinAus()
             oEinAus.DatenLesenAusDB_EinAus(ID_EA)
