@@ -336,4 +336,17 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Leeres_Depot_nach_Excel_mit_null_Prozent()
+        Dim f As Form_Main = Nothing, IDs As Guid() = Nothing
+        Dim d As Form_Depot1 = Test_004_Depotpflege.Depots_ueber_Dialog(f, IDs, "DP 4711")
+        Meldungen.Abholen()
+        Dim Beginn As Date = Now.AddSeconds(-1)
+        d.but_ExcelExport.PerformClick()
+        ' nothing invested: the sum row's G/V % is 0, not NaN
+        Dim Summen As String = Excelmappe(Beginn).Single(Function(z) z.StartsWith("Summen:"))
+        Assert.Equal("0", Summen.Split(";"c)(8))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
