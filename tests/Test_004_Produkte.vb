@@ -421,4 +421,34 @@ Public Class Test_004_Produkte
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Geloeschter_Vermoegenswert_gibt_seine_Zahlungen_frei()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Liste As Form_VVBilanz = Bilanz(f)
+        Assert.Equal("", Liste_Neu(Of Form_Vermoegenswerte)(Liste, "Vermögensgegenstände", "KFZ",
+                                                            Sub(d)
+                                                                d.txt_Bezeichnung.Text = "Oldtimer"
+                                                                d.txtwStartwert.Text = "12.000,00"
+                                                                d.txtwWertaktuell.Text = "15.000,00"
+                                                                d.but_ok.PerformClick()
+                                                            End Sub))
+        Assert.Equal("", Test_004_Versicherung.Haftpflicht_anlegen())
+        Meldungen.Abholen()
+        Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM VermVerb WHERE txt_Bezeichnung = 'Oldtimer'")
+        Test_004_Formulare.Sql("UPDATE EinAus SET ID__LV_VermVerb = {Guid {" & ID.ToString & "}}")
+
+        ' deleted with "Löschen" and Ja: its linked premium is unlinked, not left pointing at it
+        Meldungen.Knopf = 0
+        Try
+            Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vermoegenswerte)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vermoegen, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
+                                                                                  Sub(d) d.but_loeschen.PerformClick()))
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Assert.Equal("Löschen: Diesen Vermögensgegenstand unwiderrufbar löschen?", Meldungen.Abholen())
+        Assert.Equal(0, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus WHERE ID__LV_VermVerb = {Guid {" & ID.ToString & "}}")))
+        Assert.Equal(CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus")), CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus WHERE ID__LV_VermVerb = {Guid {" & Guid.Empty.ToString & "}}")))
+        f.Dispose()
+    End Sub
+
 End Class
