@@ -133,12 +133,17 @@ Partial Public Class Form_Vermoegenswerte
         End If
 
         If AenderArt = eAenderArt.Aendern Then
-            If altesBild <> "" And altesBild <> neuesBild Then s = Dokument_Loeschen(altesBild)
             If neuesBild <> "" And altesBild <> neuesBild Then
-                ' Under Aendern a failed copy shows no message and neuesBild keeps its name.
+                ' Under Aendern a failed copy shows a message and the old picture is kept.
                 s = (Dokument_kopieren_in_DokuPfad(BildPfadDateiUrsprung, neuesBild) = 0)
-                If s Then neuesBild = Path.GetFileName(neuesBild)
+                If s Then
+                    neuesBild = Path.GetFileName(neuesBild)
+                Else
+                    MessageBox.Show("Die Bilddatei konnte nicht übernommen werden.", "Anbindung der Bilddatei war nicht möglich", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    neuesBild = altesBild
+                End If
             End If
+            If altesBild <> "" And altesBild <> neuesBild Then s = Dokument_Loeschen(altesBild)
         End If
     End Sub
 
@@ -203,13 +208,13 @@ Partial Public Class Form_Vermoegenswerte
         'Hier soll die Verknüpfung aufgebaut werden und die zugehörige Liste gefüllt werden.
         If e.TabPage.Name = "TabPage_Vertragsverknuepfung" Then
             ' Links are stored by this asset's ID, so an unsaved record has nothing to link to.
-            ' The tab is switched back to the first page.
+            ' The switch to this tab is cancelled.
             If AenderArt = eAenderArt.Neu Or oVW.oVermVerb.ID.ToString() = Guid.Empty.ToString() Then
                 'Wenn der Satz neu angelegt wurde, kann noch nicht über IDs verknüpft werden
                 MessageBox.Show("Diese Daten können noch nicht geladen werden." & vbNewLine & _
                                         "Bitte speichern Sie zuerst den Vermögensgegenstand anhand des Buttons 'Speichern'.", _
                                         "Verknüpfungen mit Einnahmen / Ausgaben", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                TabControl1.SelectedIndex = 0
+                e.Cancel = True
             Else
                 ' The table is loaded only once per form. Later changes refresh it through
                 ' DT_aus_DB_Aktualisieren.
