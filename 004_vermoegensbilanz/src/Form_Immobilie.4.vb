@@ -261,7 +261,7 @@ Partial Public Class Form_Immobilie
                 MessageBox.Show("Diese Daten können noch nicht geladen werden." & vbCrLf & _
                                 "Bitte speichern Sie zuerst die Immobilie anhand des Buttons 'Speichern'.", _
                                 "Verknüpfungen mit Einnahmen / Ausgaben", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                TabControl1.SelectedIndex = 0
+                e.Cancel = True
                 Exit Sub
             End If
             ' The query runs once per dialog, and later visits reuse dt. The sums are recomputed
