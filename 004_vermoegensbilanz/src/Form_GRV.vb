@@ -60,7 +60,7 @@ Public Class Form_GRV
             lbl_LoeschFrage.Visible = True
             oForm.ControlsSperren(True)
             ' Focus on Abbrechen so pressing Enter cancels rather than deletes.
-            but_Abbrechen.Focus()
+            ActiveControl = but_Abbrechen
         End If
 
         If AenderArt = eAenderArt.Anzeigen Then
