@@ -53,7 +53,7 @@ Partial Public Class Form_Gehalt
             but_loeschen.Visible = False
             lbl_LoeschFrage.Visible = True
             oForm.ControlsSperren(True)
-            but_Abbrechen.Focus()
+            ActiveControl = but_Abbrechen
         End If
         If AenderArt = eAenderArt.Anzeigen Or AenderArt = eAenderArt.AnzeigenAendern Then
             Text &= " | anzeigen"
