@@ -136,7 +136,7 @@ Partial Public Class Form_Versicherung
             oForm.ControlsSperren(True)
             Me.but_WahlNeu.Enabled = False
             ' In delete mode the focus starts on cancelling, not on a confirming button.
-            Me.but_Abbrechen.Focus()
+            Me.ActiveControl = Me.but_Abbrechen
         End If
         '
         If AenderArt = M_Prog.eAenderArt.Anzeigen Then
