@@ -419,10 +419,11 @@ Public Class Form_Vertraege
                 oLi.Tag = oData(i)("ID")
                 LiV_Vertraege.Items.Add(oLi)
             Next
-            LiV_Vertraege.EndUpdate()
         Catch ex As Exception
             ' Errors are reported and the list keeps whatever items were added before the failure.
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV_Vertraege.EndUpdate()
         End Try
 
     End Sub
