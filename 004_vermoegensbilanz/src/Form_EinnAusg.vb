@@ -506,11 +506,10 @@ Public Class Form_EinnAusg
                     .Items.Add(Liste)
                 Next i
 
-                LIV.EndUpdate()
-
             Catch ex As System.Exception
                 Class_Fehler.Fehler(ex)
             Finally
+                LIV.EndUpdate()
             End Try
 
         End With
@@ -604,11 +603,10 @@ Public Class Form_EinnAusg
                     .Items.Add(Liste)
                 Next i
 
-                LIV.EndUpdate()
-
             Catch ex As System.Exception
                 Class_Fehler.Fehler(ex)
             Finally
+                LIV.EndUpdate()
             End Try
 
         End With
@@ -686,10 +684,10 @@ Public Class Form_EinnAusg
 
                 Next
 
-                lvLiveinnehmen.EndUpdate()
-
             Catch ex As Exception
                 Class_Fehler.Fehler(ex, "Form EinnAusg | Daten_einlesen_EA_NurKategorien")
+            Finally
+                lvLiveinnehmen.EndUpdate()
             End Try
 
         End With
@@ -766,10 +764,10 @@ Public Class Form_EinnAusg
 
                 Next
 
-                lvLiveinnehmen.EndUpdate()
-
             Catch ex As Exception
                 Class_Fehler.Fehler(ex, "Form EinnAusg | Daten_einlesen_EA_NurKategorien")
+            Finally
+                lvLiveinnehmen.EndUpdate()
             End Try
 
         End With
