@@ -332,9 +332,10 @@ Public Class Form_CSVImportEinstellungsAssistent
                         .Items.Add(lvwitem)
 
                     Next
-                    ListViewCSV.EndUpdate()
                 Catch ex As Exception
                     Fehler(ex)
+                Finally
+                    ListViewCSV.EndUpdate()
                 End Try
             End With
         Catch ex As Exception
