@@ -207,9 +207,10 @@ Public Class Form_Assets
                     If oA.dtAS.Rows(i).Item("wae_WertAktuell") = 0 Then lvi.SubItems(0).ForeColor = Color.Gray
                     .Items.Add(lvi)
                 Next
-                .EndUpdate()
             Catch ex As Exception
                 Call Class_Fehler.Fehler(ex)
+            Finally
+                .EndUpdate()
             End Try
         End With
     End Sub
