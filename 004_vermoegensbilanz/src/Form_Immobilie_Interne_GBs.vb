@@ -72,10 +72,11 @@ Partial Public Class Form_Immobilie
                 lvitem.Tag = oRow.Item("ID") ' in richtiger Reihenfolge einfügne (falls Feld später sortiert wird, kann hier Datum stehen)
                 LiV_A2.Items.Add(lvitem)
             Next
-            LiV_A2.EndUpdate()
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV_A2.EndUpdate()
         End Try
 
     End Sub
