@@ -143,9 +143,10 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
                 LiVIt = New ListViewItem(ovv.DT_GL.Rows(intDTZeile)("Gliederung_Text").ToString)
                 LiV.Items.Add(LiVIt)
             Next
-            LiV.EndUpdate()
         Catch ex As Exception
             Call Class_Fehler.Fehler(ex)
+        Finally
+            LiV.EndUpdate()
         End Try
     End Sub
 
