@@ -255,9 +255,10 @@ Public Class Form_VVBilanz
 
                 LiV.Items.Add(LiVeintrag)
             Next
-            LiV.EndUpdate()
         Catch ex As Exception
             Class_Fehler.Fehler(ex)
+        Finally
+            LiV.EndUpdate()
         End Try
     End Sub
     Public Sub NeuEinlesen_Daten(ByVal DBeinlesen As Boolean)
