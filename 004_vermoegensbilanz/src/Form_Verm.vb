@@ -310,10 +310,11 @@ Public Class Form_Verm
 
                     .Items.Add(ListItem)
                 Next
-                .EndUpdate()
             Catch ex As Exception
                 ' Rows added before the error stay in the list.
                 Class_Fehler.Fehler(ex)
+            Finally
+                .EndUpdate()
             End Try
         End With
     End Sub
@@ -344,9 +345,10 @@ Public Class Form_Verm
                     ListItem.SubItems.Add(Format(drow("BetragIst"), "Standard"))
                     .Items.Add(ListItem)
                 Next
-                .EndUpdate()
             Catch ex As Exception
                 Class_Fehler.Fehler(ex)
+            Finally
+                .EndUpdate()
             End Try
         End With
     End Sub
