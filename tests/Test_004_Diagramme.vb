@@ -91,4 +91,31 @@ Public Class Test_004_Diagramme
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Verbindlichkeit_der_Historie_bleibt_nach_Aenderung_Verbindlichkeit()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        ' a saved liability held by both persons: the grid shows it as -1.000,00
+        Test_004_Formulare.Sql("INSERT INTO VermEntwicklung (ID, ID__idKunde, dat_Datum, txt_Beschreibung, wae_Wert, wae_Wert1, wae_Wert2, jn__VermFord, byt_bPers, byt_bKategorie, txt_Kategorie, lon_Art) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, {Guid {" & M_Prog.IDKunde.ToString & "}}, " & Service.DatumInSQL(Today) & ", 'Darlehen', 1000, 600, 400, False, 3, 1, 'Darlehen', 0)")
+        Hauptfenster.Aufrufen(f, "VermögensentwicklungToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Meldungen.Abholen()
+        Dim c As Form_VermEntw_Chart = f.PanelF.Controls.OfType(Of Form_VermEntw_Chart).Single
+        Dim Angezeigt As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vermoegensentwicklung)(Sub() c.but_HVE.PerformClick(),
+                                                                                    Sub(d)
+                                                                                        d.ListBox1.SelectedIndex = 0
+                                                                                        d.DGV.Rows(0).Selected = True
+                                                                                        d.but_Aendern.PerformClick()
+                                                                                        Angezeigt = d.txtwWert.Text
+                                                                                        d.txtwWert.Text = "-1.200,00"
+                                                                                        d.but_ok.PerformClick()
+                                                                                        d.Close()
+                                                                                    End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("-1.000,00", Angezeigt)
+        ' still a liability, its new amount split 720 / 480 as before
+        Assert.Equal("1200|False|720|480", String.Join("|", CDec(Test_004_Formulare.Sql("SELECT wae_Wert FROM VermEntwicklung")), CBool(Test_004_Formulare.Sql("SELECT jn__VermFord FROM VermEntwicklung")),
+                                                       CDec(Test_004_Formulare.Sql("SELECT wae_Wert1 FROM VermEntwicklung")), CDec(Test_004_Formulare.Sql("SELECT wae_Wert2 FROM VermEntwicklung"))))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
