@@ -92,6 +92,7 @@ Partial Public Class Form_Depot1
             Dim oKurzForm As New Form_KurzhinweisNEU(1, "Wertpapiere", _
                   "Es wurde noch kein Wertpapierdepot angelegt.", 2, 1) 'Button Immobilie verschieben 
             oKurzForm.ShowDialog()
+            oKurzForm.Dispose()
             Me.Visible = False
         Else
             ' The collected names only get their prefix once at least one depot was found. The
