@@ -335,6 +335,7 @@ CR:
                 f.Label1.Text = "Fehler im Dokumentensystem:"
                 f.TextBox1.Text = sFehler
                 f.ShowDialog()
+                f.Dispose()
             End If
 
             'Verwaiste Dokumente verschieben
