@@ -437,7 +437,7 @@ Public Class cPersonen
             Fehler(ex, "cPersonen > DatenLesenAusDB1")
         Finally
             oDB.Conn.Close()
-            DR.Close()
+            If DR IsNot Nothing Then DR.Close()
         End Try
     End Sub
 
