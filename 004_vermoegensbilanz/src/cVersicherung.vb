@@ -158,7 +158,7 @@ Public Class cDetailVersicherung
             Class_Fehler.Fehler(ex, "cDetailVersicherung > DatenLesenAusDB1")
         Finally
             oDB.Conn.Close()
-            dr.Close()
+            If dr IsNot Nothing Then dr.Close()
 
         End Try
 
@@ -553,7 +553,7 @@ Public Class cVersicherung
             Class_Fehler.Fehler(ex, "cVersicherung > DatenLesenAusDB1")
         Finally
             oDB.Conn.Close()
-            dr.Close()
+            If dr IsNot Nothing Then dr.Close()
         End Try
     End Sub
 
