@@ -139,7 +139,7 @@ Public Class cVermEntwicklung
             Fehler(ex, "cVermEntwicklung > DatenLesenAusDB1")
         Finally
             oDB.Conn.Close()
-            oRead.Close()
+            If oRead IsNot Nothing Then oRead.Close()
         End Try
     End Sub
 
