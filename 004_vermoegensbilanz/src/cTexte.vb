@@ -110,7 +110,20 @@ Public Class cTexte
     End Sub
 
     Overloads Sub DatenLesenAusDB(ByVal IDKunde As Guid, ByVal Art As String)
-        Me._ID = ID
+        ' The ID of the customer's text of this kind; none found gives Guid.Empty, so nothing is read.
+        Dim Cmd As New OleDb.OleDbCommand("SELECT ID FROM Texte WHERE ID__idKunde = @idKunde AND txt_Art = @Art", oDB.Conn)
+        Cmd.Parameters.Add("@idKunde", OleDb.OleDbType.Guid).Value = IDKunde
+        Cmd.Parameters.Add("@Art", OleDb.OleDbType.VarChar).Value = Art
+        Me._ID = Guid.Empty
+        Try
+            oDB.Conn.Open()
+            Dim Erg As Object = Cmd.ExecuteScalar()
+            If Erg IsNot Nothing AndAlso Not IsDBNull(Erg) Then Me._ID = CType(Erg, Guid)
+        Catch ex As System.Exception
+            Class_Fehler.Fehler(ex, "cTexte > DatenLesenAusDB, IDKunde: " & IDKunde.ToString)
+        Finally
+            oDB.Conn.Close()
+        End Try
         DatenLesenAusDB1()
     End Sub
 
