@@ -482,8 +482,8 @@ Public Class Class_Fondssparen
                 Dynend = .Bis
             End If
 
-            ' The start amount holds from Ab. If Dynstart equals Ab, this second Add throws
-            ' because the key already exists.
+            ' The start amount holds from Ab. If Dynstart equals Ab, the raised amount below
+            ' replaces it.
             Beitragsliste.Add(.Ab, DynBetrag)
 
             ' The first raise applies at Dynstart. Example: 100.00 at 3% gives 103.00 at Dynstart,
@@ -491,7 +491,7 @@ Public Class Class_Fondssparen
             DynBetrag = DynBetrag + DynBetrag * .DynProz / 100
             DynBetrag = KfmRunden(DynBetrag, 2)
 
-            Beitragsliste.Add(Dynstart, DynBetrag)
+            Beitragsliste(Dynstart) = DynBetrag
             Do
                 ' With DynIntervall 0 the date repeats and Add throws on the duplicate key.
                 i = i + .DynIntervall
