@@ -415,13 +415,12 @@ Partial Public Class Class_EinAus_Umsaetze
             If bis = New Date Then fgBisAuto = #1/1/2100#
             Beitragsliste.Clear()
             ' The start amount is keyed at ab and the amount already raised once is keyed at
-            ' DynStart. If ab equals DynStart, Add throws, the error is reported, and the list
-            ' stays as built so far.
+            ' DynStart. If ab equals DynStart, the raised amount replaces the start amount.
             Beitragsliste.Add(ab, ZahlBeitrag)
 
             ZahlBeitrag += ZahlBeitrag * dynProz / 100
             ZahlBeitrag = Class_KfmRechnen.KfmRunden(ZahlBeitrag, 2)
-            Beitragsliste.Add(rngZahlDate, ZahlBeitrag)
+            Beitragsliste(rngZahlDate) = ZahlBeitrag
 
             ' One raise per DynIntervall months after DynStart; DateSerial rolls month overflow
             ' into later years. Example: 100 at 5 % every 12 months gives 100 (ab), 105
