@@ -166,4 +166,32 @@ Public Class Test_004_Fondssparen
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Beendete_dynamische_Rate_zaehlt_nicht_mehr_zur_Rate_heute()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim ID As Guid = Sparplan_anlegen(f)
+        Meldungen.Abholen()
+        ' a dynamic instalment 2024-2025, 100,00 monthly raised by 3 % from 2025: ended, so today's rate stays 0
+        Dim Aus As String = "x"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Fondssparen)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, ID, M_Prog.eAenderArt.Aendern),
+            Sub(d)
+                Aus = Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                    Sub(b)
+                                                                        b.txtdAb.Text = "01.01.2024"
+                                                                        b.txtdBis.Text = "31.12.2025"
+                                                                        b.chk_Dyn.Checked = True
+                                                                        b.txtwDynStartBetrag.Text = "100,00"
+                                                                        b.txtpDynProz.Text = "3"
+                                                                        b.txtdDynStart.Text = "01.01.2025"
+                                                                        b.but_ok.PerformClick()
+                                                                    End Sub)
+                Aus &= d.DGV.Rows.Count & "|" & d.lblwEinbezahlt.Text
+                d.but_ok.PerformClick()
+            End Sub))
+        ' 12 × 100,00 fixed, then 12 × 100,00 and 12 × 103,00 dynamic
+        Assert.Equal("2|3.636,00", Aus)
+        Assert.Equal(0D, CDec(Wert(ID, "VermVerb", "wae_Rate")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
