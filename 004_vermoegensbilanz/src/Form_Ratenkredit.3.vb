@@ -5,6 +5,8 @@ Imports DevExpress.XtraEditors.Repository
 Partial Public Class Form_Ratenkredit
     Inherits System.Windows.Forms.Form
 
+    Private bDatenFehler As Boolean
+
     ''' <summary>
     ''' Builds the loan's cash flows (payout, fees, every rate) and shows the effective rate in
     ''' lblpRendite, or leaves it empty when none can be computed.
@@ -71,6 +73,7 @@ Partial Public Class Form_Ratenkredit
 
         Catch exp As Exception
             lblpRendite.Text = ""
+            Exit Sub
         End Try
 
         EffZinsSatz = oXIR.GetEffzinssatz
@@ -195,6 +198,7 @@ Partial Public Class Form_Ratenkredit
 
 
         DatenSpeichernInDB()
+        If bDatenFehler Then Exit Sub
 
         ' Result is set before hiding; the form is only hidden, so the caller can still read
         ' GetResult.
@@ -223,6 +227,7 @@ Partial Public Class Form_Ratenkredit
         If Not Validierung() Then Exit Sub
 
         DatenSpeichernInDB()
+        If bDatenFehler Then Exit Sub
 
         ' Later saves run as changes, so idKunde is only set on the first save.
         Text = " Ratenkredit | ändern"
@@ -237,7 +242,9 @@ Partial Public Class Form_Ratenkredit
     Private Sub DatenSpeichernInDB()
 
         ' On delete the form values are not copied into the objects.
+        bDatenFehler = False
         If AenderArt <> M_Prog.eAenderArt.Loeschen Then DatenFromFormToObj()
+        If bDatenFehler Then Exit Sub
 
         oRKr.Projektdaten_Speichern(AenderArt)
 
@@ -475,6 +482,7 @@ Partial Public Class Form_Ratenkredit
 
         Catch ex As Exception
 
+            bDatenFehler = True
             Class_Fehler.Fehler(ex, "Form_Ratenkredit > DatenFromFormToObj")
 
         End Try
