@@ -567,6 +567,7 @@ Partial Public Class Form_Sparbrief
     End Sub
     Private Sub Zahlungsplan_berechnen_1(mitSteuer As Boolean)
 
+        If chk_effStuecke.Checked Then byt_Vertragseigner = comiVertragseigner.Tag
         ' An owner of 0 means none was set, so the depot holder's tax data is used.
         If byt_Vertragseigner = 0 Then
             'Steuerdaten des Depot-Inhabers/Kontoinhabers werden eingesetzt
@@ -576,7 +577,7 @@ Partial Public Class Form_Sparbrief
         Dim berücksicht_KiSt As Boolean
         Dim berücksicht_SolZ As Boolean
         Dim zkirche As Double
-        oPersonen.SteuerZastKirche(CType(comiVertragseigner.Tag, Byte), berücksicht_KiSt, berücksicht_SolZ, zkirche)
+        oPersonen.SteuerZastKirche(byt_Vertragseigner, berücksicht_KiSt, berücksicht_SolZ, zkirche)
 
         Dim zSteuer, zSolZ As Boolean
 
@@ -584,7 +585,8 @@ Partial Public Class Form_Sparbrief
         zSteuer = True : If Not mitSteuer Then zSteuer = False
         If berücksicht_KiSt Then zSteuer = False
 
-        zSolZ = True : If Not berücksicht_SolZ Then zSolZ = False : If Not mitSteuer Then zSolZ = False
+        zSolZ = True : If Not berücksicht_SolZ Then zSolZ = False
+        If Not mitSteuer Then zSolZ = False
 
         oSpBr.oZP.Vorgaben_Setzen(zSteuer, zSteuer, zSolZ, False, zkirche, 0, 2000, 0)
         Call Zahlungsplan(False)
