@@ -61,6 +61,7 @@ Public Class Form_Taschenrechner
         g.DrawLine(myPen, 0, 0, 0, Me.Height) 'links
         g.DrawLine(myPen, Me.Width - 1, 0, Me.Width - 1, Me.Height - 1) 'rechts
         g.DrawLine(myPen, 0, Me.Height - 1, Me.Width - 1, Me.Height - 1) 'unten
+        myPen.Dispose()
     End Sub
 
     Private Sub But_Zahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_9.Click, But_8.Click, But_7.Click, But_6.Click, But_5.Click, But_4.Click, But_3.Click, But_2.Click, But_0.Click, But_1.Click, But_komma.Click
@@ -309,7 +310,7 @@ Public Class Form_Taschenrechner
                     End If
                 End If
             Case "/"
-                If IsNumeric(Mid(s, 2)) Then
+                If IsNumeric(Mid(s, 2)) AndAlso CType(Mid(s, 2), Decimal) <> 0 Then
                     speicherZahl /= CType(Mid(s, 2), Decimal)
                     If rad_Whrg.Checked Then
                         speicherZahl = CDec(Class_KfmRechnen.KfmRunden(CDbl(speicherZahl), 2))
@@ -335,7 +336,7 @@ Public Class Form_Taschenrechner
 
     Private Sub but_Loeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Loeschen.Click
         ' Removes the selected row and then recalculates the result rows.
-        ListBox1.Items.Remove(ListBox1.SelectedItem)
+        If ListBox1.SelectedIndex >= 0 Then ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
         Nachrechnen()
     End Sub
     Private Sub Nachrechnen()
@@ -359,10 +360,16 @@ Public Class Form_Taschenrechner
                 Case "*"
                     If IsNumeric(Mid(s, 2)) Then
                         speicherZahl *= CType(Mid(s, 2), Decimal)
+                        If rad_Whrg.Checked Then
+                            speicherZahl = CDec(Class_KfmRechnen.KfmRunden(CDbl(speicherZahl), 2))
+                        End If
                     End If
                 Case "/"
-                    If IsNumeric(Mid(s, 2)) Then
+                    If IsNumeric(Mid(s, 2)) AndAlso CType(Mid(s, 2), Decimal) <> 0 Then
                         speicherZahl /= CType(Mid(s, 2), Decimal)
+                        If rad_Whrg.Checked Then
+                            speicherZahl = CDec(Class_KfmRechnen.KfmRunden(CDbl(speicherZahl), 2))
+                        End If
                     End If
                 Case "%"
                     If IsNumeric(Mid(s, 2)) Then
