@@ -278,4 +278,35 @@ Public Class Test_004_Darlehen
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An instalment loan with quarterly rates: the last of 4 rates from 01.04.2020 falls due on
+    ''' 01.01.2021, three intervals after the first, and the effective rate counts only those 4 rates.
+    ''' </summary>
+    <Fact>
+    Public Sub Ratenkredit_vierteljaehrlich_endet_mit_der_letzten_Rate()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Try
+            Dim Bis As String = "", Rendite As String = ""
+            Dim Offen As String = Neu(Of Form_Ratenkredit)(f, "sonstige Kredite und Darlehen", "Ratenkredit",
+                Sub(d)
+                    d.txtdStartdatum.Text = "01.01.2020"
+                    d.txtwStartwert.Text = "371,71"
+                    d.txtdAb.Text = "01.04.2020"
+                    d.txtiRatenanzahl.Text = "4"
+                    d.comiIntervallAllMon.SelectedIndex = d.comiIntervallAllMon.FindStringExact("vierteljährlich")
+                    d.txtwBetrag.Text = "100,00"
+                    d.but_NeuBerechnen.PerformClick()
+                    Bis = d.lbldbis.Text
+                    Rendite = d.lblpRendite.Text
+                    d.but_Abbrechen.PerformClick()
+                End Sub)
+            Assert.True(Offen = "", Offen)
+            Assert.Equal("01.01.2021", Bis)
+            ' 4 quarterly rates of 100 repay 100 · (1 − 1,03^−4) / 0,03 = 371,71 at 3 % a quarter: 1,03^4 − 1 = 12,55 %
+            Assert.Equal("12,55", Rendite)
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
 End Class
