@@ -168,7 +168,7 @@ Public Class Test_004_Einstellungen
             Meldungen.Abholen()
             s.txt_SQL.Text = "SELECT * FROM Gibtsnicht"
             s.but_senden.PerformClick()
-            Assert.Contains("gibtsnicht", Meldungen.Abholen())
+            Assert.Contains("Gibtsnicht", Meldungen.Abholen())
             s.Close()
         Finally
             M_Prog.Entwicklung = False
