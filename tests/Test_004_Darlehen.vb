@@ -309,4 +309,33 @@ Public Class Test_004_Darlehen
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An instalment loan of 2 monthly rates whose deviating last rate falls due today: both rates
+    ''' count as paid, so the balance worked out is 0, not one regular rate less than nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub Ratenkredit_letzte_abweichende_Rate_heute_nichts_mehr_offen()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Try
+            Dim Stand As String = ""
+            Dim Offen As String = Neu(Of Form_Ratenkredit)(f, "sonstige Kredite und Darlehen", "Ratenkredit",
+                Sub(d)
+                    d.txtdStartdatum.Text = Today.AddMonths(-2).ToShortDateString
+                    d.txtwStartwert.Text = "150,00"
+                    d.txtdAb.Text = Today.AddMonths(-1).ToShortDateString
+                    d.txtiRatenanzahl.Text = "2"
+                    d.comiIntervallAllMon.SelectedIndex = d.comiIntervallAllMon.FindStringExact("monatlich")
+                    d.txtwBetrag.Text = "100,00"
+                    d.txtwAbwLetzteRate.Text = "50,00"
+                    d.but_NeuBerechnen.PerformClick()
+                    Stand = d.txtwWertAktuell.Text
+                    d.but_Abbrechen.PerformClick()
+                End Sub)
+            Assert.True(Offen = "", Offen)
+            Assert.Equal(0, CDbl(Stand))
+        Finally
+            Hauptfenster.Schliessen(f)
+        End Try
+    End Sub
+
 End Class
