@@ -223,7 +223,7 @@ Partial Public Class Form_Fondssparen
 
             o_WP.KursProXNW = 1
             If fWPDaten.chk_KursAktualisierung.Checked = True Then
-                o_WP.ArtKursAktu = 1
+                If o_WP.ArtKursAktu = 0 OrElse o_WP.ArtKursAktu = Byte.MaxValue Then o_WP.ArtKursAktu = 1
             Else
                 o_WP.ArtKursAktu = 0
             End If
@@ -249,7 +249,7 @@ Partial Public Class Form_Fondssparen
                 Else
                     o_WP.KursAktu2 = ""
                 End If
-            Else
+            ElseIf o_WP.ArtKursAktu = 0 Then
                 o_WP.KursAktu1 = ""
                 o_WP.KursAktu2 = ""
             End If
