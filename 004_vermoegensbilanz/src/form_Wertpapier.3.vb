@@ -264,7 +264,7 @@ Partial Public Class Form_Wertpapier
                     .Quellensteuersatz = fWPDaten.TxtpQSteuerPZINS.Tag
                 End If
                 If fWPDaten.chk_KursAktualisierung.Checked Then
-                    .ArtKursAktu = 1
+                    If .ArtKursAktu = 0 OrElse .ArtKursAktu = Byte.MaxValue Then .ArtKursAktu = 1
                 Else
                     .ArtKursAktu = 0
                 End If
@@ -292,7 +292,7 @@ Partial Public Class Form_Wertpapier
                     Else
                         .KursAktu2 = ""
                     End If
-                Else
+                ElseIf .ArtKursAktu = 0 Then
                     .KursAktu1 = ""
                     .KursAktu2 = ""
                 End If
