@@ -295,4 +295,28 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>Delete answered with No leaves the dialog in change mode: OK then saves the edit and does not delete the partner (issue 42).</summary>
+    <Fact>
+    Public Sub Vertragspartner_Loeschen_mit_Nein_dann_OK_speichert_die_Aenderung()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim ID As Guid = Partner_anlegen("Nein Partner")
+        Hauptfenster.Aufrufen(f, "VertragspartnerToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim vp As Form_Vertragspartner = f.PanelF.Controls.OfType(Of Form_Vertragspartner).Single
+        vp.DGV_VP.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("txt_Firma1").Value) = "Nein Partner").Selected = True
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Vertragspartner_Dialog)(Sub() vp.but_Aendern.PerformClick(),
+            Sub(d)
+                Meldungen.Knopf = 1     ' No to "Vertragspartner wirklich löschen?"
+                Try
+                    d.But_Loeschen.PerformClick()
+                Finally
+                    Meldungen.Knopf = -1
+                End Try
+                d.txt_Ort.Text = "Neustadt"
+                d.but_OK.PerformClick()
+            End Sub))
+        Assert.Contains("wirklich löschen", Meldungen.Abholen())
+        Assert.Equal("Neustadt", CStr(Test_004_Formulare.Sql("SELECT txt_Ort FROM Vertragspartner WHERE ID = {Guid {" & ID.ToString & "}}")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class
