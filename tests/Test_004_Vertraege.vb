@@ -319,4 +319,18 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>A new contract from the contract list: the chosen category's own remark shows in the choice dialog, whose list spans four kinds (issue 42).</summary>
+    <Fact>
+    Public Sub Neuer_Vertrag_zeigt_die_Bemerkung_der_gewaehlten_Kategorie()
+        Test_004_Formulare.Starten()
+        Dim Bemerkung As String = ""
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Wahl)(Sub() M_Prog.Dialogaufruf_NEUANLAGE(M_Prog.eAbsender.Vertrag, ""),
+                                                                   Sub(w)
+                                                                       w.LiB_Kategorie.SelectedItem = "Versicherungen"
+                                                                       Bemerkung = w.lbl_Bemerkung.Text
+                                                                       w.but_Abbrechen.PerformClick()
+                                                                   End Sub))
+        Assert.StartsWith("EMPFEHLUNG: Erfassen Sie Versicherungen", Bemerkung)
+    End Sub
+
 End Class
