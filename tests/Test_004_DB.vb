@@ -143,6 +143,30 @@ Public Class Test_004_DB
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>A4: "ungenutzte ... löschen" keeps a partner that only an insurance offer uses.</summary>
+    <Fact>
+    Public Sub Ungenutzte_Daten_loeschen_behaelt_den_Partner_eines_Angebots()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Partner As Guid = Guid.NewGuid
+        Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Kurzbezeichnung) VALUES ({Guid {" & Partner.ToString & "}}, 'Versicherer')")
+        Test_004_Formulare.Sql("INSERT INTO Versicherungsangebote (ID, ID__idVertragspartner) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, {Guid {" & Partner.ToString & "}})")
+        Dim Ordner As String = Path.Combine(Path.GetTempPath, "Test_004_DB_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Ordner)
+        Meldungen.Knopf = 0
+        Try
+            Dim e As Form_Einstellungen = Test_004_Einstellungen.Einstellungen_oeffnen(f)
+            e.TabControl1.SelectedTab = e.TP_Datenbank
+            Dim t As Timer = Test_001.Dialoge("", Path.Combine(Ordner, "vor-reorg.zip"))
+            e.but_ReorgDatenLoeschen.PerformClick()
+            t.Stop()
+            Assert.Contains(vbCrLf & "0 Vertragspartner gelöscht", Meldungen.Abholen())
+            Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM Vertragspartner WHERE ID={Guid {" & Partner.ToString & "}}")))
+        Finally
+            Meldungen.Knopf = -1
+        End Try
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     ''' <summary>A5: Extras > "Alle Datenbanken löschen..." makes its backup, then deletes nothing on an answer other than "JA".</summary>
     <Fact>
     Public Sub Alle_Datenbanken_loeschen_ohne_JA_loescht_nichts()
