@@ -19,6 +19,7 @@ Public Class Form_gesetzlAE
     Private oLiKat As New cListenKategorie
     Private jnKatEinlesen As Boolean = False
     Private jnBezEinlesen As Boolean = False
+    Private jnDatenFehler As Boolean = False
     Private VNr As Long
     Private FDoc As Form_Dokumente
     Private FInfo As Form
@@ -436,6 +437,7 @@ Public Class Form_gesetzlAE
         DatenSpeichernInDB()
 
         Me.Cursor = Cursors.Default
+        If jnDatenFehler Then Exit Sub
 
         ' Callers read this through GetResult. It stays Abbruch unless a save ran, so closing by
         ' the window button also reports a cancel.
@@ -452,8 +454,10 @@ Public Class Form_gesetzlAE
     End Sub
     Private Sub DatenSpeichernInDB()
 
+        jnDatenFehler = False
         If AenderArt <> eAenderArt.Loeschen Then
             DatenFromFormToObj()
+            If jnDatenFehler Then Exit Sub
         End If
 
         oVEA.Projektdaten_Speichern(AenderArt)
@@ -570,8 +574,8 @@ Public Class Form_gesetzlAE
                 .Faellig = dtp_Faellig.Tag
                 .Ab = txtdAb.Tag
                 .Bis = txtdBis.Tag
-                ' This fails if the tag does not hold a Guid string. The catch then reports it,
-                ' and the Termine blocks below stay unset.
+                ' This fails if the tag does not hold a Guid string. The catch then reports it, nothing
+                ' is saved and the form stays open.
                 .KontoNr = New Guid(ComiKontoNr.Tag.ToString)
                 .Zahlungsart = comiZahlungsart.Tag
                 .Dialogseite = 1
@@ -627,6 +631,7 @@ Public Class Form_gesetzlAE
             End With
 
         Catch oErr
+            jnDatenFehler = True
             Class_Fehler.Fehler(oErr, "Form_gesetzlAnprVerpfl > DatenFromFormToObj")
         End Try
 
