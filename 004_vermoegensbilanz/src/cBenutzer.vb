@@ -130,7 +130,7 @@ Public Class cBenutzer
             Fehler(ex, "cBenutzer > DatenLesenAusDB1")
         Finally
             If Not MitTR Then oDB.Conn.Close()
-            oRead.Close()
+            If oRead IsNot Nothing Then oRead.Close()
         End Try
     End Sub
 
