@@ -243,7 +243,7 @@ Public Class cDepottoepfe
             Class_Fehler.Fehler(ex, "cDepottoepfe > DatenLesenAusDB1")
         Finally
             oDB.Conn.Close()
-            Reader.Close()
+            If Reader IsNot Nothing Then Reader.Close()
         End Try
     End Sub
 
