@@ -181,7 +181,7 @@ Public Class cDetailBausparvertrag
             Class_Fehler.Fehler(ex, "cDetailBausparvertrag > DatenLesenAusDB1")
         Finally
             oDB.Conn.Close()
-            Reader.Close()
+            If Reader IsNot Nothing Then Reader.Close()
         End Try
     End Sub
 
