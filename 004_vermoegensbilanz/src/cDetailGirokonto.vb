@@ -190,10 +190,7 @@ Public Class cDetailGirokonto
                 If Not Reader.IsDBNull(Reader.GetOrdinal("byt_HabenzinsBerechnung")) Then _Habenzinsberechnung = Reader.Item("byt_HabenzinsBerechnung") Else _Habenzinsberechnung = 255
                 If Not Reader.IsDBNull(Reader.GetOrdinal("wae_HabenzinsDSKtoStand")) Then _HabenzinsDSKtoStand = Reader.Item("wae_HabenzinsDSKtoStand") Else _HabenzinsDSKtoStand = Double.MinValue
                 If Not Reader.IsDBNull(Reader.GetOrdinal("wae_SollzinsDSKtoStand")) Then _SollzinsDSKtoStand = Reader.Item("wae_SollzinsDSKtoStand") Else _SollzinsDSKtoStand = Double.MinValue
-                ' Unlike the other columns, a null here does not reset the field to Guid.Empty.
-                ' Reading a second record into the same object can therefore carry the previous
-                ' import setting over.
-                If Not Reader.IsDBNull(Reader.GetOrdinal("id__idUmsatzImportEinstellung")) Then _idUmsatzImportEinstellung = Reader.Item("id__idUmsatzImportEinstellung")
+                If Not Reader.IsDBNull(Reader.GetOrdinal("id__idUmsatzImportEinstellung")) Then _idUmsatzImportEinstellung = Reader.Item("id__idUmsatzImportEinstellung") Else _idUmsatzImportEinstellung = Guid.Empty
             End If
         Catch ex As Exception
             ' Errors are reported through Fehler and not rethrown, so the caller cannot tell a
@@ -201,7 +198,7 @@ Public Class cDetailGirokonto
             Fehler(ex, "cDetailGirokonto > DatenLesenAusDB")
         Finally
             oDB.Conn.Close()
-            Reader.Close()
+            If Reader IsNot Nothing Then Reader.Close()
         End Try
     End Sub
 
