@@ -518,7 +518,7 @@ Public Class Form_Ereignisse
         Dim IDKunde As Guid
         Try
             If DGV.SelectedRows.Count = 0 Then
-                Dim TT As New ToolTip
+                Dim TT As ToolTip = TT_Hinweis
                 TT.ToolTipTitle = "Keine Zeile markiert"
                 TT.ToolTipIcon = ToolTipIcon.Warning
                 TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
