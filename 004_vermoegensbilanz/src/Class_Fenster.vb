@@ -55,7 +55,7 @@ Public Class Class_Fenster
         NW
     End Enum
     Private MyTooltip As New ToolTip()
-    ' One warning tooltip serves both DGV_GewaehlteZeile_ID and its shared copy.
+    ' One warning tooltip serves DGV_GewaehlteZeile_ID, its shared copy and DGV_GewaehlteZeile_Tag.
     Private Shared DGVTooltip As New ToolTip()
 #End Region
 
@@ -507,14 +507,14 @@ Public Class Class_Fenster
         With DGV
             Try
                 If .SelectedRows.Count = 0 Then
-                    Dim toT As New ToolTip()
+                    Dim toT As ToolTip = DGVTooltip
                     toT.ToolTipTitle = "Keine Zeile markiert"
                     toT.ToolTipIcon = ToolTipIcon.Warning
                     toT.Show(" ", DGV, 50, 50, 1500)
                     Return Nothing
                 End If
                 If .SelectedRows.Count > 1 Then
-                    Dim toT As New ToolTip()
+                    Dim toT As ToolTip = DGVTooltip
                     toT.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
                     toT.ToolTipIcon = ToolTipIcon.Warning
 
