@@ -5,6 +5,9 @@ Imports vb = Microsoft.VisualBasic
 Partial Public Class Form_Bausparvertrag
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
     '-----Neubeitrag-Button
     Private Sub but_Neu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Neu.Click
         Dim datBeginn As Date = Nothing
@@ -36,7 +39,8 @@ Partial Public Class Form_Bausparvertrag
 
         Dim cEA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If cEA Is Nothing Then
-            Dim ttp As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim ttp As ToolTip = ttHinweis
             ttp.ToolTipTitle = "Keine Zeile markiert"
             ttp.ToolTipIcon = ToolTipIcon.Warning
             ttp.Show(" ", but_aendern, -30, -50, 1500)
@@ -61,7 +65,8 @@ Partial Public Class Form_Bausparvertrag
 
         Dim cEA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If cEA Is Nothing Then
-            Dim ttp1 As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim ttp1 As ToolTip = ttHinweis
             ttp1.ToolTipTitle = "Keine Zeile markiert"
             ttp1.ToolTipIcon = ToolTipIcon.Warning
             ttp1.Show(" ", but_LoeschenDGVR, -30, -50, 1500)
