@@ -2,6 +2,9 @@ Imports Vermoegensbilanz.M_Prog.eAenderArt
 Partial Public Class Form_Bundesschatzbrief
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Deklarationen und Initialisierung"
 
 #End Region
@@ -204,7 +207,8 @@ Partial Public Class Form_Bundesschatzbrief
         Text = " Bundesschatzbrief | ändern"
         ' After the first save, later saves and closing run in change mode.
         AenderArt = M_Prog.eAenderArt.Aendern
-        Dim tt As New ToolTip 'Daten wurden gespeichert
+        If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+        Dim tt As ToolTip = ttHinweis 'Daten wurden gespeichert
         tt.ToolTipTitle = "gespeichert" : tt.ToolTipIcon = ToolTipIcon.Info : tt.Show("Daten wurden gespeichert", _
             but_speichern, -20, -50, 1300)
     End Sub
