@@ -1,4 +1,7 @@
 Public Class Form_Dokumente_alle
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
     Dim ot As Class_DBTabelle
     ''' <summary>
     ''' Daten_Lesen does nothing while this is True, so the combo filling in Load cannot start a
@@ -279,7 +282,8 @@ Public Class Form_Dokumente_alle
                 Daten = LVItem.SubItems.Item(2).Text
             Next i
             If Daten = "" Then
-                Dim objHilfe As New System.Windows.Forms.ToolTip
+                If ttHinweis Is Nothing Then ttHinweis = New System.Windows.Forms.ToolTip(components)
+                Dim objHilfe As System.Windows.Forms.ToolTip = ttHinweis
                 objHilfe.ToolTipTitle = "Keine Zeile markiert"
                 objHilfe.ToolTipIcon = ToolTipIcon.Warning
                 objHilfe.Show("Bitte wählen Sie zuerst eine Zeile.", LiV, 50, 50, 1500)
@@ -345,7 +349,8 @@ Public Class Form_Dokumente_alle
                 LVItem = LiV.SelectedItems.Item(i)
             Next i
             If LVItem Is Nothing Then
-                Dim objHilfe As New System.Windows.Forms.ToolTip
+                If ttHinweis Is Nothing Then ttHinweis = New System.Windows.Forms.ToolTip(components)
+                Dim objHilfe As System.Windows.Forms.ToolTip = ttHinweis
                 objHilfe.ToolTipTitle = "Keine Zeile markiert"
                 objHilfe.ToolTipIcon = ToolTipIcon.Warning
                 objHilfe.Show("Bitte wählen Sie zuerst eine Zeile.", LiV, 50, 50, 1500)
