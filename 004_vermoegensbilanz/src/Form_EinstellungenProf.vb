@@ -5,6 +5,9 @@ Imports DevExpress.Utils
 Public Class Form_EinstellungenProf
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Variablendeklaration"
     Private oform As New Class_Fenster(Me)
 #End Region
@@ -182,7 +185,8 @@ Public Class Form_EinstellungenProf
         Else
             Me.Cursor = Cursors.WaitCursor
             DatenSpeichernInDB()
-            Dim backform As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim backform As ToolTip = ttHinweis
             backform.ToolTipTitle = "Daten dieser Seite wurden gespeichert"
             backform.ToolTipIcon = ToolTipIcon.Info
             ' Shown 150 px left of and 50 px above the button for 2000 ms.
