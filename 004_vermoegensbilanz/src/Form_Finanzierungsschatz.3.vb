@@ -8,6 +8,9 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class Form_Finanzierungsschatz
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Ertrag berechnen"
     ''' <summary>
     ''' Fills the total and to-date figures for gain, tax and net yield. Any exception leaves the
@@ -180,7 +183,8 @@ ControlChars.NewLine &
         Me.Text = " Finanzierungsschätze des Bundes | ändern"
         AenderArt = eAenderArt.Aendern
 
-        Dim tt As ToolTip = New ToolTip()
+        If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+        Dim tt As ToolTip = ttHinweis
 
         tt.ToolTipTitle = "gespeichert"
         tt.ToolTipIcon = ToolTipIcon.Info
