@@ -1,6 +1,9 @@
 Partial Public Class Form_Fondssparen
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Private Member"
 #End Region
 #Region "Einzahlung"
@@ -63,7 +66,8 @@ Partial Public Class Form_Fondssparen
         Dim zEA As cEinAus
         zEA = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If zEA Is Nothing Then
-            Dim tTip As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim tTip As ToolTip = ttHinweis
             tTip.ToolTipTitle = "Keine Zeile markiert"
             tTip.ToolTipIcon = ToolTipIcon.Warning
             tTip.Show(" ", but_aendern, -300, 50, 1500)
@@ -82,7 +86,8 @@ Partial Public Class Form_Fondssparen
         Dim zEA As cEinAus
         zEA = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If zEA Is Nothing Then
-            Dim tTip As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim tTip As ToolTip = ttHinweis
             tTip.ToolTipTitle = "Keine Zeile markiert"
             tTip.ToolTipIcon = ToolTipIcon.Warning
             tTip.Show(" ", but_aendern, -300, 50, 1500)
@@ -147,7 +152,8 @@ Partial Public Class Form_Fondssparen
         If eArt <> M_Prog.eAenderArt.Neu Then
             ID = oForm.DGV_GewaehlteZeile_ID(DGV_V)
             If ID = Guid.Empty Then
-                Dim tTip As New ToolTip
+                If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+                Dim tTip As ToolTip = ttHinweis
                 tTip.ToolTipTitle = "Keine Zeile markiert"
                 tTip.ToolTipIcon = ToolTipIcon.Warning
                 tTip.Show(" ", but_aendernV, -300, 50, 1500)
