@@ -4,6 +4,9 @@ Imports DevExpress.XtraEditors.Controls
 
 Public Class Form_GRV
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
     Private AenderArt As eAenderArt
     ''' <summary>
     ''' Starts as Abbruch so closing through the title bar reports a cancel.
@@ -236,7 +239,8 @@ Public Class Form_GRV
         but_loeschen.Visible = True
 
 
-        Dim oToolT As New ToolTip
+        If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+        Dim oToolT As ToolTip = ttHinweis
         oToolT.ToolTipTitle = "gespeichert"
         oToolT.ToolTipIcon = ToolTipIcon.Info
         ' The confirmation appears above the save button for 2000 ms.
@@ -377,7 +381,8 @@ Public Class Form_GRV
     Private Sub but_aendern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Aendern.Click
         Dim EA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If EA Is Nothing Then
-            Dim oToolT As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim oToolT As ToolTip = ttHinweis
             oToolT.ToolTipTitle = "Keine Zeile markiert"
             oToolT.ToolTipIcon = ToolTipIcon.Warning
             oToolT.Show(" ", but_Aendern, -300, 50, 1500)
@@ -397,7 +402,8 @@ Public Class Form_GRV
         Dim EA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
 
         If EA Is Nothing Then
-            Dim oToolT As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim oToolT As ToolTip = ttHinweis
             oToolT.ToolTipTitle = "Keine Zeile markiert"
             oToolT.ToolTipIcon = ToolTipIcon.Warning
             oToolT.Show(" ", but_Loeschen_DGV, -300, 50, 1500)
@@ -496,7 +502,8 @@ Public Class Form_GRV
         Dim EA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV_E)
 
         If EA Is Nothing Then
-            Dim oToolT As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim oToolT As ToolTip = ttHinweis
             oToolT.ToolTipTitle = "Keine Zeile markiert"
             oToolT.ToolTipIcon = ToolTipIcon.Warning
             oToolT.Show(" ", but_E_Aendern3, -300, 50, 1500)
@@ -516,7 +523,8 @@ Public Class Form_GRV
         Dim EA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV_E)
 
         If EA Is Nothing Then
-            Dim oToolT As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim oToolT As ToolTip = ttHinweis
             oToolT.ToolTipTitle = "Keine Zeile markiert"
             oToolT.ToolTipIcon = ToolTipIcon.Warning
             oToolT.Show(" ", but_E_Loeschen3, -300, 50, 1500)
