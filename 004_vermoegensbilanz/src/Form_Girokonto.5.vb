@@ -1,6 +1,9 @@
 Partial Public Class Form_Girokonto
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Variablendeklaration"
 
     'Umsätze
@@ -18,7 +21,8 @@ Partial Public Class Form_Girokonto
             If MyAaenderart <> M_Prog.eAenderArt.Neu Then
                 ID_Gewaehlt = oForm.DGV_GewaehlteZeile_ID(DGV_Ertraege)
                 If ID_Gewaehlt = System.Guid.Empty Then
-                    Dim MyTooltip As New ToolTip
+                    If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+                    Dim MyTooltip As ToolTip = ttHinweis
                     MyTooltip.ToolTipTitle = "Keine Zeile markiert"
                     MyTooltip.ToolTipIcon = ToolTipIcon.Warning
                     MyTooltip.Show(" ", Me.but_AendernErtraege, -30, -50, 1500)
