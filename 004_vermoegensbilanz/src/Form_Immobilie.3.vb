@@ -7,6 +7,9 @@ Imports System.IO
 Partial Public Class Form_Immobilie
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
     ' Set by DatenFromFormToObj when copying the form values into the objects failed.
     Private mbDatenUebernahmeFehler As Boolean
 
@@ -158,7 +161,8 @@ Partial Public Class Form_Immobilie
         AenderArt = M_Prog.eAenderArt.Aendern
         Me.Text = " Immobilie ändern"
 
-        Dim neuesTT As New ToolTip
+        If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+        Dim neuesTT As ToolTip = ttHinweis
         neuesTT.ToolTipTitle = "gespeichert"
         neuesTT.ToolTipIcon = ToolTipIcon.Info
         ' Shown for 1300 ms, 20 to the left of and 50 above the button.
