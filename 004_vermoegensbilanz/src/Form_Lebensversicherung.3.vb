@@ -5,6 +5,9 @@ Imports DevExpress.XtraEditors
 Partial Public Class Form_Lebensversicherung
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 
 #Region "Form: DGV"
 
@@ -34,7 +37,8 @@ Partial Public Class Form_Lebensversicherung
         If IsDate(txtdVertragsende.Text) = True Then dVE = CDate(txtdVertragsende.Text)
         oEa = CType(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
         If oEa Is Nothing = True Then
-            Dim but_OK1 As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim but_OK1 As ToolTip = ttHinweis
             but_OK1.ToolTipTitle = "Keine Zeile markiert"
             but_OK1.ToolTipIcon = ToolTipIcon.Warning
             but_OK1.Show(" ", But_Aendern_DGV, -300, 50, 1500)
@@ -60,7 +64,8 @@ Partial Public Class Form_Lebensversicherung
         Dim oEa As cEinAus
         oEa = CType(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
         If oEa Is Nothing = True Then
-            Dim but_OK1 As New ToolTip
+            If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+            Dim but_OK1 As ToolTip = ttHinweis
             but_OK1.ToolTipTitle = "Keine Zeile markiert"
             but_OK1.ToolTipIcon = ToolTipIcon.Warning
             but_OK1.Show(" ", But_Aendern_DGV, -300, 50, 1500)
