@@ -3,6 +3,9 @@ Option Strict Off
 Partial Class Form_Sonstiges
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Einnahmen (DGV_E) und Ausgaben (DGV)"
     ''' <summary>
     ''' Ausgaben in DGV, Einnahmen in DGV_E; zum Löschen vorgemerkte Einträge werden nicht gezeigt.
@@ -42,7 +45,8 @@ Partial Class Form_Sonstiges
         Else
             oEA = CType(oForm.DGV_GewaehlteZeile_Tag(D), cEinAus)
             If oEA Is Nothing Then
-                Dim tt As New ToolTip
+                If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+                Dim tt As ToolTip = ttHinweis
                 tt.ToolTipTitle = "Keine Zeile markiert"
                 tt.ToolTipIcon = ToolTipIcon.Warning
                 tt.Show(" ", D, 0, 0, 1500)
