@@ -2,6 +2,9 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class Form_Sparbrief
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Daten laden"
     Private Sub StartValidierung()
         'StringLängen definieren (Feldgrößen in der DB)
@@ -279,7 +282,8 @@ Partial Public Class Form_Sparbrief
         Text = " Sparbrief, Sparkassenbrief | ändern"
         ' Nach dem ersten Speichern wird geändert, nicht neu angelegt.
         AenderArt = M_Prog.eAenderArt.Aendern
-        Dim tt As New ToolTip
+        If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+        Dim tt As ToolTip = ttHinweis
         tt.ToolTipTitle = "gespeichert" : tt.ToolTipIcon = ToolTipIcon.Info
         tt.Show("Daten wurden gespeichert", but_speichern, -20, -50, 1300)
     End Sub
