@@ -3,6 +3,9 @@ Imports DevExpress.XtraCharts
 Partial Public Class Form_Wertpapier
     Inherits System.Windows.Forms.Form
 
+    ' One hint tooltip for the whole form, made on first use and released with components.
+    Private ttHinweis As ToolTip
+
 #Region "Aufruf"
     ''' <summary>
     ''' Öffnet ein gespeichertes Wertpapier (Dialog 13 Anleihe, 14 Aktie, 18 Fonds) über die Vertrags-ID.
@@ -347,7 +350,8 @@ Partial Public Class Form_Wertpapier
             Kurse_einlesen()
             Daten_Einlesen(True)
         End If
-        Dim tt As New ToolTip
+        If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+        Dim tt As ToolTip = ttHinweis
         tt.ToolTipTitle = "gespeichert" : tt.ToolTipIcon = ToolTipIcon.Info
         tt.Show("Daten wurden gespeichert", but_speichern, -20, -50, 1300)
     End Sub
