@@ -254,6 +254,7 @@ Partial Public Class Form_Einstellungen
 
 #Region "Wertpapiere Verlustausweis"
 
+    ' Also shows the "gespeichert" hints of the risk names and of the appointment days.
     Private oToolTipWPStops As System.Windows.Forms.ToolTip
 
     Private Sub but_WPStops_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_WPStops.Click
@@ -415,7 +416,8 @@ Partial Public Class Form_Einstellungen
         Class_DBCmd.db_ExecuteNonQuery("UPDATE Listen SET txt_text='" + Me.txt_Risiko4.Text.Replace("'", "''") + "' WHERE txt_kategorie='Sicherheit' AND lon_IdentNr=4", oDB.Conn)
         Class_DBCmd.db_ExecuteNonQuery("UPDATE Listen SET txt_text='" + Me.txt_Risiko5.Text.Replace("'", "''") + "' WHERE txt_kategorie='Sicherheit' AND lon_IdentNr=5", oDB.Conn)
 
-        Dim ToolTip1 As New System.Windows.Forms.ToolTip()
+        If oToolTipWPStops Is Nothing Then oToolTipWPStops = New System.Windows.Forms.ToolTip
+        Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipWPStops
         ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
         ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
         ToolTip1.Show(" ", but_SpeichernRisikoBezeichnungen, (-60), (-60), 1500)
@@ -454,7 +456,8 @@ Partial Public Class Form_Einstellungen
             ' Also updates the running value so the new lead days apply without a restart.
             TermineAktivTage = Me.num_Termine.Value
 
-            Dim ToolTip1 As New System.Windows.Forms.ToolTip()
+            If oToolTipWPStops Is Nothing Then oToolTipWPStops = New System.Windows.Forms.ToolTip
+            Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipWPStops
             ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
             ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
             ToolTip1.Show(" ", but_SpeichernTermine, (-60), (-60), 1500)
