@@ -8,6 +8,12 @@ Option Explicit On
 Public Class Form_HHEinAusDialog
 
    Private oForm As New Class_Fenster(Me)
+   ' The "gespeichert" hint of OK und weiter, made on first use and released with the form.
+   Private ttGespeichert As ToolTip
+
+   Private Sub ttGespeichert_Freigeben(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+      If ttGespeichert IsNot Nothing Then ttGespeichert.Dispose()
+   End Sub
    Dim DR As DataRow
    Dim oHH As New cEinAusUnreg
    Friend Result As M_Prog.eAenderArt
@@ -198,7 +204,8 @@ Public Class Form_HHEinAusDialog
             .txtwBetrag.Text = ""
             .txt_Geschaeft.Text = ""
          End With
-         Dim toolT1 As New ToolTip
+         If ttGespeichert Is Nothing Then ttGespeichert = New ToolTip
+         Dim toolT1 As ToolTip = ttGespeichert
          toolT1.ToolTipTitle = " gespeichert "
          toolT1.ToolTipIcon = ToolTipIcon.Info
          toolT1.Show(" ", but_OKundWeiter, -10, -40, 1500)
