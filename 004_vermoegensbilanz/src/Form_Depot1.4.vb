@@ -3,6 +3,13 @@ Imports vermoegensbilanz.M_Prog
 Partial Public Class Form_Depot1
     Inherits System.Windows.Forms.Form
 
+    ' The "gespeichert" hint of OK, made on first use and released with the form.
+    Private ttGespeichert As ToolTip
+
+    Private Sub ttGespeichert_Freigeben(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If ttGespeichert IsNot Nothing Then ttGespeichert.Dispose()
+    End Sub
+
     Friend ReadOnly Property GetResult() As eAenderArt
         Get
             Return Result
@@ -498,7 +505,8 @@ Partial Public Class Form_Depot1
         Result = eAenderArt.OK
 
 
-        Dim tt As New ToolTip
+        If ttGespeichert Is Nothing Then ttGespeichert = New ToolTip
+        Dim tt As ToolTip = ttGespeichert
         With tt
             ' A positive i means the purpose was also written to linked securities.
             If i > 0 Then
