@@ -53,7 +53,7 @@ Public Class Form_Vertragspartner_Dialog
             oFen.ControlsSperren(True)
             ' With the focus on Abbrechen, pressing Enter cancels rather than confirming the
             ' delete.
-            but_Abbrechen.Focus()
+            ActiveControl = but_Abbrechen
         End If
         ' In both display modes OK is hidden. Only the change-mode button can make the data
         ' editable.
