@@ -109,7 +109,7 @@ Public Class Form_gesetzlAE
             lbl_LoeschFrage.Visible = True
             oForm.ControlsSperren(True)
             but_WahlNeu.Enabled = False
-            but_Abbrechen.Focus()
+            ActiveControl = but_Abbrechen
         End If
 
         If AenderArt = eAenderArt.Anzeigen Then
