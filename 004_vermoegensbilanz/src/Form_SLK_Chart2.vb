@@ -327,9 +327,10 @@ Public Class Form_SLK_Chart2
                     LiVI.Tag = DV.Item(i)("ID")
                     .Items.Add(LiVI)
                 Next
-                .EndUpdate()
             Catch ex As Exception
                 Class_Fehler.Fehler(ex)
+            Finally
+                .EndUpdate()
             End Try
 
         End With
