@@ -183,11 +183,14 @@ Public Class Class_Fondssparen
         ' All IDs are collected and the connection closed before each entry loads its own data.
         Dim ArrID As New ArrayList
         oDB.Conn.Open()
-        Reader = Cmd.ExecuteReader
-        While Reader.Read
-            ArrID.Add(Reader("ID"))
-        End While
-        oDB.Conn.Close()
+        Try
+            Reader = Cmd.ExecuteReader
+            While Reader.Read
+                ArrID.Add(Reader("ID"))
+            End While
+        Finally
+            oDB.Conn.Close()
+        End Try
         For Each ID In ArrID
             oEinAus = New cEinAus
             oEinAus.DatenLesenAusDB_EinAus(ID)
@@ -479,8 +482,8 @@ Public Class Class_Fondssparen
                 Dynend = .Bis
             End If
 
-            ' The start amount holds from Ab. If Dynstart equals Ab, this second Add throws
-            ' because the key already exists.
+            ' The start amount holds from Ab. If Dynstart equals Ab, the raised amount below
+            ' replaces it.
             Beitragsliste.Add(.Ab, DynBetrag)
 
             ' The first raise applies at Dynstart. Example: 100.00 at 3% gives 103.00 at Dynstart,
@@ -488,7 +491,7 @@ Public Class Class_Fondssparen
             DynBetrag = DynBetrag + DynBetrag * .DynProz / 100
             DynBetrag = KfmRunden(DynBetrag, 2)
 
-            Beitragsliste.Add(Dynstart, DynBetrag)
+            Beitragsliste(Dynstart) = DynBetrag
             Do
                 ' With DynIntervall 0 the date repeats and Add throws on the duplicate key.
                 i = i + .DynIntervall
