@@ -342,28 +342,18 @@ Wiederholung:               'Sprungmarke
             ' MitProgressbar is True. The handle of the dialog's TextBox is passed to the zip
             ' call.
             hdl = F.TextBox1.Handle
-            AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
-                                                 inSourceVerz, _
-                                                 "*.*", _
-                                                 unterverzeichnisse, _
-                                                 inPw, _
-                                                 vollVerz, _
-                                                 hdl.ToInt32)
-
-        Else
+        ElseIf TxtProgress IsNot Nothing Then
             ' Without a progress dialog, the handle of the given TextBox is passed. Without a
             ' TextBox, hdl stays 0, so no progress output window is given.
-            If TxtProgress IsNot Nothing Then
-                hdl = TxtProgress.Handle
-            End If
-            AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
-                                                 inSourceVerz, _
-                                                 "*.*", _
-                                                 unterverzeichnisse, _
-                                                 inPw, _
-                                                 vollVerz, _
-                                                 hdl.ToInt32)
+            hdl = TxtProgress.Handle
         End If
+        AnzahlSichern = M_sevZip40.sevZIP_ZipFolderEx(inZipPfad, _
+                                             inSourceVerz, _
+                                             "*.*", _
+                                             unterverzeichnisse, _
+                                             inPw, _
+                                             vollVerz, _
+                                             hdl.ToInt32)
 
         Finally
         'inSourceVerz: Datei db.ini zurücksetzen
