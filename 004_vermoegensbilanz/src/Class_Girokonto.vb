@@ -615,13 +615,8 @@ Public Class Class_Girokonto
                 ' dividing 12 the last one falls exactly on the year, e.g. four flows for interval
                 ' 3.
                 Do
-                    If Intervall = 13 Then
-                        n = n + 7
-                        BestandsDatum = StartBestandsDatum.AddDays(n)
-                    Else
-                        n = n + Intervall
-                        BestandsDatum = StartBestandsDatum.AddMonths(n)
-                    End If
+                    n = n + 1
+                    BestandsDatum = Get_Termin(StartBestandsDatum, n, Intervall)
                     Zz.Hinzu(BestandsDatum, HabenZins_pro_Intervall)
 
                 Loop While BestandsDatum < StartBestandsDatum.AddYears(1)

@@ -187,20 +187,15 @@ Partial Public Class Form_Girokonto
                 With New Class_EffZiPAngV2000
                     Dim dates1 As DateTime
                     Dim dates As DateTime
-                    Dim monthcounter As Integer
+                    Dim Nr As Integer
 
                     dates1 = #12/30/2000#
                     .Start(dates1, decKtoStand * -1)
 
-                    monthcounter = 0
+                    Nr = 0
                     Do
-                        If btIntervall = 13 Then  'Woche
-                            monthcounter = monthcounter + 7
-                            dates = dates1.AddDays(monthcounter)
-                        Else
-                            monthcounter = monthcounter + btIntervall
-                            dates = dates1.AddMonths(monthcounter)
-                        End If
+                        Nr = Nr + 1
+                        dates = Get_Termin(dates1, Nr, btIntervall)
                         .Hinzu(dates, decSollZinsGes)
                     Loop Until dates.CompareTo(dates1.AddYears(1)) >= 0
                     .Hinzu(dates1.AddYears(1), decKtoStand * -1)
@@ -350,19 +345,14 @@ Berechnen:  'Habenzinsen berechnen
                 With New Class_EffZiPAngV2000
                     Dim dates1 As DateTime
                     Dim dates As DateTime
-                    Dim monthcounter As Integer
+                    Dim Nr As Integer
 
                     dates1 = #12/30/2000#
                     .Start(dates1, decKtoStand) 'Start(Datum, Saldo)
-                    monthcounter = 0
+                    Nr = 0
                     Do
-                        If btIntervall = 13 Then  'Woche
-                            monthcounter = monthcounter + 7
-                            dates = dates1.AddDays(monthcounter)
-                        Else
-                            monthcounter = monthcounter + btIntervall
-                            dates = dates1.AddMonths(monthcounter)
-                        End If
+                        Nr = Nr + 1
+                        dates = Get_Termin(dates1, Nr, btIntervall)
                         ' The interest is read back from the formatted label, so the yield uses
                         ' the rounded displayed amount.
                         .Hinzu(dates, CDbl(lblwHabenZins.Text))

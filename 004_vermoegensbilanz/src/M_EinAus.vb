@@ -92,6 +92,14 @@ Module M_EinAus
 
     End Function
 
+    ''' <summary>
+    ''' The date Anzahl intervals after Start: weeks for 13, otherwise IntervallNr months each.
+    ''' </summary>
+    Public Function Get_Termin(ByVal Start As Date, ByVal Anzahl As Integer, ByVal IntervallNr As Byte) As Date
+        If IntervallNr = 13 Then Return Start.AddDays(7 * Anzahl)
+        Return Start.AddMonths(IntervallNr * Anzahl)
+    End Function
+
     Public Function Get_JaehrlicherBetrag(ByVal Betrag As Double, ByVal IntervallNr As Byte) As Double
 
         Select Case IntervallNr
