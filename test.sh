@@ -12,18 +12,24 @@ out=$(mktemp)
 # run a minute after the crash, and the tests run once more; the timeout stops any other hang.
 # Xvfb runs with -noreset: on a machine with one processor, Mono's first connection to a new Xvfb that
 # resets itself failed now and then ("Could not open display").
+# Such a crash also comes after the last test, when the tests' domain is unloaded and its fonts are finalized,
+# before the runner's summary: the tests have all ended then, and their lines (-verbose) give the count.
 wache() {
   while IFS= read -r z; do
-    printf '%s\n' "$z"
+    case $z in *"] Time: "*|*" [STARTING]") ;; *) printf '%s\n' "$z" ;; esac
     case $z in *"Native Crash Reporting"*) (sleep 60; pkill -KILL -f "^mono .*xunit.console.exe") ;; esac
   done
 }
 for lauf in 1 2; do
-  xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" timeout -k 30 2400 mono "$runner" tests/bin/Tests.dll -noshadow -parallel none "$@" 2>&1 | wache | tee "$out"
-  grep -q "Native Crash Reporting" "$out" || break
+  xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" timeout -k 30 2400 mono "$runner" tests/bin/Tests.dll -noshadow -parallel none -verbose "$@" 2>&1 | tee "$out" | wache
+  grep -q "Native Crash Reporting" "$out" && ! grep -q "^  Finished: " "$out" || break
   [ $lauf = 1 ] && echo "Mono crashed natively (above); the tests run once more." && sleep 5
 done
 summary=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -1)
+if [ -z "$summary" ] && grep -q "^  Finished: " "$out"; then
+  summary="Total: $(grep -c '\] Time: ' "$out"), Errors: 0, Failed: $(grep -c ' \[FAIL\]$' "$out"), Skipped: $(grep -c ' \[SKIP\]$' "$out")"
+  echo "Mono crashed natively after the last test; the count comes from the tests' lines: $summary"
+fi
 rm -f "$out"
 [ -n "$summary" ] || { echo "0 passed, 1 failed"; exit 1; }
 read -r total errors failed skipped < <(echo "$summary" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')

@@ -57,12 +57,16 @@ Public Class Test_004_Formulare
     ''' </summary>
     Friend Shared Function Bedienen(Of T As Form)(ByVal Aufruf As Action, ByVal Eingabe As Action(Of T)) As String
         Dim Offen As String = "nicht geöffnet: " & GetType(T).Name
-        Dim Fehler As Exception = Nothing
+        Dim Fehler As Exception = Nothing, Bereit As Boolean = False
+        ' Under Mono the forms inside a dialog are enabled again only once the program waits in it (Class_Fenster,
+        ' Application.Idle), as a user finds it: the dialog is worked after that.
+        Dim Leerlauf As EventHandler = Sub() Bereit = Application.OpenForms.OfType(Of T).Any(Function(x) x.Visible)
+        AddHandler Application.Idle, Leerlauf
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  Dim Offene As Form() = Application.OpenForms.Cast(Of Form).ToArray
                                  Dim f As T = Offene.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                 If f Is Nothing OrElse Offene.Any(Function(x) x.GetType.Name = "MessageBoxForm") Then Return
+                                 If f Is Nothing OrElse Not Bereit OrElse Offene.Any(Function(x) x.GetType.Name = "MessageBoxForm") Then Return
                                  Uhr.Stop()
                                  Offen = ""
                                  Try
@@ -84,6 +88,7 @@ Public Class Test_004_Formulare
             Aufruf()
         Finally
             Uhr.Dispose()
+            RemoveHandler Application.Idle, Leerlauf
         End Try
         If Fehler IsNot Nothing Then Throw New Exception("in " & GetType(T).Name, Fehler)
         Return Offen
