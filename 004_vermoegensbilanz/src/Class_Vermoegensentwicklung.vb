@@ -613,8 +613,7 @@ Public Class Class_Vermoegensentwicklung
                 j = 10
         End Select
         ' Example: any day in May gives the first of April of the same year.
-        Dim d1 As Date = New Date(d.Year, j, 1)
-        Return d1
+        Return New Date(d.Year, j, 1)
     End Function
     Public Function DV_fuer_VE_Tabelle_erstellen(ByVal DatumAb As Date, ByVal datumBis As Date, ByRef DatumAb1 As Date, ByRef DatumBis1 As Date, ByVal Verm1Verb2Beide3VVReport4RepRein5 As Byte, ByVal Pers As Byte, ByVal IDKunde As Guid, ByVal MitSummenzeile As Boolean, ByRef GesamtP As Double) As DataView
         'Funktion: erstellt einen Dataview für die Vermögensentwicklungs-Tabelle

@@ -380,8 +380,7 @@ Public Class Form_Dokument
     Private Function DateiLoeschen() As Boolean
         ' A linked file belongs to the user and is left on disk when the entry is removed.
         If chk_Verknuepfung.Checked = True Then Return True
-        Dim r As Boolean = Dokument_Loeschen(Pfad)
-        Return r
+        Return Dokument_Loeschen(Pfad)
     End Function
 
 #End Region

@@ -141,7 +141,7 @@ Namespace PROD
                     oEinAus.DatenSpeichernInDB_EinAus(AenderArt, lObjTrans)
                     Dim x As cEinAus
                     For Each x In ListEinAus
-                        x.DatenSpeichernInDB_EinAus(CType(x.Aenderart_EA, eAenderArt), lObjTrans)
+                        x.DatenSpeichernInDB_EinAus(x.Aenderart_EA, lObjTrans)
                     Next
 
                 End If
