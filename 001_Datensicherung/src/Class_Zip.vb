@@ -139,7 +139,7 @@ Public Class Class_Zip
 
 
     Private Function Zip_Folder(ByVal sourceDir As String, ByVal ZielPfad As String, ByVal pw As String) As Integer
-        Dim d As Integer
+        Dim Ergebnis As Integer
         Dim pString, PWString, rString As String
 
         ' This only warns; zipping goes on regardless.
@@ -173,8 +173,8 @@ Public Class Class_Zip
         Else
             PWString = "<ZIP_PASSWORD>"
         End If
-        Dim m As Integer = 1
-        Dim k As Integer = 1
+        Dim MitPfad As Integer = 1
+        Dim Unterordner As Integer = 1
 
         M_sevZip40.sevZIP_SetRootDir(pString)
         ' Old save_ copies are removed first because File.Move throws when the target already
@@ -199,11 +199,11 @@ Public Class Class_Zip
         End If
 
         If MitProgressbar = True Then
-            d = M_sevZip40.sevZIP_ZipFolderEx(rString, pString, "*.*", k, PWString, m, F.TextBox1.Handle.ToInt32)
+            Ergebnis = M_sevZip40.sevZIP_ZipFolderEx(rString, pString, "*.*", Unterordner, PWString, MitPfad, F.TextBox1.Handle.ToInt32)
         Else
-            ' With neither a progress form nor a text box, no zip call runs and d stays 0.
+            ' With neither a progress form nor a text box, no zip call runs and Ergebnis stays 0.
             If TxtProgress Is Nothing = False Then
-                d = M_sevZip40.sevZIP_ZipFolderEx(rString, pString, "*.*", k, PWString, m, TxtProgress.Handle.ToInt32)
+                Ergebnis = M_sevZip40.sevZIP_ZipFolderEx(rString, pString, "*.*", Unterordner, PWString, MitPfad, TxtProgress.Handle.ToInt32)
             End If
         End If
 
@@ -218,7 +218,7 @@ Public Class Class_Zip
         End If
         End Try
 
-        Return d
+        Return Ergebnis
     End Function
 
 End Class
