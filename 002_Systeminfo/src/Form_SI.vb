@@ -442,14 +442,14 @@ Public Class Form_SI
 
     Private Function ADOV() As String
 
-        Dim cDFO As Object     'ADODB.Connection
+        Dim AdoVerbindung As Object     'ADODB.Connection
         Dim txt As String
         Try
 
             ' Late-bound COM creation. If ADO is not registered, the exception message is shown in
             ' place of the version.
-            cDFO = CreateObject("ADODB.Connection")
-            txt = "ADO-Version: " & cDFO.Version.ToString
+            AdoVerbindung = CreateObject("ADODB.Connection")
+            txt = "ADO-Version: " & AdoVerbindung.Version.ToString
         Catch ex As Exception
             txt = "ADO-Version: " & ex.Message
         End Try
