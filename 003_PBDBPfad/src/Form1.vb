@@ -98,7 +98,7 @@ Public Class Form1
         Shell("explorer """ & lbl_PfadDatenbank.Text.Replace("""", "") & """", AppWinStyle.NormalFocus)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_AnwPfadOeffnen.Click
+    Private Sub but_AnwPfadOeffnen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_AnwPfadOeffnen.Click
         Shell("explorer """ & lbl_AnwPfad.Text.Replace("""", "") & """", AppWinStyle.NormalFocus)
     End Sub
 End Class
