@@ -7,7 +7,7 @@ Imports Xunit
 ''' The database templates vb2.mdb and vbdaten.mdb (004_vermoegensbilanz/src/vb2.sql, vbdaten.sql) as the
 ''' program uses them behind the licence check: DBank.ProgrammStart with an empty data folder, customer 1,
 ''' the look-ups in vbdaten.mdb and the update of an older version; from the main window, the clean-up
-''' and deletion of the data (A4, A5). Needs DISPLAY (Form_warten).
+''' and deletion of the data. Needs DISPLAY (Form_warten).
 ''' </summary>
 Public Class Test_004_DB
 
@@ -95,7 +95,7 @@ Public Class Test_004_DB
     End Sub
 
     ''' <summary>
-    ''' A4: Einstellungen > Datenbank "ungenutzte ... löschen" removes a partner and a security (with its
+    ''' Einstellungen > Datenbank "ungenutzte ... löschen" removes a partner and a security (with its
     ''' price) that nothing uses, after a backup; Extras > Datensicherung then compacts the database
     ''' that the deletion left with free space. Every question answered with Ja.
     ''' </summary>
@@ -143,7 +143,7 @@ Public Class Test_004_DB
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>A4: "ungenutzte ... löschen" keeps a partner that only an insurance offer uses.</summary>
+    ''' <summary>"ungenutzte ... löschen" keeps a partner that only an insurance offer uses.</summary>
     <Fact>
     Public Sub Ungenutzte_Daten_loeschen_behaelt_den_Partner_eines_Angebots()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
@@ -167,7 +167,7 @@ Public Class Test_004_DB
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>A5: Extras > "Alle Datenbanken löschen..." makes its backup, then deletes nothing on an answer other than "JA".</summary>
+    ''' <summary>Extras > "Alle Datenbanken löschen..." makes its backup, then deletes nothing on an answer other than "JA".</summary>
     <Fact>
     Public Sub Alle_Datenbanken_loeschen_ohne_JA_loescht_nichts()
         Dim f As Form_Main = Hauptfenster.Oeffnen()

@@ -247,7 +247,7 @@ Public Class Test_004_Darlehen
                 Sub(d)
                     Startwert = d.lblwStartwert.Text
                     Rate2 = d.lblwStartAnnuitaet.Text
-                    d.lbl_Vertragspartner.Text = "Testbank" ' the partner is entered as text above, not picked (job G5)
+                    d.lbl_Vertragspartner.Text = "Testbank" ' the partner is entered as text above, not picked
                     d.TabControl1.Focus()
                     d.TabControl1.SelectedTab = d.TabPage_Aenddaten
                     Dim Zeile = Function(Anfang As String) d.DGV_Aend.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("txt_Art").Value).StartsWith(Anfang))

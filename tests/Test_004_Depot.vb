@@ -104,7 +104,7 @@ Public Class Test_004_Depot
     End Sub
 
     ''' <summary>
-    ''' D13: Einstellungen > Wertpapiere lists the securities added through the dialogs; "Kursaktualisierung
+    ''' Einstellungen > Wertpapiere lists the securities added through the dialogs; "Kursaktualisierung
     ''' ändern" gives the selected one the price template chosen from the saved ones.
     ''' </summary>
     <Fact>
@@ -132,7 +132,7 @@ Public Class Test_004_Depot
     End Sub
 
     ''' <summary>
-    ''' D2: after the securities are saved, "Wertpapiere" shows the depot with each security and the values
+    ''' After the securities are saved, "Wertpapiere" shows the depot with each security and the values
     ''' the security dialog computed; the depot dialog's Wertpapiere grid shows them too, in visible cells.
     ''' </summary>
     <Fact>

@@ -86,7 +86,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D2: with two depots the view shows all securities without a cash account; the depot choice in its
+    ''' With two depots the view shows all securities without a cash account; the depot choice in its
     ''' toolbar (Form_PortfDepotWahl) switches it to one depot, with that depot's securities, cash balance
     ''' (a deposit booked in its cash account) and old data, and on to the other.
     ''' </summary>
@@ -119,7 +119,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D3: "+ Wertpapier hinzufügen" → Aktien → Form_WPNeu: the name search in the reference data
+    ''' "+ Wertpapier hinzufügen" → Aktien → Form_WPNeu: the name search in the reference data
     ''' (vbdaten.mdb) fills ISIN and WKN; a security not yet kept opens Form_Wertpapier as a new entry,
     ''' which stores it in the depot with both.
     ''' </summary>
@@ -176,7 +176,7 @@ Public Class Test_004_Depotpflege
     End Function
 
     ''' <summary>
-    ''' D3: a security already kept (Test AG) is added to the second depot chosen in Form_WPNeu by its
+    ''' A security already kept (Test AG) is added to the second depot chosen in Form_WPNeu by its
     ''' ISIN; Form_WpWahl lists it and "übernehmen" opens Form_Wertpapier with it, which stores it in
     ''' that depot without a second WP row.
     ''' </summary>
@@ -223,7 +223,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D5: "In anderes Depot übertragen" moves the selected share into the depot chosen in
+    ''' "In anderes Depot übertragen" moves the selected share into the depot chosen in
     ''' Form_Depotwahl; it takes that depot's bank and leaves the view.
     ''' </summary>
     <Fact>
@@ -245,7 +245,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D5: "Wertpapier ausbuchen" books out both shares once nothing is left in stock (Form_Wertpapier
+    ''' "Wertpapier ausbuchen" books out both shares once nothing is left in stock (Form_Wertpapier
     ''' asks with Form_Vertragsaufloesung); "Alte Daten" lists them, puts one back into the depot and
     ''' deletes the other for good.
     ''' </summary>
@@ -281,7 +281,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D6: Einstellungen > Wertpapiere, "Wertpapierdetails" of a share (Form_WPDatenContainer with
+    ''' Einstellungen > Wertpapiere, "Wertpapierdetails" of a share (Form_WPDatenContainer with
     ''' Form_Wertpapierdaten): a new ISIN with a wrong check digit is refused, a right one taken; the
     ''' name changed through its input box; a sector added in its list (Form_Listen) and chosen, the
     ''' type changed; a price-update template stored from the address, chosen again (Form_KursAktuVorlage)
@@ -370,7 +370,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D6: a bond past its maturity date (Muster AG made one): "Endfälligkeit buchen" in its dialog
+    ''' A bond past its maturity date (Muster AG made one): "Endfälligkeit buchen" in its dialog
     ''' (WP-Details) warns of nothing and books the redemption (kind 4) of the 20 held at 100.
     ''' </summary>
     <Fact>
@@ -410,7 +410,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D9: the depot view's tab "Cashkonto" (Form_Cash): a deposit and a fee are booked, the fee
+    ''' The depot view's tab "Cashkonto" (Form_Cash): a deposit and a fee are booked, the fee
     ''' changed and then deleted; the balance follows each step and the bookings are stored in Cash.
     ''' </summary>
     <Fact>
@@ -441,7 +441,7 @@ Public Class Test_004_Depotpflege
     End Sub
 
     ''' <summary>
-    ''' D13: Einstellungen > Wertpapiere, "CSV Liste exportieren" writes the shares added through the
+    ''' Einstellungen > Wertpapiere, "CSV Liste exportieren" writes the shares added through the
     ''' dialogs as a CSV import list into the file chosen in the save dialog: the WKN typed in, else the one
     ''' in a German ISIN. (The list's "ändern" button has no code in the first commit.)
     ''' </summary>
@@ -465,7 +465,7 @@ Public Class Test_004_Depotpflege
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>D13: Einstellungen > Wertpapiere, "Kunden anzeigen" of a share lists the customer holding it.</summary>
+    ''' <summary>Einstellungen > Wertpapiere, "Kunden anzeigen" of a share lists the customer holding it.</summary>
     <Fact>
     Public Sub Wertpapierliste_zeigt_die_Kunden_des_Wertpapiers()
         Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()

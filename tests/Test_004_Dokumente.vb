@@ -2,7 +2,7 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's documents of a customer (jobs I1, I3), worked from the main window behind the licence check:
+''' 004's documents of a customer, worked from the main window behind the licence check:
 ''' Allgemein > Dokumente opens Form_Dokumente_alle, whose "neu" and context menu open Form_Dokument.
 ''' Needs DISPLAY.
 ''' </summary>

@@ -58,12 +58,12 @@ Public Class Test_004_EinAus
         Try
             Dim e As Form_EinnAusg = Ansicht(Of Form_EinnAusg)(f, "Form_EA_Aufruf")
             Dim Jahr As Integer = Today.Year
-            ' F1: a monthly income through Form_Wahl and the contract dialog; without its amount it is refused first
+            ' a monthly income through Form_Wahl and the contract dialog; without its amount it is refused first
             Assert.Equal("", Test_004_Formulare.Gewaehlt(Of Form_VEA)(Sub() e.but_NeuEin.PerformClick(), "sonstige Einkommen", "sonstige Einnahme", Sub(d) Monatlich(d, "Untermiete", Jahr, "750,00", "Untermietvertrag")))
             Meldungen.Abholen()
             Assert.Contains(Texte(e.LiV_Einnahmen), Function(t) t.Contains("Untermiete") AndAlso t.Contains("9.000,00"))
 
-            ' F2: a flat amount for food
+            ' a flat amount for food
             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_EinAusPauschDialog)(Sub() e.but_NeuAusVar.PerformClick(),
                 Sub(p)
                     p.comiKategorie.SelectedIndex = 1
@@ -76,12 +76,12 @@ Public Class Test_004_EinAus
             Assert.Equal(1, CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM EinAus WHERE JN__EINAUS = False")))
             Assert.Equal("", Meldungen.Abholen())
 
-            ' F3: the annual overview shows the income and the flat amount in every month
+            ' the annual overview shows the income and the flat amount in every month
             Dim j As Form_EinAusJahresuebersicht = Ansicht(Of Form_EinAusJahresuebersicht)(f, "Form_EA_Jahresuebersicht_Aufruf")
             Assert.Equal(750, Math.Abs(j.ChartControlJahr.Series(0).Points(Today.Month - 1).Values(0)), 2)
             Assert.Equal(300, Math.Abs(j.ChartControlJahr.Series(1).Points(Today.Month - 1).Values(0)), 2)
 
-            ' F4: the account movements and the chronological list show the income month by month
+            ' the account movements and the chronological list show the income month by month
             Dim k As Form_EinAus_Umsatzliste = Ansicht(Of Form_EinAus_Umsatzliste)(f, "Form_EA_Kontoumsaetze_Aufruf")
             Assert.Equal(12, Texte(k.LiV_Umsaetze).Count(Function(t) t.Contains("Untermiete") AndAlso t.Contains("." & Jahr)))
             Dim c As Form_EinAus_Umsatzliste2 = Ansicht(Of Form_EinAus_Umsatzliste2)(f, "Form_EA_chrono_Aufruf")
@@ -93,7 +93,7 @@ Public Class Test_004_EinAus
         End Try
     End Sub
 
-    ''' <summary>F4: an amount raised by a rate from a start date, with no end date, still appears in every month.</summary>
+    ''' <summary>An amount raised by a rate from a start date, with no end date, still appears in every month.</summary>
     <Fact>
     Public Sub Dynamischer_Betrag_ohne_Enddatum_erscheint_in_Kontobewegungen()
         Dim f As Form_Main = Hauptfenster_mit_Bank()
@@ -136,7 +136,7 @@ Public Class Test_004_EinAus
             Assert.Contains(Texte(e.LiV_Einnahmen), Function(t) t.Contains("Arbeitsvertrag") AndAlso t.Contains("39.000,00"))
             Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE byt_Dialog = 22")
 
-            ' F3, F4: the annual overview and the account movements show it month by month
+            ' the annual overview and the account movements show it month by month
             Dim j As Form_EinAusJahresuebersicht = Ansicht(Of Form_EinAusJahresuebersicht)(f, "Form_EA_Jahresuebersicht_Aufruf")
             Assert.Equal(3250, Math.Abs(j.ChartControlJahr.Series(0).Points(Today.Month - 1).Values(0)), 2)
             Dim k As Form_EinAus_Umsatzliste = Ansicht(Of Form_EinAus_Umsatzliste)(f, "Form_EA_Kontoumsaetze_Aufruf")
@@ -240,7 +240,7 @@ Public Class Test_004_EinAus
         End Try
     End Sub
 
-    ''' <summary>F7: after a new expense the list marks that expense, also when another row was opened before.</summary>
+    ''' <summary>After a new expense the list marks that expense, also when another row was opened before.</summary>
     <Fact>
     Public Sub Haushaltsbuch_markiert_die_neue_Ausgabe()
         Dim f As Form_Main = Hauptfenster_mit_Bank()
@@ -280,7 +280,7 @@ Public Class Test_004_EinAus
         Dim f As Form_Main = Hauptfenster_mit_Bank()
         Try
             Dim h As Form_HHEinAus = Ansicht(Of Form_HHEinAus)(f, "Form_HH_EinAus_Aufruf")
-            ' F7: two expenses with "OK und weiter", the first try without a category refused
+            ' two expenses with "OK und weiter", the first try without a category refused
             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_HHEinAusDialog)(Sub() h.but_NeuAusgabe.PerformClick(),
                 Sub(d)
                     Assert.Equal(8, d.com_Zahlungsart.Items.Count)
@@ -311,7 +311,7 @@ Public Class Test_004_EinAus
             Assert.Equal("Kreditkarte", CStr(Test_004_Formulare.Sql("SELECT txt_Zahlungsart FROM EinAusUnreg WHERE txt_Bezeichnung = 'Markt'")))
             Assert.Equal("", Meldungen.Abholen())
 
-            ' F8: the evaluation per category, its transfer as a flat amount, and the expense filter
+            ' the evaluation per category, its transfer as a flat amount, and the expense filter
             Dim a As Form_HHAuswertung = Ansicht(Of Form_HHAuswertung)(f, "Form_HH_Auswertung_Aufruf")
             a.rad_Aus.Checked = True
             Assert.Equal(1, a.LiV_KatEinAus.Items.Count)

@@ -3,7 +3,7 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's program settings (jobs M1–M5; the database folder A6, the SQL console A7, the automatic backup K4),
+''' 004's program settings (with the database folder, the SQL console and the automatic backup),
 ''' worked from the main window behind the licence check:
 ''' Einstellungen > Programmeinstellungen opens Form_Einstellungen inside the main window. Needs DISPLAY.
 ''' </summary>
@@ -117,7 +117,7 @@ Public Class Test_004_Einstellungen
     End Function
 
     ''' <summary>
-    ''' A6: the database folder chosen in Einstellungen > Datenbank; the program's own folder is refused
+    ''' The database folder chosen in Einstellungen > Datenbank; the program's own folder is refused
     ''' and the folder dialog shows again, the next folder goes into vermoegensbilanz.ini (in a
     ''' temporary settings folder, XDG_CONFIG_HOME). The restart that follows cannot run in the test
     ''' runner (Mono's Application.Restart needs an entry assembly).
@@ -147,7 +147,7 @@ Public Class Test_004_Einstellungen
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>A7: the keyword "mytest" behind "Spezial" shows the SQL console; it changes a row and answers an unknown table with the error.</summary>
+    ''' <summary>The keyword "mytest" behind "Spezial" shows the SQL console; it changes a row and answers an unknown table with the error.</summary>
     <Fact>
     Public Sub SQL_Konsole_nach_dem_Begriff()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
@@ -176,7 +176,7 @@ Public Class Test_004_Einstellungen
         f.Close()
     End Sub
 
-    ''' <summary>K4: the automatic backup's settings on Einstellungen > Allgemein go into db.ini; its path is chosen and cleared again.</summary>
+    ''' <summary>The automatic backup's settings on Einstellungen > Allgemein go into db.ini; its path is chosen and cleared again.</summary>
     <Fact>
     Public Sub Automatische_Datensicherung_in_db_ini()
         Dim f As Form_Main = Hauptfenster.Oeffnen()

@@ -3,7 +3,7 @@ Imports vermoegensbilanz.DB
 Imports Xunit
 
 ''' <summary>
-''' A fund savings plan (job C13) from the balance list behind the licence check: the fund chosen by its
+''' A fund savings plan from the balance list behind the licence check: the fund chosen by its
 ''' ISIN in the depot, instalments, a sale, saving, the recalculation after a new price, book-out and deletion. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Fondssparen

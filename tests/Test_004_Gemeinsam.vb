@@ -3,7 +3,7 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' Faults that lie under many jobs of 004 at once (person selector, dialogs that end with Hide, grid
+''' Faults that lie under many parts of 004 at once (person selector, dialogs that end with Hide, grid
 ''' columns, the Jet stand-in), each tried from the main window behind the licence check. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Gemeinsam
@@ -161,7 +161,7 @@ Public Class Test_004_Gemeinsam
         Uhr.Start()
         Dim Fehler As New List(Of String)
         For Each Item As NavBarItem In f.NavBarControl1.Items
-            ' Rentabilität waits for the gauges of the reports issue
+            ' Rentabilität is left out until the reports have their gauges
             If Item.Name = "NavBarItem_VV_Rendite" Then Continue For
             Try
                 Klicken(f, Item.Name)

@@ -6,7 +6,7 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's help, online pages, update check and outside programs (jobs N1–N5), worked from the main
+''' 004's help, online pages, update check and outside programs, worked from the main
 ''' window behind the licence check. The host programs are the stand-ins in stubs/bin (on the PATH
 ''' in test.sh); they add what they were asked to open to $STANDIN_PROTOKOLL. Needs DISPLAY.
 ''' </summary>

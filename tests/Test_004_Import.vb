@@ -5,7 +5,7 @@ Imports vermoegensbilanz.DB
 Imports Xunit
 
 ''' <summary>
-''' The CSV import of a Girokonto's transactions (job C5) from an account created in the balance list
+''' The CSV import of a Girokonto's transactions from an account created in the balance list
 ''' behind the licence check: import settings, file choice, preview, stored rows and balances. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Import
@@ -92,7 +92,7 @@ Public Class Test_004_Import
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>C5: the last line of a file that does not end with a line break is imported too.</summary>
+    ''' <summary>The last line of a file that does not end with a line break is imported too.</summary>
     <Fact>
     Public Sub Letzte_Zeile_ohne_Zeilenende_wird_importiert()
         Dim f As Form_Main = Hauptfenster.Oeffnen()

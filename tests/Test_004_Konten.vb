@@ -242,7 +242,7 @@ Public Class Test_004_Konten
         f.Dispose()
     End Sub
 
-    ''' <summary>C7 normal savings account: made from the balance list, changed through the contracts list (the details row too), deleted.</summary>
+    ''' <summary>A normal savings account: made from the balance list, changed through the contracts list (the details row too), deleted.</summary>
     <Fact>
     Public Sub Sparkonto_wird_geaendert_und_geloescht()
         Dim f As Form_Main = Hauptfenster.Oeffnen()

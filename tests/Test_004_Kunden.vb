@@ -2,7 +2,7 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's customers and persons (jobs B1, B2), users and their login (B5, B6), and the outside programs
+''' 004's customers and persons, users and their login, and the outside programs
 ''' its dialogs start (write, notepad, Systeminfo), worked from the main window behind the licence check.
 ''' The Professional and multi-user parts run with M_Prog's flags as a registered licence sets them.
 ''' Needs DISPLAY.
@@ -199,7 +199,7 @@ Public Class Test_004_Kunden
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>Works the start's login (Form_Main.2.vb, MaxUser > 1) with a wrong and then the given password.</summary>
+    ''' <summary>Works the start's login (Form_Main's constructor, MaxUser > 1) with a wrong and then the given password.</summary>
     Private Shared Function Anmelden(ByVal Benutzer As String, ByVal Kennwort As String) As Form_PW_Userwahl
         Dim w As New Form_PW_Userwahl
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_PW_Userwahl)(Sub() w.ShowDialog(),

@@ -5,14 +5,14 @@ Imports vermoegensbilanz.DB
 Imports Xunit
 
 ''' <summary>
-''' Price and currency-rate updates (D10–D12) from the main window behind the licence check:
+''' Price and currency-rate updates from the main window behind the licence check:
 ''' "Kontostände, Kurse > Wertpapier- u. Devisenkurse"; a security's price and rate history, split, chart
-''' and CSV price import (D7, D8) in its dialog. Addresses point at a server on 127.0.0.1.
+''' and CSV price import in its dialog. Addresses point at a server on 127.0.0.1.
 ''' Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Kurse
 
-    ''' <summary>D11: "manuell" shows the securities of the customer; a price typed in is stored with today's date.</summary>
+    ''' <summary>"manuell" shows the securities of the customer; a price typed in is stored with today's date.</summary>
     <Fact>
     Public Sub Kurse_manuell_werden_gespeichert()
         Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
@@ -73,7 +73,7 @@ Public Class Test_004_Kurse
     End Class
 
     ''' <summary>
-    ''' D10: "Internet" fetches each price through the security's own template (here a page on the local
+    ''' "Internet" fetches each price through the security's own template (here a page on the local
     ''' server with "Kurs:" before the price), stores it and shows the change; the shares are added through
     ''' the dialogs, one with a WKN and one without.
     ''' </summary>
@@ -120,7 +120,7 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
-    ''' D12: the currency list's "Kurse aktualisieren @" fetches the current rates through downloadenVb.exe
+    ''' The currency list's "Kurse aktualisieren @" fetches the current rates through downloadenVb.exe
     ''' (from the address of the setting URL_Devisenkurse, here the local server) and stores them; the
     ''' price dialog's "manuell" for currencies shows its dialog, which stores a rate typed in.
     ''' </summary>
@@ -162,7 +162,7 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
-    ''' D12: "Kurse aktualisieren @" pressed twice in the currency list, the server's rates having changed in
+    ''' "Kurse aktualisieren @" pressed twice in the currency list, the server's rates having changed in
     ''' between: the list shows the rates of the second fetch, the ones that are stored.
     ''' </summary>
     <Fact>
@@ -191,7 +191,7 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
-    ''' D7: a share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
+    ''' A share changed to USD; in its currency-rate list a rate is added by hand (Form_WKurs shows USD), then
     ''' the 90-day history (setting URL_Devisenkurse90Tage, here the local server) is loaded into WKurse, for USD and
     ''' then for all currencies ("alle Währungen laden"); a rate is changed and one deleted; the chart shows the USD rates.
     ''' </summary>
@@ -271,7 +271,7 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
-    ''' D7: in the price list of a share (bought 10 at 50, price 50 a month ago) a price is added, changed and
+    ''' In the price list of a share (bought 10 at 50, price 50 a month ago) a price is added, changed and
     ''' deleted (Form_Kurs), a range deleted (Form_WahlVonBis); the newest price becomes the current one. A split
     ''' 1 : 2 (Form_Split) halves the earlier prices and doubles the pieces bought.
     ''' </summary>
@@ -322,7 +322,7 @@ Public Class Test_004_Kurse
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>D7: a price changed to the date of another price of the security is refused as a new one is; the dialog stays open.</summary>
+    ''' <summary>A price changed to the date of another price of the security is refused as a new one is; the dialog stays open.</summary>
     <Fact>
     Public Sub Geaenderter_Kurs_auf_belegtem_Datum_wird_abgewiesen()
         Dim f As Form_Main = Test_004_Wertpapier.Hauptfenster_oeffnen()
@@ -357,7 +357,7 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
-    ''' D8: the import settings for historical prices are made by hand (date in column 1, closing price in 2,
+    ''' The import settings for historical prices are made by hand (date in column 1, closing price in 2,
     ''' volume in 3, a heading line, decimal comma), then "hist. Kursimport" reads a CSV file chosen in the file
     ''' dialog: one day new, one day already stored is updated; the newest price becomes the current one.
     ''' </summary>
@@ -418,7 +418,7 @@ Public Class Test_004_Kurse
     End Sub
 
     ''' <summary>
-    ''' D7: the chart page of a share: the price chart's styles, turnover bars, buy markers and marker points; the
+    ''' The chart page of a share: the price chart's styles, turnover bars, buy markers and marker points; the
     ''' value, gain/loss and pieces charts with the second series; the Y base; "aktualisieren"; a new price through
     ''' "neuer Kurs"; print/export as PDF; "löschen" refused; a lock date (GesperrtBis) saved with its reminder.
     ''' </summary>

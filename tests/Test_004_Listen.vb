@@ -3,8 +3,8 @@ Imports Xunit
 
 ''' <summary>
 ''' Lists from 004's main window behind the licence check: the grids that lay out their columns before
-''' they are shown (M5 the selection lists of Form_Listen; C11's in Test_004_Produkte) and the flat
-''' amount the household evaluation hands on (F2). Needs DISPLAY.
+''' they are shown (the selection lists of Form_Listen; a product dialog's in Test_004_Produkte) and the flat
+''' amount the household evaluation hands on. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Listen
 

@@ -3,7 +3,7 @@ Imports vermoegensbilanz.DB
 Imports Xunit
 
 ''' <summary>
-''' 004's product dialogs (jobs C9–C15) created through the choice dialog as the lists' "neu" does it
+''' 004's product dialogs created through the choice dialog as the lists' "neu" does it
 ''' (M_Prog.Dialogaufruf_NEUANLAGE) and opened again through M_Prog.Dialogaufruf, behind the licence
 ''' check. Needs DISPLAY.
 ''' </summary>

@@ -5,7 +5,7 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' 004's start and end behind the licence check, as Form_Main runs them (Form_Main.2.vb after
+''' 004's start and end behind the licence check, as Form_Main runs them (its constructor after
 ''' BerechtigungPruefenBeiProgStart): splash, DBank.ProgrammStart on an empty data folder, customer 1,
 ''' the overview's totals; at the end the asset history and the automatic backup. Form_Main itself
 ''' cannot be made here (its constructor runs the licence check, which the stand-in refuses), and

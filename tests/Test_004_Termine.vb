@@ -2,7 +2,7 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' Appointments (J1, J2) from 004's main window behind the licence check: the customer's list
+''' Appointments from 004's main window behind the licence check: the customer's list
 ''' (Form_Ereignisse), its dialog (Form_Ereignis), the reminder when a customer is loaded
 ''' (Form_Terminhinweis) and the list of all customers. Needs DISPLAY.
 ''' </summary>
@@ -50,7 +50,7 @@ Public Class Test_004_Termine
             ' a new appointment without its text is refused by the dialog's own check
             Assert.Equal("offen bei txt_sText", Test_004_Formulare.Bedienen(Of Form_Ereignis)(Sub() l.but_Neu.PerformClick(), Sub(d) d.but_OK.PerformClick()))
             Meldungen.Abholen()
-            ' J1: the dialog offers the kinds and actions of the list its list editor keeps (table Liste)
+            ' the dialog offers the kinds and actions of the list its list editor keeps (table Liste)
             Dim Arten As String = "", Aktionen As String = ""
             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Ereignis)(Sub() l.but_Neu.PerformClick(),
                 Sub(d)
@@ -104,7 +104,7 @@ Public Class Test_004_Termine
             Assert.DoesNotContain("Steuer abgeben", Hinweis)
             Assert.Equal("", Meldungen.Abholen())
 
-            ' J2: the appointments of all customers (Professional, for an advisor) name the customer
+            ' the appointments of all customers (Professional, for an advisor) name the customer
             M_Prog.ActiveBetreuer = True
             Dim a As New Form_Ereignisse
             Try
@@ -123,7 +123,7 @@ Public Class Test_004_Termine
         End Try
     End Sub
 
-    ''' <summary>J1: a new appointment with only a note takes the note as its description, as the dialog says.</summary>
+    ''' <summary>A new appointment with only a note takes the note as its description, as the dialog says.</summary>
     <Fact>
     Public Sub Termin_nur_mit_Notiz_erhaelt_die_Notiz_als_Beschreibung()
         Dim f As Form_Main = Hauptfenster.Oeffnen()

@@ -3,7 +3,7 @@ Imports vermoegensbilanz.DB
 Imports Xunit
 
 ''' <summary>
-''' The transactions of a Girokonto (jobs C4, C5): its tab of movements, and the CSV import, from an
+''' The transactions of a Girokonto: its tab of movements, and the CSV import, from an
 ''' account created in the balance list behind the licence check. Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Umsaetze

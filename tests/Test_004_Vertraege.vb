@@ -128,7 +128,7 @@ Public Class Test_004_Vertraege
         Assert.Equal(1, Renten)
         Assert.Equal("1.500,00", Rente)
 
-        ' G4: the insurance number changed through the contracts list and read again
+        ' the insurance number changed through the contracts list and read again
         Hauptfenster.Aufrufen(f, "VertraegeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Dim v As Form_Vertraege = f.PanelF.Controls.OfType(Of Form_Vertraege).Single
         Dim Waehlen = Sub() v.LiV_Vertraege.Items.Cast(Of ListViewItem).Single(Function(i) ID.Equals(i.Tag)).Selected = True
@@ -295,7 +295,7 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>Delete answered with No leaves the dialog in change mode: OK then saves the edit and does not delete the partner (issue 42).</summary>
+    ''' <summary>Delete answered with No leaves the dialog in change mode: OK then saves the edit and does not delete the partner.</summary>
     <Fact>
     Public Sub Vertragspartner_Loeschen_mit_Nein_dann_OK_speichert_die_Aenderung()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
@@ -319,7 +319,7 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
-    ''' <summary>A new contract from the contract list: the chosen category's own remark shows in the choice dialog, whose list spans four kinds (issue 42).</summary>
+    ''' <summary>A new contract from the contract list: the chosen category's own remark shows in the choice dialog, whose list spans four kinds.</summary>
     <Fact>
     Public Sub Neuer_Vertrag_zeigt_die_Bemerkung_der_gewaehlten_Kategorie()
         Test_004_Formulare.Starten()

@@ -195,7 +195,7 @@ Public Class Test_004_Wertpapier
     Friend Const Port As Integer = 18719
 
     ''' <summary>
-    ''' D4: in the security dialog, buy 10 × 50 (fees 9,90) and 5 × 60 (fees 5), try to sell 20 (refused:
+    ''' In the security dialog, buy 10 × 50 (fees 9,90) and 5 × 60 (fees 5), try to sell 20 (refused:
     ''' more than in stock), sell 3 × 70 (fees 4,50); at a price of 72 the header reads 12 pieces at an
     ''' entry price of 54,17, a value of 864,00, realised 52,53 and unrealised 864 − 650 = 214,00.
     ''' </summary>
@@ -239,7 +239,7 @@ Public Class Test_004_Wertpapier
     End Sub
 
     ''' <summary>
-    ''' D4: in the dialog of a share added through the dialogs, a buy (Form_KaufVerkauf) shows at once in its
+    ''' In the dialog of a share added through the dialogs, a buy (Form_KaufVerkauf) shows at once in its
     ''' list of purchases and sales, and a dividend (Form_Ertrag) in its list of income.
     ''' </summary>
     <Fact>
