@@ -73,7 +73,7 @@ Public Class Test_004_Konten
         If CInt(Test_004_Formulare.Sql("SELECT COUNT(*) FROM ListenKategorie WHERE txt_Kategorie = 'staatliche Leistungen'")) = 0 Then
             Test_004_Formulare.Sql("INSERT INTO ListenKategorie (txt_Kategorie, txt_Text, byt_Dialog, byt_Nr, lon_identNr, lon_VNr) VALUES ('staatliche Leistungen', 'Kindergeld', 6, 1, 210401, 501010000)")
         End If
-        Dim X = Test_004_Formulare.Neuanlage(Of Form_gesetzlAE)(M_Prog.eAbsender.Einnahme, "staatliche Leistungen", "Kindergeld",
+        Dim Offen = Test_004_Formulare.Neuanlage(Of Form_gesetzlAE)(M_Prog.eAbsender.Einnahme, "staatliche Leistungen", "Kindergeld",
                                                       Sub(d)
                                                           d.lbl_Vertragspartner.Text = "Familienkasse"
                                                           d.txtwBetrag.Focus()
@@ -81,7 +81,7 @@ Public Class Test_004_Konten
                                                           d.but_OK.Focus()
                                                           d.but_OK.PerformClick()
                                                       End Sub)
-        Assert.Equal("", X & Meldungen.Abholen())
+        Assert.Equal("", Offen & Meldungen.Abholen())
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE byt_Dialog = 6")
         Assert.IsType(Of Guid)(ID)
         Assert.Equal(3000D, CDec(Test_004_Formulare.Sql("SELECT wae_jahrBetrag FROM EinAus WHERE ID__VERTRAG = {Guid {" & ID.ToString & "}}")))
