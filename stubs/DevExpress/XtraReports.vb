@@ -224,10 +224,10 @@ Namespace DevExpress.XtraReports.UI
             Dim x As XElement = XElement.Load(path)
             Dim list As Func(Of String, String()) = Function(a) If(CStr(x.Attribute(a)), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(t) t.Trim()).ToArray()
             LayoutFile = path
-            Title = If(CStr(x.@Title), "")
+            Title = If(x.@Title, "")
             ShownParameters = list("Parameters")
             Fields = list("Fields")
-            ImageParameter = If(CStr(x.@Image), "")
+            ImageParameter = If(x.@Image, "")
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
