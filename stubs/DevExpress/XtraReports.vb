@@ -255,15 +255,13 @@ Namespace DevExpress.XtraReports.UI
                 Dim dv As DataView = DirectCast(source, DataView)
                 If FilterString <> "" Then dv = New DataView(dv.ToTable(), FilterString, "", DataViewRowState.CurrentRows)
                 For Each r As DataRowView In dv
-                    Dim row As DataRowView = r
-                    result.Add(Function(f) If(row.Row.Table.Columns.Contains(f), row(f), Nothing))
+                    result.Add(Function(f) If(r.Row.Table.Columns.Contains(f), r(f), Nothing))
                 Next
             ElseIf TypeOf source Is IEnumerable Then
                 For Each o As Object In DirectCast(source, IEnumerable)
-                    Dim item As Object = o
                     result.Add(Function(f)
-                                   Dim p As Reflection.PropertyInfo = item.GetType().GetProperty(f)
-                                   Return If(p Is Nothing, Nothing, p.GetValue(item, Nothing))
+                                   Dim p As Reflection.PropertyInfo = o.GetType().GetProperty(f)
+                                   Return If(p Is Nothing, Nothing, p.GetValue(o, Nothing))
                                End Function)
                 Next
             End If

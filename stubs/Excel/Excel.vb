@@ -100,8 +100,7 @@ Namespace Global.Excel
         End Sub
 
         Private Sub Schreiben()
-            Dim Text As String = ActiveSheet.AlsCsv()
-            File.WriteAllText(Datei, Text, New UTF8Encoding(True))
+            File.WriteAllText(Datei, ActiveSheet.AlsCsv(), New UTF8Encoding(True))
             mApp.Caption = "Excel - " & Datei
             Console.WriteLine("Excel: " & Name & " steht in " & Datei)
         End Sub
