@@ -39,14 +39,14 @@ Namespace Global.System.Data.OleDb
         ''' <summary>The OLE DB type number of a declared column type (GetSchema "Columns" DATA_TYPE).</summary>
         Friend Function OleDbTyp(ByVal Deklariert As String) As Integer
             Dim t As Type = NetTyp(Deklariert)
-            If t Is GetType(Guid) Then Return 72
-            If t Is GetType(Date) Then Return 7
-            If t Is GetType(Boolean) Then Return 11
-            If t Is GetType(Decimal) Then Return 6
-            If t Is GetType(Integer) Then Return 3
-            If t Is GetType(Short) Then Return 2
-            If t Is GetType(Byte) Then Return 17
-            If t Is GetType(Double) Then Return 5
+            If t Is GetType(Guid) Then Return OleDbType.Guid
+            If t Is GetType(Date) Then Return OleDbType.Date
+            If t Is GetType(Boolean) Then Return OleDbType.Boolean
+            If t Is GetType(Decimal) Then Return OleDbType.Currency
+            If t Is GetType(Integer) Then Return OleDbType.Integer
+            If t Is GetType(Short) Then Return OleDbType.SmallInt
+            If t Is GetType(Byte) Then Return OleDbType.UnsignedTinyInt
+            If t Is GetType(Double) Then Return OleDbType.Double
             If t Is GetType(Single) Then Return 4
             If t Is GetType(Byte()) Then Return 128
             Return 130
