@@ -1,4 +1,0 @@
-Partial Public Class Class_ADOX
-
-
-End Class
