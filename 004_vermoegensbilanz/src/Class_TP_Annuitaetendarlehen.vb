@@ -512,7 +512,7 @@ Partial Public Class Class_TP_Annuitaetendarlehen
         Next
         ' DataTable "dt" Zeile für Zeile durchgehen
         If Me.dv(0)("Art") <> 0 Then
-            Me.TP_Fehler = 2
+            Me.TP_Fehler = IT_FEHLER.FATALER_FEHLER
             Return "Der erste Datensatz im Tilgungsplan muss eine DarlehensAnlage sein."
         End If
         For i = 0 To Me.dv.Count - 1
@@ -740,7 +740,7 @@ Partial Public Class Class_TP_Annuitaetendarlehen
             ' but does not stop the calculation.
             DR_AKT = Me.dv(i)
             If DR_AKT("Kapital") < 0 Then
-                Me.TP_Fehler = 2
+                Me.TP_Fehler = IT_FEHLER.FATALER_FEHLER
                 sFehler2 += DR_AKT("Datum").ToShortDateString + ": " + "Kapital ist kleiner als 0." + vbNewLine
             End If
 
@@ -750,7 +750,7 @@ Partial Public Class Class_TP_Annuitaetendarlehen
             ' the loan off within the generated dates. The check is skipped when that row is dated
             ' at Darlehensende.
             If Me.Darlehensende <> DR_AKT("Datum") And DR_AKT("Kapital") > 0 Then
-                Me.TP_Fehler = 2
+                Me.TP_Fehler = IT_FEHLER.FATALER_FEHLER
                 sFehler2 += DR_AKT("Datum").ToShortDateString + ": " + "Darlehen wurde zu wenig getilgt. Restdarlehen: " + Format(DR_AKT("Kapital"), "n") + vbNewLine
             End If
         End If
