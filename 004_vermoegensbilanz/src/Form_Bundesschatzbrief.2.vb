@@ -1,4 +1,0 @@
-Partial Public Class Form_Bundesschatzbrief
-    Inherits System.Windows.Forms.Form
-
-End Class
