@@ -43,7 +43,7 @@ Module Service
     Public Function AusDB(ByVal Wert As Object, ByVal Wie As Integer) As Object
         Dim leer As Boolean = Wert Is Nothing OrElse IsDBNull(Wert)
         Select Case Wie
-            Case 1
+            Case enDBextrasWIE.als_byte
                 If leer Then Return CByte(0)
                 Return CByte(Wert)
             Case 2
@@ -52,16 +52,16 @@ Module Service
             Case 3
                 If leer Then Return 0L
                 Return CLng(Wert)
-            Case 4
+            Case enDBextrasWIE.als_double
                 If leer Then Return 0.0
                 Return CDbl(Wert)
-            Case 6
+            Case enDBextrasWIE.als_date
                 If leer OrElse Not IsDate(Wert) Then Return Date.MinValue
                 Return CDate(Wert)
             Case 7
                 If leer Then Return False
                 Return CBool(Wert)
-            Case 8
+            Case enDBextrasWIE.als_datum
                 If leer Then Return ""
                 If TypeOf Wert Is Date Then Return CDate(Wert).ToShortDateString
                 Return Wert.ToString
@@ -180,7 +180,7 @@ Module Service
                             "ORDER BY Vertrag.txt_Vertragsnummer"
         For Each R As DataRow In Tabelle_lesen(SQL, IDKunde).Rows
             Dim sText As String = Trim(AusDB(R("txt_Vertragsnummer"), 5) & " " & AusDB(R("txt_Firma1"), 5))
-            al.Add(New cSSI(sText, R("ID").ToString, CInt(AusDB(R("byt_Vertragseigner"), 1))))
+            al.Add(New cSSI(sText, R("ID").ToString, CInt(AusDB(R("byt_Vertragseigner"), enDBextrasWIE.als_byte))))
         Next
         ListeBinden(com, al, "Text2")
     End Sub
