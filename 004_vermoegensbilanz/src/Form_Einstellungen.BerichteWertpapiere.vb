@@ -254,8 +254,8 @@ Partial Public Class Form_Einstellungen
 
 #Region "Wertpapiere Verlustausweis"
 
-    ' Also shows the "gespeichert" hints of the risk names and of the appointment days.
-    Private oToolTipWPStops As System.Windows.Forms.ToolTip
+    ' The "gespeichert" hint of the stop values, the risk names and the appointment days.
+    Private oToolTipGespeichert As System.Windows.Forms.ToolTip
 
     Private Sub but_WPStops_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_WPStops.Click
         Dim ToolTip1 As System.Windows.Forms.ToolTip
@@ -309,8 +309,8 @@ Partial Public Class Form_Einstellungen
             Class_DBCmd.db_ExecuteNonQuery("UPDATE Daten SET lon_Zahl=" & Me.txtwStopMGewinn.Tag.ToString.Replace(",", ".") & " WHERE txt_text = 'StopMGewinn'", oDB.Conn)
         End If
 
-        If oToolTipWPStops Is Nothing Then oToolTipWPStops = New System.Windows.Forms.ToolTip
-        ToolTip1 = oToolTipWPStops
+        If oToolTipGespeichert Is Nothing Then oToolTipGespeichert = New System.Windows.Forms.ToolTip
+        ToolTip1 = oToolTipGespeichert
         ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
         ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
         ToolTip1.Show(" ", but_WPStops, (-60), (-60), 1500)
@@ -416,8 +416,8 @@ Partial Public Class Form_Einstellungen
         Class_DBCmd.db_ExecuteNonQuery("UPDATE Listen SET txt_text='" + Me.txt_Risiko4.Text.Replace("'", "''") + "' WHERE txt_kategorie='Sicherheit' AND lon_IdentNr=4", oDB.Conn)
         Class_DBCmd.db_ExecuteNonQuery("UPDATE Listen SET txt_text='" + Me.txt_Risiko5.Text.Replace("'", "''") + "' WHERE txt_kategorie='Sicherheit' AND lon_IdentNr=5", oDB.Conn)
 
-        If oToolTipWPStops Is Nothing Then oToolTipWPStops = New System.Windows.Forms.ToolTip
-        Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipWPStops
+        If oToolTipGespeichert Is Nothing Then oToolTipGespeichert = New System.Windows.Forms.ToolTip
+        Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipGespeichert
         ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
         ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
         ToolTip1.Show(" ", but_SpeichernRisikoBezeichnungen, (-60), (-60), 1500)
@@ -456,8 +456,8 @@ Partial Public Class Form_Einstellungen
             ' Also updates the running value so the new lead days apply without a restart.
             TermineAktivTage = Me.num_Termine.Value
 
-            If oToolTipWPStops Is Nothing Then oToolTipWPStops = New System.Windows.Forms.ToolTip
-            Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipWPStops
+            If oToolTipGespeichert Is Nothing Then oToolTipGespeichert = New System.Windows.Forms.ToolTip
+            Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipGespeichert
             ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
             ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
             ToolTip1.Show(" ", but_SpeichernTermine, (-60), (-60), 1500)
