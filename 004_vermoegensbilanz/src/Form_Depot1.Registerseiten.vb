@@ -451,25 +451,25 @@ Partial Public Class Form_Depot1
         Handles TSB_DPPFWahl.Click
         Dim i As Integer
 
-        f = New Form_PortfDepotWahl
-        f.Aufruf(Tdepots_Fportfolios)
+        fPortfDepotWahl = New Form_PortfDepotWahl
+        fPortfDepotWahl.Aufruf(Tdepots_Fportfolios)
         ' On cancel, the current selection and the data stay as they are.
-        If f.Result = eAenderArt.Abbruch Then
+        If fPortfDepotWahl.Result = eAenderArt.Abbruch Then
             Exit Sub
         End If
 
         ' Switching mode keeps the values of the other mode: PortfolioName survives depot mode,
         ' and Depots survives portfolio mode.
-        If f.rad_Depots.Checked = True Then
+        If fPortfDepotWahl.rad_Depots.Checked = True Then
             Me.Tdepots_Fportfolios = True
-            Me.Depots = f.Depots
-            Me.SDepotName = f.sDepots
-            Me.SDepotNameLang = f.sDepotsLang
+            Me.Depots = fPortfDepotWahl.Depots
+            Me.SDepotName = fPortfDepotWahl.sDepots
+            Me.SDepotNameLang = fPortfDepotWahl.sDepotsLang
 
 
         Else
             Me.Tdepots_Fportfolios = False
-            Me.PortfolioName = f.sPortfolios
+            Me.PortfolioName = fPortfDepotWahl.sPortfolios
 
         End If
         ' Toolstrip je nach aktueller Konstellation neu einrichten

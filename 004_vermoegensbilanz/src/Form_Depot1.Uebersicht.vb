@@ -179,11 +179,11 @@ Partial Public Class Form_Depot1
             ' digits and hyphens.
             Dim Sql As String = "SELECT count(*) FROM SICHERHEITEN" &
             " Where ID__Vermoegen = {Guid {" & oDepot.oVermVerb.ID.ToString & "}}"
-            Dim _z As Object = Class_DBCmd.DB_Scalar(Sql, oDB.Conn)
+            Dim Anzahl As Object = Class_DBCmd.DB_Scalar(Sql, oDB.Conn)
             ' Nothing or a non-numeric result gives False; only a count above zero gives True.
-            If _z Is Nothing Then Return False
-            If IsNumeric(_z) Then
-                If CInt(_z) > 0 Then
+            If Anzahl Is Nothing Then Return False
+            If IsNumeric(Anzahl) Then
+                If CInt(Anzahl) > 0 Then
                     Return True
                 Else
                     Return False

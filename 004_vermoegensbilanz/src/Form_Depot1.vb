@@ -236,7 +236,7 @@ Partial Public Class Form_Depot1
     Private Depots() As Guid
     Private SDepotName As String
     Private SDepotNameLang As String
-    Private f As Form_PortfDepotWahl
+    Private fPortfDepotWahl As Form_PortfDepotWahl
     Private bListenLaden As Boolean
     Private boStart As Boolean = True
     Private boStops As Boolean
