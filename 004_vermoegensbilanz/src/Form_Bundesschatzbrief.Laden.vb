@@ -336,7 +336,7 @@ Partial Public Class Form_Bundesschatzbrief
 
         If Txt_ISIN.Text = "" Then Exit Sub
 
-        Dim bol = WPinWPTabelleSuchen()
+        WPinWPTabelleSuchen()
 
     End Sub
 
