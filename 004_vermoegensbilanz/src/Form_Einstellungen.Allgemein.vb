@@ -232,15 +232,15 @@ Partial Public Class Form_Einstellungen
         If rad_HFePos_Letztes.Checked = True Then
             M_Prog.HauptfensterStartPosition = M_Prog.HauptfensterStartPosition1.LetztePos
             ' Stored as a Byte, so the enum values must stay within 0 to 255.
-            My.Settings.HauptfensterStartPos = CByte(M_Prog.HauptfensterStartPosition)
+            My.Settings.HauptfensterStartPos = M_Prog.HauptfensterStartPosition
         End If
         If rad_HFePos_normal.Checked = True Then
             M_Prog.HauptfensterStartPosition = M_Prog.HauptfensterStartPosition1.Normal
-            My.Settings.HauptfensterStartPos = CByte(M_Prog.HauptfensterStartPosition)
+            My.Settings.HauptfensterStartPos = M_Prog.HauptfensterStartPosition
         End If
         If rad_HFePos_Maximiert.Checked = True Then
             M_Prog.HauptfensterStartPosition = M_Prog.HauptfensterStartPosition1.Maximiert
-            My.Settings.HauptfensterStartPos = CByte(M_Prog.HauptfensterStartPosition)
+            My.Settings.HauptfensterStartPos = M_Prog.HauptfensterStartPosition
         End If
 
     End Sub
