@@ -101,10 +101,10 @@ Partial Public Class Form_Bundesschatzbrief
         Dim cmd As New OleDb.OleDbCommand("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = ?", M_Prog.oDB.Conn)
         cmd.Parameters.AddWithValue("ID", New Guid(comiDepot.SelectedValue.ToString))
         If M_Prog.oDB.Conn.State <> ConnectionState.Open Then M_Prog.oDB.Conn.Open()
-        Dim o As Object = cmd.ExecuteScalar()
+        Dim DepotVerwendung As Object = cmd.ExecuteScalar()
         M_Prog.oDB.Conn.Close()
-        If IsNumeric(o) AndAlso o > 0 Then comiVerwendung.SelectedValue = CInt(o)
-        comiVerwendung.Enabled = Not (IsNumeric(o) AndAlso o > 0)
+        If IsNumeric(DepotVerwendung) AndAlso DepotVerwendung > 0 Then comiVerwendung.SelectedValue = CInt(DepotVerwendung)
+        comiVerwendung.Enabled = Not (IsNumeric(DepotVerwendung) AndAlso DepotVerwendung > 0)
         but_VwzDetails.Enabled = comiVerwendung.Enabled
     End Sub
     Private Sub comiVerwendung_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comiVerwendung.SelectedIndexChanged

@@ -57,10 +57,10 @@ Partial Public Class Form_Bundesschatzbrief
         ' GuidDepot is only set by Daten_Laden for existing records, so this lookup has to follow
         ' it. If the depot's own entry already has a purpose above 0, the purpose choice here is
         ' locked.
-        Dim o = Class_DBCmd.DB_Scalar("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = {Guid {" & GuidDepot.ToString & "}}", M_Prog.oDB.Conn)
+        Dim DepotVerwendung = Class_DBCmd.DB_Scalar("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = {Guid {" & GuidDepot.ToString & "}}", M_Prog.oDB.Conn)
         ' IsNumeric filters out a missing row or a Null value; in that case the combo and the
         ' details button stay enabled.
-        If IsNumeric(o) AndAlso o > 0 Then
+        If IsNumeric(DepotVerwendung) AndAlso DepotVerwendung > 0 Then
             comiVerwendung.Enabled = False
             but_VwzDetails.Enabled = False
         End If
