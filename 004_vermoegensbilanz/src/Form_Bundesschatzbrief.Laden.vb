@@ -349,9 +349,7 @@ Partial Public Class Form_Bundesschatzbrief
         If AenderArt <> M_Prog.eAenderArt.Neu Then Exit Function
         If Txt_ISIN.Text = "" Then Exit Function
 
-        Dim bol As Boolean = oBUSCH.WP_Daten_Laden_Bei_Neuanlage(Trim(Txt_ISIN.Text))
-
-        If bol Then
+        If oBUSCH.WP_Daten_Laden_Bei_Neuanlage(Trim(Txt_ISIN.Text)) Then
             Dim oWP As cWP = oBUSCH.oWP
             ' A stored security with another WPArt1 is rejected. The ISIN is cleared and
             ' WPbeiNeuVorhanden reset, so none of its data is used, and the function returns
