@@ -49,14 +49,14 @@ Partial Public Class Form_Fondssparen
     End Sub
     Private Sub but_Neu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Neu.Click
         Dim zEA As New cEinAus
-        Dim fader As New Form_Beitraege
-        fader.Ueberschrift = " Ansparraten"
-        Call fader.Aufruf_Beitraege(M_Prog.eAenderArt.Neu, zEA, ID_Vertrag, Nothing, Nothing, 2, "")
+        Dim FB As New Form_Beitraege
+        FB.Ueberschrift = " Ansparraten"
+        Call FB.Aufruf_Beitraege(M_Prog.eAenderArt.Neu, zEA, ID_Vertrag, Nothing, Nothing, 2, "")
         ' The new instalment joins the plan only when the dialog confirms a new entry; on cancel
         ' zEA is discarded.
-        If fader.Get_Result = M_Prog.eAenderArt.Neu Then oFS.EinAusNeuanlage(zEA)
+        If FB.Get_Result = M_Prog.eAenderArt.Neu Then oFS.EinAusNeuanlage(zEA)
         EAsInDGVanzeigen()
-        fader.Dispose()
+        FB.Dispose()
         ' Totals, yield and return are recomputed after every instalment change, in this order.
         GesamtbetragRechnen()
         ErtragBerechnen()
@@ -73,11 +73,11 @@ Partial Public Class Form_Fondssparen
             tTip.Show(" ", but_aendern, -300, 50, 1500)
             Exit Sub
         End If
-        Dim fader As New Form_Beitraege
-        fader.Ueberschrift = " Ansparraten"
-        Call fader.Aufruf_Beitraege(M_Prog.eAenderArt.Aendern, zEA, ID_Vertrag, Nothing, Nothing, 2, "")
+        Dim FB As New Form_Beitraege
+        FB.Ueberschrift = " Ansparraten"
+        Call FB.Aufruf_Beitraege(M_Prog.eAenderArt.Aendern, zEA, ID_Vertrag, Nothing, Nothing, 2, "")
         EAsInDGVanzeigen()
-        fader.Dispose()
+        FB.Dispose()
         GesamtbetragRechnen()
         ErtragBerechnen()
         RenditeBerechnen()
@@ -93,11 +93,11 @@ Partial Public Class Form_Fondssparen
             tTip.Show(" ", but_aendern, -300, 50, 1500)
             Exit Sub
         End If
-        Dim fader As New Form_Beitraege
-        fader.Ueberschrift = " Ansparraten"
-        Call fader.Aufruf_Beitraege(M_Prog.eAenderArt.Loeschen, zEA, ID_Vertrag, Nothing, Nothing, 2, "")
+        Dim FB As New Form_Beitraege
+        FB.Ueberschrift = " Ansparraten"
+        Call FB.Aufruf_Beitraege(M_Prog.eAenderArt.Loeschen, zEA, ID_Vertrag, Nothing, Nothing, 2, "")
         EAsInDGVanzeigen()
-        fader.Dispose()
+        FB.Dispose()
         GesamtbetragRechnen()
         ErtragBerechnen()
         RenditeBerechnen()

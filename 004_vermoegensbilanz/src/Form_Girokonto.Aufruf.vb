@@ -426,13 +426,13 @@ Partial Public Class Form_Girokonto
         If chk_KontoAufgeloest.Checked Then Exit Sub
         Dim WahlVP As New Form_Vertragspartner_Liste
 
-        Dim XXX As Integer
-        Dim YYY As Integer
+        Dim x As Integer
+        Dim y As Integer
 
-        oForm.Position(lbl_Vertragspartner, XXX, YYY)
+        oForm.Position(lbl_Vertragspartner, x, y)
         WahlVP.StartPosition = FormStartPosition.Manual
         ' Opens the partner list 132 pixels left of the partner label.
-        WahlVP.SetDesktopLocation(XXX - 132, YYY)
+        WahlVP.SetDesktopLocation(x - 132, y)
 
         ' Preselects the current partner only when one is set.
         If oGK.oVP.ID.ToString <> (Guid.Empty).ToString Then

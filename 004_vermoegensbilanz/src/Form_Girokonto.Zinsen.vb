@@ -109,13 +109,13 @@ Partial Public Class Form_Girokonto
     Private Function SollZinsRechnen_Berechnen() As Double
         Dim decDispo As Decimal
         Dim dblDispozinsen As Double
-        Dim decUeberzAmVideo As Decimal
+        Dim decUeberzImDispo As Decimal
         Dim decKtoStand As Decimal = 0
         Dim dblUeberzinsen As Double = 0
         Dim btIntervall As Byte = 0
         Dim decDispoZins As Decimal = 0
         Dim decUeberzZins As Decimal = 0
-        Dim decUeberzChecken As Decimal = 0
+        Dim decUeberzUeberDispo As Decimal = 0
         Dim decSollZinsGes As Decimal = 0
         Dim EffZiPa As Double
         Try
@@ -145,14 +145,14 @@ Partial Public Class Form_Girokonto
                     ' The limit part is capped at the arranged limit: a balance of -300 with limit
                     ' 1000 uses 300, and -1500 uses 1000.
                     If (decKtoStand * -1) > decDispo Then 'Dispo ist ausgeschöpft
-                        decUeberzAmVideo = decDispo
+                        decUeberzImDispo = decDispo
                     Else                                  'Dispo ist noch nicht ausgeschöpft
-                        decUeberzAmVideo = decKtoStand * -1
+                        decUeberzImDispo = decKtoStand * -1
                     End If
                     ' Annual percentage rate / 1200 gives the monthly interest on the used part of
                     ' the limit. It is rounded to cents before scaling to the interval. Example:
                     ' 500 overdrawn at 12 % gives 5.00 a month, 15.00 for a three-month interval.
-                    decDispoZins = Class_KfmRechnen.KfmRunden(decUeberzAmVideo * dblDispozinsen / 1200, 2)
+                    decDispoZins = Class_KfmRechnen.KfmRunden(decUeberzImDispo * dblDispozinsen / 1200, 2)
                     If btIntervall < 13 Then
                         decDispoZins = decDispoZins * btIntervall
                     ElseIf btIntervall = 13 Then  'Woche
@@ -162,11 +162,11 @@ Partial Public Class Form_Girokonto
                     End If
                 End If
                 If (decKtoStand * -1) > decDispo Then
-                    decUeberzChecken = (decKtoStand * -1) - decDispo
+                    decUeberzUeberDispo = (decKtoStand * -1) - decDispo
                     ' Only the amount beyond the arranged limit bears the overdraft rate, and it
                     ' is rounded only after scaling. Example: balance -1500, limit 1000, 18 %
                     ' gives 500 * 18 / 1200 = 7.50 a month.
-                    decUeberzZins = decUeberzChecken * dblUeberzinsen / 1200
+                    decUeberzZins = decUeberzUeberDispo * dblUeberzinsen / 1200
                     If btIntervall < 13 Then
                         decUeberzZins = decUeberzZins * btIntervall
                     ElseIf btIntervall = 13 Then  'Woche
@@ -273,7 +273,7 @@ Partial Public Class Form_Girokonto
         HabenZinsRechnen()
     End Sub
     Private Sub HabenZinsRechnen()
-        Dim decDime As Decimal
+        Dim decHabenZinsIntervall As Decimal
         Dim decKtoStand As Decimal = 0
         Dim dblHabenzins As Double = 0
         Dim btIntervall As Byte = 0
@@ -317,17 +317,17 @@ Berechnen:  'Habenzinsen berechnen
 
             ' Annual rate / 1200 gives one month's interest, multiplied by the months per
             ' interval. Example: 2000 at 1.5 % every three months gives 2.50 * 3 = 7.50.
-            decDime = decKtoStand * dblHabenzins / 1200
+            decHabenZinsIntervall = decKtoStand * dblHabenzins / 1200
             If btIntervall = 13 Then  'Woche
-                decDime = decDime / 30 * 7
+                decHabenZinsIntervall = decHabenZinsIntervall / 30 * 7
             Else
-                decDime = decDime * btIntervall
+                decHabenZinsIntervall = decHabenZinsIntervall * btIntervall
             End If
-            lblwHabenZins.Text = FormatNumber(decDime, , , , )
+            lblwHabenZins.Text = FormatNumber(decHabenZinsIntervall, , , , )
             ' The Tag keeps the unrounded value; the text is only for display.
-            lblwHabenZins.Tag = decDime
+            lblwHabenZins.Tag = decHabenZinsIntervall
             Dim decHabenZinsES As Decimal  'Zins pro Einzelschritt
-            decHabenZinsES = decDime
+            decHabenZinsES = decHabenZinsIntervall
 
             'Betrag pro monatlich berechnen
             Dim _bytIntervallNr As Byte = CByte(comiIntervallAllMonHZ.SelectedValue)
