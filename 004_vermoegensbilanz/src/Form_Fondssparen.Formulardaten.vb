@@ -130,7 +130,7 @@ Partial Public Class Form_Fondssparen
                 ' DateDiff counts month boundaries crossed, not full months, so Jan 31 to Feb 1
                 ' gives 1. An end date in the past gives a negative value, which no Case matches,
                 ' so Liquiditaet stays 1.
-                i = DateDiff(DateInterval.Month, CDate(Today).Date, oFS.oVertrag.Vertragsende)
+                i = DateDiff(DateInterval.Month, Today.Date, oFS.oVertrag.Vertragsende)
                 ' 1 = 0-3 monate, 2 = 4-12 monate, 3 = 13-36 monate, 4 = 37-72 monate, 5 = > 72 monate.       
                 Select Case i
                     Case 0 To 3
