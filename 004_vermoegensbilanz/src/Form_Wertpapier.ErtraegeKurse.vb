@@ -672,7 +672,7 @@ Partial Public Class Form_Wertpapier
 
         'Kurs und Datum im Anzeige-Bereich anzeigen
         Me.lblpAktKurs.Text = FormatNumber(Kurs)
-        Me.lbldKursdatum.Text = CStr(Datum.ToShortDateString)
+        Me.lbldKursdatum.Text = Datum.ToShortDateString
 
         'Kurs und Datum im Wertpapier-Objekt und Vermögens-Objekt speichern
         Me.oWertpapier.oWP.Kursdatum = Datum
