@@ -280,7 +280,7 @@ Partial Public Class Form_Wertpapierdaten
                 If Strings.Left(row("lon_VArt").ToString, 3) = "105" Then
                     If Strings.Left(row("lon_VArt").ToString, 5) = "10504" Then
                         ' Objekt instanzieren:
-                        oF_S.Projektdaten_Laden(CType(2, eAenderArt), CType(row("ID"), Guid), Guid.Empty)
+                        oF_S.Projektdaten_Laden(eAenderArt.Aendern, CType(row("ID"), Guid), Guid.Empty)
                         ' 1. WP-Bezeichnung
                         oF_S.oWP.Bezeichnung = NeueBez
                         ' Res1 "1" selects the "VL Fondssparen" prefix, otherwise "Fondssparen".
@@ -305,7 +305,7 @@ Partial Public Class Form_Wertpapierdaten
                         oF_S.Projektdaten_Speichern(eAenderArt.Aendern)
                     Else
                         ' Objekt instanzieren:
-                        oWP.Projektdaten_Laden(CType(2, eAenderArt), CType(row("ID"), Guid), Guid.Empty)
+                        oWP.Projektdaten_Laden(eAenderArt.Aendern, CType(row("ID"), Guid), Guid.Empty)
                         ' 1. WP-Bezeichnung
                         oWP.oWP.Bezeichnung = NeueBez
                         ' 2. Vertragsbezeichung
@@ -430,7 +430,7 @@ Partial Public Class Form_Wertpapierdaten
                         End If
                         ' Objekt instanzieren:
                         oF_S = New Class_Fondssparen
-                        oF_S.Projektdaten_Laden(CType(2, eAenderArt), CType(row("ID"), Guid), Guid.Empty)
+                        oF_S.Projektdaten_Laden(eAenderArt.Aendern, CType(row("ID"), Guid), Guid.Empty)
                         'VEREINFACHUNG: Bei FS-Verträgen in Kl. Fondssparen geht die neue Art 4 iVm der Wertpapierart 3 verloren.
                         Dim FS_WPArtNr As Long = NeueWPArtNr
                         If FS_WPArtNr.ToString.Substring(4, 1) = "3" Then
@@ -457,7 +457,7 @@ Partial Public Class Form_Wertpapierdaten
                         End If
                         ' Objekt instanzieren:
                         oWP = New Class_Wertpapier
-                        oWP.Projektdaten_Laden(CType(2, eAenderArt), CType(row("ID"), Guid), Guid.Empty)
+                        oWP.Projektdaten_Laden(eAenderArt.Aendern, CType(row("ID"), Guid), Guid.Empty)
                         ' In DB:Vertrag  VArt und Vertragsart1
                         oWP.oVermVerb.Art = NeueWPArtNr
                         oWP.oVermVerb.Art2 = NeueWPArtText

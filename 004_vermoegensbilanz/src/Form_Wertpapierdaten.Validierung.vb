@@ -48,7 +48,7 @@ Partial Public Class Form_Wertpapierdaten
             Exit Function
         End If
         ' End date and interest data are required only when WPArt1 is above 2.
-        If oWP.WPArt1 > 2 Then
+        If oWP.WPArt1 > WP_ART.Investmentfonds Then
             If Val.Pruefe_Datum(txtdEnddatum, True, Date.MinValue, Date.MaxValue) <> "" Then
                 Exit Function
             End If
@@ -133,7 +133,7 @@ Partial Public Class Form_Wertpapierdaten
         End If
         ' **** ASSETS Ende ****
 
-        If oWP.WPArt1 > 2 Then
+        If oWP.WPArt1 > WP_ART.Investmentfonds Then
             If Val.Pruefe_DoubleZahl(txtpZinssatz1, True, 1, 0, 0) <> "" Then
                 Exit Function
             End If
@@ -170,7 +170,7 @@ Partial Public Class Form_Wertpapierdaten
         If Val.Pruefe_Betrag(lblwErtragEuro, False, 1, 0, 0) <> "" Then
             Exit Function
         End If
-        If oWP.WPArt1 = 2 Then
+        If oWP.WPArt1 = WP_ART.Investmentfonds Then
             ' Only for WPArt1 = 2, the dividend from Tag is passed as the last argument, where the
             ' other amount checks pass 0.
             If Val.Pruefe_Betrag(txtwSteuerpflAnteil, False, 1, 0, txtwDividende.Tag) <> "" Then

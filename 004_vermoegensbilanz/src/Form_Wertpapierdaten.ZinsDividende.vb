@@ -123,7 +123,7 @@ Partial Public Class Form_Wertpapierdaten
                         End If
                         ' This offset must come after both blocks above, so that it shifts the
                         ' final base code for WPArt1 2.
-                        If oEinAus.oWP.WPArt1 = 2 Then .Art = .Art + 20
+                        If oEinAus.oWP.WPArt1 = WP_ART.Investmentfonds Then .Art = .Art + 20
                         If oEinAus.oWP.wahrung > 0 Then
                             .waehrung = oEinAus.oWP.wahrung
                             ' Foreign currency example: Ertrag 0.5 × Nominalbetrag 200 gives
@@ -149,7 +149,7 @@ Partial Public Class Form_Wertpapierdaten
                         Dim xsteuerbrutto As Double = 0
                         ' Steuerbrutto is only set for WPArt1 2; for other types it keeps the
                         ' value it was loaded with.
-                        If oEinAus.oWP.WPArt1 = 2 Then
+                        If oEinAus.oWP.WPArt1 = WP_ART.Investmentfonds Then
                             If oEinAus.oWP.wahrung > 0 Then
                                 xsteuerbrutto = Class_KfmRechnen.WaehrungToEuro(oEinAus.oWP.SteuerpflichtigerAnteil * oEinAus.oVermVerb.Nominalbetrag, oEinAus.oWP.waehrungskurs)
                             Else
@@ -162,8 +162,8 @@ Partial Public Class Form_Wertpapierdaten
                         ' earlier start date was.
                         .Intervallallmon = 12
                         .Ab = Today.Date
-                        If oEinAus.oWP.WPArt1 = 1 Then .thesaurierend = False
-                        If oEinAus.oWP.WPArt1 = 2 Then
+                        If oEinAus.oWP.WPArt1 = WP_ART.Aktie Then .thesaurierend = False
+                        If oEinAus.oWP.WPArt1 = WP_ART.Investmentfonds Then
                             If row.Item("byt_Dialog") = 15 And Strings.Left(row.Item("lon_VArt").ToString, 5) = "10504" Then
                                 .thesaurierend = True
                             Else
@@ -232,7 +232,7 @@ Partial Public Class Form_Wertpapierdaten
                             End If
                         End If
                         Dim xsteuerbrutto As Double = 0
-                        If Class_Fond.oWP.WPArt1 = 2 Then
+                        If Class_Fond.oWP.WPArt1 = WP_ART.Investmentfonds Then
                             If Class_Fond.oWP.wahrung > 0 Then
                                 xsteuerbrutto = Class_KfmRechnen.WaehrungToEuro(Class_Fond.oWP.SteuerpflichtigerAnteil * Class_Fond.oVermVerb.Nominalbetrag, _
                                 Class_Fond.oWP.waehrungskurs)
@@ -422,7 +422,7 @@ Partial Public Class Form_Wertpapierdaten
             LblwSteuerpflAnteilEUR.Text = ""
             LblwSteuerpflAnteilEUR.Tag = 0
         End If
-        If oWP.WPArt1 = 2 Then 'fondssparen
+        If oWP.WPArt1 = WP_ART.Investmentfonds Then 'fondssparen
             ' Here too, a missing or non-positive share clears the euro label and sets its Tag to
             ' 0.
             If IsNumeric(txtwSteuerpflAnteil.Text) AndAlso CDbl(txtwSteuerpflAnteil.Text) > 0 Then
