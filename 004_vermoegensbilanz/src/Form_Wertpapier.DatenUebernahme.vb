@@ -147,20 +147,20 @@ Partial Public Class Form_Wertpapier
                 ' over 72 gives 5. For example, 18 months gives 3. An end date that is missing or
                 ' not in the future gives 1.
                 If bWPArt < 3 Then
-                    .Anlagedauer = 5
+                    .Anlagedauer = M_Prog.eAnlagedauer.sehrlangfristig
                 ElseIf IsDate(.Enddatum) AndAlso .Enddatum > Date.Today Then
                     ' DateDiff counts month boundaries crossed, not whole months, so 31 Jan to 1
                     ' Feb counts as 1.
                     Dim dauer As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
-                    If dauer >= 0 AndAlso dauer <= 3 Then .Anlagedauer = 1
-                    If dauer >= 4 AndAlso dauer <= 12 Then .Anlagedauer = 2
-                    If dauer >= 13 AndAlso dauer <= 36 Then .Anlagedauer = 3
-                    If dauer >= 37 AndAlso dauer <= 72 Then .Anlagedauer = 4
-                    If dauer > 72 Then .Anlagedauer = 5
+                    If dauer >= 0 AndAlso dauer <= 3 Then .Anlagedauer = M_Prog.eAnlagedauer.kurzfristig
+                    If dauer >= 4 AndAlso dauer <= 12 Then .Anlagedauer = M_Prog.eAnlagedauer.eineinhalbJahr
+                    If dauer >= 13 AndAlso dauer <= 36 Then .Anlagedauer = M_Prog.eAnlagedauer.mittelfristig
+                    If dauer >= 37 AndAlso dauer <= 72 Then .Anlagedauer = M_Prog.eAnlagedauer.langfristig
+                    If dauer > 72 Then .Anlagedauer = M_Prog.eAnlagedauer.sehrlangfristig
                 Else
-                    .Anlagedauer = 1
+                    .Anlagedauer = M_Prog.eAnlagedauer.kurzfristig
                 End If
-                .Liquiditaet = 1
+                .Liquiditaet = M_Prog.eLiquiditaet.sehrgut
                 ' Liquidity stays 1 unless the lock date lies in the future. It then uses the same
                 ' month bands as the term class.
                 If txtdGesperrtBis.Tag > Today.Date Then
