@@ -676,10 +676,10 @@ Partial Public Class Form_Versicherung
                 ' The first two characters are taken as the number of years, e.g. "10 Jahre" gives
                 ' 10 and "5 Jahre" gives "5 " = 5. Text that is too short or not numeric raises an
                 ' error and only shows the message box.
-                Dim Erstlaengertum As Integer = CInt(Mid(Com_VLfzt.Text, 1, 2))
+                Dim LaufzeitJahre As Integer = CInt(Mid(Com_VLfzt.Text, 1, 2))
                 ' The end is the day before the anniversary. A start on 1 March of year Y with 5
                 ' years ends on the last day of February of Y+5.
-                txtdVertragsende.Text = CDate(txtdVertragsbeginn.Text).AddYears(Erstlaengertum).AddDays(-1)
+                txtdVertragsende.Text = CDate(txtdVertragsbeginn.Text).AddYears(LaufzeitJahre).AddDays(-1)
             Catch ex As Exception
                 MessageBox.Show("Fehler")
             End Try
