@@ -85,8 +85,8 @@ Partial Public Class Form_Wertpapier
         If AenderArt = M_Prog.eAenderArt.Neu Then StandardStops_setzen() Else Kurse_einlesen()
 
         ' Hat das Depot einen Verwendungszweck, gilt er auch für das Wertpapier.
-        Dim istGesperrt As Object = Class_DBCmd.DB_Scalar("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = {Guid {" & IDDepot.ToString & "}}", M_Prog.oDB.Conn)
-        If IsNumeric(istGesperrt) AndAlso istGesperrt > 0 Then comiVerwendung.Enabled = False : but_VwzDetails.Enabled = False
+        Dim DepotVerwendung As Object = Class_DBCmd.DB_Scalar("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = {Guid {" & IDDepot.ToString & "}}", M_Prog.oDB.Conn)
+        If IsNumeric(DepotVerwendung) AndAlso DepotVerwendung > 0 Then comiVerwendung.Enabled = False : but_VwzDetails.Enabled = False
         comiVerwendung_SelectedIndexChanged(Nothing, Nothing)
 
         Lbl_Uebs.Text = "  " & oWertpapier.oWP.Bezeichnung & "   " & oWertpapier.oWP.ISIN
