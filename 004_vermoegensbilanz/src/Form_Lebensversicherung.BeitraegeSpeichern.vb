@@ -38,10 +38,9 @@ Partial Public Class Form_Lebensversicherung
         oEa = CType(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
         If oEa Is Nothing = True Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim but_OK1 As ToolTip = ttHinweis
-            but_OK1.ToolTipTitle = "Keine Zeile markiert"
-            but_OK1.ToolTipIcon = ToolTipIcon.Warning
-            but_OK1.Show(" ", But_Aendern_DGV, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", But_Aendern_DGV, -300, 50, 1500)
             Exit Sub
         End If
 
@@ -65,10 +64,9 @@ Partial Public Class Form_Lebensversicherung
         oEa = CType(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
         If oEa Is Nothing = True Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim but_OK1 As ToolTip = ttHinweis
-            but_OK1.ToolTipTitle = "Keine Zeile markiert"
-            but_OK1.ToolTipIcon = ToolTipIcon.Warning
-            but_OK1.Show(" ", But_Aendern_DGV, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", But_Aendern_DGV, -300, 50, 1500)
             Exit Sub
         End If
 

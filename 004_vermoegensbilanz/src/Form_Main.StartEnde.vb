@@ -383,12 +383,11 @@ Partial Public Class Form_Main
                                  " "
             If ttVermoegen IsNot Nothing Then ttVermoegen.Dispose()
             ttVermoegen = New ToolTip()
-            Dim ToolTip1 As ToolTip = ttVermoegen
-            ToolTip1.ToolTipTitle = "Vermögensentwicklung"
-            ToolTip1.ToolTipIcon = ToolTipIcon.Info
+            ttVermoegen.ToolTipTitle = "Vermögensentwicklung"
+            ttVermoegen.ToolTipIcon = ToolTipIcon.Info
             ' The tooltip's vertical offset depends on the menu layout: 120 when MenueOLR is 3,
             ' otherwise 95.
-            ToolTip1.Show(stxt, Me, 10, IIf(My.Settings.MenueOLR = 3, 120, 95), 10000)
+            ttVermoegen.Show(stxt, Me, 10, IIf(My.Settings.MenueOLR = 3, 120, 95), 10000)
         End If
         oV = Nothing
 
@@ -503,11 +502,10 @@ Partial Public Class Form_Main
             If perKlick Then
                 If ttMenue IsNot Nothing Then ttMenue.Dispose()
                 ttMenue = New ToolTip()
-                Dim ToolTip1 As ToolTip = ttMenue
-                ToolTip1.ToolTipTitle = ""
-                ToolTip1.ToolTipIcon = ToolTipIcon.None
-                ToolTip1.IsBalloon = True
-                ToolTip1.Show("Mit [F3] oder Klick wieder öffnen", Panel_NavControl, -10, -30, 1500)
+                ttMenue.ToolTipTitle = ""
+                ttMenue.ToolTipIcon = ToolTipIcon.None
+                ttMenue.IsBalloon = True
+                ttMenue.Show("Mit [F3] oder Klick wieder öffnen", Panel_NavControl, -10, -30, 1500)
             End If
         Else
             Panel_NavControl.Width = 180

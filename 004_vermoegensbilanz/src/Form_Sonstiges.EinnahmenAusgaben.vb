@@ -46,10 +46,9 @@ Partial Class Form_Sonstiges
             oEA = CType(oForm.DGV_GewaehlteZeile_Tag(D), cEinAus)
             If oEA Is Nothing Then
                 If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-                Dim tt As ToolTip = ttHinweis
-                tt.ToolTipTitle = "Keine Zeile markiert"
-                tt.ToolTipIcon = ToolTipIcon.Warning
-                tt.Show(" ", D, 0, 0, 1500)
+                ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+                ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+                ttHinweis.Show(" ", D, 0, 0, 1500)
                 Exit Sub
             End If
         End If

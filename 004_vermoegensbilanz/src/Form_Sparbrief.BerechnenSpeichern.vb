@@ -283,9 +283,8 @@ Partial Public Class Form_Sparbrief
         ' Nach dem ersten Speichern wird geändert, nicht neu angelegt.
         AenderArt = M_Prog.eAenderArt.Aendern
         If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-        Dim tt As ToolTip = ttHinweis
-        tt.ToolTipTitle = "gespeichert" : tt.ToolTipIcon = ToolTipIcon.Info
-        tt.Show("Daten wurden gespeichert", but_speichern, -20, -50, 1300)
+        ttHinweis.ToolTipTitle = "gespeichert" : ttHinweis.ToolTipIcon = ToolTipIcon.Info
+        ttHinweis.Show("Daten wurden gespeichert", but_speichern, -20, -50, 1300)
     End Sub
 
     Private Sub but_KontoAufloesen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_KontoAufloesen.Click
