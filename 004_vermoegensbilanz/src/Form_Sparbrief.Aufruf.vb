@@ -186,7 +186,7 @@ Partial Public Class Form_Sparbrief
         End If
 
         ' DialogSeite counts tabs from 1, so 1 selects the first tab.
-        Me.TabControl1.SelectedIndex = CInt(DialogSeite - 1)
+        Me.TabControl1.SelectedIndex = DialogSeite - 1
 
         If JN_Kreditsicherheit Then
             lbl_KreditSicherheit.Visible = True

@@ -66,7 +66,7 @@ Partial Public Class Form_Sparbrief
             End With
 
             With oSpBr.oVermVerb
-                .Eigentuemer = CByte(byt_Vertragseigner)
+                .Eigentuemer = byt_Vertragseigner
                 .Art = oSpBr.oVertrag.VArt
                 .Dialog = FormNr
                 .Bezeichnung = CType(txt_Bezeichnung.Tag, String)
@@ -245,7 +245,7 @@ Partial Public Class Form_Sparbrief
             With oSpBr.oTermine
                 ' A single automatic appointment is set at maturity for the end value, which
                 ' equals the nominal.
-                .Datum = CType(oSpBr.oVermVerb.Enddatum, Date)
+                .Datum = oSpBr.oVermVerb.Enddatum
                 .Betrag = oSpBr.oVermVerb.Endwert
                 .sText = "Endfällig:  " & oSpBr.oVermVerb.Bezeichnung & " - ISIN: " & oSpBr.oVertrag.Vertragsnummer
                 ' The appointment text is limited to 255 characters.
