@@ -18,8 +18,7 @@ Partial Public Class Form_Sparbrief
                 Dim SQL As String = "SELECT ID__Vertragspartner "
                 SQL &= " FROM Vertrag "
                 SQL &= " WHERE  ID = {Guid {" & comiDepot.Tag.ToString & "}}"
-                Dim objDepotbank As Object = Class_DBCmd.DB_Scalar(SQL, oDB.Conn)
-                IDDepotbank = objDepotbank
+                IDDepotbank = Class_DBCmd.DB_Scalar(SQL, oDB.Conn)
 
                 byt_Vertragseigner = CType(comiDepot.SelectedItem, cSSI).iZahl
             Else
