@@ -136,9 +136,9 @@ Partial Public Class Form_SparSoVerb
             If e.KeyCode = Keys.F12 Then
                 If Not IsNothing(oSp.oZP) Then
                     If oSp.oZP.GetDV Is Nothing Then Exit Sub
-                    Dim NewIdVertrag As New Form_DataGridView(oSp.oZP.GetDV)
-                    NewIdVertrag.ShowDialog()
-                    NewIdVertrag.Dispose()
+                    Dim oRefForm As New Form_DataGridView(oSp.oZP.GetDV)
+                    oRefForm.ShowDialog()
+                    oRefForm.Dispose()
                 End If
             End If
         Catch ex As Exception
