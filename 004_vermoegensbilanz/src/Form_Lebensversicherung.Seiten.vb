@@ -6,7 +6,7 @@ Partial Public Class Form_Lebensversicherung
 
     Private Sub DatenFromFormToObj()
 
-        Dim iVal_S As String
+        Dim sVArt As String
         Dim iVal_I As Integer
         Dim Datum As Date
 
@@ -92,11 +92,11 @@ Partial Public Class Form_Lebensversicherung
                 If AenderArt = M_Prog.eAenderArt.Neu Then .idKunde = M_Prog.IDKunde
                 .EinAus = True
                 .Variabel = False
-                iVal_S = oLV.oVertrag.VArt.ToString
+                sVArt = oLV.oVertrag.VArt.ToString
                 ' The 9th character of VArt is comiArt3's tag only when all three tags have one
                 ' digit. A value outside 1 to 6 leaves .Art unchanged. A shorter string makes CInt
                 ' throw, and the Catch then skips oTermine.
-                Select Case CInt(Mid(iVal_S, 9, 1))
+                Select Case CInt(Mid(sVArt, 9, 1))
                     Case 1, 2, 4
                         .Art = 40
                     Case 3, 5
