@@ -286,8 +286,7 @@ Partial Public Class Form_Main
         Dim FileList As New ArrayList()
         Dim FTG As Form_Fortschrittsdialog = Nothing
         Try
-            Dim luke() As String = IO.Directory.GetFiles(PFad)
-            FileList.AddRange(luke)
+            FileList.AddRange(IO.Directory.GetFiles(PFad))
             Dim di As New IO.DirectoryInfo(M_Prog.DokumentenPfad)
             If di.Exists Then
                 FileList.AddRange(IO.Directory.GetFiles(M_Prog.DokumentenPfad))
