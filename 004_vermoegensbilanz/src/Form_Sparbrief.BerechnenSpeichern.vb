@@ -225,7 +225,7 @@ Partial Public Class Form_Sparbrief
         If AenderArt <> M_Prog.eAenderArt.Neu OrElse txt_ISIN.Text = "" Then Exit Sub
         If Not oSpBr.WP_Daten_Laden_Bei_Neuanlage(txt_ISIN.Text) Then Exit Sub
         With oSpBr.oWP
-            If .WPArt1 <> 4 Then
+            If .WPArt1 <> eWPArt1.Sparbrief Then
                 MessageBox.Show("Die erfasste ISIN/Nr: " & txt_ISIN.Text & " wurde bereits verwendet, aber nicht als Sparbrief." & vbNewLine &
                                 "Die gespeicherten Daten zu diesem Wertpapier werden nicht übernommen.", "Datenübernahme", MessageBoxButtons.OK)
                 oSpBr.WPbeiNeuVorhanden = False

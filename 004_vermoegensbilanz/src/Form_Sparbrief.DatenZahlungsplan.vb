@@ -139,7 +139,7 @@ Partial Public Class Form_Sparbrief
                 .ISIN = CType(txt_ISIN.Tag, String)
                 .Bezeichnung = CType(txt_Bezeichnung.Tag, String)
                 .Risiko = CLng(comiSicherheit_SpBr.Tag)
-                .WPArt1 = 4
+                .WPArt1 = eWPArt1.Sparbrief
                 .WPArt = "SpBrief"
                 .Ertrag = CType(txtpZinssatz1.Tag, Double)
                 .Ertragsdatum = CType(txtdEnddatum.Tag, Date)
