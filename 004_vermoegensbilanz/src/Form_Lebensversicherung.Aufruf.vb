@@ -374,7 +374,7 @@ Partial Public Class Form_Lebensversicherung
                 .Betrag = txtwBetrag.Tag
                 .Intervallallmon = 1
 
-                .Freibetragsart = 0
+                .Freibetragsart = eFreibetragsart.kein
 
                 .Faellig = txtdAb.Tag
                 .Ab = txtdAb.Tag

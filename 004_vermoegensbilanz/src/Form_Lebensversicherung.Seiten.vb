@@ -108,7 +108,7 @@ Partial Public Class Form_Lebensversicherung
                 .bKat = 6                                                               'Bedingt an, bedingt aus
                 .Betrag = txtwBetrag.Tag
                 .Intervallallmon = 1
-                .Freibetragsart = 0
+                .Freibetragsart = eFreibetragsart.kein
                 .Faellig = txtdAb.Tag
                 .Ab = txtdAb.Tag
                 ' Bis is cleared only while the contract is still active. For a dissolved contract
