@@ -83,7 +83,7 @@ Partial Public Class Form_Ratenkredit
         Me.ShowDialog()
     End Sub
 
-    Private Sub Form_Festgeld_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Form_Ratenkredit_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' The information tab is removed on every show when information pages are turned off.
         If Not InformationsseitenAnzeigen Then TabControl1.TabPages.Remove(TabPageInformationen)
         ' Dissolving and deleting start only once the form is visible, so their dialogs appear

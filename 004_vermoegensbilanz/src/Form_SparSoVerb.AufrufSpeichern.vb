@@ -121,7 +121,7 @@ Partial Public Class Form_SparSoVerb
         ShowDialog()
     End Sub
 
-    Private Sub Form_Sparkonto_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub Form_SparSoVerb_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' The information tab is removed on every open when information pages are switched off.
         If Not InformationsseitenAnzeigen Then TabControl1.TabPages.Remove(TabPageInformationen)
         ' These actions run in Shown, not in Aufruf, because ShowDialog blocks. Here the dialog is
