@@ -42,7 +42,7 @@ Public Class Form_Darlehensauszahlung
         If AenderArt <> eAenderArt.Neu Then
             Exit Sub
         End If
-        If oTP.TP_Fehler = 2 Then Exit Sub
+        If oTP.TP_Fehler = IT_FEHLER.FATALER_FEHLER Then Exit Sub
 
         NichtAusbezahlt = oTP.NochNichtAusbezahlterBetrag
 

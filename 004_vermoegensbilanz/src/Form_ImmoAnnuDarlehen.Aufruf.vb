@@ -378,13 +378,13 @@ Partial Public Class Form_ImmoAnnuDarlehen
         If MitFehlerAnzeige = True Then
             ' Only error level 2 counts as a failed calculation, both for the message box and for
             ' the error label below.
-            If oDR.oTP.TP_Fehler = 2 Then
+            If oDR.oTP.TP_Fehler = IT_FEHLER.FATALER_FEHLER Then
                 Dim Meldung As String = "Das Darlehen kann nicht berechnet werden da: " & vbNewLine & oDR.oTP.TP_sFehler & vbNewLine & vbNewLine & "Bitte berichtigen Sie diesen Fehler."
                 Windows.Forms.MessageBox.Show(Meldung, "Darlehensberechnung", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         End If
 
-        If oDR.oTP.TP_Fehler = 2 Then
+        If oDR.oTP.TP_Fehler = IT_FEHLER.FATALER_FEHLER Then
             LabelFehlerImDarlehen.Text = oDR.oTP.TP_sFehler
             LabelFehlerImDarlehen.Visible = True
         Else
