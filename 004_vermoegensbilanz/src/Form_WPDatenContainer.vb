@@ -274,7 +274,7 @@ Public Class Form_WPDatenContainer
             If bUebernahmeFehler Then Exit Sub
 
             'Schreiben der Daten aus objWP in db
-            oWP.DatenSpeichernInDB(CType(2, eAenderArt))
+            oWP.DatenSpeichernInDB(eAenderArt.Aendern)
             fWPDaten.Sicherheit_aendern()
             fWPDaten.WPArt_aendern()
 

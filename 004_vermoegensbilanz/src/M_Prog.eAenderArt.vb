@@ -1,7 +1,6 @@
 ''' <summary>
 ''' Art einer Änderung bzw. Ergebnis eines Dialogs. Leer (0) ist der Wert einer noch nicht gesetzten
-''' Variablen; Neu, Aendern und Loeschen folgen als 1, 2 und 3 (CType(2, eAenderArt) lädt und
-''' speichert einen bestehenden Datensatz).
+''' Variablen; Neu, Aendern und Loeschen folgen als 1, 2 und 3.
 ''' </summary>
 Partial Module M_Prog
     Public Enum eAenderArt
