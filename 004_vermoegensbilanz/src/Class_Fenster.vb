@@ -440,20 +440,18 @@ Public Class Class_Fenster
         With DGV
             Try
                 If .SelectedRows.Count = 0 Then
-                    Dim toT As ToolTip = DGVTooltip
-                    toT.ToolTipTitle = "Keine Zeile markiert"
-                    toT.ToolTipIcon = ToolTipIcon.Warning
-                    toT.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1)
-                    toT.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1500)
+                    DGVTooltip.ToolTipTitle = "Keine Zeile markiert"
+                    DGVTooltip.ToolTipIcon = ToolTipIcon.Warning
+                    DGVTooltip.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1)
+                    DGVTooltip.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1500)
                     Return Nothing
                 End If
                 If .SelectedRows.Count > 1 Then
-                    Dim toT As ToolTip = DGVTooltip
-                    toT.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
-                    toT.ToolTipIcon = ToolTipIcon.Warning
+                    DGVTooltip.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
+                    DGVTooltip.ToolTipIcon = ToolTipIcon.Warning
 
-                    toT.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1)
-                    toT.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1500)
+                    DGVTooltip.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1)
+                    DGVTooltip.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1500)
                     Return Nothing
                 End If
 
@@ -474,21 +472,19 @@ Public Class Class_Fenster
         With DGV
             Try
                 If .SelectedRows.Count = 0 Then
-                    Dim toT As ToolTip = DGVTooltip
-                    toT.ToolTipTitle = "Keine Zeile markiert"
-                    toT.ToolTipIcon = ToolTipIcon.Warning
+                    DGVTooltip.ToolTipTitle = "Keine Zeile markiert"
+                    DGVTooltip.ToolTipIcon = ToolTipIcon.Warning
 
-                    toT.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1)
-                    toT.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1500)
+                    DGVTooltip.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1)
+                    DGVTooltip.Show("Bitte wählen Sie zuerst eine Zeile.", DGV, 50, 50, 1500)
                     Return Nothing
                 End If
                 If .SelectedRows.Count > 1 Then
-                    Dim toT As ToolTip = DGVTooltip
-                    toT.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
-                    toT.ToolTipIcon = ToolTipIcon.Warning
+                    DGVTooltip.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
+                    DGVTooltip.ToolTipIcon = ToolTipIcon.Warning
 
-                    toT.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1)
-                    toT.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1500)
+                    DGVTooltip.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1)
+                    DGVTooltip.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1500)
                     Return Nothing
                 End If
                 Return CType(.SelectedRows(0).Cells("ID").Value, Guid)
@@ -507,18 +503,16 @@ Public Class Class_Fenster
         With DGV
             Try
                 If .SelectedRows.Count = 0 Then
-                    Dim toT As ToolTip = DGVTooltip
-                    toT.ToolTipTitle = "Keine Zeile markiert"
-                    toT.ToolTipIcon = ToolTipIcon.Warning
-                    toT.Show(" ", DGV, 50, 50, 1500)
+                    DGVTooltip.ToolTipTitle = "Keine Zeile markiert"
+                    DGVTooltip.ToolTipIcon = ToolTipIcon.Warning
+                    DGVTooltip.Show(" ", DGV, 50, 50, 1500)
                     Return Nothing
                 End If
                 If .SelectedRows.Count > 1 Then
-                    Dim toT As ToolTip = DGVTooltip
-                    toT.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
-                    toT.ToolTipIcon = ToolTipIcon.Warning
+                    DGVTooltip.ToolTipTitle = "Mehr als 1 Zeile ausgewählt!"
+                    DGVTooltip.ToolTipIcon = ToolTipIcon.Warning
 
-                    toT.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1500)
+                    DGVTooltip.Show("Bitte wählen Sie nur eine Zeile.", DGV, 50, 50, 1500)
                     Return Nothing
                 End If
 

@@ -40,10 +40,9 @@ Partial Public Class Form_Bausparvertrag
         Dim cEA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If cEA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim ttp As ToolTip = ttHinweis
-            ttp.ToolTipTitle = "Keine Zeile markiert"
-            ttp.ToolTipIcon = ToolTipIcon.Warning
-            ttp.Show(" ", but_aendern, -30, -50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_aendern, -30, -50, 1500)
         Else
             Fbeitraege = New Form_Beitraege
             ' A closed contract only shows contributions; they can no longer be changed, and no
@@ -66,10 +65,9 @@ Partial Public Class Form_Bausparvertrag
         Dim cEA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If cEA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim ttp1 As ToolTip = ttHinweis
-            ttp1.ToolTipTitle = "Keine Zeile markiert"
-            ttp1.ToolTipIcon = ToolTipIcon.Warning
-            ttp1.Show(" ", but_LoeschenDGVR, -30, -50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_LoeschenDGVR, -30, -50, 1500)
         Else
             Dim form_b As New Form_Beitraege
 

@@ -506,8 +506,7 @@ Partial Public Class Form_Depot1
 
 
         If ttGespeichert Is Nothing Then ttGespeichert = New ToolTip
-        Dim tt As ToolTip = ttGespeichert
-        With tt
+        With ttGespeichert
             ' A positive i means the purpose was also written to linked securities.
             If i > 0 Then
                 .ToolTipTitle = "Depotdaten wurden gespeichert"

@@ -283,10 +283,9 @@ Public Class Form_Dokumente_alle
             Next i
             If Daten = "" Then
                 If ttHinweis Is Nothing Then ttHinweis = New System.Windows.Forms.ToolTip(components)
-                Dim objHilfe As System.Windows.Forms.ToolTip = ttHinweis
-                objHilfe.ToolTipTitle = "Keine Zeile markiert"
-                objHilfe.ToolTipIcon = ToolTipIcon.Warning
-                objHilfe.Show("Bitte wählen Sie zuerst eine Zeile.", LiV, 50, 50, 1500)
+                ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+                ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+                ttHinweis.Show("Bitte wählen Sie zuerst eine Zeile.", LiV, 50, 50, 1500)
                 Exit Sub
             End If
 
@@ -350,10 +349,9 @@ Public Class Form_Dokumente_alle
             Next i
             If LVItem Is Nothing Then
                 If ttHinweis Is Nothing Then ttHinweis = New System.Windows.Forms.ToolTip(components)
-                Dim objHilfe As System.Windows.Forms.ToolTip = ttHinweis
-                objHilfe.ToolTipTitle = "Keine Zeile markiert"
-                objHilfe.ToolTipIcon = ToolTipIcon.Warning
-                objHilfe.Show("Bitte wählen Sie zuerst eine Zeile.", LiV, 50, 50, 1500)
+                ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+                ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+                ttHinweis.Show("Bitte wählen Sie zuerst eine Zeile.", LiV, 50, 50, 1500)
                 Exit Sub
             End If
         End If

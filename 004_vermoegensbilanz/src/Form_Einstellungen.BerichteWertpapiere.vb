@@ -417,10 +417,9 @@ Partial Public Class Form_Einstellungen
         Class_DBCmd.db_ExecuteNonQuery("UPDATE Listen SET txt_text='" + Me.txt_Risiko5.Text.Replace("'", "''") + "' WHERE txt_kategorie='Sicherheit' AND lon_IdentNr=5", oDB.Conn)
 
         If oToolTipGespeichert Is Nothing Then oToolTipGespeichert = New System.Windows.Forms.ToolTip
-        Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipGespeichert
-        ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
-        ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
-        ToolTip1.Show(" ", but_SpeichernRisikoBezeichnungen, (-60), (-60), 1500)
+        oToolTipGespeichert.ToolTipTitle = "Daten wurden gespeichert"
+        oToolTipGespeichert.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        oToolTipGespeichert.Show(" ", but_SpeichernRisikoBezeichnungen, (-60), (-60), 1500)
 
     End Sub
 #End Region
@@ -457,10 +456,9 @@ Partial Public Class Form_Einstellungen
             TermineAktivTage = Me.num_Termine.Value
 
             If oToolTipGespeichert Is Nothing Then oToolTipGespeichert = New System.Windows.Forms.ToolTip
-            Dim ToolTip1 As System.Windows.Forms.ToolTip = oToolTipGespeichert
-            ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
-            ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
-            ToolTip1.Show(" ", but_SpeichernTermine, (-60), (-60), 1500)
+            oToolTipGespeichert.ToolTipTitle = "Daten wurden gespeichert"
+            oToolTipGespeichert.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+            oToolTipGespeichert.Show(" ", but_SpeichernTermine, (-60), (-60), 1500)
 
         Catch oError
         End Try

@@ -186,11 +186,10 @@ Public Class Form_EinstellungenProf
             Me.Cursor = Cursors.WaitCursor
             DatenSpeichernInDB()
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim backform As ToolTip = ttHinweis
-            backform.ToolTipTitle = "Daten dieser Seite wurden gespeichert"
-            backform.ToolTipIcon = ToolTipIcon.Info
+            ttHinweis.ToolTipTitle = "Daten dieser Seite wurden gespeichert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Info
             ' Shown 150 px left of and 50 px above the button for 2000 ms.
-            backform.Show(" ", but_OK, -150, -50, 2000)
+            ttHinweis.Show(" ", but_OK, -150, -50, 2000)
             Me.Cursor = Cursors.Default
         End If
     End Sub

@@ -466,11 +466,10 @@ Public Class Form_Ereignisse
         If aend <> eAenderArt.Neu Then
             IDAend = oForm.DGV_GewaehlteZeile_ID(DGV)
             If IDAend = Guid.Empty Then
-                Dim TT As ToolTip = TT_Hinweis
-                TT.ToolTipTitle = "Keine Zeile markiert"
-                TT.ToolTipIcon = ToolTipIcon.Warning
-                TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
-                TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1500)
+                TT_Hinweis.ToolTipTitle = "Keine Zeile markiert"
+                TT_Hinweis.ToolTipIcon = ToolTipIcon.Warning
+                TT_Hinweis.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
+                TT_Hinweis.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1500)
                 Exit Sub
             End If
             ID = DGV_GewaehlteZeile_IDVertrag(DGV)
@@ -518,11 +517,10 @@ Public Class Form_Ereignisse
         Dim IDKunde As Guid
         Try
             If DGV.SelectedRows.Count = 0 Then
-                Dim TT As ToolTip = TT_Hinweis
-                TT.ToolTipTitle = "Keine Zeile markiert"
-                TT.ToolTipIcon = ToolTipIcon.Warning
-                TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
-                TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1500)
+                TT_Hinweis.ToolTipTitle = "Keine Zeile markiert"
+                TT_Hinweis.ToolTipIcon = ToolTipIcon.Warning
+                TT_Hinweis.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
+                TT_Hinweis.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1500)
                 Exit Sub
             End If
             IDKunde = DGV.SelectedRows(0).DataBoundItem("ID__idKunde")
@@ -574,11 +572,10 @@ Public Class Form_Ereignisse
         Dim neueZeileNr As Integer = 0
         IDTermin = oForm.DGV_GewaehlteZeile_ID(DGV)
         If IDTermin = Guid.Empty Then
-            Dim TT As ToolTip = TT_Hinweis
-            TT.ToolTipTitle = "Keine Zeile markiert"
-            TT.ToolTipIcon = ToolTipIcon.Warning
-            TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
-            TT.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1500)
+            TT_Hinweis.ToolTipTitle = "Keine Zeile markiert"
+            TT_Hinweis.ToolTipIcon = ToolTipIcon.Warning
+            TT_Hinweis.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1)
+            TT_Hinweis.Show("Bitte wählen Sie zuerst eine Zeile.", Me, 50, 50, 1500)
             Exit Sub
         End If
 

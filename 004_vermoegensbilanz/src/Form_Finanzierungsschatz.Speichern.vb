@@ -184,11 +184,10 @@ ControlChars.NewLine &
         AenderArt = eAenderArt.Aendern
 
         If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-        Dim tt As ToolTip = ttHinweis
 
-        tt.ToolTipTitle = "gespeichert"
-        tt.ToolTipIcon = ToolTipIcon.Info
-        tt.Show("Daten wurden gespeichert", but_speichern, -20, -50, 1300)
+        ttHinweis.ToolTipTitle = "gespeichert"
+        ttHinweis.ToolTipIcon = ToolTipIcon.Info
+        ttHinweis.Show("Daten wurden gespeichert", but_speichern, -20, -50, 1300)
 
     End Sub
 

@@ -67,10 +67,9 @@ Partial Public Class Form_Fondssparen
         zEA = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If zEA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim tTip As ToolTip = ttHinweis
-            tTip.ToolTipTitle = "Keine Zeile markiert"
-            tTip.ToolTipIcon = ToolTipIcon.Warning
-            tTip.Show(" ", but_aendern, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_aendern, -300, 50, 1500)
             Exit Sub
         End If
         Dim FB As New Form_Beitraege
@@ -87,10 +86,9 @@ Partial Public Class Form_Fondssparen
         zEA = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If zEA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim tTip As ToolTip = ttHinweis
-            tTip.ToolTipTitle = "Keine Zeile markiert"
-            tTip.ToolTipIcon = ToolTipIcon.Warning
-            tTip.Show(" ", but_aendern, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_aendern, -300, 50, 1500)
             Exit Sub
         End If
         Dim FB As New Form_Beitraege
@@ -153,10 +151,9 @@ Partial Public Class Form_Fondssparen
             ID = oForm.DGV_GewaehlteZeile_ID(DGV_V)
             If ID = Guid.Empty Then
                 If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-                Dim tTip As ToolTip = ttHinweis
-                tTip.ToolTipTitle = "Keine Zeile markiert"
-                tTip.ToolTipIcon = ToolTipIcon.Warning
-                tTip.Show(" ", but_aendernV, -300, 50, 1500)
+                ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+                ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+                ttHinweis.Show(" ", but_aendernV, -300, 50, 1500)
                 Exit Sub
             End If
             dDatum = CDate(DGV_V.SelectedRows(0).Cells("dat_Datum").Value)

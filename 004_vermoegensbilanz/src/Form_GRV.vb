@@ -240,11 +240,10 @@ Public Class Form_GRV
 
 
         If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-        Dim oToolT As ToolTip = ttHinweis
-        oToolT.ToolTipTitle = "gespeichert"
-        oToolT.ToolTipIcon = ToolTipIcon.Info
+        ttHinweis.ToolTipTitle = "gespeichert"
+        ttHinweis.ToolTipIcon = ToolTipIcon.Info
         ' The confirmation appears above the save button for 2000 ms.
-        oToolT.Show("Versicherung", but_Speichern, -10, -60, 2000)
+        ttHinweis.Show("Versicherung", but_Speichern, -10, -60, 2000)
 
     End Sub
     Private Sub Ende()
@@ -382,10 +381,9 @@ Public Class Form_GRV
         Dim EA As cEinAus = oForm.DGV_GewaehlteZeile_Tag(DGV)
         If EA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim oToolT As ToolTip = ttHinweis
-            oToolT.ToolTipTitle = "Keine Zeile markiert"
-            oToolT.ToolTipIcon = ToolTipIcon.Warning
-            oToolT.Show(" ", but_Aendern, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_Aendern, -300, 50, 1500)
             Exit Sub
         End If
         Dim NewDialog As New Form_Beitraege()
@@ -403,10 +401,9 @@ Public Class Form_GRV
 
         If EA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim oToolT As ToolTip = ttHinweis
-            oToolT.ToolTipTitle = "Keine Zeile markiert"
-            oToolT.ToolTipIcon = ToolTipIcon.Warning
-            oToolT.Show(" ", but_Loeschen_DGV, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_Loeschen_DGV, -300, 50, 1500)
             Exit Sub
         End If
 
@@ -503,10 +500,9 @@ Public Class Form_GRV
 
         If EA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim oToolT As ToolTip = ttHinweis
-            oToolT.ToolTipTitle = "Keine Zeile markiert"
-            oToolT.ToolTipIcon = ToolTipIcon.Warning
-            oToolT.Show(" ", but_E_Aendern3, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_E_Aendern3, -300, 50, 1500)
             Exit Sub
         End If
 
@@ -524,10 +520,9 @@ Public Class Form_GRV
 
         If EA Is Nothing Then
             If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-            Dim oToolT As ToolTip = ttHinweis
-            oToolT.ToolTipTitle = "Keine Zeile markiert"
-            oToolT.ToolTipIcon = ToolTipIcon.Warning
-            oToolT.Show(" ", but_E_Loeschen3, -300, 50, 1500)
+            ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+            ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+            ttHinweis.Show(" ", but_E_Loeschen3, -300, 50, 1500)
             Exit Sub
         End If
 

@@ -648,12 +648,11 @@ Neu:
             Class_DBCmd.db_ExecuteNonQuery("DELETE FROM Benutzereinstellungen WHERE txt_Art = 'Reportset' AND txt_Bezeichnung = '" & Me.Com_DocWahl.Text.Replace("'", "''") & "'", oDB.Conn)
             Call SetWahlFuellen()
 
-            Dim tt As System.Windows.Forms.ToolTip = ttSetGeloescht
-            tt.ToolTipTitle = "Set wurde gelöscht"
-            tt.ToolTipIcon = ToolTipIcon.Info
+            ttSetGeloescht.ToolTipTitle = "Set wurde gelöscht"
+            ttSetGeloescht.ToolTipIcon = ToolTipIcon.Info
             ' ToolTip shows nothing for empty text, so a single space is passed and the title
             ' carries the message. It stays for 2000 ms.
-            tt.Show(" ", Com_DocWahl, 10, 20, 2000)
+            ttSetGeloescht.Show(" ", Com_DocWahl, 10, 20, 2000)
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Fehler Form_Gesamtdokument > but_SetLoeschen")
         End Try

@@ -22,10 +22,9 @@ Partial Public Class Form_Girokonto
                 ID_Gewaehlt = oForm.DGV_GewaehlteZeile_ID(DGV_Ertraege)
                 If ID_Gewaehlt = System.Guid.Empty Then
                     If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-                    Dim MyTooltip As ToolTip = ttHinweis
-                    MyTooltip.ToolTipTitle = "Keine Zeile markiert"
-                    MyTooltip.ToolTipIcon = ToolTipIcon.Warning
-                    MyTooltip.Show(" ", Me.but_AendernErtraege, -30, -50, 1500)
+                    ttHinweis.ToolTipTitle = "Keine Zeile markiert"
+                    ttHinweis.ToolTipIcon = ToolTipIcon.Warning
+                    ttHinweis.Show(" ", Me.but_AendernErtraege, -30, -50, 1500)
                     Exit Sub
                 End If
             End If

@@ -205,10 +205,9 @@ Public Class Form_HHEinAusDialog
             .txt_Geschaeft.Text = ""
          End With
          If ttGespeichert Is Nothing Then ttGespeichert = New ToolTip
-         Dim toolT1 As ToolTip = ttGespeichert
-         toolT1.ToolTipTitle = " gespeichert "
-         toolT1.ToolTipIcon = ToolTipIcon.Info
-         toolT1.Show(" ", but_OKundWeiter, -10, -40, 1500)
+         ttGespeichert.ToolTipTitle = " gespeichert "
+         ttGespeichert.ToolTipIcon = ToolTipIcon.Info
+         ttGespeichert.Show(" ", but_OKundWeiter, -10, -40, 1500)
       Else
          Close()
       End If

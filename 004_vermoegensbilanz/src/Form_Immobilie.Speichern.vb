@@ -162,11 +162,10 @@ Partial Public Class Form_Immobilie
         Me.Text = " Immobilie ändern"
 
         If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
-        Dim neuesTT As ToolTip = ttHinweis
-        neuesTT.ToolTipTitle = "gespeichert"
-        neuesTT.ToolTipIcon = ToolTipIcon.Info
+        ttHinweis.ToolTipTitle = "gespeichert"
+        ttHinweis.ToolTipIcon = ToolTipIcon.Info
         ' Shown for 1300 ms, 20 to the left of and 50 above the button.
-        neuesTT.Show("Immobilie wurde gespeichert", but_speichern, -20, -50, 1300)
+        ttHinweis.Show("Immobilie wurde gespeichert", but_speichern, -20, -50, 1300)
     End Sub
 
     ''' <summary>

@@ -186,10 +186,9 @@ Public Class Form_SLK_Chart2
     Private Sub Aufruf_Vermoegenswert()
         If LiV.SelectedItems.Count = 0 Then
             'neues Tooltip
-            Dim tp As ToolTip = tpHinweis
-            tp.ToolTipTitle = "Sie haben keine Zeile gewählt."
-            tp.ToolTipIcon = ToolTipIcon.Info
-            tp.Show(" ", LiV, 20, 80, 2000)
+            tpHinweis.ToolTipTitle = "Sie haben keine Zeile gewählt."
+            tpHinweis.ToolTipIcon = ToolTipIcon.Info
+            tpHinweis.Show(" ", LiV, 20, 80, 2000)
         Else
             Try
                 Dim ID As Guid = LiV.SelectedItems(0).Tag
@@ -213,10 +212,9 @@ Public Class Form_SLK_Chart2
     Private Sub AufrufVerwendungszweck()
         If LiV.SelectedItems.Count = 0 Then
             'neues Tooltip
-            Dim tp As ToolTip = tpHinweis
-            tp.ToolTipTitle = "Sie haben keine Zeile gewählt."
-            tp.ToolTipIcon = ToolTipIcon.Info
-            tp.Show(" ", LiV, 20, 80, 2000)
+            tpHinweis.ToolTipTitle = "Sie haben keine Zeile gewählt."
+            tpHinweis.ToolTipIcon = ToolTipIcon.Info
+            tpHinweis.Show(" ", LiV, 20, 80, 2000)
         Else
             Try
                 Dim ID As Guid = LiV.SelectedItems(0).Tag

@@ -369,8 +369,7 @@ Partial Public Class Form_Vermoegenswerte
         ' The saved picture becomes the new reference for any later comparison.
         Me.altesBild = Me.neuesBild
         If ToolTSpeichern Is Nothing Then ToolTSpeichern = New ToolTip(Me.components)
-        Dim ToolT As ToolTip = ToolTSpeichern
-        With ToolT
+        With ToolTSpeichern
             .ToolTipTitle = "gespeichert"
             .ToolTipIcon = ToolTipIcon.Info
             ' The position is relative to the button, and the tip is shown for 1300 ms.

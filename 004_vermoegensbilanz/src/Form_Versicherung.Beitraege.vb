@@ -123,11 +123,10 @@ Partial Public Class Form_Versicherung
         _Beitragsdaten = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As ToolTip = KeineZeileToolTip
-            MyToolTip.ToolTipTitle = "Keine Zeile markiert"
-            MyToolTip.ToolTipIcon = ToolTipIcon.Warning
+            KeineZeileToolTip.ToolTipTitle = "Keine Zeile markiert"
+            KeineZeileToolTip.ToolTipIcon = ToolTipIcon.Warning
             ' The warning shows for 1500 ms, offset from the button.
-            MyToolTip.Show(" ", but_Aendern, -300, 50, 1500)
+            KeineZeileToolTip.Show(" ", but_Aendern, -300, 50, 1500)
         Else
             Dim oEinzFB As New Form_Beitraege
             ' Editing passes the contract term as limits, while deleting passes Nothing.
@@ -141,10 +140,9 @@ Partial Public Class Form_Versicherung
         Dim _Beitragsdaten As cEinAus = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As ToolTip = KeineZeileToolTip
-            MyToolTip.ToolTipTitle = "Keine Zeile markiert"
-            MyToolTip.ToolTipIcon = ToolTipIcon.Warning
-            MyToolTip.Show(" ", but_Loeschen_DGV, -300, 50, 1500)
+            KeineZeileToolTip.ToolTipTitle = "Keine Zeile markiert"
+            KeineZeileToolTip.ToolTipIcon = ToolTipIcon.Warning
+            KeineZeileToolTip.Show(" ", but_Loeschen_DGV, -300, 50, 1500)
         Else
             Dim oEinzFB As New Form_Beitraege
             oEinzFB.Aufruf_Beitraege(eAenderArt.Loeschen, _Beitragsdaten, ID_Vertrag, Nothing, Nothing, 5, "")
@@ -269,10 +267,9 @@ Partial Public Class Form_Versicherung
         Dim _Beitragsdaten As cEinAus = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV_E), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As ToolTip = KeineZeileToolTip
-            MyToolTip.ToolTipTitle = "Keine Zeile markiert"
-            MyToolTip.ToolTipIcon = ToolTipIcon.Warning
-            MyToolTip.Show(" ", but_E_Aendern3, -300, 50, 1500)
+            KeineZeileToolTip.ToolTipTitle = "Keine Zeile markiert"
+            KeineZeileToolTip.ToolTipIcon = ToolTipIcon.Warning
+            KeineZeileToolTip.Show(" ", but_E_Aendern3, -300, 50, 1500)
         Else
             Dim oEinzFB As New Form_Beitraege
             ' Unlike the expense edit, income editing passes no contract term.
@@ -286,10 +283,9 @@ Partial Public Class Form_Versicherung
         Dim _Beitragsdaten As cEinAus = DirectCast(oForm.DGV_GewaehlteZeile_Tag(DGV_E), cEinAus)
 
         If _Beitragsdaten Is Nothing Then
-            Dim MyToolTip As ToolTip = KeineZeileToolTip
-            MyToolTip.ToolTipTitle = "Keine Zeile markiert"
-            MyToolTip.ToolTipIcon = ToolTipIcon.Warning
-            MyToolTip.Show(" ", but_E_Loeschen3, -300, 50, 1500)
+            KeineZeileToolTip.ToolTipTitle = "Keine Zeile markiert"
+            KeineZeileToolTip.ToolTipIcon = ToolTipIcon.Warning
+            KeineZeileToolTip.Show(" ", but_E_Loeschen3, -300, 50, 1500)
         Else
             Dim oEinzFB As New Form_Beitraege
             oEinzFB.Aufruf_Ertraege(eAenderArt.Loeschen, _Beitragsdaten, ID_Vertrag, Nothing, Nothing, 5)

@@ -288,12 +288,11 @@ Partial Public Class Form_Wertpapierdaten
             ' The trimmed ISIN is copied, so it matches the value checked in Validierung.
             Clipboard.SetDataObject(Trim(lbl_ISIN.Text))
             If tltpISIN Is Nothing Then tltpISIN = New System.Windows.Forms.ToolTip(Me.components)
-            Dim tltp As System.Windows.Forms.ToolTip = tltpISIN
-            tltp.ToolTipTitle = "ISIN wurde in die Zwischenablage kopiert"
-            tltp.ToolTipIcon = ToolTipIcon.Info
+            tltpISIN.ToolTipTitle = "ISIN wurde in die Zwischenablage kopiert"
+            tltpISIN.ToolTipIcon = ToolTipIcon.Info
             ' The message is carried by the title, and a single space is passed as text so that
             ' the tooltip appears at all. It closes after 1500 ms.
-            tltp.Show(" ", Me.lbl_ISIN, 0, 0, 1500)
+            tltpISIN.Show(" ", Me.lbl_ISIN, 0, 0, 1500)
         Catch ex As Exception
 
         End Try
