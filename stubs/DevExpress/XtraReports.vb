@@ -224,10 +224,10 @@ Namespace DevExpress.XtraReports.UI
             Dim x As XElement = XElement.Load(path)
             Dim list As Func(Of String, String()) = Function(a) If(CStr(x.Attribute(a)), "").Split({","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(t) t.Trim()).ToArray()
             LayoutFile = path
-            Title = If(CStr(x.@Title), "")
+            Title = If(x.@Title, "")
             ShownParameters = list("Parameters")
             Fields = list("Fields")
-            ImageParameter = If(CStr(x.@Image), "")
+            ImageParameter = If(x.@Image, "")
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -255,15 +255,13 @@ Namespace DevExpress.XtraReports.UI
                 Dim dv As DataView = DirectCast(source, DataView)
                 If FilterString <> "" Then dv = New DataView(dv.ToTable(), FilterString, "", DataViewRowState.CurrentRows)
                 For Each r As DataRowView In dv
-                    Dim row As DataRowView = r
-                    result.Add(Function(f) If(row.Row.Table.Columns.Contains(f), row(f), Nothing))
+                    result.Add(Function(f) If(r.Row.Table.Columns.Contains(f), r(f), Nothing))
                 Next
             ElseIf TypeOf source Is IEnumerable Then
                 For Each o As Object In DirectCast(source, IEnumerable)
-                    Dim item As Object = o
                     result.Add(Function(f)
-                                   Dim p As Reflection.PropertyInfo = item.GetType().GetProperty(f)
-                                   Return If(p Is Nothing, Nothing, p.GetValue(item, Nothing))
+                                   Dim p As Reflection.PropertyInfo = o.GetType().GetProperty(f)
+                                   Return If(p Is Nothing, Nothing, p.GetValue(o, Nothing))
                                End Function)
                 Next
             End If
