@@ -452,14 +452,14 @@ Public Class Class_Depotauswertungen
             End If
         Next
         TSProgressbar.PerformStep()
-        Dim fasu As Object
+        Dim Zellwert As Object
         For zeil2 As Long = 0 To DVGeput.Count - 1
             SoSu = 0 ' Einzelsumme je Zeile
             ' jetzt die Erste Summenzeile erstellen.
             For AD As Integer = 10 To (9 + AnzahlDetailsDeges)
-                fasu = DVGeput(CInt(zeil2))(AD)
-                If IsNumeric(fasu) Then
-                    SoSu = SoSu + CDbl(fasu)
+                Zellwert = DVGeput(CInt(zeil2))(AD)
+                If IsNumeric(Zellwert) Then
+                    SoSu = SoSu + CDbl(Zellwert)
                 End If
             Next
             SoSu = Math.Round(SoSu, 2)
@@ -467,9 +467,9 @@ Public Class Class_Depotauswertungen
             SoSu = 0 ' Einzelsumme je Zeile
             ' jetzt die Zweite Summenzeile 
             For ADD As Integer = (9 + AnzahlDetailsDeges + 1) To (9 + AnzahlDetailsDeges * 2)
-                fasu = DVGeput(CInt(zeil2))(ADD)
-                If IsNumeric(fasu) Then
-                    SoSu = SoSu + CDbl(fasu)
+                Zellwert = DVGeput(CInt(zeil2))(ADD)
+                If IsNumeric(Zellwert) Then
+                    SoSu = SoSu + CDbl(Zellwert)
                 End If
             Next
             SoSu = Math.Round(SoSu, 2)
@@ -800,8 +800,8 @@ Public Class Class_Depotauswertungen
         Tba.DT_aus_DB_fuellen(SQL, False)
 
         Dim drs1s() As DataRow
-        Dim dtsuuz As New DataTable
-        With dtsuuz
+        Dim dtWPArten As New DataTable
+        With dtWPArten
             .Columns.Add("wae_WertAktuell", GetType(Double))
             .Columns.Add("txt_Bezeichnung", GetType(String))
             .Columns.Add("txt_WPArt", GetType(String))
@@ -819,69 +819,69 @@ Public Class Class_Depotauswertungen
         ' whose lon_Art falls outside all ranges are left out.
         drs1s = Tba.Get_DT.Select("lon_Art>=105010000 AND lon_Art<=105019999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN1 As DataRow = dtsuuz.NewRow
+            Dim nzN1 As DataRow = dtWPArten.NewRow
             nzN1("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN1("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN1("txt_WPArt") = "Festverz. WP"
-            dtsuuz.Rows.Add(nzN1)
+            dtWPArten.Rows.Add(nzN1)
         Next
         drs1s = Tba.Get_DT.Select("lon_Art>=105020000 AND lon_Art<=105029999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN2 As DataRow = dtsuuz.NewRow
+            Dim nzN2 As DataRow = dtWPArten.NewRow
             nzN2("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN2("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN2("txt_WPArt") = "Aktien"
-            dtsuuz.Rows.Add(nzN2)
+            dtWPArten.Rows.Add(nzN2)
         Next
         ' Fonds spans two blocks of lon_Art, 105030000 to 105049999.
         drs1s = Tba.Get_DT.Select("lon_Art>=105030000 AND lon_Art<=105049999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN3 As DataRow = dtsuuz.NewRow
+            Dim nzN3 As DataRow = dtWPArten.NewRow
             nzN3("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN3("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN3("txt_WPArt") = "Fonds"
-            dtsuuz.Rows.Add(nzN3)
+            dtWPArten.Rows.Add(nzN3)
         Next
         drs1s = Tba.Get_DT.Select("lon_Art>=105050000 AND lon_Art<=105059999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN4 As DataRow = dtsuuz.NewRow
+            Dim nzN4 As DataRow = dtWPArten.NewRow
             nzN4("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN4("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN4("txt_WPArt") = "geschlossene Fonds"
-            dtsuuz.Rows.Add(nzN4)
+            dtWPArten.Rows.Add(nzN4)
         Next
         drs1s = Tba.Get_DT.Select("lon_Art>=105060000 AND lon_Art<=105069999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN5 As DataRow = dtsuuz.NewRow
+            Dim nzN5 As DataRow = dtWPArten.NewRow
             nzN5("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN5("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN5("txt_WPArt") = "Zertifikate"
-            dtsuuz.Rows.Add(nzN5)
+            dtWPArten.Rows.Add(nzN5)
         Next
         drs1s = Tba.Get_DT.Select("lon_Art>=105070000 AND lon_Art<=105079999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN6 As DataRow = dtsuuz.NewRow
+            Dim nzN6 As DataRow = dtWPArten.NewRow
             nzN6("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN6("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN6("txt_WPArt") = "Optionsscheine"
-            dtsuuz.Rows.Add(nzN6)
+            dtWPArten.Rows.Add(nzN6)
         Next
         drs1s = Tba.Get_DT.Select("lon_Art>=105080000 AND lon_Art<=105089999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN7 As DataRow = dtsuuz.NewRow
+            Dim nzN7 As DataRow = dtWPArten.NewRow
             nzN7("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN7("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN7("txt_WPArt") = "Beteiligungen"
-            dtsuuz.Rows.Add(nzN7)
+            dtWPArten.Rows.Add(nzN7)
         Next
         drs1s = Tba.Get_DT.Select("lon_Art>=105090000 AND lon_Art<=105099999", "txt_Bezeichnung")
         For Each drzN As DataRow In drs1s
-            Dim nzN8 As DataRow = dtsuuz.NewRow
+            Dim nzN8 As DataRow = dtWPArten.NewRow
             nzN8("wae_WertAktuell") = drzN("wae_Wertaktuell")
             nzN8("txt_Bezeichnung") = drzN("txt_Bezeichnung")
             nzN8("txt_WPArt") = "Sonstige"
-            dtsuuz.Rows.Add(nzN8)
+            dtWPArten.Rows.Add(nzN8)
         Next
-        Return dtsuuz
+        Return dtWPArten
     End Function
 End Class
