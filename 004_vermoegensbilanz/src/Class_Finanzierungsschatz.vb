@@ -169,7 +169,7 @@ Public Class Class_Finanzierungsschatz
     ''' </summary>
     Public Function VslSteuernBerechnen(ByVal byt_Vertragseigner As Byte, ByVal Kaufdatum As Date, ByVal Kaufpreis As Double, _
                                                                        ByVal Nennwert As Double) As Double
-        Dim slrekl As New Class_Steuerrechnen
+        Dim StRechnen As New Class_Steuerrechnen
         Dim BO_EVST As Boolean
         Dim BO_Kirchensteuer As Boolean
         Dim dbl_KirSt As Double
@@ -210,21 +210,21 @@ Public Class Class_Finanzierungsschatz
         Netto = 0
         If dbl_Zins_550_Tage > 0 Then
             Dim brutto As Double
-            brutto = slrekl.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_550_Tage), CDec(dbl_Zins_550_Tage), dbl_KirSt, 0, 0)
+            brutto = StRechnen.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_550_Tage), CDec(dbl_Zins_550_Tage), dbl_KirSt, 0, 0)
             Steuer = dbl_Zins_550_Tage - brutto
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             Netto += Steuer
         End If
         If dbl_Zins_Altbestand > 0 Then
             Dim brutto As Double
-            brutto = slrekl.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_Altbestand), CDec(dbl_Zins_Altbestand), dbl_KirSt, 0, 0)
+            brutto = StRechnen.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_Altbestand), CDec(dbl_Zins_Altbestand), dbl_KirSt, 0, 0)
             Steuer = dbl_Zins_Altbestand - brutto
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             Netto += Steuer
         End If
         If dbl_Zins_ab_2009 > 0 Then
             Dim brutto As Double
-            brutto = slrekl.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_ab_2009), CDec(dbl_Zins_ab_2009), dbl_KirSt, 0, 0)
+            brutto = StRechnen.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_ab_2009), CDec(dbl_Zins_ab_2009), dbl_KirSt, 0, 0)
             Steuer = dbl_Zins_ab_2009 - brutto
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             Netto += Steuer
