@@ -421,46 +421,46 @@ Public Class Class_ImmoDarlehen
 
         Dim dr As DataRow
 
-        Dim Shbhtzg As Class_Sicherheiten
+        Dim oSicherheit As Class_Sicherheiten
 
-        Dim SBWab As New System.Text.StringBuilder("", 200)
+        Dim sb As New System.Text.StringBuilder("", 200)
 
         Dim Sicherheiten As String = ""
 
         ' A digit count of -1 makes FormatNumber use the regional default number of decimals.
-        SBWab.Append("<b>Immobiliendarlehen</b>  " & FormatNumber(oVermVerb.Startwert, -1))
-        SBWab.Append("<br>")
+        sb.Append("<b>Immobiliendarlehen</b>  " & FormatNumber(oVermVerb.Startwert, -1))
+        sb.Append("<br>")
         ' Drops the last 8 characters of the name. Bezeichnung must be at least 8 characters long,
         ' otherwise Left raises an error for a negative length.
-        SBWab.Append(Left(oVermVerb.Bezeichnung, (Len(oVermVerb.Bezeichnung) - 8)))
-        SBWab.Append("<br>")
+        sb.Append(Left(oVermVerb.Bezeichnung, (Len(oVermVerb.Bezeichnung) - 8)))
+        sb.Append("<br>")
 
         If oVertrag.VArt = 301020000 Then
-            SBWab.Append("Festdarlehen  bis " & oVertrag.Vertragsende.ToShortDateString)
+            sb.Append("Festdarlehen  bis " & oVertrag.Vertragsende.ToShortDateString)
         End If
 
         If oVertrag.VArt = 301010000 Then
-            SBWab.Append("Annuitätendarlehen")
+            sb.Append("Annuitätendarlehen")
         End If
 
         ' The payout is shown only when less than the loan amount was paid out.
         If oDetail.Ausbezahlt < oVermVerb.Startwert Then
-            SBWab.Append("<br>" & "Ausbezahlt: " & FormatNumber(oDetail.Ausbezahlt, -1) & " EUR   ")
+            sb.Append("<br>" & "Ausbezahlt: " & FormatNumber(oDetail.Ausbezahlt, -1) & " EUR   ")
         Else
-            SBWab.Append("<br>")
+            sb.Append("<br>")
         End If
 
         ' Double.MinValue marks a current rate that was never set, so the start rate and its
         ' fixed-rate date are shown instead. With "#0.00#", 3.5 prints as 3.50 and 3.125 as 3.125.
         If Not oDetail.Zinssatz = System.Double.MinValue Then
 
-            SBWab.Append("Zinssatz:  " & Format(oDetail.Zinssatz, "#0.00#") & "%   " & _
+            sb.Append("Zinssatz:  " & Format(oDetail.Zinssatz, "#0.00#") & "%   " & _
                          IIf(oDetail.ZinsFestBis > Date.MinValue, _
                              "fest bis " & oDetail.ZinsFestBis.ToShortDateString, _
                              "variabel"))
         Else
 
-            SBWab.Append("Zinssatz:  " & Format(oDetail.StartZinssatz, "#0.00#") & "%   " & _
+            sb.Append("Zinssatz:  " & Format(oDetail.StartZinssatz, "#0.00#") & "%   " & _
                          IIf(oDetail.StartZinsfestBis > Date.MinValue, _
                                 "fest bis " & oDetail.StartZinsfestBis.ToShortDateString, _
                                 "variabel"))
@@ -468,22 +468,22 @@ Public Class Class_ImmoDarlehen
         End If
 
         ' The bank code is appended only when it is positive.
-        SBWab.Append("<br>Darl. Nr. " & oVertrag.Vertragsnummer & "  " & oVP.Firma1 & _
+        sb.Append("<br>Darl. Nr. " & oVertrag.Vertragsnummer & "  " & oVP.Firma1 & _
                         IIf(oVP.BLZ > 0, "  BLZ: " & CStr(oVP.BLZ), ""))
 
-        Shbhtzg = New Class_Sicherheiten
-        Sicherheiten = Shbhtzg.Sicherheit_Verbindlichkeit(oVermVerb.ID)
+        oSicherheit = New Class_Sicherheiten
+        Sicherheiten = oSicherheit.Sicherheit_Verbindlichkeit(oVermVerb.ID)
         If Not Sicherheiten = "" Then
-            SBWab.Append("<br><u>Kreditsicherheiten</u>")
-            SBWab.Append(Sicherheiten)
+            sb.Append("<br><u>Kreditsicherheiten</u>")
+            sb.Append(Sicherheiten)
         End If
-        Shbhtzg = Nothing
+        oSicherheit = Nothing
 
         dr = DT_Report.NewRow
         dr.Item("WertAktuell") = oVermVerb.WertAktuell
         dr.Item("Vertragseigner") = oVertrag.Vertragseigner
         dr.Item("Art") = oVertrag.VArt
-        dr.Item("txtText") = SBWab.ToString
+        dr.Item("txtText") = sb.ToString
         dr.Item("jnVermFord") = oVermVerb.VermFord
         dr.Item("txt_Kategorie") = oVermVerb.Kategorie
         dr.Item("byt_bKategorie") = oVermVerb.bKategorie
