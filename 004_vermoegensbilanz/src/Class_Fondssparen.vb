@@ -527,8 +527,8 @@ Public Class Class_Fondssparen
     Private Beitragsliste As Dictionary(Of Date, Double)
     Public Function VslSteuernBerechnen(ByVal byt_Vertragseigner As Byte, ByVal Kaufdatum As Date, _
                                         ByVal Kaufpreis As Double, ByVal Nennwert As Double) As Double
-        ' Exit Function on a Double returns 0, so a negative price and a church-tax case both give
-        ' no tax.
+        ' Exit Function on a Double returns 0, so a negative price and an owner exempt from
+        ' withholding (obZast) both give no tax.
         If Kaufpreis < 0 Then
             Exit Function
         End If
@@ -536,9 +536,9 @@ Public Class Class_Fondssparen
         Dim t As New Class_Steuerrechnen
         Dim SteuerArt As Long = 0 ' 0 = Standard; 25,26,27  = Festverz It. DIalog
 
-        Dim TnJKirche, TnJGesplittet As Boolean
-        Dim GesplitteterSteuersatz As Double
-        TnJKirche = False : TnJGesplittet = False : GesplitteterSteuersatz = 0
+        Dim obZast, Kirche As Boolean
+        Dim Kirchensteuersatz As Double
+        obZast = False : Kirche = False : Kirchensteuersatz = 0
 
         Dim dSteuer, dNetto As Double
 
@@ -546,11 +546,11 @@ Public Class Class_Fondssparen
         BetragC_1_3 = 0 : BetragNameAltC_4 = 0 : BetragNeuC_2 = 0
 
         Dim SteuernAmEndeBetrag As Double
-        oPersonen.SteuerZastKirche(byt_Vertragseigner, TnJKirche, TnJGesplittet, GesplitteterSteuersatz)
-        If TnJKirche Then
+        oPersonen.SteuerZastKirche(byt_Vertragseigner, obZast, Kirche, Kirchensteuersatz)
+        If obZast Then
             Exit Function
         End If
-        If Not TnJGesplittet Then GesplitteterSteuersatz = 0
+        If Not Kirche Then Kirchensteuersatz = 0
 
         ' Only a positive gain is taxed. Example: nominal 1000, price 900 gives 100. A loss gives
         ' 0.
@@ -576,21 +576,21 @@ Public Class Class_Fondssparen
         Dim Summeaus2Kat As Double = 0
         If BetragC_1_3 > 0 Then
             ' The tax is the gross amount minus the net result, rounded to cents.
-            dNetto = t.NettoBerechnen(SteuerArt, Today.Year, BetragC_1_3, BetragC_1_3, GesplitteterSteuersatz, 0, 0)
+            dNetto = t.NettoBerechnen(SteuerArt, Today.Year, BetragC_1_3, BetragC_1_3, Kirchensteuersatz, 0, 0)
             dSteuer = BetragC_1_3 - dNetto
             dSteuer = KfmRunden(dSteuer, 2)
             Summeaus2Kat += dSteuer
         End If
 
         If BetragNameAltC_4 > 0 Then
-            dNetto = t.NettoBerechnen(SteuerArt, Today.Year, BetragNameAltC_4, BetragNameAltC_4, GesplitteterSteuersatz, 0, 0)
+            dNetto = t.NettoBerechnen(SteuerArt, Today.Year, BetragNameAltC_4, BetragNameAltC_4, Kirchensteuersatz, 0, 0)
             dSteuer = BetragNameAltC_4 - dNetto
             dSteuer = KfmRunden(dSteuer, 2)
             Summeaus2Kat += dSteuer
         End If
 
         If BetragNeuC_2 > 0 Then
-            dNetto = t.NettoBerechnen(SteuerArt, Today.Year, BetragNeuC_2, BetragNeuC_2, GesplitteterSteuersatz, 0, 0)
+            dNetto = t.NettoBerechnen(SteuerArt, Today.Year, BetragNeuC_2, BetragNeuC_2, Kirchensteuersatz, 0, 0)
             dSteuer = BetragNeuC_2 - dNetto
             dSteuer = KfmRunden(dSteuer, 2)
             Summeaus2Kat += dSteuer
@@ -712,28 +712,28 @@ Public Class Class_Fondssparen
     Public Sub ReportDatenLesen(ByRef DT_Report As System.Data.DataTable, ByVal bInhaberx As Byte) Implements iVVReportDaten.ReportDatenLesen
         Dim DBRow As DataRow 'Datenfelder bzw. Spalten
         Dim ID As Object
-        Dim [oF] As New System.Text.StringBuilder("", 200)
+        Dim sb As New System.Text.StringBuilder("", 200)
 
         ' Plans with no units, including the Double.MinValue default, get no report line.
         If oDetail.Stueck <= 0 Then Exit Sub
 
-        [oF].Append("<b>Fondssparvertrag</b><br>")
-        [oF].Append(IIf(oDetail.Stueck = Double.MinValue, "0", FormatNumber(oDetail.Stueck)) + " Stück " + _
+        sb.Append("<b>Fondssparvertrag</b><br>")
+        sb.Append(IIf(oDetail.Stueck = Double.MinValue, "0", FormatNumber(oDetail.Stueck)) + " Stück " + _
                                                 oWP.Bezeichnung + "  (" + _
                                                 oVertrag.Vertragsart1.ToString + ")  ISIN: " + oVertrag.Vertragsnummer)
 
-        [oF].Append("<br>Gewinn/Verlust: " & FormatNumber(oDetail.GewinnVerlust) + _
+        sb.Append("<br>Gewinn/Verlust: " & FormatNumber(oDetail.GewinnVerlust) + _
                                                 IIf(oVermVerb.RenditeAktuell = Double.MinValue, "   ", _
                                                     "   Rendite: " & Format(oVermVerb.RenditeAktuell, "#0.000") & "%    "))
 
         ID = DB_Scalar("SELECT txt_Firma1 FROM Vertragspartner WHERE ID={Guid {" & oVertrag.Depotbank.ToString & "}}", oDB.Conn)
         ' The depot bank's name is added only when a row was found.
-        If Not ID Is Nothing Then [oF].Append("<br>bei: " & ID.ToString)
+        If Not ID Is Nothing Then sb.Append("<br>bei: " & ID.ToString)
 
         If oVermVerb.JN_Kreditsicherheit Then
-            [oF].Append("<br><u><9>Dient als Sicherheit für Kredit/Darlehen:<9></u>")
+            sb.Append("<br><u><9>Dient als Sicherheit für Kredit/Darlehen:<9></u>")
             Dim oSicherh As New Class_Sicherheiten
-            [oF].Append(oSicherh.Sicherheit(oVermVerb.ID))
+            sb.Append(oSicherh.Sicherheit(oVermVerb.ID))
             oSicherh = Nothing
         End If
 
@@ -741,7 +741,7 @@ Public Class Class_Fondssparen
         DBRow("WertAktuell") = oVermVerb.WertAktuell
         DBRow("Vertragseigner") = oVertrag.Vertragseigner
         DBRow("Art") = oVertrag.VArt
-        DBRow("txtText") = [oF].ToString
+        DBRow("txtText") = sb.ToString
         DBRow("jnVermFord") = oVermVerb.VermFord
         DBRow("txt_Kategorie") = oVermVerb.Kategorie
         DBRow("byt_bKategorie") = oVermVerb.bKategorie
