@@ -128,10 +128,10 @@ Public Class Class_FStA
                 oReport.ShowPreviewMarginLines = False
                 '------------------------------------------------------------------------------------
                 'anzeigen in der Preview
-                Dim test As New Form_Druckvorschau(oReport, True, False)
-                test.ShowDialog()
-                test.Close()
-                test.Dispose()
+                Dim oVorschau As New Form_Druckvorschau(oReport, True, False)
+                oVorschau.ShowDialog()
+                oVorschau.Close()
+                oVorschau.Dispose()
 
                 '------------------------------------------------------------------------------------
             Case 3 'Gesamt - Dokumentation
