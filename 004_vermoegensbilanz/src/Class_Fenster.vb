@@ -1079,7 +1079,7 @@ Public Class Class_Fenster
 
     Public Sub ValiMMJJJJ(ByVal ctrl As Control)
         'Überprüfung Monat/Jahr einer Textbox, Ausgabe im Format MM.JJJJ
-        Dim previousDay As Date
+        Dim EingabeDatum As Date
         If TypeOf ctrl Is TextBox Then
             Try
                 If ctrl.Text = "" Or ctrl.Text = "MM.JJJJ" Then
@@ -1093,19 +1093,19 @@ Public Class Class_Fenster
                 ' year. Example: "032024" gives Tag 01.03.2024 and text "03.2024".
                 Select Case ctrl.Text.Length
                     Case 6
-                        previousDay = New Date(Convert.ToInt32(Mid(ctrl.Text, 3, 4)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)), 1)
+                        EingabeDatum = New Date(Convert.ToInt32(Mid(ctrl.Text, 3, 4)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)), 1)
                     Case 7
-                        previousDay = New Date(Convert.ToInt32(Mid$(ctrl.Text, 4, 4)), Convert.ToInt32(Mid$(ctrl.Text, 1, 2)), 1)
+                        EingabeDatum = New Date(Convert.ToInt32(Mid$(ctrl.Text, 4, 4)), Convert.ToInt32(Mid$(ctrl.Text, 1, 2)), 1)
                     Case 8
-                        previousDay = New Date(Convert.ToInt32(Mid(ctrl.Text, 5, 4)), Convert.ToInt32(Mid(ctrl.Text, 3, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
+                        EingabeDatum = New Date(Convert.ToInt32(Mid(ctrl.Text, 5, 4)), Convert.ToInt32(Mid(ctrl.Text, 3, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
                     Case 10
-                        previousDay = New Date(Convert.ToInt32(Mid(ctrl.Text, 7, 4)), Convert.ToInt32(Mid(ctrl.Text, 4, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
+                        EingabeDatum = New Date(Convert.ToInt32(Mid(ctrl.Text, 7, 4)), Convert.ToInt32(Mid(ctrl.Text, 4, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
                     Case Else
                         ctrl.Tag = DateTime.MinValue
                         Throw New Exception("falsche Eingabelänge")
                 End Select
-                ctrl.Tag = previousDay
-                ctrl.Text = previousDay.Month.ToString("00") & "." & previousDay.Year.ToString("0000")
+                ctrl.Tag = EingabeDatum
+                ctrl.Text = EingabeDatum.Month.ToString("00") & "." & EingabeDatum.Year.ToString("0000")
             Catch ex As Exception
                 ' Reached for a wrong length, for non-digit parts rejected by Convert.ToInt32, or
                 ' for an impossible date such as month 13 rejected by New Date. In every case Tag
@@ -1128,7 +1128,7 @@ Public Class Class_Fenster
 
     Public Sub ValiTTMM(ByVal ctrl As Control)
         'Überprüfung Tag/Monat einer Textbox, Ausgabe im Format TT.MM
-        Dim previousDay As Date
+        Dim EingabeDatum As Date
         If TypeOf ctrl Is TextBox Then
             Try
                 If ctrl.Text = "" Or ctrl.Text = "TT.MM" Then
@@ -1141,19 +1141,19 @@ Public Class Class_Fenster
                 ' text "29.02".
                 Select Case ctrl.Text.Length
                     Case 4
-                        previousDay = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 3, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
+                        EingabeDatum = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 3, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
                     Case 5
-                        previousDay = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 4, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
+                        EingabeDatum = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 4, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
                     Case 8
-                        previousDay = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 3, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
+                        EingabeDatum = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 3, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
                     Case 10
-                        previousDay = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 4, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
+                        EingabeDatum = New Date(2000, Convert.ToInt32(Mid(ctrl.Text, 4, 2)), Convert.ToInt32(Mid(ctrl.Text, 1, 2)))
                     Case Else
                         ctrl.Tag = DateTime.MinValue
                         Throw New Exception("falsche Eingabelänge")
                 End Select
-                ctrl.Tag = previousDay
-                ctrl.Text = previousDay.Day.ToString("00") & "." & previousDay.Month.ToString("00")
+                ctrl.Tag = EingabeDatum
+                ctrl.Text = EingabeDatum.Day.ToString("00") & "." & EingabeDatum.Month.ToString("00")
             Catch ex As Exception
                 ctrl.Tag = DateTime.MinValue
                 Dim sFT As String
