@@ -1003,10 +1003,10 @@ Public Class Class_Fenster
 
         Dim zciLeft As Long
         Dim zciTop As Long
-        Position(CType(txtd, Control), zciLeft, zciTop)
+        Position(txtd, zciLeft, zciTop)
 
 
-        F_Datum = New Form_Datum(zciLeft, zciTop, CType(txtd, TextBox))
+        F_Datum = New Form_Datum(zciLeft, zciTop, txtd)
         F_Datum.ShowDialog()
         F_Datum.Dispose()
 
