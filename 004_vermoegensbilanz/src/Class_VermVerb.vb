@@ -1216,7 +1216,7 @@ Public Class Class_VermVerb
         Dim i As Integer
         Dim Warteform As Form_warten
         Dim Dialog1 As Form_Druckvorschau
-        Dim modern As Boolean
+        Dim DesignerAufrufen As Boolean
 
         ' The wait form exists only when the report is shown here.
         If b1Admin2Einzel3GesDoku <> 3 Then
@@ -1281,17 +1281,17 @@ Public Class Class_VermVerb
             Warteform.Ende()
         End If
 
-        modern = False
+        DesignerAufrufen = False
         ' Only in development builds is the designer offered instead of the preview.
         If Entwicklung = True Then
             If MessageBox.Show("Designer aufrufen?", "", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-                modern = True
+                DesignerAufrufen = True
             Else
-                modern = False
+                DesignerAufrufen = False
             End If
         End If
 
-        If modern = True Then
+        If DesignerAufrufen = True Then
             myRep.ShowDesignerDialog()
             Return Nothing
         Else
@@ -1317,8 +1317,8 @@ Public Class Class_VermVerb
         Dim i As Integer
         Dim Warteform As Form_warten
         Dim Dialog1 As Form_Druckvorschau
-        Dim modern As Boolean
-        Dim interv As Object
+        Dim DesignerAufrufen As Boolean
+        Dim lonArt As Object
 
         If b1Admin2Einzel3GesDoku <> 3 Then
             Warteform = New Form_warten("Vorschau wird erstellt ...", True)
@@ -1356,20 +1356,20 @@ Public Class Class_VermVerb
 
             ' In the two ranges up to 105049999, the current yield replaces the yield and stays
             ' null when none is set. For 104020000 to 104039999 the yield is always cleared.
-            interv = ovv.DV(i)("lon_Art")
-            If interv >= 105020000 AndAlso interv <= 105039999 Then
+            lonArt = ovv.DV(i)("lon_Art")
+            If lonArt >= 105020000 AndAlso lonArt <= 105039999 Then
                 If IsDBNull(ovv.DV(i)("dbl_RenditeAktuell")) = False Then
                     ovv.DV(i)("dbl_Rendite") = ovv.DV(i)("dbl_RenditeAktuell")
                 Else
                     ovv.DV(i)("dbl_Rendite") = System.DBNull.Value
                 End If
-            ElseIf interv >= 105040000 AndAlso interv <= 105049999 Then
+            ElseIf lonArt >= 105040000 AndAlso lonArt <= 105049999 Then
                 If IsDBNull(ovv.DV(i)("dbl_RenditeAktuell")) = False Then
                     ovv.DV(i)("dbl_Rendite") = ovv.DV(i)("dbl_RenditeAktuell")
                 Else
                     ovv.DV(i)("dbl_Rendite") = System.DBNull.Value
                 End If
-            ElseIf interv >= 104020000 AndAlso interv <= 104039999 Then
+            ElseIf lonArt >= 104020000 AndAlso lonArt <= 104039999 Then
                 ovv.DV(i)("dbl_Rendite") = System.DBNull.Value
             End If
 
@@ -1416,16 +1416,16 @@ Public Class Class_VermVerb
             Warteform.Ende()
         End If
 
-        modern = False
+        DesignerAufrufen = False
         If Entwicklung = True Then
             If MessageBox.Show("Designer aufrufen?", "", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-                modern = True
+                DesignerAufrufen = True
             Else
-                modern = False
+                DesignerAufrufen = False
             End If
         End If
 
-        If modern = True Then
+        If DesignerAufrufen = True Then
             myRep.ShowDesignerDialog()
             Return Nothing
         Else
@@ -1456,7 +1456,7 @@ Public Class Class_VermVerb
         Dim Probedruck As Boolean
         Dim Warteform As Form_warten
         Dim Dialog1 As Form_Druckvorschau
-        Dim modern As Boolean
+        Dim DesignerAufrufen As Boolean
 
         If b2Einzel3GesDoku <> 3 Then
             Warteform = New Form_warten("Vorschau wird erstellt ...", True)
@@ -1504,16 +1504,16 @@ Public Class Class_VermVerb
         End If
 
 
-        modern = False
+        DesignerAufrufen = False
         If Entwicklung = True Then
             If MessageBox.Show("Designer aufrufen?", "", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-                modern = True
+                DesignerAufrufen = True
             Else
-                modern = False
+                DesignerAufrufen = False
             End If
         End If
 
-        If modern = True Then
+        If DesignerAufrufen = True Then
             myRep.ShowDesignerDialog()
             Return Nothing
         Else
@@ -1748,16 +1748,16 @@ Public Class Class_VermVerb
                 ovv.DV(i)("txt_Art3") = ""
             End If
 
-            Dim interv As Object = ovv.DV(i)("lon_Art")
+            Dim lonArt As Object = ovv.DV(i)("lon_Art")
             ' Same yield replacement as the detail report, but without the division by 100. A
             ' stored 3.5 appears as "3.5%".
-            If interv >= 105020000 AndAlso interv <= 105039999 Then
+            If lonArt >= 105020000 AndAlso lonArt <= 105039999 Then
                 If IsDBNull(ovv.DV(i)("dbl_RenditeAktuell")) = False Then
                     ovv.DV(i)("dbl_Rendite") = ovv.DV(i)("dbl_RenditeAktuell")
                 Else
                     ovv.DV(i)("dbl_Rendite") = System.DBNull.Value
                 End If
-            ElseIf interv >= 105040000 AndAlso interv <= 105049999 Then
+            ElseIf lonArt >= 105040000 AndAlso lonArt <= 105049999 Then
                 If IsDBNull(ovv.DV(i)("dbl_RenditeAktuell")) = False Then
                     ovv.DV(i)("dbl_Rendite") = ovv.DV(i)("dbl_RenditeAktuell")
                 Else
