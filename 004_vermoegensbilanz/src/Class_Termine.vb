@@ -326,13 +326,13 @@ Public Class Class_Termine
         Else
             DokuInternNichtAusgeben = True
         End If
-        Dim Bericht As Form_warten = Nothing
+        Dim FormWarten As Form_warten = Nothing
         ' Modes 1 and 2 use DV_Termine as the caller filtered it, show a wait form and then the
         ' preview, and return Nothing.
         If b1Admin2Einzel3GesDoku <> 3 Then
-            Bericht = New Form_warten("Vorschau wird erstellt ...", True)
-            Bericht.Show()
-            Bericht.Refresh()
+            FormWarten = New Form_warten("Vorschau wird erstellt ...", True)
+            FormWarten.Show()
+            FormWarten.Refresh()
         End If
 
         s = "XRTermine.repx"
@@ -368,7 +368,7 @@ Public Class Class_Termine
             Return oReport
         Else
 
-            Bericht.Ende()
+            FormWarten.Ende()
             Dim ShowDesigner As Boolean = False
             If M_Prog.Entwicklung = True Then
                 If MessageBox.Show("Designer aufrufen?", "", MessageBoxButtons.YesNo) = DialogResult.Yes Then
@@ -412,9 +412,9 @@ Public Class Class_Termine
 
         Dim i As Integer
 
-        Dim Tab As New Form_Fortschrittsdialog : Tab.Aufruf("Daten werden exportiert")
+        Dim Fortschrittsdialog As New Form_Fortschrittsdialog : Fortschrittsdialog.Aufruf("Daten werden exportiert")
         ' Maximum is Count + 1 while Value goes up to Count - 1, so the bar never overflows.
-        Tab.ProgressBar1.Maximum = DV_Termine.Count + 1
+        Fortschrittsdialog.ProgressBar1.Maximum = DV_Termine.Count + 1
 
         Try
             With oApp
@@ -481,8 +481,8 @@ Public Class Class_Termine
                     ' empty cell.
                     oSheet.Cells(i + 2, 12).value = DV_Termine(i)("jn__erledigt").ToString()
 
-                    Tab.ProgressBar1.Value = i
-                    Tab.TextErgaenzen(DV_Termine(i)("dat_Datum").ToshortdateString)
+                    Fortschrittsdialog.ProgressBar1.Value = i
+                    Fortschrittsdialog.TextErgaenzen(DV_Termine(i)("dat_Datum").ToshortdateString)
                 Next
 
             End With
@@ -491,12 +491,12 @@ Public Class Class_Termine
             ' written when the loop throws.
             oSheet.cells(i + 4, 1).value = M_Prog.oPersonen.VertragsinhaberText
         Catch ex As Exception
-            Tab.Close() : Tab.Dispose()
+            Fortschrittsdialog.Close() : Fortschrittsdialog.Dispose()
             Class_Fehler.Fehler(ex, "Class_Termine -> Report_Termine_EXCEL -> Fehler beim Schreiben von Daten in Exceldatei")
         End Try
 
         oBook = Nothing : oSheet = Nothing : oApp = Nothing
-        Tab.Close() : Tab.Dispose()
+        Fortschrittsdialog.Close() : Fortschrittsdialog.Dispose()
     End Sub
 
     ''' <summary>
@@ -564,8 +564,8 @@ Public Class Class_Termine
 
             Dim i As Integer
 
-            Dim Tab As New Form_Fortschrittsdialog : Tab.Aufruf("Daten werden exportiert")
-            Tab.ProgressBar1.Maximum = DV_Termine.Count + 1
+            Dim Fortschrittsdialog As New Form_Fortschrittsdialog : Fortschrittsdialog.Aufruf("Daten werden exportiert")
+            Fortschrittsdialog.ProgressBar1.Maximum = DV_Termine.Count + 1
 
             Try
                 With oApp
@@ -624,18 +624,18 @@ Public Class Class_Termine
 
                         oSheet.Cells(i + 2, 13).value = DV_Termine(i)("jn__erledigt").ToString()
 
-                        Tab.ProgressBar1.Value = i
-                        Tab.TextErgaenzen(DV_Termine(i)("dat_Datum").ToshortdateString)
+                        Fortschrittsdialog.ProgressBar1.Value = i
+                        Fortschrittsdialog.TextErgaenzen(DV_Termine(i)("dat_Datum").ToshortdateString)
                     Next
 
                 End With
             Catch ex As Exception
-                Tab.Close() : Tab.Dispose()
+                Fortschrittsdialog.Close() : Fortschrittsdialog.Dispose()
                 Class_Fehler.Fehler(ex, "Class_Termine > Termine_AlleKunden_ExportInExcel > Fehler beim Schreiben von Daten in Exceldatei")
             End Try
 
             oBook = Nothing : oSheet = Nothing : oApp = Nothing
-            Tab.Close() : Tab.Dispose()
+            Fortschrittsdialog.Close() : Fortschrittsdialog.Dispose()
         End If
 
 
