@@ -189,7 +189,7 @@ Public Class Class_Sparbrief
     End Sub
     Public Function VslSteuernBerechnen(ByVal Kaufdatum As Date, ByVal Kaufpreis As Double, ByVal Nennwert As Double) As Double
 
-        Dim ry As New Class_Steuerrechnen
+        Dim oStR As New Class_Steuerrechnen
         ' --------- Daten Inhaber/Steuer ermitteln ---------------------------------
         Dim Zasteinbeha As Boolean = False
         Dim Kirchenste As Boolean = False
@@ -219,25 +219,25 @@ Public Class Class_Sparbrief
         Dim Gewinn26 As Double = 0
         Dim GewinnStfrei As Double = 0
 
-        Dim TarifBias08 As Long = 0
+        Dim StReg As Long = 0
 
         Dim a As Double = Nennwert - Kaufpreis
 
         ' The two date tests exclude each other, so the gain lands in exactly one bucket, and
-        ' TarifBias08 belongs to that bucket.
+        ' StReg belongs to that bucket.
         If Kaufdatum > #12/31/2008# Then
-            TarifBias08 = 27
+            StReg = 27
             GewinnStfrei = GewinnStfrei + a
         End If
 
         If Kaufdatum < #1/1/2009# Then
-            ' A purchase before 2009 that is less than a year old goes to bias 25. An older one
-            ' goes to bias 26.
+            ' A purchase before 2009 that is less than a year old goes to StReg 25. An older one
+            ' goes to StReg 26.
             If Kaufdatum.AddYears(1) > Today.Date Then
-                TarifBias08 = 25
+                StReg = 25
                 Gewinn25 = Gewinn25 + a
             Else
-                TarifBias08 = 26
+                StReg = 26
                 Gewinn26 = Gewinn26 + a
             End If
         End If
@@ -245,7 +245,7 @@ Public Class Class_Sparbrief
         SteuerMax = 0
         ' A gain of zero or less produces no tax, so the result is 0.
         If Gewinn25 > 0 Then
-            kGewinn = ry.NettoBerechnen(TarifBias08, Today.Year, CDec(Gewinn25), CDec(Gewinn25), Kirchensteprozentsatz, 0, 0)
+            kGewinn = oStR.NettoBerechnen(StReg, Today.Year, CDec(Gewinn25), CDec(Gewinn25), Kirchensteprozentsatz, 0, 0)
             ' The tax is the gain minus the net amount. For example, a gain of 1000 with a net
             ' amount of 736.25 gives a tax of 263.75.
             Steuer = Gewinn25 - kGewinn
@@ -253,13 +253,13 @@ Public Class Class_Sparbrief
             SteuerMax = SteuerMax + Steuer
         End If
         If Gewinn26 > 0 Then
-            kGewinn = ry.NettoBerechnen(TarifBias08, Today.Year, CDec(Gewinn26), CDec(Gewinn26), Kirchensteprozentsatz, 0, 0)
+            kGewinn = oStR.NettoBerechnen(StReg, Today.Year, CDec(Gewinn26), CDec(Gewinn26), Kirchensteprozentsatz, 0, 0)
             Steuer = Gewinn26 - kGewinn
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             SteuerMax = SteuerMax + Steuer
         End If
         If GewinnStfrei > 0 Then
-            kGewinn = ry.NettoBerechnen(TarifBias08, Today.Year, CDec(GewinnStfrei), CDec(GewinnStfrei), Kirchensteprozentsatz, 0, 0)
+            kGewinn = oStR.NettoBerechnen(StReg, Today.Year, CDec(GewinnStfrei), CDec(GewinnStfrei), Kirchensteprozentsatz, 0, 0)
             Steuer = GewinnStfrei - kGewinn
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             SteuerMax = SteuerMax + Steuer
