@@ -341,9 +341,9 @@ Public Class Class_Sparkonto
         '24.07.06
         If oVermVerb.JN_Kreditsicherheit Then
             sb.Append("<br><u><9>Dient als Sicherheit für Kredit/Darlehen:<9></u>")
-            Dim mysich As New Class_Sicherheiten
-            sb.Append(mysich.Sicherheit(oVermVerb.ID))
-            mysich = Nothing
+            Dim oSI As New Class_Sicherheiten
+            sb.Append(oSI.Sicherheit(oVermVerb.ID))
+            oSI = Nothing
         End If
 
         'neu 28.12.05
