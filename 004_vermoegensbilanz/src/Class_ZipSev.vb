@@ -596,13 +596,13 @@ Wiederholung:               'Sprungmarke
                 End If
 
                 Dim ziel As String = System.IO.Path.Combine(System.IO.Path.Combine(dbPfadname, "dokumente"), dbName)
-                Dim ziner As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(System.IO.Path.Combine(System.IO.Path.Combine(targetTmp, "dokumente"), dbName))
+                Dim quellOrdner As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(System.IO.Path.Combine(System.IO.Path.Combine(targetTmp, "dokumente"), dbName))
 
                 ' The top-level files and the subfolders of the documents folder are moved.
-                For Each fil As System.IO.FileInfo In ziner.GetFiles
+                For Each fil As System.IO.FileInfo In quellOrdner.GetFiles
                     fil.MoveTo(System.IO.Path.Combine(ziel, fil.Name))
                 Next
-                For Each unterOrdner As System.IO.DirectoryInfo In ziner.GetDirectories
+                For Each unterOrdner As System.IO.DirectoryInfo In quellOrdner.GetDirectories
                     unterOrdner.MoveTo(System.IO.Path.Combine(ziel, unterOrdner.Name))
                 Next
 
