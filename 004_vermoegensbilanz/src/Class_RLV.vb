@@ -14,7 +14,7 @@ Public Class Class_RLV
     Public Function Report_SLV(ByVal b1Admin2Einzel3GesDoku As Byte, ByVal verm1Verb2Alle3x As Byte, ByVal NichtMitzaehlenx As Boolean, ByVal bInhaberx As Byte) As XtraReport
     End Function
     Public Function Report_SLV_Einzel(ByVal b1Admin2Einzel3GesDoku As Byte, ByVal verm1Verb2Alle3x As Byte, ByVal NichtMitzaehlenx As Boolean, ByVal bInhaberx As Byte, ByVal Art As Char) As XtraReport
-        Dim xsbViewString, sGrund As String
+        Dim sReportdatei, sGrund As String
         Dim Report As XtraReport
         Dim dataset As DataSet
         Dim dtGesamtliquiditaet As DataTable
@@ -53,16 +53,16 @@ Public Class Class_RLV
         dataset.Tables.Add(dtGesamtliquiditaet)
 
 
-        xsbViewString = ""
+        sReportdatei = ""
 
         ' Each Art must map to the layout file matching its sort in the Select above.
         Select Case Art
             Case "r"
-                xsbViewString = "XRVermSicherheit.repx"
+                sReportdatei = "XRVermSicherheit.repx"
             Case "l"
-                xsbViewString = "XRVermVerfuegbarkeit.repx"
+                sReportdatei = "XRVermVerfuegbarkeit.repx"
             Case "v"
-                xsbViewString = "XRVermVerwendungszweck.repx"
+                sReportdatei = "XRVermVerwendungszweck.repx"
             Case Else
                 MessageBox.Show("falsche Art übergeben")
                 Return Nothing
@@ -71,12 +71,12 @@ Public Class Class_RLV
 
         Report = New XtraReport()
         Report.FilterString = "" 'hier wird bei EUB ra123_ID eingeschrränkt
-        Report.LoadLayout(Path.Combine(My.Application.Info.DirectoryPath, xsbViewString))
+        Report.LoadLayout(Path.Combine(My.Application.Info.DirectoryPath, sReportdatei))
         'Sortierung wird aufgelöscht
         oDataView.Sort = ""
         Report.DataSource = dataset
         'Report erneut neu lesen, da die Kreuztabelle nicht angezeit wird
-        XtraReport.FromFile(Path.Combine(My.Application.Info.DirectoryPath, xsbViewString), True)
+        XtraReport.FromFile(Path.Combine(My.Application.Info.DirectoryPath, sReportdatei), True)
 
         ' The layout file must contain a PageFooter band with an xrPersonen control.
         Report.Bands("PageFooter").Controls("xrPersonen").Text = M_Prog.oPersonen.VertragsinhaberText
@@ -126,7 +126,7 @@ Public Class Class_RLV
         Dim StringfürQuellangabe As String
         Dim oDataview As DataView
         Dim oVV As New Class_VV_Datenerhebung
-        Dim angabe As Double
+        Dim SummeWertAktuell As Double
         Dim Summe As Double
         Dim Rendite As Double
         Dim i As Integer
@@ -158,7 +158,7 @@ Public Class Class_RLV
         End If
 
         Rendite = 0
-        angabe = 0
+        SummeWertAktuell = 0
         '---Nachbewertungen löschen---
         For i = oDataview.Count - 1 To 0 Step -1 'Löschen der nichtrentenden Zeilen in DV
 
@@ -224,7 +224,7 @@ Public Class Class_RLV
         For i = 0 To oDataview.Count - 1
             If oDataview.Item(i).Row("NB") = False Then
                 'weiterzählenx actuelles Vermögen
-                If IsNumeric(oDataview.Item(i).Row("wae_Wertaktuell")) Then angabe += CDbl(oDataview.Item(i).Row("wae_Wertaktuell"))
+                If IsNumeric(oDataview.Item(i).Row("wae_Wertaktuell")) Then SummeWertAktuell += CDbl(oDataview.Item(i).Row("wae_Wertaktuell"))
                 If IsNumeric(oDataview.Item(i).Row("wae_WertAktuell")) AndAlso IsNumeric(oDataview.Item(i).Row("Rendite")) Then
                     Rendite += oDataview.Item(i).Row("wae_WertAktuell") * oDataview.Item(i).Row("Rendite")
                 End If
@@ -240,7 +240,7 @@ Public Class Class_RLV
         ' Weighted average of Rendite by current value over rows with NB False. Example: 1000 at 2
         ' and 3000 at 4 gives (2000 + 12000) / 4000 = 3.5. With no such rows both sums are 0 and
         ' Double division yields NaN rather than an error.
-        Gesamtrendite = Rendite / angabe
+        Gesamtrendite = Rendite / SummeWertAktuell
         Return oDataview 'nur zum Kopieren
     End Function
 
@@ -258,7 +258,7 @@ Public Class Class_RLV
 
         Dim RGesamtrendite As Double 'nicht rund mal 100
 
-        Dim xsbViewString, sGrund As String
+        Dim sReportdatei, sGrund As String
         Dim Report As XtraReport
         Dim oDataView As DataView
         Dim FormWarten As Form_warten = Nothing
@@ -273,16 +273,16 @@ Public Class Class_RLV
         ' RGesamtrendite is passed ByRef and filled by Get_Daten_Rendite.
         oDataView = Get_Daten_Rendite(verm1Verb2Alle3x, NichtMitzaehlenx, bInhaberx, True, RGesamtrendite)
 
-        xsbViewString = "XRVermRendite.repx"
+        sReportdatei = "XRVermRendite.repx"
 
         Report = New XtraReport()
         Report.FilterString = "" 'hier wird bei EUB ra123_ID eingeschrränkt
-        Report.LoadLayout(Path.Combine(My.Application.Info.DirectoryPath, xsbViewString))
+        Report.LoadLayout(Path.Combine(My.Application.Info.DirectoryPath, sReportdatei))
         'Sortierung wird aufgelöscht
         oDataView.Sort = ""
         Report.DataSource = oDataView
         'Report erneut neu lesen, da die Kreuztabelle nicht angezeit wird
-        XtraReport.FromFile(Path.Combine(My.Application.Info.DirectoryPath, xsbViewString), True)
+        XtraReport.FromFile(Path.Combine(My.Application.Info.DirectoryPath, sReportdatei), True)
 
         Report.Bands("PageFooter").Controls("xrPersonen").Text = M_Prog.oPersonen.VertragsinhaberText
 
