@@ -895,25 +895,25 @@ Public Class Class_Vermoegensentwicklung
             Daten_Chart_filtern(bInhaberx, 5, DatumAb, datumBis, False, StartWert, 3)
         End If
 
-        Dim c4 As String = ""
+        Dim sReportdatei As String = ""
         If Art = 1 Then
-            c4 = "XRVermEntw1.repx"
+            sReportdatei = "XRVermEntw1.repx"
         End If
         If Art = 2 Then
-            c4 = "XRVermEntw2.repx"
+            sReportdatei = "XRVermEntw2.repx"
         End If
         If Art = 3 Then
-            c4 = "XRVermEntw3.repx"
+            sReportdatei = "XRVermEntw3.repx"
         End If
         If Art = 4 Then
-            c4 = "XRVermEntw4.repx"
+            sReportdatei = "XRVermEntw4.repx"
         End If
 
         Dim report1 As New XtraReport
         report1.FilterString = ""
         ' The layout file must exist in the program folder and must define the parameters and the
         ' footer control set below.
-        report1 = XtraReport.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, c4), True)
+        report1 = XtraReport.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, sReportdatei), True)
         'Datquelle bestimmen
         If Art = 1 Then report1.DataSource = Ver
         If Art >= 2 Then
