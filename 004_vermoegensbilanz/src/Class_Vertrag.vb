@@ -58,17 +58,17 @@ Public Class Class_Vertrag
     ''' 2020, today 1 Mar 2024 gives 30 Jun 2024.
     ''' </summary>
     Private Function MyVerlaengerung() As Date
-        Dim ggf As Date = Nothing
+        Dim VEndeVerlaengert As Date = Nothing
         ' Nothing (Date.MinValue) stands for "no date".
         If MyautoVlg = False Then MyVerlaengerung = Nothing : Exit Function
         If myVEnde = Nothing Then MyVerlaengerung = Nothing : Exit Function
         If myVEnde >= Today Then MyVerlaengerung = Nothing : Exit Function
         If MykueZum <> Nothing Then MyVerlaengerung = Nothing : Exit Function
-        ggf = myVEnde
+        VEndeVerlaengert = myVEnde
         Do
-            ggf = ggf.AddYears(1)
-        Loop Until ggf >= Today
-        MyVerlaengerung = ggf
+            VEndeVerlaengert = VEndeVerlaengert.AddYears(1)
+        Loop Until VEndeVerlaengert >= Today
+        MyVerlaengerung = VEndeVerlaengert
     End Function
 
     ''' <summary>
