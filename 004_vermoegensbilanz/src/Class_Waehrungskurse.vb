@@ -307,7 +307,6 @@ Public Class Class_XetraKursDownloadAndImport
         'zunächst schauen, ob eine oder mehrere Kurse vorhanden sind
         If DRS.Length = 1 Then
             'doch nur ein Kurs
-            Dim wer As DataRow = DRS(0)
             If ISIN = DRS(0).Item(ISINCODE) AndAlso Waehrung = DRS(0).Item(WAEHRUNG1) Then selektierterXetraKurs = 1
 
         Else
