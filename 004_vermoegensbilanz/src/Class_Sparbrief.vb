@@ -426,8 +426,7 @@ Public Class Class_Sparbrief
             Dim anzM As Integer = 0
             Dim d As Date
             If verlZinsSchein = False Then
-                Dim s As Date = CDate(dNaechsterZinstermin)
-                Dim s1 As Date = s.Date
+                Dim s1 As Date = dNaechsterZinstermin.Date
                 ' The schedule starts one interval before the next coupon date, so the first
                 ' generated date is dNaechsterZinstermin itself. intervallAllMon must be at least
                 ' 1 for the loop to end.
@@ -446,8 +445,7 @@ Public Class Class_Sparbrief
                 Loop
             Else
                 ' --- Termine so ermitteln, dass Zinsertrag-Datum im Fälligkeitsmonat steht
-                Dim s As Date = CDate(dNaechsterZinstermin)
-                Dim s1 As Date = s.Date
+                Dim s1 As Date = dNaechsterZinstermin.Date
                 d = s1.AddMonths(intervallAllMon * -1)
                 Dim IntZinstage As Integer
                 Dim ZinsVerlZinsschein As Double = Zins_verl_Zinsschein(IntZinstage, StartDatum, dNaechsterZinstermin, NominalBetrag, Zinssatz, intervallAllMon)
@@ -473,9 +471,9 @@ Public Class Class_Sparbrief
             ' ------------------------------------------------
             ' aktuellen Kurswert aufnehmen
             ' ------------------------------------------------
-            If CDate(KursDatum) = Nothing = False Then
+            If KursDatum = Nothing = False Then
                 ' The current value is added only when its date lies strictly inside the term.
-                If Enddatum > CDate(KursDatum) And StartDatum < CDate(KursDatum) Then
+                If Enddatum > KursDatum And StartDatum < KursDatum Then
                     oZP.Do_AktWert(KursDatum, AktKursWert, AktWertInclZins - AktKursWert)
                 End If
             End If
