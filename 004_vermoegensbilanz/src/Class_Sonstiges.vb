@@ -256,9 +256,9 @@ Public Class Class_Sonstiges
 
         ersteZeile.Append("<b>" & Me.oVermVerb.Bezeichnung & "</b>  (" & Me.oVermVerb.Kategorie & ")")
         ' Date.MinValue means "no date". With only an end date, the line starts with " bis".
-        If CBool(Me.oVermVerb.Startdatum > Date.MinValue) Or CBool(Me.oVermVerb.Enddatum > Date.MinValue) Then ersteZeile.Append("<br>")
-        If CBool(Me.oVermVerb.Startdatum > Date.MinValue) Then ersteZeile.Append("ab " & Me.oVermVerb.Startdatum.ToShortDateString)
-        If CBool(Me.oVermVerb.Enddatum > Date.MinValue) Then ersteZeile.Append(" bis " & Me.oVermVerb.Enddatum.ToShortDateString)
+        If Me.oVermVerb.Startdatum > Date.MinValue Or Me.oVermVerb.Enddatum > Date.MinValue Then ersteZeile.Append("<br>")
+        If Me.oVermVerb.Startdatum > Date.MinValue Then ersteZeile.Append("ab " & Me.oVermVerb.Startdatum.ToShortDateString)
+        If Me.oVermVerb.Enddatum > Date.MinValue Then ersteZeile.Append(" bis " & Me.oVermVerb.Enddatum.ToShortDateString)
 
         If Me.oVertrag.Memo <> "" Then ersteZeile.Append("<br>" & Me.oVertrag.Memo)
 
