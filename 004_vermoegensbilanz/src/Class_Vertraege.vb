@@ -862,7 +862,7 @@ Public Class Class_Vertraege
 
             Dim oV As New Class_Vertrag() ' ID unbekannt - nur Berechnnungen
 
-            Dim oVV As Object
+            Dim oNeuesDatum As Object
 
             For Each oTR As DataRow In oVert.Get_DT.Rows
                 ' Rechnen: neue Termine, Daten in Vertrag und Einausgaben ergänzen --------------
@@ -876,10 +876,10 @@ Public Class Class_Vertraege
                     CDate(Service.AusDB(oTR("dat_gekuendigtZum"), enDBextrasWIE.als_date)))
 
                 ' Nächste Vertragsverlängerung - falls nicht gekündigt ist. Falls schon gekündigt ist, bedeutet dies, daß neue(r) Termine zum Verlängerungsdatum, aber keine Neuberechnung und keine Vertragsverlängerung mehr erfolgt
-                oVV = oV.Verlaengerung
+                oNeuesDatum = oV.Verlaengerung
                 ' Date.MinValue means no extension. Contract end, appointment and EinAus end then
                 ' stay as they are, and only the notice date step below can run.
-                If CDate(oVV) > Date.MinValue Then
+                If CDate(oNeuesDatum) > Date.MinValue Then
                     ' Read from the loaded row, which still holds the end date from before the
                     ' UPDATE below. It is what finds the EinAus rows whose end matched the old
                     ' contract end.
@@ -887,7 +887,7 @@ Public Class Class_Vertraege
 
                     ' Datum in Vertrag anpassen
                     Abfrage = "UPDATE Vertrag" & _
-                    " SET dat_Vertragsende=" & Service.DatumInSQL(CDate(oVV)) & " WHERE ID={Guid {" & oTR("ID").ToString & "}}"
+                    " SET dat_Vertragsende=" & Service.DatumInSQL(CDate(oNeuesDatum)) & " WHERE ID={Guid {" & oTR("ID").ToString & "}}"
                     ' Each UPDATE runs on its own, with no shared transaction. An exception after
                     ' this one leaves it in place, skips the rest of this contract and all later
                     ' ones, and is reported by the outer Catch.
@@ -895,12 +895,12 @@ Public Class Class_Vertraege
 
                     ' Datum im Termin anpassen
                     Abfrage = "UPDATE Termine" & _
-                    " SET dat_Datum=" & Service.DatumInSQL(CDate(oVV)) & " WHERE ID={Guid {" & oTR("IDTermin").ToString & "}}"
+                    " SET dat_Datum=" & Service.DatumInSQL(CDate(oNeuesDatum)) & " WHERE ID={Guid {" & oTR("IDTermin").ToString & "}}"
                     iZeilenEinAus = iZeilenEinAus + Class_DBCmd.db_ExecuteNonQuery(Abfrage, M_Prog.oDB.Conn)
 
                     ' Verlängerungsdatum als neues Enddatum der Einausgabe eintragen
                     Abfrage = " Update EinAus" & _
-                    " Set dat_Bis=" & Service.DatumInSQL(CDate(oVV)) & _
+                    " Set dat_Bis=" & Service.DatumInSQL(CDate(oNeuesDatum)) & _
                     " WHERE ID__Vertrag={Guid {" & oTR("ID").ToString & "}} " & _
                     " AND jn__EinAus=false " & _
                     " AND dat_BIS=" & Service.DatumInSQL(TerminAlt)
@@ -912,12 +912,12 @@ Public Class Class_Vertraege
                 ' Nächste Kündigung anpassen
                 If Service.AusDB(oTR("dat_KuendFruehestens"), enDBextrasWIE.als_date) <> Date.MinValue And _
                     Service.AusDB(oTR("dat_gekuendigtZum"), enDBextrasWIE.als_date) <> Date.MinValue Then
-                    oVV = oV.NaechsteKuendigungMoeglichBis
-                    If CDate(oVV) > Date.MinValue Then
+                    oNeuesDatum = oV.NaechsteKuendigungMoeglichBis
+                    If CDate(oNeuesDatum) > Date.MinValue Then
 
                         ' Datum in Vertrag anpassen - Kündigung
                         Abfrage = "UPDATE Vertrag" & _
-                        " SET dat_KuendFruehestens=" & Service.DatumInSQL(CDate(oVV)) & " WHERE ID={Guid {" & oTR("ID").ToString & "}}"
+                        " SET dat_KuendFruehestens=" & Service.DatumInSQL(CDate(oNeuesDatum)) & " WHERE ID={Guid {" & oTR("ID").ToString & "}}"
                         Class_DBCmd.db_ExecuteNonQuery(Abfrage, M_Prog.oDB.Conn)
                     End If
                 End If
