@@ -130,9 +130,9 @@ Public Class Form_Verm
         End With
     End Sub
     Private Sub SpaltenGroesse(ByVal kategorie As Boolean)
-        Dim note, noteD As Integer
-        note = LiV_Vermoegen.Width - 4
-        noteD = Fix(note * 100 / 410)
+        Dim newsize, neuproz As Integer
+        newsize = LiV_Vermoegen.Width - 4
+        neuproz = Fix(newsize * 100 / 410)
         With LiV_Vermoegen
             .BeginUpdate()
             If kategorie Then
@@ -531,18 +531,18 @@ Public Class Form_Verm
     Public Sub ZeileSelektieren(ByVal LIV As ListView, ByVal LastdisplayedID As Guid, ByVal SelID As Guid)
         Try
             Dim tagID As Guid
-            Dim proved As Boolean
+            Dim trifftZu As Boolean
             For Each Litem As ListViewItem In LIV.Items
                 tagID = Litem.Tag
-                proved = (tagID.ToString = LastdisplayedID.ToString)
-                If proved Then Litem.EnsureVisible()
+                trifftZu = (tagID.ToString = LastdisplayedID.ToString)
+                If trifftZu Then Litem.EnsureVisible()
                 tagID = Litem.Tag
-                proved = (tagID.ToString = SelID.ToString)
-                If proved Then
+                trifftZu = (tagID.ToString = SelID.ToString)
+                If trifftZu Then
                     Litem.Selected = True
                     Litem.Focused = True
-                    proved = LastdisplayedID = Guid.Empty
-                    If proved Then
+                    trifftZu = LastdisplayedID = Guid.Empty
+                    If trifftZu Then
                         Litem.EnsureVisible()
                         Exit For
                     End If
@@ -569,22 +569,22 @@ Public Class Form_Verm
     End Sub
     Private Sub Groesse()
         If start Then Exit Sub
-        Dim note, noteD As Integer
-        note = LiV_Vermoegen.Width - 20
-        noteD = Fix(note * 100 / 410)
+        Dim newsize, neuproz As Integer
+        newsize = LiV_Vermoegen.Width - 20
+        neuproz = Fix(newsize * 100 / 410)
         With LiV_Vermoegen
-            .Columns(0).Width = Fix(1.0 * noteD) 'Bezeichnung
-            .Columns(1).Width = Fix(0.6 * noteD) 'VP
-            .Columns(2).Width = Fix(1.0 * noteD) 'VI
-            .Columns(3).Width = Fix(0.9 * noteD) 'VertragsNr
-            .Columns(4).Width = Fix(0.5 * noteD) 'ab
+            .Columns(0).Width = Fix(1.0 * neuproz) 'Bezeichnung
+            .Columns(1).Width = Fix(0.6 * neuproz) 'VP
+            .Columns(2).Width = Fix(1.0 * neuproz) 'VI
+            .Columns(3).Width = Fix(0.9 * neuproz) 'VertragsNr
+            .Columns(4).Width = Fix(0.5 * neuproz) 'ab
             .Columns(5).Width = 0 'bis
         End With
     End Sub
     Private Sub Groesse_Kategorie()
-        Dim note, noteD As Integer
-        note = LiV_Vermoegen.Width - 20
-        noteD = Fix(note * 100 / 410)
+        Dim newsize, neuproz As Integer
+        newsize = LiV_Vermoegen.Width - 20
+        neuproz = Fix(newsize * 100 / 410)
         With LiV_Vermoegen
             .Columns(0).Width = 225 'Bezeichnung
             .Columns(1).Width = 0 'VP
