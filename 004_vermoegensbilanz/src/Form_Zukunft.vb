@@ -143,19 +143,19 @@ Public Class Form_Zukunft
 
             If e.Node.Level = 1 Then
                 Me.AutoCheckchange = True
-                Dim aber1, aber2 As Boolean
+                Dim mitHaken, ohneHaken As Boolean
                 For Each TN As TreeNode In e.Node.Parent.Nodes
                     If TN.Checked Then
-                        aber1 = True
+                        mitHaken = True
                     End If
 
                     If TN.Checked = False Then
-                        aber2 = True
+                        ohneHaken = True
                     End If
                 Next
 
-                If aber1 And aber2 = False Then e.Node.Parent.Checked = True
-                If aber1 = False And aber2 Then e.Node.Parent.Checked = False
+                If mitHaken And ohneHaken = False Then e.Node.Parent.Checked = True
+                If mitHaken = False And ohneHaken Then e.Node.Parent.Checked = False
 
                 Me.AutoCheckchange = False
             End If
