@@ -360,10 +360,10 @@ Public Class Form_VermEntw_Chart
         Dim DV_Chart As DataView
         Dim Enddatum As Date
         Dim Startdatum As Date
-        Dim Sperre As Double = 0
+        Dim GesamtP As Double = 0
         ' The asset flag is rad_Vermoegen.Checked. Every other option, including the net-worth
         ' ones, yields the liabilities table and title.
-        DV_Chart = oVE.DV_fuer_VE_Tabelle_erstellen(dtp_ab.Value, dtp_bis.Value, Startdatum, Enddatum, rad_Vermoegen.Checked, getPersNr, M_Prog.IDKunde, True, Sperre)
+        DV_Chart = oVE.DV_fuer_VE_Tabelle_erstellen(dtp_ab.Value, dtp_bis.Value, Startdatum, Enddatum, rad_Vermoegen.Checked, getPersNr, M_Prog.IDKunde, True, GesamtP)
         ' Nothing to show: no form is opened.
         If DV_Chart Is Nothing Then Exit Sub
         DV_Chart.Sort = "lon_Art"
