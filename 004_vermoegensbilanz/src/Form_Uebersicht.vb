@@ -100,15 +100,15 @@ Public Class Form_Uebersicht
     Private Sub Individuell()
         '// Logo
 
-        Dim VerporText
+        Dim UebersichtUebs
         Dim LogoAnzeigen
 
         ' Row 69 of Daten holds the header text in txt_Text and the logo switch in lon_Zahl.
         If Funktion And PrFunc.prof Then
-            VerporText = DB_Scalar("SELECT txt_Text FROM Daten WHERE int_lfdNr=69", oDB.Conn)
+            UebersichtUebs = DB_Scalar("SELECT txt_Text FROM Daten WHERE int_lfdNr=69", oDB.Conn)
             LogoAnzeigen = DB_Scalar("SELECT lon_Zahl From Daten WHere int_lfdNr=69", oDB.Conn)
-            If VerporText IsNot Nothing Then
-                Label8.Text = VerporText.ToString
+            If UebersichtUebs IsNot Nothing Then
+                Label8.Text = UebersichtUebs.ToString
             Else
                 Label8.Text = ""
             End If
