@@ -308,8 +308,8 @@ Public Class Form_VVBilanz
         Hinweis_Filter_Depot(2)
     End Sub
     Private Sub Hinweis_Filter_Depot(ByVal okZ1WPiD2 As Byte)
-        Dim stz As String = ""
-        If okZ1WPiD2 = 1 Then stz = "Wertpapiere anzeigen?" Else stz = "Filter deaktivieren?"
+        Dim Nachricht As String = ""
+        If okZ1WPiD2 = 1 Then Nachricht = "Wertpapiere anzeigen?" Else Nachricht = "Filter deaktivieren?"
         ' The warning appears only when both the filter and the depot display are on.
         If chk_ohneKZ.Checked And chk_WPimDepot.Checked Then
             If MessageBox.Show( _
@@ -318,7 +318,7 @@ Public Class Form_VVBilanz
                         "Bitte deaktivieren Sie den Filter" & Chr(13) & Chr(10) & _
                             "([x] ohne gekennz. Vermögen/Verbindlichk.)" & Chr(13) & Chr(10) & _
                             "oder die Depotanzeige ([x] Wertpapiere im Depot)!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
-                            stz, _
+                            Nachricht, _
                       "ACHTUNG", _
                         MessageBoxButtons.YesNo, _
                         MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
