@@ -384,23 +384,23 @@ Public Class Form_Vertragspartner_Dialog
     End Sub
 
     Private Sub But_Banken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_Banken.Click
-        Dim FarbDiag As New Form_Bankenliste
-        FarbDiag.Aufruf(1)
-        If FarbDiag.Result = eAenderArt.OK Then
-            txtlBLZ.Text = FarbDiag.Bankleitzahl
-            txt_Ort.Text = FarbDiag.Ort
-            txt_PLZ.Text = FarbDiag.PLZ
-            txt_Firma1.Text = FarbDiag.Bezeichnung
+        Dim oBankenliste As New Form_Bankenliste
+        oBankenliste.Aufruf(1)
+        If oBankenliste.Result = eAenderArt.OK Then
+            txtlBLZ.Text = oBankenliste.Bankleitzahl
+            txt_Ort.Text = oBankenliste.Ort
+            txt_PLZ.Text = oBankenliste.PLZ
+            txt_Firma1.Text = oBankenliste.Bezeichnung
             ' MaxLength does not limit text that is set by code. Without Left, a bank short name
             ' longer than six characters would reach the save.
-            txt_Kurzbezeichnung.Text = VB.Left(FarbDiag.Kurzbezeichnung, 6)
+            txt_Kurzbezeichnung.Text = VB.Left(oBankenliste.Kurzbezeichnung, 6)
             ' Setting Checked raises chk_KI_CheckedChanged, which makes the bank code field
             ' visible for the value just filled in.
             chk_KI.Checked = True
             ' The list form is closed only on OK, but it is disposed in every case.
-            FarbDiag.Close()
+            oBankenliste.Close()
         End If
-        FarbDiag.Dispose()
+        oBankenliste.Dispose()
     End Sub
 
     Private Sub but_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_Hilfe.Click

@@ -320,9 +320,9 @@ Public Class Form_Vertragspartner_Liste
         If Aenderart = M_Prog.eAenderArt.Loeschen Then
             ' Deletion is refused while any contracts, land charges or exemption orders still
             ' refer to this partner.
-            Dim AnzahlEigentuemer As Integer = cVertragspartner.AnzahlVertraegeMitVertragspartner(ID)
-            If AnzahlEigentuemer > 0 Then
-                MessageBox.Show("Vertragspartner kann nicht gelöscht werden, da noch " & AnzahlEigentuemer.ToString & " Verträge, Grundschulden oder Freistellungsaufträge vorhanden sind.", "Vertragspartner löschen", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Dim AnzVertraege As Integer = cVertragspartner.AnzahlVertraegeMitVertragspartner(ID)
+            If AnzVertraege > 0 Then
+                MessageBox.Show("Vertragspartner kann nicht gelöscht werden, da noch " & AnzVertraege.ToString & " Verträge, Grundschulden oder Freistellungsaufträge vorhanden sind.", "Vertragspartner löschen", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
         End If
