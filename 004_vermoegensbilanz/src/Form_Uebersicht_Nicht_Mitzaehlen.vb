@@ -206,11 +206,11 @@ Public Class Form_Uebersicht_Nicht_Mitzaehlen
         oDB.DT_aus_DB_fuellen("Select ID, jn__NichtMitzaehlen FROM VermVerb WHERE ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}}", False)
         For Each DTZeile As System.Data.DataRow In oDB.Get_DT.Rows
 
-            For Weiter As Int32 = 0 To ovv.DV.Count - 1
+            For intDVZeile As Int32 = 0 To ovv.DV.Count - 1
                 ' The flag is copied by matching ID. Database rows with no match in ovv.DV keep
                 ' their stored value.
-                If DTZeile("ID").ToString = ovv.DV(Weiter)("ID").ToString Then
-                    DTZeile("jn__NichtMitzaehlen") = ovv.DV(Weiter)("jn__NichtMitzaehlen")
+                If DTZeile("ID").ToString = ovv.DV(intDVZeile)("ID").ToString Then
+                    DTZeile("jn__NichtMitzaehlen") = ovv.DV(intDVZeile)("jn__NichtMitzaehlen")
                 End If
             Next
         Next
