@@ -131,7 +131,7 @@ Public Class Form_Terminhinweis
                 ' MinValue counts as no date and is never red; comparing against today's date
                 ' keeps today's appointments black.
                 If e.Value <> System.DateTime.MinValue And _
-                   e.Value < CDate(Today).Date Then
+                   e.Value < Today.Date Then
                     'Date-Wert kleiner als Heute-Termin
                     e.CellStyle.ForeColor = Color.Red
                     ' Red is also kept for selected rows, whose selection colour would otherwise

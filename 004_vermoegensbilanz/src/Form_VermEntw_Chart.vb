@@ -196,7 +196,7 @@ Public Class Form_VermEntw_Chart
                     Try
                         ' For a view that is not a stacked bar the cast throws. The exception is
                         ' swallowed and the series keeps its default bar width.
-                        If rad_Balken.Checked Then CType(CType(s.View, StackedBarSeriesView), BarSeriesView).BarWidth = 0.6
+                        If rad_Balken.Checked Then CType(s.View, StackedBarSeriesView).BarWidth = 0.6
                     Catch ex As Exception
                     End Try
                 Next

@@ -252,7 +252,7 @@ Public Class Form_WPKaufVerkaufListe
 
         ' The report reads the table from the last load, so it reflects the current filter. It is
         ' sorted by date, then by security type.
-        Dim dv As New DataView(DirectCast(odt.Get_DT, DataTable), "", "dat_Datum, txt_WPArt", DataViewRowState.CurrentRows)
+        Dim dv As New DataView(odt.Get_DT, "", "dat_Datum, txt_WPArt", DataViewRowState.CurrentRows)
         rep.DataSource = dv
 
         XtraReport.FromFile(System.IO.Path.Combine(My.Application.Info.DirectoryPath, sReportName), True)

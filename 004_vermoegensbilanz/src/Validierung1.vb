@@ -745,7 +745,7 @@ Fehlermeldung:
             'Bsp: ServerAdresse = 203.0.113.4
             Try
                 'Text, der nur aus Leerzeichen besteht, als leer behandeln
-                MyControl.Tag = CType(MyControl.Tag.ToString, String)
+                MyControl.Tag = MyControl.Tag.ToString
                 ' Only text made of blanks alone is cleared. Otherwise the length is counted on
                 ' the untrimmed text, so "  ab " counts 5 characters.
                 If Trim(MyControl.Tag) = "" Then MyControl.Tag = ""
