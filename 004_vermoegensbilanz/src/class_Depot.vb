@@ -567,7 +567,7 @@ Public Class class_Depot
         End If
         '
         Dim report As XtraReport
-        Dim revue As Form_Druckvorschau
+        Dim oVorschau As Form_Druckvorschau
         report = New XtraReport
         Dim f_warten As New Form_warten("Vorschau wird erstellt ...", True)
         f_warten.Show()
@@ -644,10 +644,10 @@ Public Class class_Depot
         Else
             'Druckvorschau
             report.ShowPreviewMarginLines = False
-            revue = New Form_Druckvorschau(report, True, False)
-            revue.ShowDialog()
-            revue.Close()
-            revue.Dispose()
+            oVorschau = New Form_Druckvorschau(report, True, False)
+            oVorschau.ShowDialog()
+            oVorschau.Close()
+            oVorschau.Dispose()
         End If
     End Sub
 
