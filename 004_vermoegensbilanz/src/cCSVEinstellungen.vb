@@ -231,8 +231,8 @@ Public Class cCSVEinstellungen
     Private Sub _DatenSpeichernInDB1(ByVal Aenderart As eAenderArt, ByVal TR As OleDb.OleDbTransaction, ByVal MitTR As Boolean)
         ' New records may start with an empty ID. Update and delete need an ID that was already
         ' set, otherwise an ArgumentException is thrown before any database work.
-        Dim KD_exist As Int32 = If(Aenderart = eAenderArt.Neu OrElse _ID <> Guid.Empty, 0, 1)
-        If KD_exist = 1 Then Throw New ArgumentException("_ID ist nicht initialisiert")
+        Dim Fehler1 As Int32 = If(Aenderart = eAenderArt.Neu OrElse _ID <> Guid.Empty, 0, 1)
+        If Fehler1 = 1 Then Throw New ArgumentException("_ID ist nicht initialisiert")
 
         ' SQL-String generieren
         Dim sSql As String = " "

@@ -659,8 +659,8 @@ Public Class cVermVerb
         ' CInt turns True into -1 and False into 0, and If treats any nonzero Integer as True. So
         ' this throws only when changing or deleting an object that has no ID yet. Neu may start
         ' with an empty ID, because one is created below.
-        Dim TmpInt As Integer = CInt(Aenderart <> M_Prog.eAenderArt.Neu AndAlso _ID = Guid.Empty)
-        If TmpInt Then Throw New ArgumentException("cVermVerb > _DatenSpeichernInDB1 > ID=empty")
+        Dim Fehler1 As Integer = CInt(Aenderart <> M_Prog.eAenderArt.Neu AndAlso _ID = Guid.Empty)
+        If Fehler1 Then Throw New ArgumentException("cVermVerb > _DatenSpeichernInDB1 > ID=empty")
         Dim Cmd As OleDb.OleDbCommand
 
         Dim anz As Integer
