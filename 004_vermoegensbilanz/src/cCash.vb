@@ -385,18 +385,18 @@ Public Class cCash
 
         '############
         '### Pruefen, ob Parameter richtig sind
-        Dim l_istNeu As Integer
+        Dim l_Fehler As Integer
 
         ' Neu is always accepted because the ID is generated further down. Aendern and Loeschen
-        ' need a non-empty ID to address the row. Any non-zero l_istNeu counts as True in the If
+        ' need a non-empty ID to address the row. Any non-zero l_Fehler counts as True in the If
         ' below.
         If Aenderart = eAenderArt.Neu OrElse Not _ID = Guid.Empty Then
-            l_istNeu = 0
+            l_Fehler = 0
         Else
-            l_istNeu = 1
+            l_Fehler = 1
         End If
 
-        If l_istNeu Then
+        If l_Fehler Then
             Throw New ArgumentException("_ID ist nicht initialisiert")
         End If
 

@@ -277,17 +277,17 @@ Public Class cKunden
 
         '############
         '### Pruefen, ob Parameter richtig sind
-        Dim l_istNeu As Integer
+        Dim l_Fehler As Integer
 
         ' Neu is always accepted because the ID is generated below. Aendern and Loeschen need a
-        ' non-empty ID, and any non-zero l_istNeu counts as True.
+        ' non-empty ID, and any non-zero l_Fehler counts as True.
         If Aenderart = eAenderArt.Neu OrElse Not _ID = Guid.Empty Then
-            l_istNeu = 0
+            l_Fehler = 0
         Else
-            l_istNeu = 1
+            l_Fehler = 1
         End If
 
-        If l_istNeu Then
+        If l_Fehler Then
             Throw New ArgumentException("cKunden > _DatenSpeichernInDB1 > ID=empty")
         End If
 

@@ -171,12 +171,12 @@ Public Class cDetailVersicherung
         _DatenSpeichernInDB1(Aenderart, Nothing, False)
     End Sub
     Friend Sub _DatenSpeichernInDB1(ByVal Aenderart As eAenderArt, ByVal TR As OleDb.OleDbTransaction, ByVal MitTR As Boolean)
-        ' istNeu is 0 when inserting or when an ID is set, otherwise 1. "If istNeu" treats any
+        ' Fehler1 is 0 when inserting or when an ID is set, otherwise 1. "If Fehler1" treats any
         ' nonzero Integer as True, so only an update or delete with an empty ID throws. For
         ' example, Aendern with Guid.Empty gives 1 and throws, while Neu with Guid.Empty gives 0
         ' and goes on.
-        Dim istNeu As Integer = If(Aenderart = eAenderArt.Neu OrElse (Not _ID = System.Guid.Empty), 0, 1)
-        If istNeu Then Throw New ArgumentException("_ID ist nicht initialisiert")
+        Dim Fehler1 As Integer = If(Aenderart = eAenderArt.Neu OrElse (Not _ID = System.Guid.Empty), 0, 1)
+        If Fehler1 Then Throw New ArgumentException("_ID ist nicht initialisiert")
 
         Dim CMD As OleDb.OleDbCommand
         Dim sSQL As String = " "
@@ -564,11 +564,11 @@ Public Class cVersicherung
         _DatenSpeichernInDB1(Aenderart, Nothing, False)
     End Sub
     Friend Sub _DatenSpeichernInDB1(ByVal Aenderart As eAenderArt, ByVal TR As OleDb.OleDbTransaction, ByVal MitTR As Boolean)
-        ' istNeu is 0 when inserting or when an ID is set, otherwise 1, and a nonzero Integer
+        ' Fehler1 is 0 when inserting or when an ID is set, otherwise 1, and a nonzero Integer
         ' counts as True. So only an update or delete with an empty ID throws, and an insert with
         ' an empty ID is allowed because one is generated below.
-        Dim istNeu As Integer = If(Aenderart = eAenderArt.Neu OrElse (Not _ID = System.Guid.Empty), 0, 1)
-        If istNeu Then Throw New ArgumentException("_ID ist nicht initialisiert")
+        Dim Fehler1 As Integer = If(Aenderart = eAenderArt.Neu OrElse (Not _ID = System.Guid.Empty), 0, 1)
+        If Fehler1 Then Throw New ArgumentException("_ID ist nicht initialisiert")
 
         Dim CMD As OleDb.OleDbCommand
         Dim sSQL As String = " "
