@@ -312,8 +312,8 @@ Public Class cTermine
                 ByVal TR As OleDb.OleDbTransaction, ByVal MitTR As Boolean)
         ' Only an insert may start with an empty ID. Update and delete need the key of an existing
         ' row.
-        Dim AenderArtOK As Integer = If(Aenderart = M_Prog.eAenderArt.Neu OrElse Me.ID <> System.Guid.Empty, 0, 1)
-        If AenderArtOK <> 0 Then Throw New ArgumentException("cTermine > _DatenSpeichernInDB1 > ID=empty")
+        Dim Fehler1 As Integer = If(Aenderart = M_Prog.eAenderArt.Neu OrElse Me.ID <> System.Guid.Empty, 0, 1)
+        If Fehler1 <> 0 Then Throw New ArgumentException("cTermine > _DatenSpeichernInDB1 > ID=empty")
 
         Dim SCM As OleDb.OleDbCommand
         Dim Val As Integer
