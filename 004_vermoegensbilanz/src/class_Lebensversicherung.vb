@@ -437,16 +437,16 @@ Public Class class_Lebensversicherung
                 ' DateDiff by month counts month boundaries crossed, so 31 Jan to 1 Feb counts as
                 ' 1. An end date in the past gives a negative value and leaves Liquiditaet
                 ' unchanged.
-                Dim Tage As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
-                If 0 <= Tage And Tage <= 3 Then
+                Dim Monate As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
+                If 0 <= Monate And Monate <= 3 Then
                     .Liquiditaet = 1
-                ElseIf 4 <= Tage And Tage <= 12 Then
+                ElseIf 4 <= Monate And Monate <= 12 Then
                     .Liquiditaet = 2
-                ElseIf 13 <= Tage And Tage <= 36 Then
+                ElseIf 13 <= Monate And Monate <= 36 Then
                     .Liquiditaet = 3
-                ElseIf 37 <= Tage And Tage <= 72 Then
+                ElseIf 37 <= Monate And Monate <= 72 Then
                     .Liquiditaet = 4
-                ElseIf Tage > 72 Then
+                ElseIf Monate > 72 Then
                     .Liquiditaet = 5
                 End If
             End If
