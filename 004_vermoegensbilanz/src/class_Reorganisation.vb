@@ -65,10 +65,10 @@ Public Class class_Reorganisation
         'sich meist um tote WP.
         'Es kann sein, dass noch Datensätze in der Kurse- und/oder Splits-Tabelle sind
         'also vorher löschen
-        Dim oTabDoks As New Class_DBTabelle("WP", M_Prog.oDB.Conn)          'Tabelle mit allen Wertpapieren
+        Dim oTabWP As New Class_DBTabelle("WP", M_Prog.oDB.Conn)          'Tabelle mit allen Wertpapieren
         Dim nanz As Integer
-        oTabDoks.DT_aus_DB_fuellen("SELECT ID FROM WP", False)
-        For Each oDR As DataRow In oTabDoks.Get_DT.Rows             ' Schleife für jeden Datensatz
+        oTabWP.DT_aus_DB_fuellen("SELECT ID FROM WP", False)
+        For Each oDR As DataRow In oTabWP.Get_DT.Rows             ' Schleife für jeden Datensatz
 
             'Prüfen, ob zu einem Wertpapier noch Verwendung besteht
             nanz = Class_DBCmd.DB_Scalar("SELECT Count(*) FROM VermVerb WHERE ID__idWP={Guid {" & oDR("ID").ToString & "}}", M_Prog.oDB.Conn)
@@ -101,9 +101,9 @@ Public Class class_Reorganisation
                 " AND Vertragspartner.ID NOT IN (SELECT ID__Vertragspartner From Sicherheiten WHERE ID__Vertragspartner IS NOT NULL)" & _
                 " AND Vertragspartner.ID NOT IN (SELECT ID__idKI From Depottoepfe WHERE ID__idKI IS NOT NULL)"
 
-        Dim oTabDoks As New Class_DBTabelle("Vertragspartner", M_Prog.oDB.Conn)          'Tabelle mit allen ungenutzten Vertragspartnern
-        oTabDoks.DT_aus_DB_fuellen(sSQLString, False)
-        For Each oDR As DataRow In oTabDoks.Get_DT.Rows             ' Schleife für jeden Datensatz
+        Dim oTabVP As New Class_DBTabelle("Vertragspartner", M_Prog.oDB.Conn)          'Tabelle mit allen ungenutzten Vertragspartnern
+        oTabVP.DT_aus_DB_fuellen(sSQLString, False)
+        For Each oDR As DataRow In oTabVP.Get_DT.Rows             ' Schleife für jeden Datensatz
             'Es besteht keine Verwendung mehr. Also löschen
             nanz = Class_DBCmd.db_ExecuteNonQuery("DELETE Vertragspartner.* FROM Vertragspartner WHERE ID = {Guid {" & oDR("ID").ToString & "}}", M_Prog.oDB.Conn)
             Anz += 1
