@@ -422,10 +422,10 @@ Public Class class_Lebensversicherung
     End Sub
     Public Sub Daten_Aktualisieren() Implements iVVDatenAktualisieren.Daten_Aktualisieren
         Call Liquiditaet_ermitteln()
-        ' The rate is the sum of each live entry's Betraege_Mon_heute, with the interval set to 1
-        ' alongside it.
+        ' The rate is the sum of each live entry's Betraege_Mon_heute, with the interval set to
+        ' monthly alongside it.
         oVermVerb.Rate = BeitraegeHeute()
-        oVermVerb.Intervall = 1
+        oVermVerb.Intervall = M_Prog.eAllMon.monatlich
 
     End Sub
 
