@@ -46,7 +46,7 @@ Friend Class Form_ErtragFondsThesau
             Case M_Prog.eAenderArt.Loeschen : Me.Text &= " | löschen "
         End Select
     End Sub
-    Private Sub Form_KaufVerkauf_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Form_ErtragFondsThesau_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
     End Sub
 

@@ -23,7 +23,7 @@ Public Class Form_Feldfehler
         Farbe = tb.BackColor
         tb.BackColor = SystemColors.Info
     End Sub
-    Private Sub Form_Datum_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Form_Feldfehler_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Width = LabelFT.Width + 20
         If Width < tb.Width Then Width = tb.Width
         Height = LabelFT.Height + 85

@@ -308,7 +308,7 @@ Public Class Form_Freistellungsauftraege
         Call Class_InternetInfo.AufrufimStandardbrowser(180)
     End Sub
 
-    Private Sub Form_Evaluation_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Form_Freistellungsauftraege_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         oFStA = Nothing
     End Sub
 

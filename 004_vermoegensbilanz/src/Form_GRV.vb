@@ -194,7 +194,7 @@ Public Class Form_GRV
     End Sub
 
 
-    Private Sub Form_Versicherung_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub Form_GRV_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Start is True only until the form is first shown, so it marks the loading phase.
         Start = False
     End Sub
@@ -686,7 +686,7 @@ Public Class Form_GRV
         Help.ShowHelp(Me, HilfePfad, "versicherung.htm")
     End Sub
 
-    Private Sub Form_Versicherung_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form_GRV_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
     Private Sub But_Report_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles But_Report.Click

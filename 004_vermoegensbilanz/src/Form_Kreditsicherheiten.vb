@@ -240,7 +240,7 @@ Public Class Form_Kreditsicherheiten
         End If
 
     End Sub
-    Private Sub Form_Dokumente_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form_Kreditsicherheiten_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         oMyDB = Nothing
     End Sub
 End Class

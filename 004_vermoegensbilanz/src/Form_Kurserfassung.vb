@@ -24,7 +24,7 @@ Public Class Form_Kurserfassung
         DGV_einrichten()
     End Sub
 
-    Private Sub Form_Schnellerfassung_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub Form_Kurserfassung_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         Try
             ' Throws when the grid has no rows; the exception is ignored and nothing gets
             ' selected.

@@ -72,7 +72,7 @@ Public Class Form_Termin
     ''' The delete prompt appears only once the dialog is visible, because ShowDialog in Aufruf
     ''' blocks.
     ''' </summary>
-    Private Sub Form_Software_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub Form_Termin_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         If Aenderart = M_Prog.eAenderArt.Loeschen Then
             Me.but_loeschen_Click(Nothing, Nothing)
         End If
