@@ -247,8 +247,8 @@ Public Class Form_Kundenwahl
                 If UCase(antwort) = "JA" Then Exit Do
                 If antwort = "" Then Exit Sub
             Loop
-            Dim osss As New Class_Personen
-            osss.Kunde_loeschen(KundenID, True)
+            Dim oPe As New Class_Personen
+            oPe.Kunde_loeschen(KundenID, True)
             oKunden.DT_aus_DB_Aktualisieren()
             Personen_inDGV_einlesen()
 
@@ -269,12 +269,12 @@ Public Class Form_Kundenwahl
                 If AenderArt = eAenderArt.Neu Then KundenID = nForm_Neuanlage.id_Kunde
                 If nForm_Neuanlage.Get_Result = eAenderArt.Aendern Or _
                    nForm_Neuanlage.Get_Result = eAenderArt.Neu Then
-                    For Each Zelle As DataGridViewRow In DGV_KU.Rows
-                        If CType(Zelle.Cells("ID").Value, Guid) = KundenID Then
-                            Zelle.Selected = True
+                    For Each ZeileDGV As DataGridViewRow In DGV_KU.Rows
+                        If CType(ZeileDGV.Cells("ID").Value, Guid) = KundenID Then
+                            ZeileDGV.Selected = True
                             ' Cells(1) is the txt_name column by query order. CurrentCell must be
                             ' a visible cell, and ID at index 0 is hidden.
-                            DGV_KU.CurrentCell = Zelle.Cells(1)
+                            DGV_KU.CurrentCell = ZeileDGV.Cells(1)
                             Exit For
                         End If
                     Next
@@ -677,10 +677,10 @@ Public Class Form_Kundenwahl
                     ' reset after the loop.
                     Start = True
                     Daten_Einlesen()
-                    For Each Zelle As DataGridViewRow In DGV_KU.Rows
-                        If CType(Zelle.Cells("ID").Value, Guid) = NeKID Then
+                    For Each ZeileDGV As DataGridViewRow In DGV_KU.Rows
+                        If CType(ZeileDGV.Cells("ID").Value, Guid) = NeKID Then
                             Start = False
-                            Zelle.Selected = True
+                            ZeileDGV.Selected = True
                             Exit For
                         End If
                     Next
