@@ -153,11 +153,11 @@ Public Class Form_Sondertilgung
     End Sub
     Private Function Validierung() As Boolean
         Validierung = False
-        Dim Sync As Validierung1 = New Validierung1
-        If Not Sync.Pruefe_Datum(txtdDatum, True, New DateTime(1901, 1, 1), New DateTime(2999, 1, 1)) = "" Then
+        Dim oVali As Validierung1 = New Validierung1
+        If Not oVali.Pruefe_Datum(txtdDatum, True, New DateTime(1901, 1, 1), New DateTime(2999, 1, 1)) = "" Then
             Exit Function
         End If
-        If Not Sync.Pruefe_Betrag(txtwBetrag, True, 2, 0, 0) = "" Then
+        If Not oVali.Pruefe_Betrag(txtwBetrag, True, 2, 0, 0) = "" Then
             Exit Function
         End If
 
@@ -192,10 +192,10 @@ Public Class Form_Sondertilgung
             Leer = False
         End If
 
-        If Not Sync.Pruefe_Betrag(txtwAnnuitaet, Leer, 2, 0, 0) = "" Then
+        If Not oVali.Pruefe_Betrag(txtwAnnuitaet, Leer, 2, 0, 0) = "" Then
             Exit Function
         End If
-        Sync = Nothing
+        oVali = Nothing
         Validierung = True
     End Function
     Private Sub but_Abbrechen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_Abbrechen.Click
