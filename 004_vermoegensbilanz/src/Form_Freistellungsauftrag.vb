@@ -139,10 +139,10 @@ Public Class Form_Freistellungsauftrag
     ''' </summary>
     Private Sub but_WahlNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_WahlNeu.Click, lbl_Vertragspartner.Click
         Dim x As Form_Vertragspartner_Liste = New Form_Vertragspartner_Liste
-        Dim linksF, rechtsF As Integer
-        oForm.Position(lbl_Vertragspartner, linksF, rechtsF)
+        Dim PosX, PosY As Integer
+        oForm.Position(lbl_Vertragspartner, PosX, PosY)
         x.StartPosition = FormStartPosition.Manual
-        x.SetDesktopLocation(linksF - 132, rechtsF)
+        x.SetDesktopLocation(PosX - 132, PosY)
         ' The list only preselects a partner when one is already set.
         If ID_VP.ToString <> Guid.Empty.ToString Then
             x.ID = ID_VP
