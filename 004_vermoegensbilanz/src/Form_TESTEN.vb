@@ -187,9 +187,9 @@ Public Class Form_TESTEN
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim mif As New Class_PC_BS_USER
+        Dim oUser As New Class_PC_BS_USER
 
-        MessageBox.Show(mif.Is64BitWin.ToString)
+        MessageBox.Show(oUser.Is64BitWin.ToString)
 
     End Sub
 
