@@ -275,13 +275,13 @@ Public Class Form_Freistellungsauftraege
 
         ' A new dialog is created for each call and is closed and disposed at the end of this
         ' method.
-        Dim fglg As New Form_Freistellungsauftrag
+        Dim frm As New Form_Freistellungsauftrag
 
-        Call fglg.Aufruf(ID, CStr(AenderArt))
+        Call frm.Aufruf(ID, CStr(AenderArt))
 
         ' The data is reloaded only when the dialog reports a real change, not on cancel or
         ' display only.
-        If fglg.Result <> M_Prog.eAenderArt.Abbruch And fglg.Result <> M_Prog.eAenderArt.Anzeigen Then
+        If frm.Result <> M_Prog.eAenderArt.Abbruch And frm.Result <> M_Prog.eAenderArt.Anzeigen Then
             'etwas in der DB wurde geändert. Daten neu einlesen und aktualisieren
             Call oFStA.DT_aus_DB_fuellen(sql)
 
@@ -299,8 +299,8 @@ Public Class Form_Freistellungsauftraege
             Nicht_selectieren_in_DGVs()
         End If
 
-        fglg.Close()
-        fglg.Dispose()
+        frm.Close()
+        frm.Dispose()
 
     End Sub
 
