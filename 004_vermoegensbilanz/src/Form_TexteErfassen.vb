@@ -244,7 +244,7 @@ Public Class Form_TexteErfassen
 
 #End Region
 
-    Private Sub Form_Dokumente_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Form_TexteErfassen_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.oMyDB = Nothing
     End Sub
 

@@ -386,7 +386,7 @@ weiter:
 
     End Sub
 
-    Private Sub Form_Versicherung_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub Form_VEA_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' The flag is set in Aufruf before ShowDialog, which blocks until the dialog closes. The
         ' message can therefore only appear here, once the form is visible. Resetting the flag
         ' keeps it to one message per opening.
