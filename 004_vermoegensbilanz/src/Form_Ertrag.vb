@@ -65,7 +65,7 @@ Friend Class Form_Ertrag
       Start = False
       ShowDialog()
    End Sub
-   Private Sub Form_KaufVerkauf_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+   Private Sub Form_Ertrag_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
       Me.Text = " Ertrag"
 
       Select Case Aenderart

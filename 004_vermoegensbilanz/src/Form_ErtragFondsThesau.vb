@@ -39,7 +39,7 @@ Friend Class Form_ErtragFondsThesau
         ' Blocks until OK or Abbrechen hides the form; the caller then reads get_Result.
         Me.ShowDialog()
     End Sub
-    Private Sub Form_KaufVerkauf_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_ErtragFondsThesau_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Select Case Aenderart
             Case M_Prog.eAenderArt.Neu : Me.Text &= " | Neuanlage "
             Case M_Prog.eAenderArt.aendern : Me.Text &= " | ändern "

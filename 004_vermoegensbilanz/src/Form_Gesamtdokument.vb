@@ -21,7 +21,7 @@ Public Class Form_Gesamtdokument
 
 #Region " WIE Load "
 
-    Private Sub Form_ReportAuswahl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Gesamtdokument_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Com_Pers_Fuellen(Me.com_Pers) 'Füllen Personen-Combo
         ' Index 0 needs at least one person entry; on an empty list this throws.
         com_Pers.SelectedIndex = 0

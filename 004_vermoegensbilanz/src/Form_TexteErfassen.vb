@@ -49,7 +49,7 @@ Public Class Form_TexteErfassen
 #End Region
 
 #Region "Start"
-    Private Sub Form_Dokumente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_TexteErfassen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Call Me.DGV_Einrichten()
 

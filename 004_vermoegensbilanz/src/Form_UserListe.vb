@@ -53,7 +53,7 @@ Public Class Form_UserListe
         Next
     End Sub
 
-    Private Sub Form_Dokumente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_UserListe_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DGV_Einrichten()
     End Sub
 

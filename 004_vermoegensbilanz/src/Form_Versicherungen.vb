@@ -33,7 +33,7 @@ Public Class Form_Versicherungen
         M_Prog.SetGradientToPanel(PanelUEBS, Color.FromArgb(92, 135, 207), Color.FromArgb(16, 67, 157), 90)
     End Sub
 
-    Private Sub Form_Vertraege_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Versicherungen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         M_Prog.Com_Pers_Fuellen(com_Pers)
         ' This fires chk_Filter_CheckedChanged, which has no start guard, so the filter panel
         ' visibility follows the stored setting.
@@ -371,7 +371,7 @@ Public Class Form_Versicherungen
         Me.LiV.Cursor = Cursors.Default
     End Sub
 
-    Private Sub Form_Vertraege_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Form_Versicherungen_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         oVT = Nothing
         oForm = Nothing
     End Sub
