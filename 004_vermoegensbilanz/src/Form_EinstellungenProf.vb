@@ -219,15 +219,15 @@ Public Class Form_EinstellungenProf
         If o_val.Pruefe_Text(txt_UebersichtUebs, False, 1, 50) <> "" Then Exit Function
 
 
-        ' True only when automatic size is off and a logo name is set. It and absatzart are passed
+        ' True only when automatic size is off and a logo name is set. It and Vorzeichenart are passed
         ' to the four position and size checks.
-        Dim reham As Boolean = Not (chk_autogroesse.Checked) And txt_logo.Text <> ""
-        Dim absatzart As Byte = IIf(reham = True, 2, 1)
+        Dim Mussfeld As Boolean = Not (chk_autogroesse.Checked) And txt_logo.Text <> ""
+        Dim Vorzeichenart As Byte = IIf(Mussfeld = True, 2, 1)
 
-        If o_val.Pruefe_GanzZahl(txtilogolinks, reham, absatzart, 0, 0) <> "" Then Exit Function
-        If o_val.Pruefe_GanzZahl(txtiLogooben, reham, absatzart, 0, 0) <> "" Then Exit Function
-        If o_val.Pruefe_GanzZahl(txtilogoBreite, reham, absatzart, 0, 0) <> "" Then Exit Function
-        If o_val.Pruefe_GanzZahl(txtilogoHoehe, reham, absatzart, 0, 0) <> "" Then Exit Function
+        If o_val.Pruefe_GanzZahl(txtilogolinks, Mussfeld, Vorzeichenart, 0, 0) <> "" Then Exit Function
+        If o_val.Pruefe_GanzZahl(txtiLogooben, Mussfeld, Vorzeichenart, 0, 0) <> "" Then Exit Function
+        If o_val.Pruefe_GanzZahl(txtilogoBreite, Mussfeld, Vorzeichenart, 0, 0) <> "" Then Exit Function
+        If o_val.Pruefe_GanzZahl(txtilogoHoehe, Mussfeld, Vorzeichenart, 0, 0) <> "" Then Exit Function
         If o_val.Pruefe_GanzZahl(txtiLinienlaenge, True, 1, 0, 2000) <> "" Then Exit Function
 
         ' Showing the logo in the overview requires a logo name. After deleting the logo this box
