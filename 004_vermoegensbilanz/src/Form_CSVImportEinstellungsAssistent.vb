@@ -576,8 +576,8 @@ Public Class Form_CSVImportEinstellungsAssistent
     ''' Validiert, ob alle Eingaben in den Textboxen den Vorgaben entsprechen. 
     ''' </summary>
     Private Function Validierung() As Boolean
-        Dim ooVal As New Validierung1
-        With ooVal
+        Dim oVal As New Validierung1
+        With oVal
             .TabCon = TabControl1
             .TabPageNr = 2
             ' Exit Function returns False, so the first failing box stops the save.
@@ -586,7 +586,7 @@ Public Class Form_CSVImportEinstellungsAssistent
             If .Pruefe_Text(Me.txt_ImportVerzeichnis, False, 0, 255) <> "" Then Exit Function
             If .Pruefe_Text(Me.txt_URL, False, 0, 255) <> "" Then Exit Function
             If .Pruefe_Text(Me.txt_UserKW, False, 0, 50) <> "" Then Exit Function
-        End With 'ooVal
+        End With 'oVal
         Return True
     End Function
     ''' <summary>
