@@ -626,7 +626,7 @@ Public Class Form_EinnAusg
         ' 30-01-07 -- created 
         '****************************************************************************
         Dim jn__Monatlich As Boolean
-        Dim lvLiveinnehmen As ListView
+        Dim lvListe As ListView
         Dim Liste As ListViewItem
 
 
@@ -643,15 +643,15 @@ Public Class Form_EinnAusg
         End If
 
         If jnEinnahmen Then
-            lvLiveinnehmen = LiV_Einnahmen
+            lvListe = LiV_Einnahmen
         Else
-            lvLiveinnehmen = LiV_Ausgaben
+            lvListe = LiV_Ausgaben
         End If
 
-        lvLiveinnehmen.BeginUpdate()
+        lvListe.BeginUpdate()
 
         '***** Add items
-        With lvLiveinnehmen
+        With lvListe
             .ShowGroups = False
             .Items.Clear()
 
@@ -687,7 +687,7 @@ Public Class Form_EinnAusg
             Catch ex As Exception
                 Class_Fehler.Fehler(ex, "Form EinnAusg | Daten_einlesen_EA_NurKategorien")
             Finally
-                lvLiveinnehmen.EndUpdate()
+                lvListe.EndUpdate()
             End Try
 
         End With
@@ -709,7 +709,7 @@ Public Class Form_EinnAusg
         ' ------------Adjustments for Summary
         '****************************************************************************
         Dim jn__Monatlich As Boolean
-        Dim lvLiveinnehmen As ListView
+        Dim lvListe As ListView
         Dim Liste As ListViewItem
 
         If rad_jaehrlich.Checked Then
@@ -725,15 +725,15 @@ Public Class Form_EinnAusg
         End If
 
         If jnEinnahmen Then
-            lvLiveinnehmen = LiV_Einnahmen
+            lvListe = LiV_Einnahmen
         Else
-            lvLiveinnehmen = LiV_Ausgaben
+            lvListe = LiV_Ausgaben
         End If
 
-        lvLiveinnehmen.BeginUpdate()
+        lvListe.BeginUpdate()
 
         '***** Add items
-        With lvLiveinnehmen
+        With lvListe
             .ShowGroups = False
             .Items.Clear()
 
@@ -767,7 +767,7 @@ Public Class Form_EinnAusg
             Catch ex As Exception
                 Class_Fehler.Fehler(ex, "Form EinnAusg | Daten_einlesen_EA_NurKategorien")
             Finally
-                lvLiveinnehmen.EndUpdate()
+                lvListe.EndUpdate()
             End Try
 
         End With
@@ -791,14 +791,14 @@ Public Class Form_EinnAusg
         LiV_Einnahmen.Cursor = Cursors.WaitCursor
 
         '**** DV bezieht sich auf Jahresansicht !
-        Dim xans() As System.Data.DataRow = DV.Table.Select("ID='" & ID.ToString() & "'")
-        If xans.Length <> 1 Then
+        Dim arrData() As System.Data.DataRow = DV.Table.Select("ID='" & ID.ToString() & "'")
+        If arrData.Length <> 1 Then
             Class_Fehler.Fehler("Form_EinnAusg | EADetailsAufruf | ID in DataTable 'DT' nicht gefunden")
             LiV_Ausgaben.Cursor = Cursors.Default
             LiV_Einnahmen.Cursor = Cursors.Default
             Exit Sub
         End If
-        Dim Zeile As System.Data.DataRow = xans(0)
+        Dim Zeile As System.Data.DataRow = arrData(0)
 
         ' Regular entries open the dialog page stored in Byt_Dialogseite. Pauschalen use the
         ' separate Pauschale dialog.
