@@ -404,7 +404,7 @@ Public Class Form_DarlehenBerechnen
     ''' is computed from it; if the instalment was entered, the repayment is computed back from it.
     ''' </summary>
     Sub Rate_bzw_Anfangstilgung_rechnen()
-        Dim Oneu As Exception, Annuitaet As Double ' intern Jahresbetrag
+        Dim oHinweis As Exception, Annuitaet As Double ' intern Jahresbetrag
         '- Anfangstilgungsbetrag:
         If jnAnfTilg_Ann = True Then ' wenn Anfangstilgung Eingabebasis (keine Rückrechnung der Rechnung!)=Soll 
             '- Annuität:
@@ -418,7 +418,7 @@ Public Class Form_DarlehenBerechnen
                 '- Kopie anlegen:
                 txtwStartAnnuitaet.Tag = Class_KfmRechnen.KfmRunden(Annuitaet / 12 * GetIntervallNr(comiStartIntervall.Text), 2) 'Monatswert * Intervallzahl
                 txtwStartAnnuitaet.Text = Format(txtwStartAnnuitaet.Tag, "n") 'Anzeige Betrag
-            Catch Oneu
+            Catch oHinweis
                 txtwStartAnnuitaet.Text = 0 : txtwStartAnnuitaet.Tag = 0
             End Try
         Else ' Soll Annuität, die Anfangstilgung muß rückgerechnet werden.
@@ -434,7 +434,7 @@ Public Class Form_DarlehenBerechnen
                 ' This only warns here. MyValidierung rejects the same case, so the dialog cannot
                 ' be accepted with a repayment below 0.95 %.
                 If txtpAnfangstilgungP1.Tag < 0.95 Then MessageBox.Show("Die erfasste Annuität ist zu klein (jährlicher Tilgungssatz < 0,95%)", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Catch Oneu
+            Catch oHinweis
             End Try
         End If
     End Sub
@@ -443,14 +443,14 @@ Public Class Form_DarlehenBerechnen
     ''' stays unchanged.
     ''' </summary>
     Sub Zinsen_Rechnen()
-        Dim Oneu As Exception ' Fehler-Handler
+        Dim oHinweis As Exception ' Fehler-Handler
         '-------------------------------------------------------------
         'Kopie anlegen:
         Try
             txtwStartAnnuitaet.Tag = Class_KfmRechnen.Zins(ZBM, txtwStartwert.Text, txtpStartzinssatz.Text, New Date(2001, 12, 31), New Date(2002, 12, 31))
             txtwStartAnnuitaet.Tag = Class_KfmRechnen.KfmRunden((txtwStartAnnuitaet.Tag / 12) * GetIntervallNr(comiStartIntervall.Text), 2)
             txtwStartAnnuitaet.Text = Format(txtwStartAnnuitaet.Tag, "n")
-        Catch Oneu
+        Catch oHinweis
         End Try
 
     End Sub
@@ -470,30 +470,30 @@ Public Class Form_DarlehenBerechnen
     ''' selected loan type.
     ''' </summary>
     Private Sub Startwerte_NeuBerechnen()
-        Dim Oneu As Exception
+        Dim oHinweis As Exception
         '----------------------------------------------------------------------------
         ' Disagio
         If jnDisagio = True Then
             ' A failed conversion here sets the amount to 0, not to no entry.
-            Try : txtwDisagio.Tag = Class_KfmRechnen.KfmRunden(txtwStartwert.Text * CDbl(txtpDisagioP.Text) / 100, 2) : txtwDisagio.Text = Format(txtwDisagio.Tag, "n") : Catch Oneu : txtwDisagio.Text = "" : txtwDisagio.Tag = 0 : End Try
+            Try : txtwDisagio.Tag = Class_KfmRechnen.KfmRunden(txtwStartwert.Text * CDbl(txtpDisagioP.Text) / 100, 2) : txtwDisagio.Text = Format(txtwDisagio.Tag, "n") : Catch oHinweis : txtwDisagio.Text = "" : txtwDisagio.Tag = 0 : End Try
         Else
-            Try : txtpDisagioP.Tag = Class_KfmRechnen.KfmRunden((CDbl(txtwDisagio.Text) * 100 / txtwStartwert.Text), 6) : txtpDisagioP.Text = Format(txtpDisagioP.Tag, "#0.000") : Catch Oneu : txtpDisagioP.Tag = 0 : txtpDisagioP.Text = "" : End Try
+            Try : txtpDisagioP.Tag = Class_KfmRechnen.KfmRunden((CDbl(txtwDisagio.Text) * 100 / txtwStartwert.Text), 6) : txtpDisagioP.Text = Format(txtpDisagioP.Tag, "#0.000") : Catch oHinweis : txtpDisagioP.Tag = 0 : txtpDisagioP.Text = "" : End Try
         End If
         'Auszahlung:
-        Try : lblwAuszahlung.Tag = CDbl(txtwStartwert.Text) - CDbl(txtwDisagio.Text) : lblwAuszahlung.Text = Format(lblwAuszahlung.Tag, "n") : Catch Oneu : lblwAuszahlung.Text = "" : lblwAuszahlung.Tag = 0 : End Try
+        Try : lblwAuszahlung.Tag = CDbl(txtwStartwert.Text) - CDbl(txtwDisagio.Text) : lblwAuszahlung.Text = Format(lblwAuszahlung.Tag, "n") : Catch oHinweis : lblwAuszahlung.Text = "" : lblwAuszahlung.Tag = 0 : End Try
         'Auszahlung %
-        Try : txtpAuszahlungP.Tag = Class_KfmRechnen.KfmRunden((lblwAuszahlung.Tag * 100 / CDbl(txtwStartwert.Text)), 2) : txtpAuszahlungP.Text = Format(txtpAuszahlungP.Tag, "#0.000") : Catch Oneu : txtpAuszahlungP.Text = "" : txtpAuszahlungP.Tag = 0 : End Try
+        Try : txtpAuszahlungP.Tag = Class_KfmRechnen.KfmRunden((lblwAuszahlung.Tag * 100 / CDbl(txtwStartwert.Text)), 2) : txtpAuszahlungP.Text = Format(txtpAuszahlungP.Tag, "#0.000") : Catch oHinweis : txtpAuszahlungP.Text = "" : txtpAuszahlungP.Tag = 0 : End Try
         ' Gebühr 1A
         If jnGebuehr1 = True Then
-            Try : txtwGebuehr1A.Tag = Class_KfmRechnen.KfmRunden(txtwStartwert.Text * CDbl(txtpGebuehrP1A.Text) / 100, 2) : txtwGebuehr1A.Text = Format(txtwGebuehr1A.Tag, "n") : Catch Oneu : txtwGebuehr1A.Text = "" : txtwGebuehr1A.Tag = 0 : End Try
+            Try : txtwGebuehr1A.Tag = Class_KfmRechnen.KfmRunden(txtwStartwert.Text * CDbl(txtpGebuehrP1A.Text) / 100, 2) : txtwGebuehr1A.Text = Format(txtwGebuehr1A.Tag, "n") : Catch oHinweis : txtwGebuehr1A.Text = "" : txtwGebuehr1A.Tag = 0 : End Try
         Else
-            Try : txtpGebuehrP1A.Tag = Class_KfmRechnen.KfmRunden((CDbl(txtwGebuehr1A.Text) * 100 / txtwStartwert.Text), 6) : txtpGebuehrP1A.Text = Format(txtpGebuehrP1A.Tag, "#0.000") : Catch Oneu : txtpGebuehrP1A.Tag = 0 : txtpGebuehrP1A.Text = "" : End Try
+            Try : txtpGebuehrP1A.Tag = Class_KfmRechnen.KfmRunden((CDbl(txtwGebuehr1A.Text) * 100 / txtwStartwert.Text), 6) : txtpGebuehrP1A.Text = Format(txtpGebuehrP1A.Tag, "#0.000") : Catch oHinweis : txtpGebuehrP1A.Tag = 0 : txtpGebuehrP1A.Text = "" : End Try
         End If
         ' Gebühr 1B
         If jnGebuehr2 = True Then
-            Try : txtwGebuehr1B.Tag = Class_KfmRechnen.KfmRunden(txtwStartwert.Text * CDbl(txtpGebuehrP1B.Text) / 100, 2) : txtwGebuehr1B.Text = Format(txtwGebuehr1B.Tag, "n") : Catch Oneu : txtwGebuehr1B.Text = "" : txtwGebuehr1B.Tag = 0 : End Try
+            Try : txtwGebuehr1B.Tag = Class_KfmRechnen.KfmRunden(txtwStartwert.Text * CDbl(txtpGebuehrP1B.Text) / 100, 2) : txtwGebuehr1B.Text = Format(txtwGebuehr1B.Tag, "n") : Catch oHinweis : txtwGebuehr1B.Text = "" : txtwGebuehr1B.Tag = 0 : End Try
         Else
-            Try : txtpGebuehrP1B.Tag = Class_KfmRechnen.KfmRunden((CDbl(txtwGebuehr1B.Text) * 100 / txtwStartwert.Text), 6) : txtpGebuehrP1B.Text = Format(txtpGebuehrP1B.Tag, "#0.000") : Catch Oneu : txtpGebuehrP1B.Tag = 0 : txtpGebuehrP1B.Text = "" : End Try
+            Try : txtpGebuehrP1B.Tag = Class_KfmRechnen.KfmRunden((CDbl(txtwGebuehr1B.Text) * 100 / txtwStartwert.Text), 6) : txtpGebuehrP1B.Text = Format(txtpGebuehrP1B.Tag, "#0.000") : Catch oHinweis : txtpGebuehrP1B.Tag = 0 : txtpGebuehrP1B.Text = "" : End Try
         End If
         'Festdarlehen:
         If comiDarlTyp.SelectedValue = 301020000 Then
