@@ -97,10 +97,10 @@ Public Class Form_EinAus_Umsatzliste
                 MyTableEinAusReal = oea.Get_DT_Umsaetze
                 '
                 'Jetzt nach dem aktuellen Jahr suchen !!!!
-                Dim nedv As New Class_EinAus_Umsaetze
-                nedv.Umsaetze_ermitteln(m_UpYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
+                Dim oEAU As New Class_EinAus_Umsaetze
+                oEAU.Umsaetze_ermitteln(m_UpYear, 0, Me.getKontoNr, Not chk_ohneVarEA.Checked, 0, False, False)
                 '
-                MyTableEinAusReal.Merge(nedv.Get_DT_Umsaetze)
+                MyTableEinAusReal.Merge(oEAU.Get_DT_Umsaetze)
             End If
         Finally
             M_Prog.MainForm.Enabled = True
