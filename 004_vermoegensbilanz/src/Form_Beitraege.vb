@@ -20,7 +20,7 @@ Public Class Form_Beitraege
     ''' Re-entry guard between the txtiAnzahl and txtdBis handlers, since each writes the other's
     ''' text.
     ''' </summary>
-    Dim handel As Boolean = True
+    Dim bRechnenFrei As Boolean = True
 
 #Region "Args direkt übergeben"
     Friend WriteOnly Property Ueberschrift() As String
@@ -358,10 +358,10 @@ Public Class Form_Beitraege
         End If
 
         If x.Pruefe_Datum(txtdAb, True, System.DateTime.MinValue, System.DateTime.MaxValue) <> "" Then Exit Function
-        Dim dag As DateTime = txtdAb.Tag
+        Dim datAb As DateTime = txtdAb.Tag
         ' Only the stored Tag is moved from day 31 to day 30, matching what txtdAb_TextChanged
         ' does to typed text.
-        If dag.Day = 31 Then txtdAb.Tag = DateSerial(txtdAb.Tag.year, txtdAb.Tag.month, 30)
+        If datAb.Day = 31 Then txtdAb.Tag = DateSerial(txtdAb.Tag.year, txtdAb.Tag.month, 30)
         If x.Pruefe_Datum(txtdBis, False, System.DateTime.MinValue, System.DateTime.MaxValue) <> "" Then Exit Function
         ' Bis is optional; when it is set, it is checked again with the start date as the lower
         ' limit.
@@ -660,9 +660,9 @@ Public Class Form_Beitraege
         If start = True Then Exit Sub
         Try
             ' Writing txtdBis.Text below fires txtdBis_TextChanged, which would write txtiAnzahl
-            ' back; handel stops that loop. An early exit here leaves the reset to the outer call.
-            If handel = False Then Exit Sub
-            handel = False
+            ' back; bRechnenFrei stops that loop. An early exit here leaves the reset to the outer call.
+            If bRechnenFrei = False Then Exit Sub
+            bRechnenFrei = False
             If IsDate(txtdAb.Text) AndAlso IsNumeric(txtiAnzahl.Text) Then
                 ' End date = Ab + count × interval months − 1 day. Example: Ab 01.01.2024, count
                 ' 4, interval 3 gives 01.01.2025, so Bis = 31.12.2024.
@@ -672,7 +672,7 @@ Public Class Form_Beitraege
             End If
         Catch ex As Exception
         End Try
-        handel = True
+        bRechnenFrei = True
     End Sub
     Private Sub txtdBis_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdBis.TextChanged
         If start = True Then Exit Sub
@@ -681,12 +681,12 @@ Public Class Form_Beitraege
         ' Nothing for an Integer is 0, so no count is computed until an interval is chosen; with 0
         ' months the loop below would never end.
         If Intervall = Nothing Then Exit Sub
-        If handel = False Then Exit Sub
-        handel = False
+        If bRechnenFrei = False Then Exit Sub
+        bRechnenFrei = False
         Try
             If IsDate(txtdAb.Text) AndAlso IsDate(txtdBis.Text) Then
-                ' If Ab is after Bis, the count is 0; handel is reset before leaving.
-                If CDate(txtdAb.Text) > CDate(txtdBis.Text) Then txtiAnzahl.Text = "0" : handel = True : Exit Sub
+                ' If Ab is after Bis, the count is 0; bRechnenFrei is reset before leaving.
+                If CDate(txtdAb.Text) > CDate(txtdBis.Text) Then txtiAnzahl.Text = "0" : bRechnenFrei = True : Exit Sub
                 ' The count includes the payment on Ab and adds one for each further step up to
                 ' Bis. Example: Ab 01.01.2024, Bis 31.12.2024, interval 3 gives 01.01, 01.04,
                 ' 01.07 and 01.10, so 4. This is the inverse of the txtiAnzahl handler.
@@ -703,7 +703,7 @@ Public Class Form_Beitraege
         Catch ex As Exception
             txtiAnzahl.Text = ""
         End Try
-        handel = True
+        bRechnenFrei = True
     End Sub
     Private Sub comiIntervallAllMon_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comiIntervallAllMon.SelectedIndexChanged
         If start = True Then Exit Sub
