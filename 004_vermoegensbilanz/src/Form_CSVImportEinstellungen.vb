@@ -39,8 +39,8 @@ Public Class Form_CSVImportEinstellungen
         ' chosen by Einstellungen_einlesen stays selected.
         If Me.idUmsatzImportEinstellung <> Guid.Empty Then
             For i = 0 To al.Count - 1
-                Dim idWace As Guid = al(i)
-                If idWace = Me.idUmsatzImportEinstellung Then
+                Dim idEinstellung As Guid = al(i)
+                If idEinstellung = Me.idUmsatzImportEinstellung Then
                     com_Einstellung.SelectedIndex = i
                     com_Einstellung.Tag = Me.idUmsatzImportEinstellung
                     Exit For
