@@ -167,7 +167,7 @@ Public Class Form_Ereignisse
     End Sub
 
     Private Sub DV_Filtern()
-        Dim tagstext As String
+        Dim internKennung As String
         Dim tage As Integer = 9999
         ' The first three characters hold the day count, for example "  7", " 14" or "365". For
         ' "alle" they are "all", which is not numeric, so tage stays 9999. The text must be at
@@ -189,10 +189,10 @@ Public Class Form_Ereignisse
         If com_intern.Text.Length > 0 Then
             ' Only the first letter is checked. "o" (ohne) gives 1, "n" (nur) gives 2, and the
             ' empty item gives 0, which means no filter.
-            tagstext = com_intern.Text.Substring(0, 1)
-            If tagstext = "o" Then
+            internKennung = com_intern.Text.Substring(0, 1)
+            If internKennung = "o" Then
                 filtInt = 1
-            ElseIf tagstext = "n" Then
+            ElseIf internKennung = "n" Then
                 filtInt = 2
             End If
         End If
