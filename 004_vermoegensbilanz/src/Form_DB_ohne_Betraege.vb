@@ -1,18 +1,18 @@
 Public Class Form_DB_ohne_Betraege
 
-    Private odbEXXP As New DB.Class_DB_Access
+    Private odbExport As New DB.Class_DB_Access
     Private iVerarbeitet As Integer = -1
     Private bSchrittFehler As Boolean = False
     ''' <summary>
-    ''' Opens Pfad read-only through odbEXXP. A nonzero result means failure and shows the HatFehler
+    ''' Opens Pfad read-only through odbExport. A nonzero result means failure and shows the HatFehler
     ''' text.
     ''' </summary>
     Private Sub DBINIT(ByVal Pfad)
         Dim Ergebnis As Boolean
 
         '== Datenbank öffnen ==
-        If odbEXXP.InitDBnurLesen(Pfad, oDBank.DBPfad, "") <> 0 Then
-            MessageBox.Show(odbEXXP.HatFehler + vbNewLine + vbNewLine + _
+        If odbExport.InitDBnurLesen(Pfad, oDBank.DBPfad, "") <> 0 Then
+            MessageBox.Show(odbExport.HatFehler + vbNewLine + vbNewLine + _
                                       "Die Datenbank steht nicht zur Verfügung.", _
                                       "Es ist ein Fehler aufgetreten", _
                                       MessageBoxButtons.OK, _
