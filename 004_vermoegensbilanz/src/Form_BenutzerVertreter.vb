@@ -3,7 +3,7 @@ Public Class Form_BenutzerVertreter
     Private ot As New Class_DBTabelle("Benutzer", oDB.Conn)
     Private sB As New StringBuilder("", 300)
 
-    Private Sub Form_PW_User_Aendern_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_BenutzerVertreter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label2.Text = "Vertreter für " & ActiveUserVorname & " " & ActiveUserName
         If ActiveAdmin = True Then Label2.Text = Label2.Text & " (Admin)"
         If ActiveChef = True Then Label2.Text = Label2.Text & " (Chef)"

@@ -60,7 +60,7 @@ Public Class Form_Devisenkurse_auto
         but_KurseAktualisieren.Enabled = True
     End Sub
 
-    Private Sub Form_Schnellerfassung_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub Form_Devisenkurse_auto_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             DataGridView1.ClearSelection()
 

@@ -92,7 +92,7 @@ Public Class Form_Devisenkurse_manuell
         End Try
     End Sub
 
-    Private Sub Form_Schnellerfassung_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Form_Devisenkurse_manuell_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
             ' Puts the cursor straight on the first rate. With no rows Rows(0) throws and the
             ' catch ignores it.

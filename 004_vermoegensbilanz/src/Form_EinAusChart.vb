@@ -82,7 +82,7 @@ Public Class Form_EinAusChart
         Me.Show()
     End Sub
 
-    Private Sub Form_VermVerbChart_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub Form_EinAusChart_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Aufruf clears Lbl_Name, so the header name is set again once the form is shown.
         AnzeigeImHeader()
     End Sub
