@@ -296,16 +296,16 @@ Public Class Class_Finanzierungsschatz
     Public Sub Anlagedauer_und_Liquiditaet_ermitteln()
         With oVermVerb
             If IsDate(.Enddatum) Then
-                Dim tage As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
-                If tage >= 0 AndAlso tage <= 3 Then  '0 bis 3  kurz
+                Dim Monate As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
+                If Monate >= 0 AndAlso Monate <= 3 Then  '0 bis 3  kurz
                     .Anlagedauer = 1
-                ElseIf tage >= 4 AndAlso tage <= 12 Then  '4 bis 12  kurz
+                ElseIf Monate >= 4 AndAlso Monate <= 12 Then  '4 bis 12  kurz
                     .Anlagedauer = 2
-                ElseIf tage >= 13 AndAlso tage <= 36 Then   '13 bis 36  mittel
+                ElseIf Monate >= 13 AndAlso Monate <= 36 Then   '13 bis 36  mittel
                     .Anlagedauer = 3
-                ElseIf tage >= 37 AndAlso tage <= 72 Then   '37 bis 72  lang
+                ElseIf Monate >= 37 AndAlso Monate <= 72 Then   '37 bis 72  lang
                     .Anlagedauer = 4
-                ElseIf tage >= 73 Then  '>=73  unbestimmt
+                ElseIf Monate >= 73 Then  '>=73  unbestimmt
                     .Anlagedauer = 5
                 End If
                 .Liquiditaet = .Anlagedauer

@@ -396,16 +396,16 @@ Public Class Class_Sparbrief
             If IsDate(.Enddatum) Then
                 ' This counts month boundaries until the end date. For example, 10 months gives
                 ' band 2. A past end date gives a negative count and leaves Anlagedauer unchanged.
-                Dim intJahre As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
-                If intJahre >= 0 AndAlso intJahre <= 3 Then
+                Dim Monate As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
+                If Monate >= 0 AndAlso Monate <= 3 Then
                     .Anlagedauer = 1
-                ElseIf intJahre >= 4 AndAlso intJahre <= 12 Then
+                ElseIf Monate >= 4 AndAlso Monate <= 12 Then
                     .Anlagedauer = 2
-                ElseIf intJahre >= 13 AndAlso intJahre <= 36 Then
+                ElseIf Monate >= 13 AndAlso Monate <= 36 Then
                     .Anlagedauer = 3
-                ElseIf intJahre >= 37 AndAlso intJahre <= 72 Then
+                ElseIf Monate >= 37 AndAlso Monate <= 72 Then
                     .Anlagedauer = 4
-                ElseIf intJahre >= 73 Then
+                ElseIf Monate >= 73 Then
                     .Anlagedauer = 5
                 End If
             End If
