@@ -422,16 +422,16 @@ Public Class cTermine_Stand2100DB10
     End Sub
 
     ''' <summary>
-    ''' Neu is 1 only for Aendern or Loeschen while _ID is still Empty. That case throws before any
+    ''' Fehler1 is 1 only for Aendern or Loeschen while _ID is still Empty. That case throws before any
     ''' SQL is built. For example, Neu with an Empty _ID gives 0 and goes on, because the key is
     ''' created further down.
     ''' </summary>
     Friend Sub _DatenSpeichernInDB1(ByVal Aenderart As eAenderArt, ByVal TR As OleDb.OleDbTransaction, ByVal MitTR As Boolean)
         ' Ist die Aenderart nicht Neu, muss _ID gefüllt sein
-        Dim Neu As Integer = If(Aenderart = eAenderArt.Neu OrElse _ID <> System.Guid.Empty, 0, 1)
+        Dim Fehler1 As Integer = If(Aenderart = eAenderArt.Neu OrElse _ID <> System.Guid.Empty, 0, 1)
         Dim cmd As OleDb.OleDbCommand   ' wird für alle drei Befehle <INSERT> | <UPDATE>| <DELETE> gebraucht
         Dim Anzahl As Integer
-        If Neu Then Throw New ArgumentException("_ID ist nicht initialisiert")
+        If Fehler1 Then Throw New ArgumentException("_ID ist nicht initialisiert")
 
         ' Kommandotext zusammenstellen
         Dim Text As String = " "
