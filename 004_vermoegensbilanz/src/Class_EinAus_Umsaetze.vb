@@ -545,9 +545,9 @@ Partial Public Class Class_EinAus_Umsaetze
     End Sub
     Private Sub ZAST_Abzug_in_Umsaetze()
         Dim SteuersatzVertragsart As Double
-        Dim Soli As Boolean
-        Dim kiSt As Boolean
-        Dim KiStSp As Double
+        Dim jnKirSt As Boolean
+        Dim jnZastBefreit As Boolean
+        Dim KirStSatz As Double
 
         fw.ProgressBar1.Maximum = 2
         fw.ProgressBar1.Value = 0
@@ -613,20 +613,20 @@ Partial Public Class Class_EinAus_Umsaetze
                     DV(iIND).Item("Netto") = DV(iIND).Item("Brutto")
                 End If
                 'muss theoretisch bei jedem Umsatz berechnet werden, doch dies übernimmt FStA
-                oPersonen.SteuerZastKirche(DV.Item(iIND).Item("Inhaber"), kiSt, Soli, KiStSp)
-                ' Without Soli, KiStSp is passed to NettoBerechnen as 0.
-                If Soli = False Then
-                    KiStSp = 0
+                oPersonen.SteuerZastKirche(DV.Item(iIND).Item("Inhaber"), jnZastBefreit, jnKirSt, KirStSatz)
+                ' Without church tax, KirStSatz is passed to NettoBerechnen as 0.
+                If jnKirSt = False Then
+                    KirStSatz = 0
                 End If
-                If kiSt = False Then
+                If jnZastBefreit = False Then
                     SteuersatzVertragsart = ZASTABZUG_ermitteln(DT_FStA, DV(iIND).Item("Brutto"), DV(iIND).Item("KI"), DV(iIND).Item("Datum"), DV(iIND).Item("Inhaber"))
                 End If
 
                 Select Case CLng(DV(iIND).Item("Art"))
                     'für disquote und Einheitsfonds
                     Case 30, 31, 32, 33, 91, 92, 93
-                        If kiSt = False Then
-                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("SteuerBrutto"), KiStSp, DV(iIND).Item("QStP"), SteuersatzVertragsart))
+                        If jnZastBefreit = False Then
+                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("SteuerBrutto"), KirStSatz, DV(iIND).Item("QStP"), SteuersatzVertragsart))
                             DV(iIND).Item("Soli") = Erg.Get_Soli
                             DV(iIND).Item("ZAST") = Erg.Get_AbgSteuer
                             DV(iIND).Item("pZAST") = Erg.Get_AbgSteuerSatz
@@ -643,8 +643,8 @@ Partial Public Class Class_EinAus_Umsaetze
                             DV(iIND).Item("NVB") = True
                         End If
                     Case Else
-                        If kiSt = False Then
-                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("Brutto"), KiStSp, DV(iIND).Item("QStP"), SteuersatzVertragsart))
+                        If jnZastBefreit = False Then
+                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("Brutto"), KirStSatz, DV(iIND).Item("QStP"), SteuersatzVertragsart))
                             DV(iIND).Item("Soli") = Erg.Get_Soli
                             DV(iIND).Item("ZAST") = Erg.Get_AbgSteuer
                             DV(iIND).Item("pZAST") = Erg.Get_AbgSteuerSatz
