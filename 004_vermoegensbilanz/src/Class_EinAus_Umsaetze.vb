@@ -213,7 +213,7 @@ Partial Public Class Class_EinAus_Umsaetze
             If ArtBer = 2 Then 'dyn. Beitrag
             Else
                 Dim zahlmon As Integer = 0
-                Dim zahlter As Integer = 0
+                Dim zahlwoch As Integer = 0
                 Dim intervall As Integer = ur.Item("byt_Intervallallmon")
                 oDatum = ur.Item("dat_Faellig")
                 'mit Vergangenheitswert jetzt arbeiten
@@ -231,8 +231,8 @@ Partial Public Class Class_EinAus_Umsaetze
                     ' byt_Intervallallmon 13 means weekly: step back one week at a time until the
                     ' date lies more than five years before _dAb.
                     Do
-                        zahlter += 1
-                        oDatum = CDate(ur.Item("dat_Faellig")).AddDays(7 * zahlter * -1)
+                        zahlwoch += 1
+                        oDatum = CDate(ur.Item("dat_Faellig")).AddDays(7 * zahlwoch * -1)
                     Loop While oDatum.AddYears(5) >= _dAb
                 End If
 
@@ -404,15 +404,15 @@ Partial Public Class Class_EinAus_Umsaetze
 
             rngZahlDate = DynStart
             ZahlBeitrag = DynStartbetrag
-            Dim fgBisAuto As Date
+            Dim Dynend As Date
             Dim zaoProz As Double = dynProz
             DynZahlIntervall = DynIntervall
-            fgBisAuto = bis
+            Dynend = bis
             zaehler = 0
             'Startbetrag und Startdatum aufnehmen
             Beitragsliste = New Dictionary(Of Date, Double)
             ' An unset end date (Date default) makes the list run up to 01.01.2100.
-            If bis = New Date Then fgBisAuto = #1/1/2100#
+            If bis = New Date Then Dynend = #1/1/2100#
             Beitragsliste.Clear()
             ' The start amount is keyed at ab and the amount already raised once is keyed at
             ' DynStart. If ab equals DynStart, the raised amount replaces the start amount.
@@ -432,7 +432,7 @@ Partial Public Class Class_EinAus_Umsaetze
                 ZahlBeitrag += ZahlBeitrag * dynProz / 100
                 ZahlBeitrag = Class_KfmRechnen.KfmRunden(ZahlBeitrag, 2)
                 Beitragsliste.Add(rngZahlDate, ZahlBeitrag)
-            Loop Until rngZahlDate > fgBisAuto
+            Loop Until rngZahlDate > Dynend
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Class_EinAus_Umsaetze > ListeErstellenDynBetraege | DynStartBetrag: " & FormatNumber(DynStartbetrag))
