@@ -405,7 +405,6 @@ Partial Public Class Class_EinAus_Umsaetze
             rngZahlDate = DynStart
             ZahlBeitrag = DynStartbetrag
             Dim Dynend As Date
-            Dim zaoProz As Double = dynProz
             DynZahlIntervall = DynIntervall
             Dynend = bis
             zaehler = 0
