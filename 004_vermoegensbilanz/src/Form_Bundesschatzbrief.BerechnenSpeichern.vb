@@ -281,11 +281,11 @@ Partial Public Class Form_Bundesschatzbrief
         If Val1.Pruefe_Betrag(txtwEndwert, Not FuerZahlungsplan, 1, 0, 0) <> "" Then Exit Function
         If Val1.Pruefe_Betrag(txtwWertAktuell, Not FuerZahlungsplan, 1, 0, 0) <> "" Then Exit Function
         If Val1.Pruefe_Text(txt_Memo, False, 0, 50000) <> "" Then Exit Function
-        'PosZahlPrivat_Abstand prüfen, zu große Entfernung
-        Dim PosZahlPrivat_Abstand = DateDiff(DateInterval.Day, CDate(txtdZinslaufAb.Tag), CDate(txtdStartdatum.Tag))
+        'AbstandTage prüfen, zu große Entfernung
+        Dim AbstandTage = DateDiff(DateInterval.Day, CDate(txtdZinslaufAb.Tag), CDate(txtdStartdatum.Tag))
         ' Zinslauf ab and Startdatum may be at most 180 days apart in either direction. A gap of
         ' 181 days fails.
-        If PosZahlPrivat_Abstand > 180 Or PosZahlPrivat_Abstand < -180 Then
+        If AbstandTage > 180 Or AbstandTage < -180 Then
             TabControl1.SelectedIndex = 0
             Validierungsfehler(txtdZinslaufAb, 2, _
                 "Abrechnungsdatum / Zinslauf ab", "Bitte überprüfen Sie die Daten 'Abrechnungsdatum' und 'Zinslauf ab' anhand Ihrer Abrechnungen. Die Zeitdifferenz ist zu groß.")
