@@ -205,12 +205,12 @@ Partial Public Class Form_Bundesschatzbrief
             'non
         Else
             'bestehenden Container füllen
-            Dim oVin As cVertrag
+            Dim oV As cVertrag
 
             Try
-                oVin = oBUSCH.oVertrag
+                oV = oBUSCH.oVertrag
 
-                With oVin
+                With oV
                     byt_Vertragseigner = .Vertragseigner 'hat nur intern eine Bedeutung, keine Anzeige im Formular
                     TxtdVertragsende.Tag = .Vertragsende
                     txt_Memo.Tag = .Memo
@@ -218,7 +218,7 @@ Partial Public Class Form_Bundesschatzbrief
                     chk_KontoAufgeloest.Visible = .geloescht
                 End With
 
-                oVin = Nothing
+                oV = Nothing
 
                 Dim oDep As cVermVerb = oBUSCH.oVermVerb '
                 With oDep
