@@ -14,7 +14,6 @@ Partial Public Class Class_ADOX
 
         Dim cnn As ADODB.Connection = Nothing
         Dim cat As ADOX.Catalog
-        Dim wks As ADODB.Connection
         Dim dlg As SaveFileDialog
         Dim ConnectionString As String = ""
         Dim DummyCnnStr As String = ""
@@ -74,8 +73,7 @@ Partial Public Class Class_ADOX
                         cat.Create(ConnectionString)
                         ' The catalog's open connection is handed to the caller, who is then
                         ' responsible for closing it.
-                        wks = CType(cat.ActiveConnection, ADODB.Connection)
-                        cnn = wks
+                        cnn = CType(cat.ActiveConnection, ADODB.Connection)
                     Else
                         CreateJetDB = Nothing
                         Exit Try
