@@ -166,8 +166,8 @@ Public Class Form_Festgeld_HistErf
     Private Function Validierung() As Boolean
         Dim Ergebnis As Boolean
         Dim Ergebnis1 As Boolean = False
-        Dim oValding As New Validierung1
-        With oValding
+        Dim oVali As New Validierung1
+        With oVali
             ' The Do loop runs once and serves only as an exit point. The first check that returns
             ' a non-empty string leaves Ergebnis1 False.
             Do
