@@ -343,7 +343,7 @@ Partial Public Class Form_ImmoAnnuDarlehen
     ''' failed check. Only reaching the end returns True.
     ''' </summary>
     Private Function Validierung() As Boolean
-        Dim Format As New Validierung1
+        Dim oVali As New Validierung1
 
         '------------------------
         ' Seite 1
@@ -352,15 +352,15 @@ Partial Public Class Form_ImmoAnnuDarlehen
 
         ' Fehlerprüfung // Seite 1
 
-        Format.TabCon = TabControl1
-        Format.TabPageNr = 0
+        oVali.TabCon = TabControl1
+        oVali.TabPageNr = 0
 
-        If Format.Pruefe_Text(txt_Bezeichnung, False, 0, 42) <> "" Then Exit Function
-        If Format.Pruefe_Text(txt_Vertragsnummer, True, 0, 50) <> "" Then Exit Function
+        If oVali.Pruefe_Text(txt_Bezeichnung, False, 0, 42) <> "" Then Exit Function
+        If oVali.Pruefe_Text(txt_Vertragsnummer, True, 0, 50) <> "" Then Exit Function
         If lbl_Vertragspartner.Text = "" Then TabControl1.SelectedIndex = 0 : Class_Fehler.Validierungsfehler(lbl_Vertragspartner, 1, "Bank, Sparkasse", "Bitte Bank/Sparkasse wählen. Klicken Sie auf den Button [wahl|neu]") : Exit Function
-        If Format.Pruefe_Datum(txtdVertragsbeginn, True, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
+        If oVali.Pruefe_Datum(txtdVertragsbeginn, True, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
 
-        If Format.Pruefe_comi(comiZahlungsart, False) <> "" Then Exit Function
+        If oVali.Pruefe_comi(comiZahlungsart, False) <> "" Then Exit Function
         ' Payment types with Tag 2 or 3 need an account. Tag 1 (cash) must not have one.
         If comiZahlungsart.Tag = 2 Or comiZahlungsart.Tag = 3 Then
             If comiKontoNR.Text = "" Then TabControl1.SelectedIndex = 0 : Class_Fehler.Validierungsfehler(comiKontoNR, 1, "KontoNr", "Bei dieser Zahlungsart bitte ein Konto wählen.") : Exit Function
@@ -372,15 +372,15 @@ Partial Public Class Form_ImmoAnnuDarlehen
         ' Saving requires that the start loan data have been calculated at least once.
         If Not StartDarlDaten_berechnet Then TabControl1.SelectedIndex = 0 : Class_Fehler.Validierungsfehler(But_Darlehen_berechnen, 1, "Darlehen berechnen", "Sie müssen die Darlehensdaten erfassen/berechnen!") : Exit Function
 
-        If Format.Pruefe_comi(comiDarlTyp, True) <> "" Then Exit Function
-        If Format.Pruefe_Betrag(lblwStartwert, True, 2, 0, 0) <> "" Then Exit Function
-        If Format.Pruefe_Betrag(lblwDisagio, False, 1, 0, lblwStartwert.Tag) <> "" Then Exit Function
+        If oVali.Pruefe_comi(comiDarlTyp, True) <> "" Then Exit Function
+        If oVali.Pruefe_Betrag(lblwStartwert, True, 2, 0, 0) <> "" Then Exit Function
+        If oVali.Pruefe_Betrag(lblwDisagio, False, 1, 0, lblwStartwert.Tag) <> "" Then Exit Function
         ' An empty disagio passes as optional and is stored as 0.
         If lblwDisagio.Tag = Double.MinValue Then lblwDisagio.Text = "0" : lblwDisagio.Tag = 0 '#2.1.5 31.05.2007
-        If Format.Pruefe_Betrag(lblwGebuehr1A, False, 1, 0, 0) <> "" Then Exit Function
-        If Format.Pruefe_Betrag(lblwGebuehr1B, False, 1, 0, 0) <> "" Then Exit Function
+        If oVali.Pruefe_Betrag(lblwGebuehr1A, False, 1, 0, 0) <> "" Then Exit Function
+        If oVali.Pruefe_Betrag(lblwGebuehr1B, False, 1, 0, 0) <> "" Then Exit Function
         If Darlehensart = DarlArt.Annuitaetendarlehen Then
-            If Format.Pruefe_Betrag(lblwStartAnnuitaet, True, 2, 0, 0) <> "" Then Exit Function
+            If oVali.Pruefe_Betrag(lblwStartAnnuitaet, True, 2, 0, 0) <> "" Then Exit Function
         End If
         If Darlehensart = DarlArt.Festdarlehen Then
             ' Fields that do not apply to the loan type are set to MinValue, so no stale value is
@@ -389,37 +389,37 @@ Partial Public Class Form_ImmoAnnuDarlehen
         End If
 
         If Darlehensart = DarlArt.Festdarlehen Then
-            If Format.Pruefe_Datum(lbldVertragsende, True, #12/30/1899#, #1/1/2999#) <> "" Then Exit Function
+            If oVali.Pruefe_Datum(lbldVertragsende, True, #12/30/1899#, #1/1/2999#) <> "" Then Exit Function
         End If
         If Darlehensart = DarlArt.Annuitaetendarlehen Then
             lbldVertragsende.Tag = Date.MinValue
         End If
-        If Format.Pruefe_Datum(lbldfaellig1, False, #12/30/1899#, #1/1/2999#) <> "" Then Exit Function
-        If Format.Pruefe_comi(comiStartIntervall, True) <> "" Then Exit Function
-        If Format.Pruefe_DoubleZahl(lblpStartzinssatz, True, 1, 0, 100) <> "" Then Exit Function
-        If Format.Pruefe_Datum(lbldStartZinsFestBis, False, #12/30/1899#, #12/30/2999#) <> "" Then Exit Function
-        If Format.Pruefe_comi(comiZinsberechnungsart, True) <> "" Then Exit Function
-        If Format.Pruefe_DoubleZahl(lblpStartEffektivzins, False, 1, 0, 0) <> "" Then Exit Function
+        If oVali.Pruefe_Datum(lbldfaellig1, False, #12/30/1899#, #1/1/2999#) <> "" Then Exit Function
+        If oVali.Pruefe_comi(comiStartIntervall, True) <> "" Then Exit Function
+        If oVali.Pruefe_DoubleZahl(lblpStartzinssatz, True, 1, 0, 100) <> "" Then Exit Function
+        If oVali.Pruefe_Datum(lbldStartZinsFestBis, False, #12/30/1899#, #12/30/2999#) <> "" Then Exit Function
+        If oVali.Pruefe_comi(comiZinsberechnungsart, True) <> "" Then Exit Function
+        If oVali.Pruefe_DoubleZahl(lblpStartEffektivzins, False, 1, 0, 0) <> "" Then Exit Function
 
         ' Fehlerprüfung // Seite 2
-        Format.TabPageNr = 0
-        If Format.Pruefe_Betrag(lblwWertAktuell, True, 0, 0, 0) <> "" Then Exit Function
+        oVali.TabPageNr = 0
+        If oVali.Pruefe_Betrag(lblwWertAktuell, True, 0, 0, 0) <> "" Then Exit Function
         ' The valuation date is always overwritten with today before it is checked.
         lbldWertDatum.Tag = Today.Date : lbldWertDatum.Text = Today.Date.ToShortDateString
-        If Format.Pruefe_Datum(lbldWertDatum, True, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
-        If Format.Pruefe_DoubleZahl(lblpZinssatz, False, 1, 0, 100) <> "" Then Exit Function
-        If Format.Pruefe_Datum(lbldZinsFestBis, False, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
+        If oVali.Pruefe_Datum(lbldWertDatum, True, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
+        If oVali.Pruefe_DoubleZahl(lblpZinssatz, False, 1, 0, 100) <> "" Then Exit Function
+        If oVali.Pruefe_Datum(lbldZinsFestBis, False, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
         ' An empty change amount becomes 0 before the required check, so the check can pass.
         If lblwBetrag.Tag = Double.MinValue Then lblwBetrag.Tag = 0 ' #2.1.1
-        If Format.Pruefe_Betrag(lblwBetrag, True, 1, 0, 0) <> "" Then Exit Function
+        If oVali.Pruefe_Betrag(lblwBetrag, True, 1, 0, 0) <> "" Then Exit Function
         ' Without a change amount (0 or less), the interval is copied from the start interval.
         If lblwBetrag.Tag <= 0 Then
             lbl_IntervallAllMon.Text = lbl_StartIntervall.Text
             lbl_IntervallAllMon.Tag = lbl_StartIntervall.Text
         End If
-        If Format.Pruefe_Text(lbl_IntervallAllMon, True, 0, 20) <> "" Then Exit Function
-        If Format.Pruefe_Datum(lbldvoraussDarlEnde, False, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
-        Format = Nothing
+        If oVali.Pruefe_Text(lbl_IntervallAllMon, True, 0, 20) <> "" Then Exit Function
+        If oVali.Pruefe_Datum(lbldvoraussDarlEnde, False, Date.MinValue, Date.MaxValue) <> "" Then Exit Function
+        oVali = Nothing
 
         Return True
     End Function
