@@ -241,8 +241,8 @@ ControlChars.NewLine &
     ''' </summary>
     Private Function Validierung() As Boolean
 
-        Dim Fehlernummer As Boolean = False,
-            Tag As Long,
+        Dim ValOK As Boolean = False,
+            TageDifferenz As Long,
             FV As Validierung1
 
         FV = New Validierung1
@@ -286,12 +286,12 @@ ControlChars.NewLine &
         If FV.Pruefe_Text(txt_Memo, False, 0, 50000) <> "" Then GoTo Ende
 
         '------ differenz Standarddatum zu aktuellem Datum betrachten
-        Tag = DateDiff(DateInterval.Day, dat_StartStd,
+        TageDifferenz = DateDiff(DateInterval.Day, dat_StartStd,
                        CDate(txtdStartdatum.Tag))
 
         ' The start date may differ from dat_StartStd by at most 62 days either way; 70 days apart
         ' is rejected.
-        If Tag > 62 Or Tag < -62 Then
+        If TageDifferenz > 62 Or TageDifferenz < -62 Then
             TabControl1.SelectedIndex = 0
             Validierungsfehler(Me.TxtdVertragsende, 2, 7, "Abrechnungsdatum / Standard-Laufzeitbeginn", "Bitte überprüfen Sie die Daten 'Abrechnungsdatum' und 'Fällig am' bzw. ggf. die Laufzeit anhand Ihrer Abrechnungen. Die Zeitdifferenz ist zu groß.")
             Exit Function
@@ -299,10 +299,10 @@ ControlChars.NewLine &
 
         FV = Nothing
 
-        Fehlernummer = True
+        ValOK = True
 
 Ende:
-        Return Fehlernummer
+        Return ValOK
     End Function
 #End Region
 
@@ -514,7 +514,7 @@ Ende:
     ''' is 10,000,000, not 100,000,000 as in Validierung.
     ''' </summary>
     Private Function ValidierungZP() As Boolean
-        Dim Fehlernummer As Boolean = False,
+        Dim ValOK As Boolean = False,
             FV As Validierung1
 
         FV = New Validierung1
@@ -528,10 +528,10 @@ Ende:
         If FV.Pruefe_DoubleZahl(TxtPZinssatz1, True, 2, 0.1, 99) <> "" Then GoTo Ende
         FV = Nothing
 
-        Fehlernummer = True
+        ValOK = True
 
 Ende:
-        Return Fehlernummer
+        Return ValOK
     End Function
 #End Region
 
