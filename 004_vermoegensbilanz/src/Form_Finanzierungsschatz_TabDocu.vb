@@ -121,9 +121,9 @@ Partial Public Class Form_Finanzierungsschatz
 
         End With
     End Sub
-    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal value As Boolean)
+    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal mitSteuer As Boolean)
         CZWahl = czwahl1
-        Zahlungsplan_berechnen_1(value)
+        Zahlungsplan_berechnen_1(mitSteuer)
     End Sub
     Private Sub Zahlungsplan_berechnen_1(ByVal mitSteuer As Boolean)
         'Abgeltungssteuer K/N
@@ -268,12 +268,12 @@ Partial Public Class Form_Finanzierungsschatz
 #Region " Übernahme von Stammdaten durch Eingabe der ISIN "
     Private Sub txt_ISIN_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Txt_ISIN.Validating
         'Überprüfen, ob gültige ISIN eingegeben wurde
-        Dim script As New Class_Pruefziffern()
+        Dim oPruefziffer As New Class_Pruefziffern()
         Me.Txt_ISIN.Text = vb.Trim(Me.Txt_ISIN.Text)
         ' An empty ISIN is allowed. An invalid one cancels validation, which keeps focus in the
         ' box until it is corrected or cleared.
         If Me.Txt_ISIN.Text <> "" Then
-            If Not script.isISINok(Me.Txt_ISIN.Text) Then
+            If Not oPruefziffer.isISINok(Me.Txt_ISIN.Text) Then
                 MessageBox.Show("ungültige ISIN" & vb.vbNewLine & vb.vbNewLine & "Geben Sie eine richtige ISIN ein oder löschen Sie das Feld.", "ISIN", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                 e.Cancel = True
             End If
