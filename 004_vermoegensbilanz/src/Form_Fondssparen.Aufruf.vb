@@ -49,10 +49,10 @@ Partial Public Class Form_Fondssparen
         End If
 
         'hat der Vertrag solche, dann Änderung deaktiviert
-        Dim istGesperrt As Object = Class_DBCmd.DB_Scalar("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = {Guid {" & IDDepot.ToString & "}}", oDB.Conn)
+        Dim DepotVerwendung As Object = Class_DBCmd.DB_Scalar("SELECT byt_Verwendung FROM (VermVerb INNER JOIN Vertrag ON VermVerb.ID = Vertrag.ID__VermVerb) WHERE Vertrag.ID = {Guid {" & IDDepot.ToString & "}}", oDB.Conn)
         ' A missing or non-numeric result leaves the purpose editable; only a value above zero
         ' locks the combo and its details button.
-        If IsNumeric(istGesperrt) AndAlso istGesperrt > 0 Then
+        If IsNumeric(DepotVerwendung) AndAlso DepotVerwendung > 0 Then
             comiVerwendung.Enabled = False
             but_VwzDetails.Enabled = False
         End If

@@ -321,10 +321,10 @@ txt5Nominalbetrag.Leave
 comiVerwendung.SelectedIndexChanged
         ' Skipped while the lists are being filled.
         If bListenLaden = True Then Exit Sub
-        Dim strElement As Object = Me.comiVerwendung.SelectedValue
+        Dim Verwendung As Object = Me.comiVerwendung.SelectedValue
         ' Purpose 3 shows the detail text and button and narrows the list from 240 to 190 to make
         ' room for them.
-        If strElement = 3 Then
+        If Verwendung = 3 Then
             lbl_VerwendungText.Visible = True
             but_VwzDetails.Visible = True
             comiVerwendung.Width = 190

@@ -287,11 +287,11 @@ Partial Public Class Form_Fondssparen
         End If
         sForm.Dispose()
 
-        For Each tstr As Object In oFS.ListEinAus
-            If CType(tstr, cEinAus).Aenderart_EA = M_Prog.eAenderArt.Loeschen Then Continue For
+        For Each zEA As Object In oFS.ListEinAus
+            If CType(zEA, cEinAus).Aenderart_EA = M_Prog.eAenderArt.Loeschen Then Continue For
             ' Every instalment must end on or before the closing date; an open end is allowed only
             ' where ArtBerechnung is 3.
-            If CType(tstr, cEinAus).Bis > AufloesDat Or (CType(tstr, cEinAus).Bis = Nothing And CType(tstr, cEinAus).ArtBerechnung <> 3) Then
+            If CType(zEA, cEinAus).Bis > AufloesDat Or (CType(zEA, cEinAus).Bis = Nothing And CType(zEA, cEinAus).ArtBerechnung <> 3) Then
                 MessageBox.Show("Bitte berichtigen Sie zuerst die 'bis incl.'-Daten der Ansparraten!" & vbNewLine & _
                                 "Diese dürfen nicht nach dem Auflösungsdatum liegen oder unbefristet sein.", "Vertrag auflösen/ausbuchen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
