@@ -386,7 +386,7 @@ Partial Public Class Form_Vermoegenswerte
     ''' which returns the default False. Checks stop at the first failing field.
     ''' </summary>
     Private Function Validierung() As Boolean
-        Dim fehler As Boolean = False
+        Dim ValOK As Boolean = False
         Dim val1 As New Validierung1
         val1.TabCon = Me.TabControl1
         val1.TabPageNr = 0
@@ -441,10 +441,9 @@ Partial Public Class Form_Vermoegenswerte
             End If
         End If
 
-        ' Despite its name, fehler = True means the input is valid.
-        fehler = True
+        ValOK = True
 
-        Return fehler
+        Return ValOK
 
     End Function
 

@@ -580,16 +580,16 @@ Partial Public Class Form_Vermoegenswerte
 
     Private Sub but_Neu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_NeuBild.Click
 
-        Dim savFD As System.Windows.Forms.OpenFileDialog
+        Dim ofd As System.Windows.Forms.OpenFileDialog
         Dim FI As IO.FileInfo
         Dim size As String
 
-        savFD = New OpenFileDialog
-        savFD.Filter = "Bild-Dateien(*.BMP;*.JPG;*.JPEG;*.WMF;*.PNG;*.GIF;)|*.BMP;*.JPG;*.JPEG;*.WMF;*.PNG;*.GIF"
+        ofd = New OpenFileDialog
+        ofd.Filter = "Bild-Dateien(*.BMP;*.JPG;*.JPEG;*.WMF;*.PNG;*.GIF;)|*.BMP;*.JPG;*.JPEG;*.WMF;*.PNG;*.GIF"
 
-        If savFD.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            BildPfadDateiUrsprung = savFD.FileName
-            FI = New IO.FileInfo(savFD.FileName)
+        If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            BildPfadDateiUrsprung = ofd.FileName
+            FI = New IO.FileInfo(ofd.FileName)
             ' CLng rounds the size to whole MB, so the warning appears only above about 10.5 MB. A
             ' file of 10.4 MB shows no warning.
             If CLng(FI.Length / 1024 / 1024) > 10 Then
