@@ -4,7 +4,7 @@ Imports DevExpress.XtraTab
 Partial Public Class Form_Versicherung
     Inherits System.Windows.Forms.Form
 
-    Private yToolTip As ToolTip
+    Private ttHinweis As ToolTip
 
     Private Sub grid_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DGV_R.CellValidating
 
@@ -156,12 +156,12 @@ Partial Public Class Form_Versicherung
             z.Aenderart_EA = M_Prog.eAenderArt.Leer
         Next
 
-        If yToolTip Is Nothing Then yToolTip = New ToolTip(components)
-        yToolTip.ToolTipTitle = "gespeichert"
-        yToolTip.ToolTipIcon = ToolTipIcon.Info
+        If ttHinweis Is Nothing Then ttHinweis = New ToolTip(components)
+        ttHinweis.ToolTipTitle = "gespeichert"
+        ttHinweis.ToolTipIcon = ToolTipIcon.Info
         ' The tooltip appears above the save button (offset -10, -60) and disappears after 2000
         ' ms.
-        yToolTip.Show("Versicherung", but_Speichern, -10, -60, 2000)
+        ttHinweis.Show("Versicherung", but_Speichern, -10, -60, 2000)
 
     End Sub
 
