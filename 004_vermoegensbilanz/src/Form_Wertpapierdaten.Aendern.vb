@@ -259,7 +259,7 @@ Partial Public Class Form_Wertpapierdaten
         ' 50.
         If Trim(NeueBez) = "" Then Exit Sub
         If Len(NeueBez) > 50 Then NeueBez = Strings.Left(NeueBez, 50)
-        Dim mywerte As Form_warten = Nothing
+        Dim ofrm As Form_warten = Nothing
         Try
             ' Alle betroffenen Verträge ermitteln...
             Dim ssql As String = " Select Vertrag.ID, Vertrag.lon_VArt FROM (Vertrag INNER JOIN " & _
@@ -271,8 +271,8 @@ Partial Public Class Form_Wertpapierdaten
             ' Nun Durchlauf und jeden Vertrag ändern:
             Dim oWP As New Class_Wertpapier
             Dim oF_S As New Class_Fondssparen
-            mywerte = New Form_warten("bitte warten ..", True)
-            mywerte.Show()
+            ofrm = New Form_warten("bitte warten ..", True)
+            ofrm.Show()
             Application.DoEvents()
             For Each row As DataRow In dt_Verträge.Get_DT.Rows
                 ' Fondssparen: oF_S , ALLE ANDEREN: oWP 
@@ -348,10 +348,10 @@ Partial Public Class Form_Wertpapierdaten
             Next
             ' Objekt oWP ändern und später Übergeben...:
             Me.oWP.Bezeichnung = oWP.oWP.Bezeichnung
-            mywerte.Ende()
+            ofrm.Ende()
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Form Wertpapierdaten > but_WPBezeichnung_aendern: " & AlteBez & " > " & NeueBez)
-            If mywerte IsNot Nothing Then mywerte.Ende()
+            If ofrm IsNot Nothing Then ofrm.Ende()
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
             Exit Sub
         End Try
@@ -401,7 +401,7 @@ Partial Public Class Form_Wertpapierdaten
         ' The number comes from oWP.WPArt2 and the text from the combo, so oWP must already hold
         ' the new type.
         NeueWPArtNr = oWP.WPArt2
-        Dim mywerte As Form_warten = Nothing
+        Dim ofrm As Form_warten = Nothing
         ' Alle betroffenen Verträge ermitteln...
         Try
             Dim ssql As String = " Select Vertrag.ID, Vertrag.lon_VArt, Vertrag.byt_Dialog FROM (Vertrag INNER JOIN " & _
@@ -413,8 +413,8 @@ Partial Public Class Form_Wertpapierdaten
             ' Nun Durchlauf und jeden Vertrag ändern:
             Dim oWP As New Class_Wertpapier
             Dim oF_S As New Class_Fondssparen
-            mywerte = New Form_warten("bitte warten ..", True)
-            mywerte.Show()
+            ofrm = New Form_warten("bitte warten ..", True)
+            ofrm.Show()
             Application.DoEvents()
             For Each row As DataRow In dt_Verträge.Get_DT.Rows
                 ' Fondssparen: oF_S , alle anderen: oWP 
@@ -482,13 +482,13 @@ Partial Public Class Form_Wertpapierdaten
                 End If
             Next
 
-            mywerte.Ende()
+            ofrm.Ende()
 
         Catch ex As Exception
             ' Each contract is saved on its own, so contracts saved before an exception keep the
             ' new type. The rest stay unchanged.
             Class_Fehler.Fehler(ex, "Form Wertpapierdaten > but_WPArt_aendern: " & NeueWPArtNr.ToString & " " & NeueWPArtText)
-            If mywerte IsNot Nothing Then mywerte.Ende()
+            If ofrm IsNot Nothing Then ofrm.Ende()
             If oDB.Conn.State <> ConnectionState.Closed Then oDB.Conn.Close()
             Exit Sub
         End Try

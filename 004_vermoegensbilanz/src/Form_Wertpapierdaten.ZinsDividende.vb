@@ -23,7 +23,7 @@ Partial Public Class Form_Wertpapierdaten
             "  WHERE VermVerb.ID__idWP = {Guid {" & oWP.ID.ToString & "}}"
             Dim odt As New Class_DBTabelleZumAnzeigen("Vertrag", oDB.Conn)
             odt.DT_aus_DB_fuellen(strSQL)
-            Dim oEinAus As New Class_Wertpapier
+            Dim oWertpapier As New Class_Wertpapier
             ofrm = New Form_warten("bitte warten ..", False)
             With ofrm.ProgressBar1
                 .Step = 1
@@ -44,9 +44,9 @@ Partial Public Class Form_Wertpapierdaten
                 If row.Item("byt_Dialog") = 13 And _
                     Strings.Left(row.Item("lon_VArt").ToString, 7) = "1050101" Then
                     ' A fresh object per contract, so no state carries over from the previous row.
-                    oEinAus = New Class_Wertpapier
-                    oEinAus.Kurs_aktualisiert(CType(row.Item("ID"), System.Guid))
-                    oEinAus = Nothing
+                    oWertpapier = New Class_Wertpapier
+                    oWertpapier.Kurs_aktualisiert(CType(row.Item("ID"), System.Guid))
+                    oWertpapier = Nothing
                 End If
             Next
             ofrm.Ende()
@@ -85,8 +85,8 @@ Partial Public Class Form_Wertpapierdaten
             "  WHERE VermVerb.ID__idWP = {Guid {" & oWP.ID.ToString & "}}"
             Dim odt As New Class_DBTabelleZumAnzeigen("Vertrag", oDB.Conn)
             odt.DT_aus_DB_fuellen(strSQL)
-            Dim Class_Fond As Class_Fondssparen
-            Dim oEinAus As Class_Wertpapier
+            Dim oF_S As Class_Fondssparen
+            Dim oWertpapier As Class_Wertpapier
             ofrm = New Form_warten("bitte warten ..", False)
             With ofrm.ProgressBar1
                 .Step = 1
@@ -101,21 +101,21 @@ Partial Public Class Form_Wertpapierdaten
                 ' 10502 or 10503.
                 If (row.Item("byt_Dialog") = 14 Or row.Item("byt_Dialog") = 18) And _
                 (Strings.Left(row.Item("lon_VArt").ToString, 5) = "10502" Or Strings.Left(row.Item("lon_VArt").ToString, 5) = "10503") Then
-                    oEinAus = New Class_Wertpapier
-                    oEinAus.Projektdaten_Laden(eAenderArt.Sonstige_Aenderung, CType(row.Item("ID"), System.Guid), System.Guid.Empty)
-                    With oEinAus.oEinAus
+                    oWertpapier = New Class_Wertpapier
+                    oWertpapier.Projektdaten_Laden(eAenderArt.Sonstige_Aenderung, CType(row.Item("ID"), System.Guid), System.Guid.Empty)
+                    With oWertpapier.oEinAus
                         ' Double.MinValue marks an unset withholding rate and is treated like 0.
-                        If oEinAus.Auslandsdepot Then
-                            If oEinAus.oWP.Quellensteuersatz = 0 Or _
-                                oEinAus.oWP.Quellensteuersatz = Double.MinValue Then
+                        If oWertpapier.Auslandsdepot Then
+                            If oWertpapier.oWP.Quellensteuersatz = 0 Or _
+                                oWertpapier.oWP.Quellensteuersatz = Double.MinValue Then
                                 .Art = 12
                             Else
                                 .Art = EinAusArt.Zinsen_Dividende_Anleihe_ausuQSt
                             End If
                         End If
-                        If oEinAus.Auslandsdepot = False Then
-                            If oEinAus.oWP.Quellensteuersatz = 0 Or _
-                                oEinAus.oWP.Quellensteuersatz = Double.MinValue Then
+                        If oWertpapier.Auslandsdepot = False Then
+                            If oWertpapier.oWP.Quellensteuersatz = 0 Or _
+                                oWertpapier.oWP.Quellensteuersatz = Double.MinValue Then
                                 .Art = EinAusArt.Zinsen_Dividende_Anleihe_ohneQSt
                             Else
                                 .Art = EinAusArt.Zinsen_Dividende_Anleihe_mitQSt
@@ -123,14 +123,14 @@ Partial Public Class Form_Wertpapierdaten
                         End If
                         ' This offset must come after both blocks above, so that it shifts the
                         ' final base code for WPArt1 2.
-                        If oEinAus.oWP.WPArt1 = WP_ART.Investmentfonds Then .Art = .Art + 20
-                        If oEinAus.oWP.wahrung > 0 Then
-                            .waehrung = oEinAus.oWP.wahrung
+                        If oWertpapier.oWP.WPArt1 = WP_ART.Investmentfonds Then .Art = .Art + 20
+                        If oWertpapier.oWP.wahrung > 0 Then
+                            .waehrung = oWertpapier.oWP.wahrung
                             ' Foreign currency example: Ertrag 0.5 × Nominalbetrag 200 gives
                             ' BETRAG_WHRG 100, and Betrag is 100 converted at waehrungskurs.
-                            If oEinAus.oWP.Ertrag > 0 AndAlso oEinAus.oVermVerb.Nominalbetrag > 0 Then
-                                .BETRAG_WHRG = oEinAus.oWP.Ertrag * oEinAus.oVermVerb.Nominalbetrag
-                                .Betrag = Class_KfmRechnen.WaehrungToEuro(.BETRAG_WHRG, oEinAus.oWP.waehrungskurs)
+                            If oWertpapier.oWP.Ertrag > 0 AndAlso oWertpapier.oVermVerb.Nominalbetrag > 0 Then
+                                .BETRAG_WHRG = oWertpapier.oWP.Ertrag * oWertpapier.oVermVerb.Nominalbetrag
+                                .Betrag = Class_KfmRechnen.WaehrungToEuro(.BETRAG_WHRG, oWertpapier.oWP.waehrungskurs)
                             Else
                                 ' Double.MinValue marks "no currency amount", and the euro amount
                                 ' becomes 0.
@@ -140,8 +140,8 @@ Partial Public Class Form_Wertpapierdaten
                         Else
                             ' In euros there is no rounding here, e.g. 0.5 × 200 = 100, unlike
                             ' Steuerbrutto below, which is rounded to 2 places.
-                            If oEinAus.oVermVerb.Nominalbetrag > 0 AndAlso oEinAus.oWP.Ertrag > 0 Then
-                                .Betrag = oEinAus.oWP.Ertrag * oEinAus.oVermVerb.Nominalbetrag
+                            If oWertpapier.oVermVerb.Nominalbetrag > 0 AndAlso oWertpapier.oWP.Ertrag > 0 Then
+                                .Betrag = oWertpapier.oWP.Ertrag * oWertpapier.oVermVerb.Nominalbetrag
                             Else
                                 .Betrag = 0
                             End If
@@ -149,12 +149,12 @@ Partial Public Class Form_Wertpapierdaten
                         Dim xsteuerbrutto As Double = 0
                         ' Steuerbrutto is only set for WPArt1 2; for other types it keeps the
                         ' value it was loaded with.
-                        If oEinAus.oWP.WPArt1 = WP_ART.Investmentfonds Then
-                            If oEinAus.oWP.wahrung > 0 Then
-                                xsteuerbrutto = Class_KfmRechnen.WaehrungToEuro(oEinAus.oWP.SteuerpflichtigerAnteil * oEinAus.oVermVerb.Nominalbetrag, oEinAus.oWP.waehrungskurs)
+                        If oWertpapier.oWP.WPArt1 = WP_ART.Investmentfonds Then
+                            If oWertpapier.oWP.wahrung > 0 Then
+                                xsteuerbrutto = Class_KfmRechnen.WaehrungToEuro(oWertpapier.oWP.SteuerpflichtigerAnteil * oWertpapier.oVermVerb.Nominalbetrag, oWertpapier.oWP.waehrungskurs)
                             Else
                                 ' Example: 200 × 0.1234 = 24.68 after rounding to 2 places.
-                                xsteuerbrutto = Class_KfmRechnen.KfmRunden(oEinAus.oVermVerb.Nominalbetrag * oEinAus.oWP.SteuerpflichtigerAnteil, 2)
+                                xsteuerbrutto = Class_KfmRechnen.KfmRunden(oWertpapier.oVermVerb.Nominalbetrag * oWertpapier.oWP.SteuerpflichtigerAnteil, 2)
                             End If
                             .Steuerbrutto = xsteuerbrutto
                         End If
@@ -162,48 +162,48 @@ Partial Public Class Form_Wertpapierdaten
                         ' earlier start date was.
                         .Intervallallmon = 12
                         .Ab = Today.Date
-                        If oEinAus.oWP.WPArt1 = WP_ART.Aktie Then .thesaurierend = False
-                        If oEinAus.oWP.WPArt1 = WP_ART.Investmentfonds Then
+                        If oWertpapier.oWP.WPArt1 = WP_ART.Aktie Then .thesaurierend = False
+                        If oWertpapier.oWP.WPArt1 = WP_ART.Investmentfonds Then
                             If row.Item("byt_Dialog") = 15 And Strings.Left(row.Item("lon_VArt").ToString, 5) = "10504" Then
                                 .thesaurierend = True
                             Else
-                                .thesaurierend = oEinAus.oWP.jnThesaurierend
+                                .thesaurierend = oWertpapier.oWP.jnThesaurierend
                             End If
                         End If
-                        .Quellensteuersatz = oEinAus.oWP.Quellensteuersatz
+                        .Quellensteuersatz = oWertpapier.oWP.Quellensteuersatz
                         ' jahrBetrag is derived from the values set above, so it must stay the
                         ' last assignment in this block.
                         .jahrBetrag = .JahrBetrag_setzen
                     End With
                     ' The contract takes over the security's asset allocation so that both stay
                     ' the same.
-                    With oEinAus.oVermVerb
-                        .bA1 = oEinAus.oWP.bA1
-                        .bA2 = oEinAus.oWP.bA2
-                        .bA3 = oEinAus.oWP.bA3
-                        .bA4 = oEinAus.oWP.bA4
-                        .iA1 = oEinAus.oWP.iA1
-                        .iA2 = oEinAus.oWP.iA2
-                        .iA3 = oEinAus.oWP.iA3
-                        .iA4 = oEinAus.oWP.iA4
+                    With oWertpapier.oVermVerb
+                        .bA1 = oWertpapier.oWP.bA1
+                        .bA2 = oWertpapier.oWP.bA2
+                        .bA3 = oWertpapier.oWP.bA3
+                        .bA4 = oWertpapier.oWP.bA4
+                        .iA1 = oWertpapier.oWP.iA1
+                        .iA2 = oWertpapier.oWP.iA2
+                        .iA3 = oWertpapier.oWP.iA3
+                        .iA4 = oWertpapier.oWP.iA4
                     End With
-                    oEinAus.Projektdaten_Speichern(eAenderArt.Aendern)
-                    oEinAus = Nothing
+                    oWertpapier.Projektdaten_Speichern(eAenderArt.Aendern)
+                    oWertpapier = Nothing
                 End If
                 ' This is a separate If rather than an Else; dialog 15 never matches the 14/18
                 ' test above, so a row is handled by at most one branch.
                 If row.Item("byt_Dialog") = 15 And Strings.Left(row.Item("lon_VArt").ToString, 5) = "10504" Then
                     'thesafonds
-                    Class_Fond = New Class_Fondssparen
-                    Class_Fond.Projektdaten_Laden(eAenderArt.Sonstige_Aenderung, CType(row.Item("ID"), System.Guid), System.Guid.Empty)
-                    With Class_Fond.oEinAus_Ertraege
-                        If Class_Fond.Auslandsdepot = True Then
+                    oF_S = New Class_Fondssparen
+                    oF_S.Projektdaten_Laden(eAenderArt.Sonstige_Aenderung, CType(row.Item("ID"), System.Guid), System.Guid.Empty)
+                    With oF_S.oEinAus_Ertraege
+                        If oF_S.Auslandsdepot = True Then
                             ' A foreign depot always gets Zinserträge_ausQSt, whatever the
                             ' withholding rate is.
                             .Art = EinAusArt.Zinserträge_ausQSt
                         Else
-                            If Class_Fond.oWP.Quellensteuersatz = 0 Or _
-                                Class_Fond.oWP.Quellensteuersatz = Double.MinValue Then
+                            If oF_S.oWP.Quellensteuersatz = 0 Or _
+                                oF_S.oWP.Quellensteuersatz = Double.MinValue Then
                                 .Art = EinAusArt.Zinserträge_ohnQSt
                             Else
                                 .Art = EinAusArt.Zinserträge_mitQSt
@@ -212,32 +212,32 @@ Partial Public Class Form_Wertpapierdaten
                         ' Unlike the branch above, the offset of 20 is always added here, whatever
                         ' WPArt1 is.
                         .Art = .Art + 20
-                        If Class_Fond.oWP.wahrung > 0 Then
-                            .waehrung = Class_Fond.oWP.wahrung
-                            If Class_Fond.oWP.Ertrag > 0 AndAlso _
-                                Class_Fond.oVermVerb.Nominalbetrag > 0 Then
-                                .BETRAG_WHRG = Class_Fond.oWP.Ertrag * Class_Fond.oVermVerb.Nominalbetrag
+                        If oF_S.oWP.wahrung > 0 Then
+                            .waehrung = oF_S.oWP.wahrung
+                            If oF_S.oWP.Ertrag > 0 AndAlso _
+                                oF_S.oVermVerb.Nominalbetrag > 0 Then
+                                .BETRAG_WHRG = oF_S.oWP.Ertrag * oF_S.oVermVerb.Nominalbetrag
                                 .Betrag = Class_KfmRechnen.WaehrungToEuro(.BETRAG_WHRG, _
-                                        Class_Fond.oWP.waehrungskurs)
+                                        oF_S.oWP.waehrungskurs)
                             Else
                                 .BETRAG_WHRG = Double.MinValue
                                 .Betrag = 0
                             End If
                         Else
-                            If Class_Fond.oVermVerb.Nominalbetrag > 0 AndAlso _
-                                Class_Fond.oWP.Ertrag > 0 Then
-                                .Betrag = Class_Fond.oWP.Ertrag * Class_Fond.oVermVerb.Nominalbetrag
+                            If oF_S.oVermVerb.Nominalbetrag > 0 AndAlso _
+                                oF_S.oWP.Ertrag > 0 Then
+                                .Betrag = oF_S.oWP.Ertrag * oF_S.oVermVerb.Nominalbetrag
                             Else
                                 .Betrag = 0
                             End If
                         End If
                         Dim xsteuerbrutto As Double = 0
-                        If Class_Fond.oWP.WPArt1 = WP_ART.Investmentfonds Then
-                            If Class_Fond.oWP.wahrung > 0 Then
-                                xsteuerbrutto = Class_KfmRechnen.WaehrungToEuro(Class_Fond.oWP.SteuerpflichtigerAnteil * Class_Fond.oVermVerb.Nominalbetrag, _
-                                Class_Fond.oWP.waehrungskurs)
+                        If oF_S.oWP.WPArt1 = WP_ART.Investmentfonds Then
+                            If oF_S.oWP.wahrung > 0 Then
+                                xsteuerbrutto = Class_KfmRechnen.WaehrungToEuro(oF_S.oWP.SteuerpflichtigerAnteil * oF_S.oVermVerb.Nominalbetrag, _
+                                oF_S.oWP.waehrungskurs)
                             Else
-                                xsteuerbrutto = Class_KfmRechnen.KfmRunden(Class_Fond.oVermVerb.Nominalbetrag * Class_Fond.oWP.SteuerpflichtigerAnteil, 2)
+                                xsteuerbrutto = Class_KfmRechnen.KfmRunden(oF_S.oVermVerb.Nominalbetrag * oF_S.oWP.SteuerpflichtigerAnteil, 2)
                             End If
                             .Steuerbrutto = xsteuerbrutto
                         End If
@@ -245,21 +245,21 @@ Partial Public Class Form_Wertpapierdaten
                         ' Contracts in this branch are always accumulating, whatever
                         ' jnThesaurierend says.
                         .thesaurierend = True
-                        .Quellensteuersatz = Class_Fond.oWP.Quellensteuersatz
+                        .Quellensteuersatz = oF_S.oWP.Quellensteuersatz
                         .jahrBetrag = .JahrBetrag_setzen
                     End With
-                    With Class_Fond.oVermVerb
-                        .bA1 = Class_Fond.oWP.bA1
-                        .bA2 = Class_Fond.oWP.bA2
-                        .bA3 = Class_Fond.oWP.bA3
-                        .bA4 = Class_Fond.oWP.bA4
-                        .iA1 = Class_Fond.oWP.iA1
-                        .iA2 = Class_Fond.oWP.iA2
-                        .iA3 = Class_Fond.oWP.iA3
-                        .iA4 = Class_Fond.oWP.iA4
+                    With oF_S.oVermVerb
+                        .bA1 = oF_S.oWP.bA1
+                        .bA2 = oF_S.oWP.bA2
+                        .bA3 = oF_S.oWP.bA3
+                        .bA4 = oF_S.oWP.bA4
+                        .iA1 = oF_S.oWP.iA1
+                        .iA2 = oF_S.oWP.iA2
+                        .iA3 = oF_S.oWP.iA3
+                        .iA4 = oF_S.oWP.iA4
                     End With
-                    Class_Fond.Projektdaten_Speichern(eAenderArt.Aendern)
-                    Class_Fond = Nothing
+                    oF_S.Projektdaten_Speichern(eAenderArt.Aendern)
+                    oF_S = Nothing
                 End If
             Next
             ofrm.Ende()
