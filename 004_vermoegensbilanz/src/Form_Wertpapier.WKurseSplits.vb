@@ -474,11 +474,10 @@ Partial Public Class Form_Wertpapier
                 Try
                     Dim oProc As System.Diagnostics.Process = Class_InternetInfo.AmDesktopOeffnen(strIntAdr)
                     lIntHandle = CInt(oProc.MainWindowHandle)
-                    ' Puts the browser window on top without moving or resizing it. In Win32, -1
-                    ' is HWND_TOPMOST, 2 is SWP_NOMOVE and &H1 is SWP_NOSIZE, so the zero position
-                    ' and size are ignored. Any failure from the start or the handle lookup ends
-                    ' in the message below.
-                    SetWindowPos(lIntHandle, -1, 0, 0, 0, 0, 2 Or &H1)
+                    ' Puts the browser window on top without moving or resizing it. FLAGS holds
+                    ' SWP_NOMOVE and SWP_NOSIZE, so the zero position and size are ignored. Any
+                    ' failure from the start or the handle lookup ends in the message below.
+                    SetWindowPos(lIntHandle, HWND_TOPMOST, 0, 0, 0, 0, FLAGS)
                 Catch ex As Exception
                     MessageBox.Show("Falsche Internetadresse oder kein Browser installiert.", "Aufruf nicht möglich", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
