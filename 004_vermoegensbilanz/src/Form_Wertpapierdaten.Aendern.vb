@@ -151,11 +151,9 @@ Partial Public Class Form_Wertpapierdaten
                         If oDB.Conn.State <> ConnectionState.Open Then
                             oDB.Conn.Open()
                         End If
-                        Dim var As OleDb.OleDbDataReader = command.ExecuteReader
-                        Using reader As OleDb.OleDbDataReader = var
-                            ' reader and var are the same object, so var is disposed at End Using.
-                            While var.Read
-                                Liste += vbCrLf + var.Item("txt_Bezeichnung")
+                        Using reader As OleDb.OleDbDataReader = command.ExecuteReader
+                            While reader.Read
+                                Liste += vbCrLf + reader.Item("txt_Bezeichnung")
                             End While
                         End Using
                     Finally
