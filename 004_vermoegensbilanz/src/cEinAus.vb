@@ -7,7 +7,7 @@ Partial Public Class cEinAus
     ''' Amounts that are not set are marked with Double.MinValue, Long.MinValue, Byte.MaxValue (255)
     ''' or Date.MinValue rather than zero, so check for these before doing arithmetic on a property.
     ''' </summary>
-    Dim Beitragsliste As Dictionary(Of Date, Double) '39d : Indizierung im <DateTime,Double>-Dictionary. Dynamisierungsbeträge werden nur einmal berechnet.
+    Dim Beitragsliste As Dictionary(Of Date, Double) 'Indizierung im <DateTime,Double>-Dictionary. Dynamisierungsbeträge werden nur einmal berechnet.
 
 #End Region
 
@@ -606,7 +606,7 @@ Partial Public Class cEinAus
         '''''___________________________________________
         '''''Die Parameternamen können irgendwelche Namen sein, werden aber bei der
         '''''Übergabe der Parameter verwendet
-        Dim Befehl As New OleDbCommand(SQL, oDB.Conn) '53c: <- CurrentConnection.Conn
+        Dim Befehl As New OleDbCommand(SQL, oDB.Conn) '<- CurrentConnection.Conn
         Dim Param_ID_EA As New OleDbParameter("@ID", OleDbType.Guid)
         Dim Reader As OleDbDataReader = Nothing
 
@@ -630,7 +630,7 @@ Partial Public Class cEinAus
 
         Try
 
-            oDB.Conn.Open() '53d - ersetzt: Me.Conn.Open()
+            oDB.Conn.Open() 'ersetzt: Me.Conn.Open()
 
             ' Only the first matching row is read. If no row matches, the properties are left as
             ' they were.
@@ -1092,8 +1092,8 @@ Partial Public Class cEinAus
             End If
             ' The list is discarded here, so GetDynBeitragAm works only between building the list
             ' and this point.
-            Beitragsliste.Clear()  '59f
-            Beitragsliste = Nothing '59e: Dictionary verwerfen (gemäß konzeption zur Indizierung abgelegter Beiträge)
+            Beitragsliste.Clear()
+            Beitragsliste = Nothing 'Dictionary verwerfen (gemäß konzeption zur Indizierung abgelegter Beiträge)
             ' Any other ArtBerechnung reaches the end without a Return and gives 0.
             Return Sum
         Else
@@ -1147,8 +1147,8 @@ Partial Public Class cEinAus
             End If
             '''''________________________________________
             ''''' Beitragsliste im Dictionary wird wieder gelöscht, gem. eingänglicher Konzeption
-            Beitragsliste.Clear()  '59f
-            Beitragsliste = Nothing '59e: Dictionary verwerfen (gemäß konzeption zur Indizierung abgelegter Beiträge)
+            Beitragsliste.Clear()
+            Beitragsliste = Nothing 'Dictionary verwerfen (gemäß konzeption zur Indizierung abgelegter Beiträge)
 
         Else
 
