@@ -131,12 +131,12 @@ Partial Public Class Form_Finanzierungsschatz
             Me.byt_Vertragseigner = CByte(CType(Me.comiDepot.SelectedItem, cSSI).iZahl)
         End If
 
-        Dim KiSt, ZaSt As Boolean
-        Dim ZaStSatz As Double
-        vermoegensbilanz.M_Prog.oPersonen.SteuerZastKirche(Me.byt_Vertragseigner, KiSt, ZaSt, ZaStSatz)
+        Dim jnZastBefreit, jnKirSt As Boolean
+        Dim KirStSatz As Double
+        vermoegensbilanz.M_Prog.oPersonen.SteuerZastKirche(Me.byt_Vertragseigner, jnZastBefreit, jnKirSt, KirStSatz)
 
         'Steuersatzinfos + Angaben zur Steuerberechnung übergeben (automatische Einstellung anschließend)
-        Me.oFS.oZP.Vorgaben_Setzen(mitSteuer, True, ZaSt, False, ZaStSatz, 0, 2000, 0)
+        Me.oFS.oZP.Vorgaben_Setzen(mitSteuer, True, jnKirSt, False, KirStSatz, 0, 2000, 0)
         'Berechnung
         Zahlungsplan()
         ' The chart is redrawn with the kept selection after every recalculation.

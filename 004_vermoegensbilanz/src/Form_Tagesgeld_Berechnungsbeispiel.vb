@@ -234,10 +234,10 @@ Public Class Form_Tagesgeld_Berechnungsbeispiel
         Dim AnlDatum, AblDatum, FaelligDatum As Date
         Dim ZinsSatz As Double
         Dim AnlDauer As Int32
-        Dim Kirchensteuer As Boolean : Dim Soli As Boolean : Dim KISt As Double
+        Dim Kirchensteuer As Boolean : Dim jnZastBefreit As Boolean : Dim KISt As Double
 
         'Parameter Zahlungsplan
-        M_Prog.oPersonen.SteuerZastKirche(1, Soli, Kirchensteuer, KISt) '1 = Kirchengliedschaft 1.Person (hier gibt's noch keine Steuerdatei)
+        M_Prog.oPersonen.SteuerZastKirche(1, jnZastBefreit, Kirchensteuer, KISt) '1 = Kirchengliedschaft 1.Person (hier gibt's noch keine Steuerdatei)
         oGK.oZP.Vorgaben_Setzen(mitSteuer, True, Kirchensteuer, False, KISt, 0, 2000, 0)
 
         'Parameter vom Formular
