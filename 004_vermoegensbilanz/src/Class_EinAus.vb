@@ -80,9 +80,9 @@ Public Class Class_EinAus
             tblVertrag.Get_DT.PrimaryKey = Keys
 
             '*******************************
-            Dim FreigrenzeKirchensteuerAnwenden As Boolean
-            Dim JahressteuerDominierend As Boolean
-            Dim FreibetragGenutzt_Kirchensteuer As Double
+            Dim jnKirSt As Boolean
+            Dim jnZastBefreit As Boolean
+            Dim KirStSatz As Double
             Dim NettoBerechnen_Steuer As Class_Steuerrechnen = New Class_Steuerrechnen
 
             For Each DR As DataRow In tblEA.Get_DT.Rows
@@ -90,21 +90,21 @@ Public Class Class_EinAus
                 ' Income rows without a matching contract are skipped, so their wae_jahrNetto
                 ' keeps whatever value it had before.
                 If DR_Vertrag Is Nothing Then Continue For
-                oPersonen.SteuerZastKirche(DR_Vertrag.Item("byt_Vertragseigner"), JahressteuerDominierend, FreigrenzeKirchensteuerAnwenden, FreibetragGenutzt_Kirchensteuer)
-                ' The used church-tax allowance only counts when the allowance limit applies for
-                ' this owner. Otherwise 0 is passed to the net calculation.
-                If FreigrenzeKirchensteuerAnwenden = False Then FreibetragGenutzt_Kirchensteuer = 0
+                oPersonen.SteuerZastKirche(DR_Vertrag.Item("byt_Vertragseigner"), jnZastBefreit, jnKirSt, KirStSatz)
+                ' The church-tax rate only counts when this owner pays church tax. Otherwise 0 is
+                ' passed to the net calculation.
+                If jnKirSt = False Then KirStSatz = 0
 
                 Select Case DR("lon_Art")
                     ' For these kinds the tax base (wae_SteuerBrutto) is passed separately from
                     ' the yearly amount. All other kinds pass wae_jahrBetrag as both values.
                     Case 30, 31, 32, 33, 91, 92, 93
 
-                        If Not JahressteuerDominierend Then
+                        If Not jnZastBefreit Then
                             DR("wae_jahrNetto") = CDbl(NettoBerechnen_Steuer.NettoBerechnen(DR.Item("lon_Art"), Today.Year, DR.Item("wae_JahrBetrag"),
-                                                                                       DR.Item("wae_SteuerBrutto"), FreibetragGenutzt_Kirchensteuer, DR.Item("dbl_Quellensteuersatz"), 0))
+                                                                                       DR.Item("wae_SteuerBrutto"), KirStSatz, DR.Item("dbl_Quellensteuersatz"), 0))
                         Else
-                            ' With the yearly tax dominating, net is tax-gross minus a flat
+                            ' With the owner exempt from withholding, net is tax-gross minus a flat
                             ' withholding of rate times tax-gross, rounded to cents. Example:
                             ' SteuerBrutto 1000 at rate 0.26375 gives 1000 - 263.75 = 736.25.
                             ' jahrBetrag is not used in this branch.
@@ -112,9 +112,9 @@ Public Class Class_EinAus
                         End If
 
                     Case Else
-                        If Not JahressteuerDominierend Then
+                        If Not jnZastBefreit Then
                             DR("wae_jahrNetto") = CDbl(NettoBerechnen_Steuer.NettoBerechnen(DR.Item("lon_Art"), Today.Year, DR.Item("wae_jahrBetrag"), DR.Item("wae_jahrBetrag"),
-                                                                                       FreibetragGenutzt_Kirchensteuer, DR.Item("dbl_Quellensteuersatz"), 0))
+                                                                                       KirStSatz, DR.Item("dbl_Quellensteuersatz"), 0))
                         Else
                             DR("wae_jahrNetto") = DR("wae_jahrBetrag") - Math.Round(DR("dbl_Quellensteuersatz") * DR("wae_jahrBetrag"), 2)
                         End If
