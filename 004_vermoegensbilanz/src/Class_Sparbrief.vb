@@ -191,7 +191,7 @@ Public Class Class_Sparbrief
 
         Dim oStR As New Class_Steuerrechnen
         ' --------- Daten Inhaber/Steuer ermitteln ---------------------------------
-        Dim Zasteinbeha As Boolean = False
+        Dim jnZastBefreit As Boolean = False
         Dim Kirchenste As Boolean = False
         Dim Kirchensteprozentsatz As Double = 0
 
@@ -201,9 +201,9 @@ Public Class Class_Sparbrief
             Return 0
         End If
 
-        M_Prog.oPersonen.SteuerZastKirche(oVertrag.Vertragseigner, Zasteinbeha, Kirchenste, Kirchensteprozentsatz)
-        ' When Zasteinbeha is set for the owner, no tax is due here.
-        If Zasteinbeha = True Then
+        M_Prog.oPersonen.SteuerZastKirche(oVertrag.Vertragseigner, jnZastBefreit, Kirchenste, Kirchensteprozentsatz)
+        ' When jnZastBefreit is set for the owner, no tax is due here.
+        If jnZastBefreit = True Then
             Return 0
         End If
         If Kirchenste = False Then
