@@ -54,21 +54,21 @@ Partial Public Class Form_Main
     End Sub
 
     Private Sub TSMI_DS_sev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMI_DS_sev.Click
-        ' boZiel is the inverse of the answer: Yes (include documents) sets it False, No sets it
+        ' no_DocumentsBackup is the inverse of the answer: Yes (include documents) sets it False, No sets it
         ' True. It is passed as the last argument of DatensicherungInZipDatei.
-        Dim boZiel As Boolean = False
+        Dim no_DocumentsBackup As Boolean = False
 
         If MessageBox.Show("Dokumente mitsichern?", "Datensicherung", MessageBoxButtons.YesNo, MessageBoxIcon.None, _
                             MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-            boZiel = False
+            no_DocumentsBackup = False
         Else
-            boZiel = True
+            no_DocumentsBackup = True
         End If
 
         Dim DS As Class_ZipSev = New Class_ZipSev
         ' Plain backup. The sixth argument is False here. The export menu makes the same call with
         ' True.
-        DS.DatensicherungInZipDatei(1, "", True, True, Nothing, False, boZiel)
+        DS.DatensicherungInZipDatei(1, "", True, True, Nothing, False, no_DocumentsBackup)
         DS = Nothing
 
         ' Datenbank komprimieren
@@ -97,21 +97,21 @@ Partial Public Class Form_Main
         ' Only OK continues. Cancel leaves before any file dialog or export starts.
         If ret = DialogResult.Cancel Then Exit Sub
 
-        ' The same inverted mapping as the backup: Yes to including documents gives boZiel =
+        ' The same inverted mapping as the backup: Yes to including documents gives no_DocumentsBackup =
         ' False.
-        Dim boZiel As Boolean = False
+        Dim no_DocumentsBackup As Boolean = False
         If MessageBox.Show("Dokumente mitsichern?" & vbNewLine & "Viele Dokumente können die exportierte Datei sehr groß werden lassen.", _
             "Sicherer Datenbankexport", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-            boZiel = False
+            no_DocumentsBackup = False
         Else
-            boZiel = True
+            no_DocumentsBackup = True
         End If
 
         Dim DS As Class_ZipSev = New Class_ZipSev
         ' This is the backup call with the sixth argument set to True. That flag is the only
         ' difference from the plain backup menu, and it selects the password-protected export
         ' described in Hinweis.
-        DS.DatensicherungInZipDatei(1, "", True, True, Nothing, True, boZiel)
+        DS.DatensicherungInZipDatei(1, "", True, True, Nothing, True, no_DocumentsBackup)
 
         DS = Nothing
     End Sub
