@@ -16,24 +16,24 @@ Partial Public Class Form_Immobilie
     Private Sub BetragMonatlichRechnen()
         ' wBetrag monatlich rechnen:
         Dim decWert As Decimal
-        Dim bytOrder As Byte
+        Dim bytIntervallNr As Byte
 
         ' Text that is not a number, or an interval code outside the Byte range, ends in the Catch
         ' and clears the label.
         Try
             decWert = CDec(txtwBetrag.Text)
-            bytOrder = M_EinAus.GetIntervallNr(comiIntervallAllMon.Text)
+            bytIntervallNr = M_EinAus.GetIntervallNr(comiIntervallAllMon.Text)
 
             ' Code 13 is converted by days, divided by 7 and multiplied by 30, so 70 gives 300,00.
             ' Code 0 leaves the label empty. Every other code divides by the code itself, so 1200
             ' with code 12 gives 100,00.
-            Select Case bytOrder
+            Select Case bytIntervallNr
                 Case 13
                     lblwMonBetrag.Text = Format(Math.Round(((decWert / 7) * 30), 2), "n")
                 Case 0
                     lblwMonBetrag.Text = ""
                 Case Else
-                    lblwMonBetrag.Text = Format(Math.Round(decWert / bytOrder, 2), "n")
+                    lblwMonBetrag.Text = Format(Math.Round(decWert / bytIntervallNr, 2), "n")
             End Select
 
         Catch ex As Exception
