@@ -48,7 +48,7 @@ Partial Public Class Form_Sparbrief
         Listenladen()
         Depot_Lesen_VerwZweck_Setzen()
 
-        Dim Zsg As Byte
+        Dim dialogseite As Byte
 
         If Me.comiDepot.Items.Count = 0 Then
             ' Without a securities depot only a self-held certificate is possible. The box is
@@ -74,15 +74,15 @@ Partial Public Class Form_Sparbrief
         '--------------------------------------------------------
         If AenderArt = M_Prog.eAenderArt.Neu Then
             If Me.Absender = M_Prog.eAbsender.Vertrag Then
-                Zsg = 1
+                dialogseite = 1
             Else
-                Zsg = 1
+                dialogseite = 1
             End If
         End If
 
         but_KontoAufloesen.Visible = False
-        ' AenderArt is Neu here, so Zsg is 1 and the first tab opens.
-        Me.TabControl1.SelectedIndex = Zsg - 1
+        ' AenderArt is Neu here, so dialogseite is 1 and the first tab opens.
+        Me.TabControl1.SelectedIndex = dialogseite - 1
         but_loeschen.Visible = False
 
         ' ShowDialog blocks until the form closes, so every setting above must be in place before

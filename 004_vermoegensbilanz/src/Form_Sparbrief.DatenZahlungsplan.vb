@@ -573,21 +573,21 @@ Partial Public Class Form_Sparbrief
             byt_Vertragseigner = CType(comiDepot.SelectedItem, cSSI).iZahl
         End If
 
-        Dim berücksicht_KiSt As Boolean
-        Dim berücksicht_SolZ As Boolean
-        Dim zkirche As Double
-        oPersonen.SteuerZastKirche(byt_Vertragseigner, berücksicht_KiSt, berücksicht_SolZ, zkirche)
+        Dim StFrei As Boolean
+        Dim BezugKiSt As Boolean
+        Dim KiSt As Double
+        oPersonen.SteuerZastKirche(byt_Vertragseigner, StFrei, BezugKiSt, KiSt)
 
-        Dim zSteuer, zSolZ As Boolean
+        Dim zSteuer, zKiSt As Boolean
 
-        ' zSteuer is True only when tax is requested and church tax is not to be considered.
+        ' zSteuer is True only when tax is requested and the owner is not exempt (StFrei).
         zSteuer = True : If Not mitSteuer Then zSteuer = False
-        If berücksicht_KiSt Then zSteuer = False
+        If StFrei Then zSteuer = False
 
-        zSolZ = True : If Not berücksicht_SolZ Then zSolZ = False
-        If Not mitSteuer Then zSolZ = False
+        zKiSt = True : If Not BezugKiSt Then zKiSt = False
+        If Not mitSteuer Then zKiSt = False
 
-        oSpBr.oZP.Vorgaben_Setzen(zSteuer, zSteuer, zSolZ, False, zkirche, 0, 2000, 0)
+        oSpBr.oZP.Vorgaben_Setzen(zSteuer, zSteuer, zKiSt, False, KiSt, 0, 2000, 0)
         Call Zahlungsplan(False)
 
         fDiaZP.Aufruf(CZWahl, False, True, False)
