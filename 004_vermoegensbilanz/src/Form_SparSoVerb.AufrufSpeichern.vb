@@ -558,10 +558,10 @@ Partial Public Class Form_SparSoVerb
         End With
     End Sub
 
-    Private Sub Zahlungsplan_berechnen(czwahl1 As Byte, value As Boolean)
+    Private Sub Zahlungsplan_berechnen(czwahl1 As Byte, mitSteuer As Boolean)
         ' Remembers the chart choice so the next tab entry reopens the same chart.
         CZWahl = czwahl1
-        Zahlungsplan_berechnen_1(value)
+        Zahlungsplan_berechnen_1(mitSteuer)
         fDiaZP.Aufruf(CZWahl, False, False, True)
     End Sub
 

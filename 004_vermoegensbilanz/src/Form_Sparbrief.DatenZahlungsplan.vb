@@ -560,9 +560,9 @@ Partial Public Class Form_Sparbrief
         End With
     End Sub
 
-    Private Sub Zahlungsplan_berechnen(czwahl1 As Byte, value As Boolean)
+    Private Sub Zahlungsplan_berechnen(czwahl1 As Byte, mitSteuer As Boolean)
         CZWahl = czwahl1
-        Call Zahlungsplan_berechnen_1(value)
+        Call Zahlungsplan_berechnen_1(mitSteuer)
     End Sub
     Private Sub Zahlungsplan_berechnen_1(mitSteuer As Boolean)
 

@@ -38,9 +38,9 @@ Partial Public Class Form_Sparkonto
     ''' with the new tax flag, and only then redraws the chart, so the chart never shows rows from
     ''' the old plan.
     ''' </summary>
-    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal value As Boolean)
+    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal mitSteuer As Boolean)
         CZWahl = czwahl1
-        Zahlungsplan_berechnen(value)
+        Zahlungsplan_berechnen(mitSteuer)
         fDiaZP.Aufruf(CZWahl, False, False, True)
     End Sub
     ''' <summary>

@@ -223,9 +223,9 @@ Public Class Form_Tagesgeld_Berechnungsbeispiel
         End With
     End Sub
 
-    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal value As Boolean)
+    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal mitSteuer As Boolean)
         CZWahl = czwahl1
-        Zahlungsplan_berechnen_1(value)
+        Zahlungsplan_berechnen_1(mitSteuer)
     End Sub
     Private Sub Zahlungsplan_berechnen_1(ByVal mitSteuer As Boolean)
 
