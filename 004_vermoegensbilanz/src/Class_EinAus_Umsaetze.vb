@@ -213,7 +213,7 @@ Partial Public Class Class_EinAus_Umsaetze
             If ArtBer = 2 Then 'dyn. Beitrag
             Else
                 Dim zahlmon As Integer = 0
-                Dim zahlter As Integer = 0
+                Dim zahlwoch As Integer = 0
                 Dim intervall As Integer = ur.Item("byt_Intervallallmon")
                 oDatum = ur.Item("dat_Faellig")
                 'mit Vergangenheitswert jetzt arbeiten
@@ -231,8 +231,8 @@ Partial Public Class Class_EinAus_Umsaetze
                     ' byt_Intervallallmon 13 means weekly: step back one week at a time until the
                     ' date lies more than five years before _dAb.
                     Do
-                        zahlter += 1
-                        oDatum = CDate(ur.Item("dat_Faellig")).AddDays(7 * zahlter * -1)
+                        zahlwoch += 1
+                        oDatum = CDate(ur.Item("dat_Faellig")).AddDays(7 * zahlwoch * -1)
                     Loop While oDatum.AddYears(5) >= _dAb
                 End If
 
@@ -404,15 +404,14 @@ Partial Public Class Class_EinAus_Umsaetze
 
             rngZahlDate = DynStart
             ZahlBeitrag = DynStartbetrag
-            Dim fgBisAuto As Date
-            Dim zaoProz As Double = dynProz
+            Dim Dynend As Date
             DynZahlIntervall = DynIntervall
-            fgBisAuto = bis
+            Dynend = bis
             zaehler = 0
             'Startbetrag und Startdatum aufnehmen
             Beitragsliste = New Dictionary(Of Date, Double)
             ' An unset end date (Date default) makes the list run up to 01.01.2100.
-            If bis = New Date Then fgBisAuto = #1/1/2100#
+            If bis = New Date Then Dynend = #1/1/2100#
             Beitragsliste.Clear()
             ' The start amount is keyed at ab and the amount already raised once is keyed at
             ' DynStart. If ab equals DynStart, the raised amount replaces the start amount.
@@ -432,7 +431,7 @@ Partial Public Class Class_EinAus_Umsaetze
                 ZahlBeitrag += ZahlBeitrag * dynProz / 100
                 ZahlBeitrag = Class_KfmRechnen.KfmRunden(ZahlBeitrag, 2)
                 Beitragsliste.Add(rngZahlDate, ZahlBeitrag)
-            Loop Until rngZahlDate > fgBisAuto
+            Loop Until rngZahlDate > Dynend
 
         Catch ex As Exception
             Class_Fehler.Fehler(ex, "Class_EinAus_Umsaetze > ListeErstellenDynBetraege | DynStartBetrag: " & FormatNumber(DynStartbetrag))
@@ -545,9 +544,9 @@ Partial Public Class Class_EinAus_Umsaetze
     End Sub
     Private Sub ZAST_Abzug_in_Umsaetze()
         Dim SteuersatzVertragsart As Double
-        Dim Soli As Boolean
-        Dim kiSt As Boolean
-        Dim KiStSp As Double
+        Dim jnKirSt As Boolean
+        Dim jnZastBefreit As Boolean
+        Dim KirStSatz As Double
 
         fw.ProgressBar1.Maximum = 2
         fw.ProgressBar1.Value = 0
@@ -613,20 +612,20 @@ Partial Public Class Class_EinAus_Umsaetze
                     DV(iIND).Item("Netto") = DV(iIND).Item("Brutto")
                 End If
                 'muss theoretisch bei jedem Umsatz berechnet werden, doch dies übernimmt FStA
-                oPersonen.SteuerZastKirche(DV.Item(iIND).Item("Inhaber"), kiSt, Soli, KiStSp)
-                ' Without Soli, KiStSp is passed to NettoBerechnen as 0.
-                If Soli = False Then
-                    KiStSp = 0
+                oPersonen.SteuerZastKirche(DV.Item(iIND).Item("Inhaber"), jnZastBefreit, jnKirSt, KirStSatz)
+                ' Without church tax, KirStSatz is passed to NettoBerechnen as 0.
+                If jnKirSt = False Then
+                    KirStSatz = 0
                 End If
-                If kiSt = False Then
+                If jnZastBefreit = False Then
                     SteuersatzVertragsart = ZASTABZUG_ermitteln(DT_FStA, DV(iIND).Item("Brutto"), DV(iIND).Item("KI"), DV(iIND).Item("Datum"), DV(iIND).Item("Inhaber"))
                 End If
 
                 Select Case CLng(DV(iIND).Item("Art"))
                     'für disquote und Einheitsfonds
                     Case 30, 31, 32, 33, 91, 92, 93
-                        If kiSt = False Then
-                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("SteuerBrutto"), KiStSp, DV(iIND).Item("QStP"), SteuersatzVertragsart))
+                        If jnZastBefreit = False Then
+                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("SteuerBrutto"), KirStSatz, DV(iIND).Item("QStP"), SteuersatzVertragsart))
                             DV(iIND).Item("Soli") = Erg.Get_Soli
                             DV(iIND).Item("ZAST") = Erg.Get_AbgSteuer
                             DV(iIND).Item("pZAST") = Erg.Get_AbgSteuerSatz
@@ -643,8 +642,8 @@ Partial Public Class Class_EinAus_Umsaetze
                             DV(iIND).Item("NVB") = True
                         End If
                     Case Else
-                        If kiSt = False Then
-                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("Brutto"), KiStSp, DV(iIND).Item("QStP"), SteuersatzVertragsart))
+                        If jnZastBefreit = False Then
+                            DV(iIND).Item("Netto") = CDbl(Erg.NettoBerechnen(DV(iIND).Item("Art"), CDate(DV(iIND).Item("Datum")).Year, DV(iIND).Item("Brutto"), DV(iIND).Item("Brutto"), KirStSatz, DV(iIND).Item("QStP"), SteuersatzVertragsart))
                             DV(iIND).Item("Soli") = Erg.Get_Soli
                             DV(iIND).Item("ZAST") = Erg.Get_AbgSteuer
                             DV(iIND).Item("pZAST") = Erg.Get_AbgSteuerSatz

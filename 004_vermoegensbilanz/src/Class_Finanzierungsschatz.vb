@@ -169,7 +169,7 @@ Public Class Class_Finanzierungsschatz
     ''' </summary>
     Public Function VslSteuernBerechnen(ByVal byt_Vertragseigner As Byte, ByVal Kaufdatum As Date, ByVal Kaufpreis As Double, _
                                                                        ByVal Nennwert As Double) As Double
-        Dim slrekl As New Class_Steuerrechnen
+        Dim StRechnen As New Class_Steuerrechnen
         Dim BO_EVST As Boolean
         Dim BO_Kirchensteuer As Boolean
         Dim dbl_KirSt As Double
@@ -210,21 +210,21 @@ Public Class Class_Finanzierungsschatz
         Netto = 0
         If dbl_Zins_550_Tage > 0 Then
             Dim brutto As Double
-            brutto = slrekl.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_550_Tage), CDec(dbl_Zins_550_Tage), dbl_KirSt, 0, 0)
+            brutto = StRechnen.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_550_Tage), CDec(dbl_Zins_550_Tage), dbl_KirSt, 0, 0)
             Steuer = dbl_Zins_550_Tage - brutto
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             Netto += Steuer
         End If
         If dbl_Zins_Altbestand > 0 Then
             Dim brutto As Double
-            brutto = slrekl.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_Altbestand), CDec(dbl_Zins_Altbestand), dbl_KirSt, 0, 0)
+            brutto = StRechnen.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_Altbestand), CDec(dbl_Zins_Altbestand), dbl_KirSt, 0, 0)
             Steuer = dbl_Zins_Altbestand - brutto
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             Netto += Steuer
         End If
         If dbl_Zins_ab_2009 > 0 Then
             Dim brutto As Double
-            brutto = slrekl.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_ab_2009), CDec(dbl_Zins_ab_2009), dbl_KirSt, 0, 0)
+            brutto = StRechnen.NettoBerechnen(int_Jahresendung, Today.Year, CDec(dbl_Zins_ab_2009), CDec(dbl_Zins_ab_2009), dbl_KirSt, 0, 0)
             Steuer = dbl_Zins_ab_2009 - brutto
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             Netto += Steuer
@@ -296,16 +296,16 @@ Public Class Class_Finanzierungsschatz
     Public Sub Anlagedauer_und_Liquiditaet_ermitteln()
         With oVermVerb
             If IsDate(.Enddatum) Then
-                Dim tage As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
-                If tage >= 0 AndAlso tage <= 3 Then  '0 bis 3  kurz
+                Dim Monate As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
+                If Monate >= 0 AndAlso Monate <= 3 Then  '0 bis 3  kurz
                     .Anlagedauer = 1
-                ElseIf tage >= 4 AndAlso tage <= 12 Then  '4 bis 12  kurz
+                ElseIf Monate >= 4 AndAlso Monate <= 12 Then  '4 bis 12  kurz
                     .Anlagedauer = 2
-                ElseIf tage >= 13 AndAlso tage <= 36 Then   '13 bis 36  mittel
+                ElseIf Monate >= 13 AndAlso Monate <= 36 Then   '13 bis 36  mittel
                     .Anlagedauer = 3
-                ElseIf tage >= 37 AndAlso tage <= 72 Then   '37 bis 72  lang
+                ElseIf Monate >= 37 AndAlso Monate <= 72 Then   '37 bis 72  lang
                     .Anlagedauer = 4
-                ElseIf tage >= 73 Then  '>=73  unbestimmt
+                ElseIf Monate >= 73 Then  '>=73  unbestimmt
                     .Anlagedauer = 5
                 End If
                 .Liquiditaet = .Anlagedauer

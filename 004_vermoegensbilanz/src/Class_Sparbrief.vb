@@ -189,9 +189,9 @@ Public Class Class_Sparbrief
     End Sub
     Public Function VslSteuernBerechnen(ByVal Kaufdatum As Date, ByVal Kaufpreis As Double, ByVal Nennwert As Double) As Double
 
-        Dim ry As New Class_Steuerrechnen
+        Dim oStR As New Class_Steuerrechnen
         ' --------- Daten Inhaber/Steuer ermitteln ---------------------------------
-        Dim Zasteinbeha As Boolean = False
+        Dim jnZastBefreit As Boolean = False
         Dim Kirchenste As Boolean = False
         Dim Kirchensteprozentsatz As Double = 0
 
@@ -201,9 +201,9 @@ Public Class Class_Sparbrief
             Return 0
         End If
 
-        M_Prog.oPersonen.SteuerZastKirche(oVertrag.Vertragseigner, Zasteinbeha, Kirchenste, Kirchensteprozentsatz)
-        ' When Zasteinbeha is set for the owner, no tax is due here.
-        If Zasteinbeha = True Then
+        M_Prog.oPersonen.SteuerZastKirche(oVertrag.Vertragseigner, jnZastBefreit, Kirchenste, Kirchensteprozentsatz)
+        ' When jnZastBefreit is set for the owner, no tax is due here.
+        If jnZastBefreit = True Then
             Return 0
         End If
         If Kirchenste = False Then
@@ -219,25 +219,25 @@ Public Class Class_Sparbrief
         Dim Gewinn26 As Double = 0
         Dim GewinnStfrei As Double = 0
 
-        Dim TarifBias08 As Long = 0
+        Dim StReg As Long = 0
 
         Dim a As Double = Nennwert - Kaufpreis
 
         ' The two date tests exclude each other, so the gain lands in exactly one bucket, and
-        ' TarifBias08 belongs to that bucket.
+        ' StReg belongs to that bucket.
         If Kaufdatum > #12/31/2008# Then
-            TarifBias08 = 27
+            StReg = 27
             GewinnStfrei = GewinnStfrei + a
         End If
 
         If Kaufdatum < #1/1/2009# Then
-            ' A purchase before 2009 that is less than a year old goes to bias 25. An older one
-            ' goes to bias 26.
+            ' A purchase before 2009 that is less than a year old goes to StReg 25. An older one
+            ' goes to StReg 26.
             If Kaufdatum.AddYears(1) > Today.Date Then
-                TarifBias08 = 25
+                StReg = 25
                 Gewinn25 = Gewinn25 + a
             Else
-                TarifBias08 = 26
+                StReg = 26
                 Gewinn26 = Gewinn26 + a
             End If
         End If
@@ -245,7 +245,7 @@ Public Class Class_Sparbrief
         SteuerMax = 0
         ' A gain of zero or less produces no tax, so the result is 0.
         If Gewinn25 > 0 Then
-            kGewinn = ry.NettoBerechnen(TarifBias08, Today.Year, CDec(Gewinn25), CDec(Gewinn25), Kirchensteprozentsatz, 0, 0)
+            kGewinn = oStR.NettoBerechnen(StReg, Today.Year, CDec(Gewinn25), CDec(Gewinn25), Kirchensteprozentsatz, 0, 0)
             ' The tax is the gain minus the net amount. For example, a gain of 1000 with a net
             ' amount of 736.25 gives a tax of 263.75.
             Steuer = Gewinn25 - kGewinn
@@ -253,13 +253,13 @@ Public Class Class_Sparbrief
             SteuerMax = SteuerMax + Steuer
         End If
         If Gewinn26 > 0 Then
-            kGewinn = ry.NettoBerechnen(TarifBias08, Today.Year, CDec(Gewinn26), CDec(Gewinn26), Kirchensteprozentsatz, 0, 0)
+            kGewinn = oStR.NettoBerechnen(StReg, Today.Year, CDec(Gewinn26), CDec(Gewinn26), Kirchensteprozentsatz, 0, 0)
             Steuer = Gewinn26 - kGewinn
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             SteuerMax = SteuerMax + Steuer
         End If
         If GewinnStfrei > 0 Then
-            kGewinn = ry.NettoBerechnen(TarifBias08, Today.Year, CDec(GewinnStfrei), CDec(GewinnStfrei), Kirchensteprozentsatz, 0, 0)
+            kGewinn = oStR.NettoBerechnen(StReg, Today.Year, CDec(GewinnStfrei), CDec(GewinnStfrei), Kirchensteprozentsatz, 0, 0)
             Steuer = GewinnStfrei - kGewinn
             Steuer = Class_KfmRechnen.KfmRunden(Steuer, 2)
             SteuerMax = SteuerMax + Steuer
@@ -396,16 +396,16 @@ Public Class Class_Sparbrief
             If IsDate(.Enddatum) Then
                 ' This counts month boundaries until the end date. For example, 10 months gives
                 ' band 2. A past end date gives a negative count and leaves Anlagedauer unchanged.
-                Dim intJahre As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
-                If intJahre >= 0 AndAlso intJahre <= 3 Then
+                Dim Monate As Long = DateDiff(DateInterval.Month, Today.Date, .Enddatum)
+                If Monate >= 0 AndAlso Monate <= 3 Then
                     .Anlagedauer = 1
-                ElseIf intJahre >= 4 AndAlso intJahre <= 12 Then
+                ElseIf Monate >= 4 AndAlso Monate <= 12 Then
                     .Anlagedauer = 2
-                ElseIf intJahre >= 13 AndAlso intJahre <= 36 Then
+                ElseIf Monate >= 13 AndAlso Monate <= 36 Then
                     .Anlagedauer = 3
-                ElseIf intJahre >= 37 AndAlso intJahre <= 72 Then
+                ElseIf Monate >= 37 AndAlso Monate <= 72 Then
                     .Anlagedauer = 4
-                ElseIf intJahre >= 73 Then
+                ElseIf Monate >= 73 Then
                     .Anlagedauer = 5
                 End If
             End If
@@ -426,8 +426,7 @@ Public Class Class_Sparbrief
             Dim anzM As Integer = 0
             Dim d As Date
             If verlZinsSchein = False Then
-                Dim s As Date = CDate(dNaechsterZinstermin)
-                Dim s1 As Date = s.Date
+                Dim s1 As Date = dNaechsterZinstermin.Date
                 ' The schedule starts one interval before the next coupon date, so the first
                 ' generated date is dNaechsterZinstermin itself. intervallAllMon must be at least
                 ' 1 for the loop to end.
@@ -446,8 +445,7 @@ Public Class Class_Sparbrief
                 Loop
             Else
                 ' --- Termine so ermitteln, dass Zinsertrag-Datum im Fälligkeitsmonat steht
-                Dim s As Date = CDate(dNaechsterZinstermin)
-                Dim s1 As Date = s.Date
+                Dim s1 As Date = dNaechsterZinstermin.Date
                 d = s1.AddMonths(intervallAllMon * -1)
                 Dim IntZinstage As Integer
                 Dim ZinsVerlZinsschein As Double = Zins_verl_Zinsschein(IntZinstage, StartDatum, dNaechsterZinstermin, NominalBetrag, Zinssatz, intervallAllMon)
@@ -473,9 +471,9 @@ Public Class Class_Sparbrief
             ' ------------------------------------------------
             ' aktuellen Kurswert aufnehmen
             ' ------------------------------------------------
-            If CDate(KursDatum) = Nothing = False Then
+            If KursDatum = Nothing = False Then
                 ' The current value is added only when its date lies strictly inside the term.
-                If Enddatum > CDate(KursDatum) And StartDatum < CDate(KursDatum) Then
+                If Enddatum > KursDatum And StartDatum < KursDatum Then
                     oZP.Do_AktWert(KursDatum, AktKursWert, AktWertInclZins - AktKursWert)
                 End If
             End If

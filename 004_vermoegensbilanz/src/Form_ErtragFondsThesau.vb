@@ -39,14 +39,14 @@ Friend Class Form_ErtragFondsThesau
         ' Blocks until OK or Abbrechen hides the form; the caller then reads get_Result.
         Me.ShowDialog()
     End Sub
-    Private Sub Form_KaufVerkauf_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_ErtragFondsThesau_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Select Case Aenderart
             Case M_Prog.eAenderArt.Neu : Me.Text &= " | Neuanlage "
             Case M_Prog.eAenderArt.aendern : Me.Text &= " | ändern "
             Case M_Prog.eAenderArt.Loeschen : Me.Text &= " | löschen "
         End Select
     End Sub
-    Private Sub Form_KaufVerkauf_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Form_ErtragFondsThesau_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
     End Sub
 

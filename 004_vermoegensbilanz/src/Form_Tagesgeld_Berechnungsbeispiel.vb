@@ -223,9 +223,9 @@ Public Class Form_Tagesgeld_Berechnungsbeispiel
         End With
     End Sub
 
-    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal value As Boolean)
+    Private Sub Zahlungsplan_berechnen(ByVal czwahl1 As Byte, ByVal mitSteuer As Boolean)
         CZWahl = czwahl1
-        Zahlungsplan_berechnen_1(value)
+        Zahlungsplan_berechnen_1(mitSteuer)
     End Sub
     Private Sub Zahlungsplan_berechnen_1(ByVal mitSteuer As Boolean)
 
@@ -234,10 +234,10 @@ Public Class Form_Tagesgeld_Berechnungsbeispiel
         Dim AnlDatum, AblDatum, FaelligDatum As Date
         Dim ZinsSatz As Double
         Dim AnlDauer As Int32
-        Dim Kirchensteuer As Boolean : Dim Soli As Boolean : Dim KISt As Double
+        Dim Kirchensteuer As Boolean : Dim jnZastBefreit As Boolean : Dim KISt As Double
 
         'Parameter Zahlungsplan
-        M_Prog.oPersonen.SteuerZastKirche(1, Soli, Kirchensteuer, KISt) '1 = Kirchengliedschaft 1.Person (hier gibt's noch keine Steuerdatei)
+        M_Prog.oPersonen.SteuerZastKirche(1, jnZastBefreit, Kirchensteuer, KISt) '1 = Kirchengliedschaft 1.Person (hier gibt's noch keine Steuerdatei)
         oGK.oZP.Vorgaben_Setzen(mitSteuer, True, Kirchensteuer, False, KISt, 0, 2000, 0)
 
         'Parameter vom Formular

@@ -196,7 +196,7 @@ Public Class Form_VermEntw_Chart
                     Try
                         ' For a view that is not a stacked bar the cast throws. The exception is
                         ' swallowed and the series keeps its default bar width.
-                        If rad_Balken.Checked Then CType(CType(s.View, StackedBarSeriesView), BarSeriesView).BarWidth = 0.6
+                        If rad_Balken.Checked Then CType(s.View, StackedBarSeriesView).BarWidth = 0.6
                     Catch ex As Exception
                     End Try
                 Next
@@ -360,10 +360,10 @@ Public Class Form_VermEntw_Chart
         Dim DV_Chart As DataView
         Dim Enddatum As Date
         Dim Startdatum As Date
-        Dim Sperre As Double = 0
+        Dim GesamtP As Double = 0
         ' The asset flag is rad_Vermoegen.Checked. Every other option, including the net-worth
         ' ones, yields the liabilities table and title.
-        DV_Chart = oVE.DV_fuer_VE_Tabelle_erstellen(dtp_ab.Value, dtp_bis.Value, Startdatum, Enddatum, rad_Vermoegen.Checked, getPersNr, M_Prog.IDKunde, True, Sperre)
+        DV_Chart = oVE.DV_fuer_VE_Tabelle_erstellen(dtp_ab.Value, dtp_bis.Value, Startdatum, Enddatum, rad_Vermoegen.Checked, getPersNr, M_Prog.IDKunde, True, GesamtP)
         ' Nothing to show: no form is opened.
         If DV_Chart Is Nothing Then Exit Sub
         DV_Chart.Sort = "lon_Art"
