@@ -258,7 +258,6 @@ Partial Public Class Form_Einstellungen
     Private oToolTipGespeichert As System.Windows.Forms.ToolTip
 
     Private Sub but_WPStops_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_WPStops.Click
-        Dim ToolTip1 As System.Windows.Forms.ToolTip
 
         ' The Tags are filled again from the text boxes on every click, so the in-place scaling
         ' does not add up over repeated saves.
@@ -310,10 +309,9 @@ Partial Public Class Form_Einstellungen
         End If
 
         If oToolTipGespeichert Is Nothing Then oToolTipGespeichert = New System.Windows.Forms.ToolTip
-        ToolTip1 = oToolTipGespeichert
-        ToolTip1.ToolTipTitle = "Daten wurden gespeichert"
-        ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
-        ToolTip1.Show(" ", but_WPStops, (-60), (-60), 1500)
+        oToolTipGespeichert.ToolTipTitle = "Daten wurden gespeichert"
+        oToolTipGespeichert.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        oToolTipGespeichert.Show(" ", but_WPStops, (-60), (-60), 1500)
     End Sub
 
     Private Function StopsValidierung() As Boolean

@@ -286,12 +286,11 @@ Partial Public Class Form_ImmoAnnuDarlehen
         AenderArt = eAenderArt.Aendern
 
         If SpeichernToolTip IsNot Nothing Then SpeichernToolTip.Dispose()
-        Dim ToolTip As New ToolTip
-        SpeichernToolTip = ToolTip
-        ToolTip.ToolTipTitle = "Darlehen wurde gespeichert"
-        ToolTip.ToolTipIcon = ToolTipIcon.Info
+        SpeichernToolTip = New ToolTip
+        SpeichernToolTip.ToolTipTitle = "Darlehen wurde gespeichert"
+        SpeichernToolTip.ToolTipIcon = ToolTipIcon.Info
         ' The confirmation tooltip appears above the button and disappears after 1500 ms.
-        ToolTip.Show(" ", but_Speichern, -20, -60, 1500)
+        SpeichernToolTip.Show(" ", but_Speichern, -20, -60, 1500)
     End Sub
 
     Private SpeichernToolTip As ToolTip
