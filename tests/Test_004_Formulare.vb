@@ -59,8 +59,9 @@ Public Class Test_004_Formulare
         Dim Offen As String = "nicht geöffnet: " & GetType(T).Name
         Dim Fehler As Exception = Nothing, Bereit As Boolean = False
         ' Under Mono the forms inside a dialog are enabled again only once the program waits in it (Class_Fenster,
-        ' Application.Idle), as a user finds it: the dialog is worked after that.
-        Dim Leerlauf As EventHandler = Sub() Bereit = Application.OpenForms.OfType(Of T).Any(Function(x) x.Visible)
+        ' Application.Idle), as a user finds it: the dialog is worked after that, and only once its Shown handler has
+        ' returned (Mono raises Shown inside the dialog's first showing, so a message box there lets it wait before).
+        Dim Leerlauf As EventHandler = Sub() Bereit = Application.OpenForms.OfType(Of T).Any(Function(x) x.Visible AndAlso Gezeigt(x))
         AddHandler Application.Idle, Leerlauf
         Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
@@ -92,6 +93,13 @@ Public Class Test_004_Formulare
         End Try
         If Fehler IsNot Nothing Then Throw New Exception("in " & GetType(T).Name, Fehler)
         Return Offen
+    End Function
+
+    Private Shared ReadOnly ShownGemeldet As Reflection.FieldInfo = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+    ''' <summary>Whether the form's Shown event has been raised and its handlers have returned (Mono's shown_raised; True where it is missing).</summary>
+    Private Shared Function Gezeigt(ByVal f As Form) As Boolean
+        Return ShownGemeldet Is Nothing OrElse CBool(ShownGemeldet.GetValue(f))
     End Function
 
     ''' <summary>New entry of the given category and type as chosen in Form_Wahl; Eingabe works the dialog T that opens then.</summary>
