@@ -100,4 +100,16 @@ Public Class Test_004_Datensicherung
         Assert.Contains("DB-Import: Importdatei kann nicht geöffnet werden.", Meldungen.Abholen())
     End Sub
 
+    <Fact>
+    Public Sub Verschluesselte_Datei_wird_wieder_entschluesselt()
+        Dim Datei As String = Path.Combine(Path.GetDirectoryName(Archiv()), "test.pdf")
+        Dim Inhalt As Byte() = Enumerable.Range(0, 1000).Select(Function(i) CByte(i Mod 256)).ToArray
+        File.WriteAllBytes(Datei, Inhalt)
+        ' each with a new instance, as the main window's handlers do
+        Call New Class_DateiVerschluesseln().Datei_verschluesseln(Datei, Datei & "1")
+        File.Delete(Datei)
+        Call New Class_DateiVerschluesseln().Datei_entschluesseln(Datei & "1", Datei)
+        Assert.Equal(Inhalt, File.ReadAllBytes(Datei))
+    End Sub
+
 End Class

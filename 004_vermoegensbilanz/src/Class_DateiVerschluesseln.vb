@@ -6,6 +6,9 @@ Imports System.Security.Cryptography
 
 Friend Class Class_DateiVerschluesseln
 
+    ' The key of the last encryption; decryption needs the same one, also through another instance.
+    Private Shared Key As String
+
 #Region "Prozeduren"
 
     Public Sub ZeroMemory(ByVal addr As IntPtr, ByVal size As Integer)
@@ -81,14 +84,13 @@ Friend Class Class_DateiVerschluesseln
     End Sub 'DecryptFile
 
     Public Sub Datei_verschluesseln(ByVal pfaddatei As String, ByVal pfaddateivers As String)
-        Dim Key As String = GenerateKey()
+        Key = GenerateKey()
         Dim hGlobal As GCHandle = GCHandle.Alloc(Key, GCHandleType.Pinned)
         EncryptFile(pfaddatei, pfaddateivers, Key)
         hGlobal.Free()
     End Sub
 
     Public Sub Datei_entschluesseln(ByVal pfaddateivers As String, ByVal pfaddatei As String)
-        Dim Key As String = GenerateKey()
         Dim hGlobal As GCHandle = GCHandle.Alloc(Key, GCHandleType.Pinned)
         DecryptFile(pfaddateivers, pfaddatei, Key)
         ZeroMemory(hGlobal.AddrOfPinnedObject(), (Key.Length) * 2)
