@@ -178,4 +178,22 @@ Public Class Test_004_Gemeinsam
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Monat_im_Feld_mit_Maske_wird_geprueft()
+        Dim f As New Form
+        Dim m As New MaskedTextBox With {.Name = "txtmAb", .Text = "032024"}
+        f.Controls.Add(m)
+        Dim oForm As New Class_Fenster(f)
+        oForm.MaskedTextBox_Validating(m, New System.ComponentModel.CancelEventArgs)
+        Assert.Equal(New Date(2024, 3, 1), m.Tag)
+        Assert.Equal("03.2024", m.Text)
+        ' month 13: the field's hint opens and Tag marks the value as empty
+        m.Text = "132024"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Feldfehler)(Sub() oForm.MaskedTextBox_Validating(m, New System.ComponentModel.CancelEventArgs),
+                                                                          Sub(d) d.but_OK.PerformClick()))
+        Assert.Equal(DateTime.MinValue, m.Tag)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Dispose()
+    End Sub
+
 End Class

@@ -1080,7 +1080,7 @@ Public Class Class_Fenster
     Public Sub ValiMMJJJJ(ByVal ctrl As Control)
         'Überprüfung Monat/Jahr einer Textbox, Ausgabe im Format MM.JJJJ
         Dim EingabeDatum As Date
-        If TypeOf ctrl Is TextBox Then
+        If TypeOf ctrl Is TextBoxBase Then
             Try
                 If ctrl.Text = "" Or ctrl.Text = "MM.JJJJ" Then
                     'kein äquivalent
@@ -1117,7 +1117,7 @@ Public Class Class_Fenster
                 Dim zciLeft As Integer
                 Dim zciTop As Integer
                 Position(ctrl, zciLeft, zciTop)
-                formFehler = New Form_Feldfehler(zciLeft, zciTop, CType(ctrl, TextBox), sFT)
+                formFehler = New Form_Feldfehler(zciLeft, zciTop, CType(ctrl, TextBoxBase), sFT)
                 formFehler.ShowDialog()
                 ctrl.Focus()
             End Try

@@ -1,10 +1,10 @@
 Option Strict On
 Public Class Form_Feldfehler
-    Dim tb As TextBox
+    Dim tb As TextBoxBase
     Dim sDsave As String
     Dim farbe As Color
     Dim x1, y1 As Integer
-    Sub New(ByVal x As Integer, ByVal y As Integer, ByVal tb1 As TextBox, ByVal Fehlertext As String)
+    Sub New(ByVal x As Integer, ByVal y As Integer, ByVal tb1 As TextBoxBase, ByVal Fehlertext As String)
         ' Dieser Aufruf ist für den Windows Form-Designer erforderlich.
         InitializeComponent()
         x1 = x
