@@ -196,4 +196,17 @@ Public Class Test_004_Gemeinsam
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Testfenster_zeigt_ein_leeres_Datum()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        ' Extras > "TEST-Nur in Entwicklung sichtbar", its button "Datum lesen"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_TESTEN)(Sub() Hauptfenster.Aufrufen(f, "TEST_TSMI_Click", Nothing, Nothing),
+                                                                      Sub(d)
+                                                                          d.Button12.PerformClick()
+                                                                          d.Close()
+                                                                      End Sub))
+        Assert.Equal(": ", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

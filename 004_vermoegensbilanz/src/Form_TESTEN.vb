@@ -225,7 +225,7 @@ Public Class Form_TESTEN
 
         End If
 
-        MessageBox.Show(datum.ToString)
+        MessageBox.Show(CStr(datum))
 
 
     End Sub
