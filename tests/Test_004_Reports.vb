@@ -322,6 +322,26 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' The asset chart view (menu Diagramme) with an asset whose value is empty: its category and its entry count 0,
+    ''' in the bars of both sides and in the bars of the single assets.
+    ''' </summary>
+    <Fact>
+    Public Sub Vermoegensdiagramme_mit_einem_Wert_ohne_Betrag()
+        Dim f As Form_Main = MitBargeld()
+        MitGirokonto()
+        Test_004_Formulare.Sql("UPDATE VermVerb SET wae_WertAktuell = NULL WHERE txt_Art1 = 'Tresor'")
+        Hauptfenster.Aufrufen(f, "DiagrammeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim c As Form_VermVerbChart = f.PanelF.Controls.OfType(Of Form_VermVerbChart).Single
+        Dim Betraege As Func(Of Object, String) = Function(d) String.Join("|", CType(d, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("Kategorie").ToString & "=" & r("Betrag").ToString))
+        Assert.Equal("Bargeld=0|Bankguthaben=1234,56", Betraege(c.ChartControlBarVV.DataSource))
+        c.rad_Balken.Checked = True
+        c.rad_Verm.Checked = True
+        Assert.Equal("Bargeld  Tresor=0|Girokonto=1234,56", Betraege(c.ChartControlPie.DataSource))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     <Fact>
     Public Sub Depotliste_der_Wertpapieransicht_als_PDF()
         Dim f As Form_Main = Nothing, IDs As Guid() = Nothing

@@ -416,7 +416,7 @@ Public Class Class_VermVerb
                 aktBetrag = 0
             End If
             aktKat = DV(i)("txt_Kategorie").ToString
-            aktBetrag += CDec(DV(i)("wae_WertAktuell"))
+            aktBetrag += AusDB(DV(i)("wae_WertAktuell"), 4)
             aktVV = DV(i)("jn__VermFord")
 
         Next
@@ -498,7 +498,7 @@ Public Class Class_VermVerb
             ' The Kategorie column holds each entry's name, so this table has the same shape as
             ' the category table.
             newrow("Kategorie") = DV(i)("txt_Bezeichnung").ToString
-            newrow("Betrag") = CDec(DV(i)("wae_WertAktuell"))
+            newrow("Betrag") = AusDB(DV(i)("wae_WertAktuell"), 4)
             Get_VVEinzelnInDTFuerDiagramm.Rows.Add(newrow)
         Next
 
@@ -782,23 +782,23 @@ Public Class Class_VermVerb
         For index = 0 To DV.Count - 1
             index2 = AusDB(DV(index)("byt_Sicherheit"), 1)
             If index2 = 0 Then
-                Sicherheiten(0) += DV(index)("wae_WertAktuell")
+                Sicherheiten(0) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "(nicht zugeordnet)"
             ElseIf index2 = 1 Then
-                Sicherheiten(1) += DV(index)("wae_WertAktuell")
+                Sicherheiten(1) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 ' Choose is 1-based, so security class 1 takes myRisikoStringArray(0).
                 DV(index)("schluesseltext") = Choose(AusDB(DV(index)("byt_Sicherheit"), 1), myRisikoStringArray)
             ElseIf index2 = 2 Then
-                Sicherheiten(2) += DV(index)("wae_WertAktuell")
+                Sicherheiten(2) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = Choose(AusDB(DV(index)("byt_Sicherheit"), 1), myRisikoStringArray)
             ElseIf index2 = 3 Then
-                Sicherheiten(3) += DV(index)("wae_WertAktuell")
+                Sicherheiten(3) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = Choose(AusDB(DV(index)("byt_Sicherheit"), 1), myRisikoStringArray)
             ElseIf index2 = 4 Then
-                Sicherheiten(4) += DV(index)("wae_WertAktuell")
+                Sicherheiten(4) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = Choose(AusDB(DV(index)("byt_Sicherheit"), 1), myRisikoStringArray)
             ElseIf index2 = 5 Then
-                Sicherheiten(5) += DV(index)("wae_WertAktuell")
+                Sicherheiten(5) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = Choose(AusDB(DV(index)("byt_Sicherheit"), 1), myRisikoStringArray)
 
             End If
@@ -883,25 +883,25 @@ Public Class Class_VermVerb
         For index = 0 To DV.Count - 1
             index2 = AusDB(DV(index)("byt_Liquiditaet"), 1)
             If index2 = 0 Then
-                Liquiditaeten(0) += DV(index)("wae_WertAktuell")
+                Liquiditaeten(0) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "(nicht zugeordnet)"
             ElseIf index2 = 1 Then
-                Liquiditaeten(1) += DV(index)("wae_WertAktuell")
+                Liquiditaeten(1) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "sofort-kurzfristig verfügbar"
             ElseIf index2 = 2 Then
-                Liquiditaeten(2) += DV(index)("wae_WertAktuell")
+                Liquiditaeten(2) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "bis zu 1 Jahr"
             ElseIf index2 = 3 Then
-                Liquiditaeten(3) += DV(index)("wae_WertAktuell")
+                Liquiditaeten(3) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "1-3 Jahre"
             ElseIf index2 = 4 Then
-                Liquiditaeten(4) += DV(index)("wae_WertAktuell")
+                Liquiditaeten(4) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "3-6 Jahre"
             ElseIf index2 = 5 Then
-                Liquiditaeten(5) += DV(index)("wae_WertAktuell")
+                Liquiditaeten(5) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "ab 6 Jahre"
             ElseIf index2 = 6 Then
-                Liquiditaeten(6) += DV(index)("wae_WertAktuell")
+                Liquiditaeten(6) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "sehr schlecht / nicht liquidierbar"
             End If
         Next
@@ -981,32 +981,32 @@ Public Class Class_VermVerb
         For index = 0 To DV.Count - 1
             index2 = AusDB(DV(index)("byt_Verwendung"), 1)
             If index2 = 0 Then
-                Verwendungen(0) += DV(index)("wae_WertAktuell")
+                Verwendungen(0) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "(nicht" & vbNewLine & "zugeordnet)"
                 ' lfdNr is stored per row next to the label.
                 DV(index)("lfdNr") = 1
             ElseIf index2 = 1 Then
-                Verwendungen(1) += DV(index)("wae_WertAktuell")
+                Verwendungen(1) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Zahlungsverkehr"
                 DV(index)("lfdNr") = 2
             ElseIf index2 = 2 Then
-                Verwendungen(2) += DV(index)("wae_WertAktuell")
+                Verwendungen(2) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Eiserne Reserve"
                 DV(index)("lfdNr") = 3
             ElseIf index2 = 3 Then
-                Verwendungen(3) += DV(index)("wae_WertAktuell")
+                Verwendungen(3) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Zwecksparen"
                 DV(index)("lfdNr") = 4
             ElseIf index2 = 4 Then
-                Verwendungen(5) += DV(index)("wae_WertAktuell")
+                Verwendungen(5) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Altersvorsorge"
                 DV(index)("lfdNr") = 5
             ElseIf index2 = 5 Then
-                Verwendungen(4) += DV(index)("wae_WertAktuell")
+                Verwendungen(4) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Vermögen"
                 DV(index)("lfdNr") = 6
             ElseIf index2 = 6 Then
-                Verwendungen(6) += DV(index)("wae_WertAktuell")
+                Verwendungen(6) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Spekulation"
                 DV(index)("lfdNr") = 7
             End If
