@@ -342,6 +342,24 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' Class_VermVerb's sums by security, liquidity and use, for cash kept for retirement (use 4) beside an account
+    ''' without a value.
+    ''' </summary>
+    <Fact>
+    Public Sub Sicherheit_Liquiditaet_Verwendung_auch_nach_der_Bilanz()
+        Dim f As Form_Main = MitBargeld()
+        MitGirokonto()
+        Test_004_Formulare.Sql("UPDATE VermVerb SET byt_Verwendung = 4 WHERE txt_Art1 = 'Tresor'")
+        Test_004_Formulare.Sql("UPDATE VermVerb SET wae_WertAktuell = NULL WHERE txt_Art1 = 'Girokonto'")
+        Dim v As New Class_VermVerb
+        Dim SLV As DataTable = v.Get_SLV_Daten(1, False, 0, {"1", "2", "3", "4", "5"})
+        Assert.Equal(500.0, CDbl(SLV.Select("Art = 'v' AND Beschreibung = 'Altersvorsorge'").Single()("Betrag")))
+        Assert.Equal(0.0, CDbl(SLV.Select("Art = 'v' AND Beschreibung = 'Vermögen'").Single()("Betrag")))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     <Fact>
     Public Sub Depotliste_der_Wertpapieransicht_als_PDF()
         Dim f As Form_Main = Nothing, IDs As Guid() = Nothing

@@ -998,11 +998,11 @@ Public Class Class_VermVerb
                 DV(index)("schluesseltext") = "Zwecksparen"
                 DV(index)("lfdNr") = 4
             ElseIf index2 = 4 Then
-                Verwendungen(5) += AusDB(DV(index)("wae_WertAktuell"), 4)
+                Verwendungen(4) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Altersvorsorge"
                 DV(index)("lfdNr") = 5
             ElseIf index2 = 5 Then
-                Verwendungen(4) += AusDB(DV(index)("wae_WertAktuell"), 4)
+                Verwendungen(5) += AusDB(DV(index)("wae_WertAktuell"), 4)
                 DV(index)("schluesseltext") = "Vermögen"
                 DV(index)("lfdNr") = 6
             ElseIf index2 = 6 Then
