@@ -344,7 +344,7 @@ Public Class Test_004_Reports
 
     ''' <summary>
     ''' Class_VermVerb's sums by security, liquidity and use, for cash kept for retirement (use 4) beside an account
-    ''' without a value.
+    ''' without a value; asked for again after the balance was loaded, they read the stored uses anew.
     ''' </summary>
     <Fact>
     Public Sub Sicherheit_Liquiditaet_Verwendung_auch_nach_der_Bilanz()
@@ -356,6 +356,8 @@ Public Class Test_004_Reports
         Dim SLV As DataTable = v.Get_SLV_Daten(1, False, 0, {"1", "2", "3", "4", "5"})
         Assert.Equal(500.0, CDbl(SLV.Select("Art = 'v' AND Beschreibung = 'Altersvorsorge'").Single()("Betrag")))
         Assert.Equal(0.0, CDbl(SLV.Select("Art = 'v' AND Beschreibung = 'Vermögen'").Single()("Betrag")))
+        v.Aus_DB_fuellen(True)
+        Assert.Equal(500D, v.Get_Verwendung(1, False, 0, False)(4))
         Assert.Equal("", Meldungen.Abholen())
         Hauptfenster.Schliessen(f)
     End Sub

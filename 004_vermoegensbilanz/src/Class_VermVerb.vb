@@ -7,8 +7,8 @@ Public Class Class_VermVerb
     Dim DT As DataTable = New DataTable
     Dim DV As DataView
     ''' <summary>
-    ''' Set only by SLV_DatenInDtLaden. While True, the security, liquidity and use getters reuse DT
-    ''' unless asked to reload.
+    ''' Set by SLV_DatenInDtLaden and cleared by Aus_DB_fuellen. While True, the security, liquidity
+    ''' and use getters reuse DT unless asked to reload.
     ''' </summary>
     Dim DT_SLV_gefuellt As Boolean = False
     ''' <summary>
@@ -102,6 +102,9 @@ Public Class Class_VermVerb
         ' A new view on every load. Views handed out before this point no longer belong to the
         ' class.
         DV = New DataView(DT)
+        ' The rows loaded here lack security, liquidity and use and include the depots, so those
+        ' getters have to load anew.
+        DT_SLV_gefuellt = False
     End Sub
 
 
