@@ -362,6 +362,33 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' Class_VermVerb's asset table report on the loaded balance shows the liability as negative each time it is
+    ''' made, and leaves the balance's sums as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub Assettabelle_laesst_die_Bilanz_unveraendert()
+        Dim f As Form_Main = MitBargeld()
+        Dim s As New Form_Sonstiges
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Sonstiges)(Sub() s.AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "", ""),
+                                                                        Sub(d)
+                                                                            d.txt_Bezeichnung.Text = "Privatdarlehen Onkel"
+                                                                            d.txtwWertAktuell.Text = "2.500,00"
+                                                                            d.but_ok.PerformClick()
+                                                                        End Sub))
+        s.Dispose()
+        Dim v As New Class_VermVerb
+        v.Aus_DB_fuellen(True)
+        Dim Verbindlichkeit As Func(Of Double) = Function() CDbl(CType(v.Report_Assets(3, 3, False, 0).DataSource, DataTable).Select("lon_Art = 199999").Single()("wae_Wertaktuell"))
+        Assert.Equal(-2500.0, Verbindlichkeit())
+        Dim Verm, Verb As Double
+        v.Get_VVSummen(Verm, Verb, False, 0)
+        Assert.Equal(2500.0, Verb)
+        Assert.Equal(-2500.0, Verbindlichkeit())
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     <Fact>
     Public Sub Depotliste_der_Wertpapieransicht_als_PDF()
         Dim f As Form_Main = Nothing, IDs As Guid() = Nothing

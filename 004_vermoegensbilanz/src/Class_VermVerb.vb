@@ -1469,8 +1469,8 @@ Public Class Class_VermVerb
 
         'Verbindlichkeiten in + umwandeln, damit später bei AssetDB_erstellen und "richtiges Vorzeichen" verbucht werden kann
         For Each irow In get_DT.Rows
-            ' Flips the sign of every liability row in the shared DT. The change stays in DT and
-            ' in every view on it until the table is reloaded, and a second call flips it back.
+            ' Flips the sign of every liability row in the shared DT. The loop after
+            ' AssetDB_erstellen flips it back.
             If irow("jn__VermFord") = False Then
                 irow("wae_WertAktuell") = irow("wae_wertaktuell") * -1
             End If
@@ -1482,6 +1482,12 @@ Public Class Class_VermVerb
         ' AssetDB_erstellen reads DV with whatever sort, RowFilter and owner values the last Get_
         ' call left. verm1Verb2Alle3x and NichtMitzaehlenx are not applied here.
         AssetDB_erstellen(asDT, Verschuldungsgrad)
+
+        For Each irow In get_DT.Rows
+            If irow("jn__VermFord") = False Then
+                irow("wae_WertAktuell") = irow("wae_wertaktuell") * -1
+            End If
+        Next
 
         meineRepDDL = ""
         meineRepDDL = "XRAssets.repx"
