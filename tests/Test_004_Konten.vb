@@ -113,18 +113,24 @@ Public Class Test_004_Konten
         Assert.Equal("", Meldungen.Abholen())
         Dim ID As Object = Test_004_Formulare.Sql("SELECT ID FROM Vertrag WHERE txt_Vertragsnummer = 'TG 4711' AND lon_VArt = 102010200")
         Assert.IsType(Of Guid)(ID)
-        Dim Typ As String = "", Bis As String = "", Ertrag As String = "x", Ertraege As Integer = -1
+        Dim Typ As String = "", Bis As String = "", Zinsen As String = "", Ertrag As String = "x", Ertraege As Integer = -1
         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Girokonto)(Sub() M_Prog.Dialogaufruf(M_Prog.eAbsender.Vertrag, 1, CType(ID, Guid), M_Prog.eAenderArt.Aendern),
                                                                         Sub(d)
                                                                             Typ = d.comiKontoTyp.Text
                                                                             ' the call-money example: a duration of 12 months gives "Anlage bis"
                                                                             Test_004_Formulare.Bedienen(Of Form_Tagesgeld_Berechnungsbeispiel)(Sub() d.but_Beispielberechnung.PerformClick(),
                                                                                                                                               Sub(b)
+                                                                                                                                                  b.DTP_Anlagedatum.Value = #1/15/2025#
+                                                                                                                                                  b.DTP_faellig.Value = #1/15/2025#
                                                                                                                                                   b.TxtiAnlagedauer.Focus()
                                                                                                                                                   b.TxtiAnlagedauer.Text = "12"
                                                                                                                                                   b.but_Berechnen.Focus()
                                                                                                                                                   b.but_Berechnen.PerformClick()
                                                                                                                                                   Bis = b.DTP_Anlagedatum.Value.ToShortDateString & "|" & b.txtdAnlageBis.Text
+                                                                                                                                                  ' the interest with tax switched on in the plan's chart: person 1 pays no church tax
+                                                                                                                                                  Zinsen = b.lblwGesamtzins.Text
+                                                                                                                                                  b.PanelDiaZP.Controls.OfType(Of Form_ChartZP).Single.Chk_ZastAbzug.Checked = True
+                                                                                                                                                  Zinsen &= "|" & b.lblwGesamtzins.Text
                                                                                                                                                   b.but_schliessen.PerformClick()
                                                                                                                                               End Sub)
                                                                             ' interest income entered on its tab is listed there
@@ -145,6 +151,8 @@ Public Class Test_004_Konten
         Assert.Equal(1, Ertraege)
         Assert.Equal("Tagesgeld", Typ)
         Assert.Equal(CDate(Bis.Split("|"c)(0)).AddMonths(12).ToShortDateString, Bis.Split("|"c)(1))
+        ' 2 % on 5.000,00 for a year, paid monthly: with tax 25 % and 5,5 % of it are taken from each payment
+        Assert.Equal("100,93|74,10", Zinsen)
         f.Dispose()
     End Sub
 

@@ -1097,7 +1097,7 @@ Public Class Class_Zahlungsplan
 
             ' The gross Double values are passed in as Decimal. Without ZASTAbSt the gross amount
             ' is returned unchanged.
-            Ret = cSt.NettoBerechnen(1L, Datum.Year, Brutto, Brutto, prKirSt, IIf(jnQuSt, prQuSt, 0), 0)
+            Ret = cSt.NettoBerechnen(1L, Datum.Year, Brutto, Brutto, IIf(jnKirSt, prKirSt, 0), IIf(jnQuSt, prQuSt, 0), 0)
         End If
 
         Return Ret
