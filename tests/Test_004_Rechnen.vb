@@ -2,7 +2,8 @@ Imports vermoegensbilanz
 Imports Xunit
 
 ''' <summary>
-''' Rechenregeln von 004: der effektive Jahreszins nach PAngV 2000 (Class_EffZiPAngV2000).
+''' Rechenregeln von 004: der effektive Jahreszins nach PAngV 2000 (Class_EffZiPAngV2000), die Bruttozinsen eines
+''' Zahlungsplans (Class_Zahlungsplan).
 ''' </summary>
 Public Class Test_004_Rechnen
 
@@ -32,6 +33,20 @@ Public Class Test_004_Rechnen
         eff = New Class_EffZiPAngV2000
         eff.Hinzu(Date.Today, 0)
         Assert.Equal(Double.MinValue, eff.GetEffzinssatz)
+    End Sub
+
+    <Fact>
+    Public Sub Zahlungsplan_Bruttozinsen_mit_Einzahlung()
+        ' 10000 zu 2 % angelegt, nach einem halben Jahr 1000 eingezahlt, Zinsen nach einem Jahr ausgezahlt:
+        ' 100 + 110 brutto; die Einzahlung selbst zahlt keine Zinsen
+        Dim zp As New Class_Zahlungsplan
+        zp.Vorgaben_Setzen(False, False, False, False, 0, 0, 2000, 0)
+        zp.Do_Anlage(#1/1/2020#, 2, 10000)
+        zp.Do_Einzahlung(#7/1/2020#, 1000)
+        zp.Do_Zinsauszahlung(#1/1/2021#)
+        zp.Do_EndeOhneZinskapitalisierung(#1/1/2022#)
+        zp.Zahlungsplan_berechnen()
+        Assert.Equal(210.0, zp.GetZinsBruttoBisDatum(#1/2/2021#), 6)
     End Sub
 
     <Fact>

@@ -283,7 +283,8 @@ Public Class Class_Zahlungsplan
         For i As Integer = 0 To dv.Count - 1
             Datum = CDate(dv(i).Item("Datum"))
             ' Counts only rows strictly before bisDatum; a payment on bisDatum itself is excluded.
-            If Datum < bisDatum Then
+            ' Rows without a payment (rate change, deposit, withdrawal) leave ZinszahlungBrutto empty.
+            If Datum < bisDatum AndAlso dv(i).Item("ZinszahlungBrutto") IsNot DBNull.Value Then
                 SummeZinsen = SummeZinsen + CDbl(dv(i).Item("ZinszahlungBrutto"))
             End If
         Next
