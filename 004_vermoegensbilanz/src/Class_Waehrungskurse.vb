@@ -111,6 +111,7 @@ Public Class Class_Waehrungskurse
         Dim settings As New XmlReaderSettings()
         settings.ValidationType = ValidationType.Schema
         settings.IgnoreWhitespace = True
+        reader.Close()
         reader = XmlReader.Create(strVerzeichnis, settings)
 
         Dim attrName As String
