@@ -7,7 +7,8 @@ Imports Xunit
 ''' <summary>
 ''' Price and currency-rate updates from the main window behind the licence check:
 ''' "Kontostände, Kurse > Wertpapier- u. Devisenkurse"; a security's price and rate history, split, chart
-''' and CSV price import in its dialog. Addresses point at a server on 127.0.0.1.
+''' and CSV price import in its dialog; the choice among several Xetra prices of one ISIN. Addresses point at
+''' a server on 127.0.0.1.
 ''' Needs DISPLAY.
 ''' </summary>
 Public Class Test_004_Kurse
@@ -262,6 +263,31 @@ Public Class Test_004_Kurse
         Assert.Equal(0.9305, CDbl(Test_004_Formulare.Sql("SELECT dbl_Kurs FROM WKurse WHERE int_waehrung = 756 AND dat_Datum = " & Service.DatumInSQL(Today.AddDays(-2)))))
         Assert.Equal(4, CInt(Test_004_Formulare.Sql("SELECT count(*) FROM WKurse")))
         Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' Of several Xetra prices of one ISIN the one in the asked currency is taken: its continuous trading
+    ''' price, else its first; a continuous trading price in another currency counts for neither.
+    ''' </summary>
+    <Fact>
+    Public Sub Xetra_Kurs_in_der_gefragten_Waehrung()
+        Dim x As New Class_XetraKursDownloadAndImport With {.DTXetraKurse = New DataTable("xk")}
+        x.DTXetraKurse.Columns.Add("ISIN")
+        x.DTXetraKurse.Columns.Add("Datum", GetType(Date))
+        x.DTXetraKurse.Columns.Add("Kurs", GetType(Double))
+        x.DTXetraKurse.Columns.Add("Whrg")
+        x.DTXetraKurse.Columns.Add("Trading Model Type")
+        For Each Zeile As Object() In {({"DE0005557508", Today, 10.0, "USD", "CONTINUOUS TRADING"}), ({"DE0005557508", Today, 20.0, "EUR", "AUCTION"}), ({"DE0005557508", Today, 21.0, "EUR", "AUCTION"}),
+                                       ({"DE0007164600", Today, 30.0, "USD", "CONTINUOUS TRADING"}), ({"DE0007164600", Today, 40.0, "EUR", "AUCTION"}), ({"DE0007164600", Today, 41.0, "EUR", "CONTINUOUS TRADING"})}
+            x.DTXetraKurse.Rows.Add(Zeile)
+        Next
+        Dim Kurse As New List(Of Double)
+        For Each ISIN As String In {"DE0005557508", "DE0007164600"}
+            Dim Datum As Date = Today.AddDays(-1), Kurs As Double, Info As String = ""
+            Assert.True(x.GibMirKurs(ISIN, "EUR", Datum, Kurs, Info))
+            Kurse.Add(Kurs)
+        Next
+        Assert.Equal({20.0, 41.0}, Kurse)
     End Sub
 
     ''' <summary>Selects the row of the price list dated Datum.</summary>

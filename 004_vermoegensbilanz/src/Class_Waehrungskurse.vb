@@ -324,14 +324,14 @@ Public Class Class_XetraKursDownloadAndImport
                 'es gibt mehrere XETRA Kurse dann muss geschaut werden, wonach man selektiert und dann welcher genommen wird
                 'suchen ob CONTINUOUS TRADING vorliegt
                 For i As Integer = 0 To DRS.Length - 1
-                    If DRS(i).Item(HANDELSART) = "CONTINUOUS TRADING" Then
+                    If Waehrung = DRS(i).Item(WAEHRUNG1) AndAlso DRS(i).Item(HANDELSART) = "CONTINUOUS TRADING" Then
                         selektierterXetraKurs = i + 1
                         Exit For
                     End If
                 Next
                 If selektierterXetraKurs = 0 Then
-                    'continous tradeing ist nicht dabei, es sind mehrere Kurse vorhanden
-                    selektierterXetraKurs = 1
+                    'continous tradeing ist nicht dabei, es sind mehrere Kurse vorhanden: der erste in der Währung
+                    selektierterXetraKurs = Array.FindIndex(DRS, Function(r) Waehrung = r.Item(WAEHRUNG1)) + 1
                 End If
 
             End If
