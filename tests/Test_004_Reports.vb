@@ -157,6 +157,36 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>The insurance view's report with a statutory pension entered without a remark (its memo empty).</summary>
+    <Fact>
+    Public Sub Versicherungen_mit_Rente_ohne_Bemerkung_als_PDF()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_GRV)(M_Prog.eAbsender.Einnahme, "sonstige Einkommen", "gesetzliche Rente",
+                                                     Sub(d)
+                                                         d.txt_Vertragsnummer.Text = "12 345678 A 123"
+                                                         d.txtwRI_RenteMitWE.Text = "1.500,00"
+                                                         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                         Sub(b)
+                                                                                                                             b.txt_AufwandBezeichnung.Text = "Rentenbeitrag"
+                                                                                                                             b.comiAufwandKategorie.Text = "Vorsorge, Sicherheit"
+                                                                                                                             b.txtwBetrag.Text = "400,00"
+                                                                                                                             b.txtdAb.Text = "01.01.2020"
+                                                                                                                             b.but_ok.PerformClick()
+                                                                                                                         End Sub))
+                                                         d.but_OK.PerformClick()
+                                                     End Sub))
+        Meldungen.Abholen()
+        ' its insurer, as the dialog's partner list links it
+        Dim Partner As Guid = Guid.NewGuid
+        Ausfuehren("INSERT INTO Vertragspartner (ID, txt_Firma1) VALUES (?, 'Deutsche Rentenversicherung')", Partner)
+        Ausfuehren("UPDATE Vertrag SET ID__Vertragspartner = ? WHERE txt_Vertragsnummer = '12 345678 A 123'", Partner)
+        Hauptfenster.Aufrufen(f, "VersicherungenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim v As Form_Versicherungen = f.PanelF.Controls.OfType(Of Form_Versicherungen).Single
+        Assert.Contains("12 345678 A 123", Vorschau(Sub() v.but_Repot.PerformClick()))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     <Fact>
     Public Sub Vertragspartner_mit_zwei_Vertraegen_als_PDF_und_nach_Excel()
         Dim f As Form_Main = Hauptfenster.Oeffnen()

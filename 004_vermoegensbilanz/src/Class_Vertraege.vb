@@ -327,7 +327,7 @@ Public Class Class_Vertraege
                 ' Only the exact code 603010000 gets the pension lines, not the rest of the range
                 ' 603010000 to 603019999. The text goes into mem_memo of the returned table.
                 If dro("lon_VArt") = 603010000 Then ' Private Rentenversicherung
-                    If dro("mem_memo") <> "" Then
+                    If dro("mem_memo").ToString <> "" Then
                         dro("mem_memo") += vbCrLf
                     End If
                     dro("mem_memo") += "Regulärer Rentenbeginn: " & CDate(Service.AusDB(dro("dat_RegelAltersGrenze"), enDBextrasWIE.als_date)).ToShortDateString & vbCrLf & _
