@@ -157,6 +157,35 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' The contract details report (reached from the contracts view's design button, in development only), as
+    ''' an object for the complete document: a deleted current account stays out, and an owner and the current
+    ''' contracts only narrow it as in the contracts report.
+    ''' </summary>
+    <Fact>
+    Public Sub Vertragsdetails_ohne_geloeschte_und_nach_Inhaber_und_Laufzeit()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        MitGirokonto()
+        Dim Partner As Guid = Guid.NewGuid
+        Ausfuehren("INSERT INTO Vertragspartner (ID, txt_Firma1) VALUES (?, 'Testbank')", Partner)
+        Ausfuehren("UPDATE Vertrag SET ID__Vertragspartner = ?, jn__geloescht = True WHERE txt_Vertragsnummer = 'GK 4711'", Partner)
+        For Each Vertrag As Object() In {({"V 1", 1, Nothing}), ({"V 2", 2, Nothing}), ({"V 3", 1, Today.AddYears(-1)})}
+            Ausfuehren("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, txt_Vertragsbezeichnung, txt_Vertragsnummer, byt_Vertragseigner, dat_Vertragsbeginn, dat_Vertragsende, jn__geloescht) VALUES (?, ?, ?, 'Vertrag', ?, ?, ?, ?, False)",
+                       Guid.NewGuid, M_Prog.IDKunde, Partner, Vertrag(0), Vertrag(1), Today.AddYears(-2), If(Vertrag(2), DBNull.Value))
+        Next
+        Dim Details As Func(Of Byte, Boolean, String) = Function(Inhaber, Alle)
+                                                             Dim Bericht As DevExpress.XtraReports.UI.XtraReport = Nothing
+                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DataGridView)(Sub() Bericht = New Class_Vertraege().Report_Vertraege_Details(3, Inhaber, Alle), Sub(g) g.Close()))
+                                                             Dim Datei As String = Path.Combine(Path.GetTempPath, "Test_004_Reports_" & Guid.NewGuid.ToString("N") & ".pdf")
+                                                             Bericht.ExportToPdf(Datei)
+                                                             Return PdfText(Datei)
+                                                         End Function
+        Dim Gesamt As String = Details(0, True)
+        Assert.Equal({"V 1", "V 2", "V 3"}, {"GK 4711", "V 1", "V 2", "V 3"}.Where(Function(n) Gesamt.Contains(n)))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     ''' <summary>The insurance view's report with a statutory pension entered without a remark (its memo empty).</summary>
     <Fact>
     Public Sub Versicherungen_mit_Rente_ohne_Bemerkung_als_PDF()

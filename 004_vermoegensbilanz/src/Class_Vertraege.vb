@@ -751,12 +751,11 @@ Public Class Class_Vertraege
                "FROM  ((Vertrag INNER JOIN  " & _
                "Vertragspartner ON Vertrag.ID__Vertragspartner = Vertragspartner.ID) LEFT OUTER JOIN  " & _
                "VermVerb ON Vertrag.ID__VermVerb = VermVerb.ID) "
-        ' SQL evaluates AND before OR, so this reads as: VermVerb customer match, OR (Vertrag
-        ' customer match AND not deleted). Contracts reached through the VermVerb customer are
-        ' kept even when deleted. Contracts without VermVerb can only match through the second
-        ' branch.
-        ASQL &= " WHERE vermverb.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}}" & _
-                " OR vertrag.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}}" & _
+        ' A contract matches through the VermVerb customer or the Vertrag customer, and deleted
+        ' contracts are left out either way. Contracts without VermVerb can only match through
+        ' the second branch.
+        ASQL &= " WHERE (vermverb.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}}" & _
+                " OR vertrag.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}})" & _
                 " AND Vertrag.jn__geloescht=false" ' nur nicht gelöschte Verträge anzeigen
 
         oVT.DT_aus_DB_fuellen(ASQL)
