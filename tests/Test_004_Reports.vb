@@ -182,6 +182,8 @@ Public Class Test_004_Reports
                                                          End Function
         Dim Gesamt As String = Details(0, True)
         Assert.Equal({"V 1", "V 2", "V 3"}, {"GK 4711", "V 1", "V 2", "V 3"}.Where(Function(n) Gesamt.Contains(n)))
+        Dim Aktuell As String = Details(1, False)
+        Assert.Equal({"V 1"}, {"V 1", "V 2", "V 3"}.Where(Function(n) Aktuell.Contains(n)))
         Assert.Equal("", Meldungen.Abholen())
         Hauptfenster.Schliessen(f)
     End Sub

@@ -779,15 +779,27 @@ Public Class Class_Vertraege
                 sFilter = "(byt_Vertragseigner=" & bInhaber.ToString & ")" ' 'beide', ansonsten nur jeweilige Personen
         End Select
 
+        ' nur aktuelle Daten im Bericht
+        If AlleVertraege = False Then
+            If Not sFilter = "" Then
+                sFilter &= " AND "
+            End If
+
+            sFilter &= " ((dat_Vertragsende is Null OR dat_Vertragsende >= " & Service.DatumInSQL(Today) & ")" ' Daten, die seit dem Vertragsende noch existieren auswählen
+            sFilter &= " AND (dat_Vertragsbeginn is Null OR dat_Vertragsbeginn <= " & Service.DatumInSQL(Today) & ")"
+            sFilter &= " AND (jn__geloescht = false) )" ' nur nicht gelöschte Verträge anzeigen
+        End If
+
         Report_Vertraege_Details = New XtraReport
         sReport = "XRVertragDetails.repx"
 
         Report_Vertraege_Details.FilterString = ""
 
         ' The layout must have a PageFooter band with an xrPersonen control, the date as first
-        ' parameter and FuerPersonen. Its data comes from oVT, loaded above.
+        ' parameter and FuerPersonen. Its data comes from oVT, loaded above, with the owner and
+        ' date filters applied in memory as in Report_Vertraege.
         Report_Vertraege_Details.LoadLayout(IO.Path.Combine(My.Application.Info.DirectoryPath, sReport))
-        Report_Vertraege_Details.DataSource = oVT.Get_DT
+        Report_Vertraege_Details.DataSource = New DataView(oVT.Get_DT, sFilter, "", DataViewRowState.CurrentRows)
         DevExpress.XtraReports.UI.XtraReport.FromFile(System.IO.Path.Combine(My.Application.Info.DirectoryPath, sReport), True)
 
         ' Report der Personen - aus dem Report selbst aufrufen weil im Doku-Designer sichtbar
