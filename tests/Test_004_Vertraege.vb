@@ -319,6 +319,29 @@ Public Class Test_004_Vertraege
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' The customer's refresh (Extras, "Daten aktualisieren (Kunde)") on two auto-renewing contracts whose stored
+    ''' earliest notice date has passed: the running one gets the next (end less the notice period), the cancelled one keeps its own.
+    ''' </summary>
+    <Fact>
+    Public Sub Daten_aktualisieren_setzt_die_naechste_Kuendigung_laufender_Vertraege()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Ende As Date = Today.AddYears(1), Alt As Date = Today.AddMonths(-6)
+        For Each Vertrag As String() In {({"KV 1", "Null"}), ({"KV 2", Service.DatumInSQL(Ende)})}
+            Dim ID As Guid = Guid.NewGuid
+            Test_004_Formulare.Sql("INSERT INTO Vertrag (ID, ID__idKunde, txt_Vertragsbezeichnung, txt_Vertragsnummer, byt_Vertragseigner, dat_Vertragsende, dat_KuendFruehestens, byt_KuendigungsfristMon, txt_KueMoeglZum, dat_gekuendigtZum, jn__autoverlaengerung, jn__geloescht) " &
+                                   "VALUES ({Guid {" & ID.ToString & "}}, {Guid {" & M_Prog.IDKunde.ToString & "}}, 'Kündigung', '" & Vertrag(0) & "', 1, " & Service.DatumInSQL(Ende) & ", " & Service.DatumInSQL(Alt) & ", 3, 'Ende Vertragslaufzeit', " & Vertrag(1) & ", True, False)")
+            Test_004_Formulare.Sql("INSERT INTO Termine (ID, ID__idVertrag, ID__idKunde, byt_lfdNr, byt_PersNr, dat_Datum, jn__erledigt, jn__intern) " &
+                                   "VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, {Guid {" & ID.ToString & "}}, {Guid {" & M_Prog.IDKunde.ToString & "}}, 3, 1, " & Service.DatumInSQL(Ende) & ", False, False)")
+        Next
+        Hauptfenster.Aufrufen(f, "DatenAktualisierenKundeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("", Meldungen.Abholen())
+        Dim Kuendigung = Function(Nummer As String) CDate(Test_004_Formulare.Sql("SELECT dat_KuendFruehestens FROM Vertrag WHERE txt_Vertragsnummer = '" & Nummer & "'"))
+        Assert.Equal(Ende.AddMonths(-3), Kuendigung("KV 1"))
+        Assert.Equal(Alt, Kuendigung("KV 2"))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     ''' <summary>A new contract from the contract list: the chosen category's own remark shows in the choice dialog, whose list spans four kinds.</summary>
     <Fact>
     Public Sub Neuer_Vertrag_zeigt_die_Bemerkung_der_gewaehlten_Kategorie()

@@ -922,7 +922,7 @@ Public Class Class_Vertraege
 
                 ' Nächste Kündigung anpassen
                 If Service.AusDB(oTR("dat_KuendFruehestens"), enDBextrasWIE.als_date) <> Date.MinValue And _
-                    Service.AusDB(oTR("dat_gekuendigtZum"), enDBextrasWIE.als_date) <> Date.MinValue Then
+                    Service.AusDB(oTR("dat_gekuendigtZum"), enDBextrasWIE.als_date) = Date.MinValue Then
                     oNeuesDatum = oV.NaechsteKuendigungMoeglichBis
                     If CDate(oNeuesDatum) > Date.MinValue Then
 
