@@ -59,6 +59,33 @@ Public Class Test_004_Versicherung
         Assert.Equal(1, Beitraege)
     End Sub
 
+    ''' <summary>A premium's start on a 31st, typed key by key: only the whole date moves to the 30th.</summary>
+    <Fact>
+    Public Sub Beitrag_ab_dem_31_getippt_beginnt_am_30()
+        Test_004_Formulare.Starten()
+        Dim Ab As String = ""
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Versicherung)(M_Prog.eAbsender.Versicherung, "Haftpflicht", "Haus- und Grundbesitzerhaftpflichtversicherung",
+                                                         Sub(d)
+                                                             d.lbl_Vertragspartner.Text = "Testversicherung"
+                                                             d.txt_Vertragsnummer.Text = "HV 4711"
+                                                             d.TabControl1.SelectedIndex = 2
+                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                              Sub(b)
+                                                                                                                                  b.txtwBetrag.Text = "12,50"
+                                                                                                                                  For Each Zeichen As Char In "31.12.2024"
+                                                                                                                                      b.txtdAb.Text &= Zeichen
+                                                                                                                                  Next
+                                                                                                                                  Ab = b.txtdAb.Text
+                                                                                                                                  ' set whole, as a wrong date's check would wait for its own box
+                                                                                                                                  b.txtdAb.Text = "30.12.2024"
+                                                                                                                                  b.but_ok.PerformClick()
+                                                                                                                              End Sub))
+                                                             d.but_OK.PerformClick()
+                                                         End Sub))
+        Assert.Equal("", Meldungen.Abholen())
+        Assert.Equal("30.12.2024", Ab)
+    End Sub
+
     ''' <summary>Deleting an insurance keeps its reminder that holds a memo: detached from the contract, as an internal one.</summary>
     <Fact>
     Public Sub Versicherung_loeschen_behaelt_den_Termin_mit_Notiz()

@@ -647,9 +647,11 @@ Public Class Form_Beitraege
     End Sub
     Private Sub txtdAb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdAb.TextChanged
         If start = True Then Exit Sub
-        ' A start on day 31 becomes day 30; for example, 31.03. becomes 30.03. Setting Text
-        ' re-enters this handler once, and day 30 stays unchanged.
-        If IsDate(txtdAb.Text) AndAlso CDate(txtdAb.Text).Day = 31 Then
+        ' A whole start date on day 31, as typed in full or as the field's check writes it,
+        ' becomes day 30; for example, 31.03.2024 becomes 30.03.2024. A date still being typed,
+        ' such as 31.03, is left alone. Setting Text re-enters this handler once, and day 30
+        ' stays unchanged.
+        If IsDate(txtdAb.Text) AndAlso CDate(txtdAb.Text).Day = 31 AndAlso CDate(txtdAb.Text).ToShortDateString = txtdAb.Text Then
             txtdAb.Text = CDate(txtdAb.Text).AddDays(-1).ToShortDateString
         End If
         ' A valid new start invalidates count and end date. Clearing txtdBis also clears the count
