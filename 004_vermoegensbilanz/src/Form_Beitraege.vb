@@ -330,11 +330,11 @@ Public Class Form_Beitraege
 #End Region
     Private Sub but_OK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_ok.Click
         ' The Tags must be refreshed first, because Validierung and Daten_Speichern read Tag, not
-        ' Text. Deletion skips validation. Hide instead of Close keeps the form and Get_Result
-        ' usable after ShowDialog returns.
+        ' Text. Deletion skips validation; a failed copy keeps the dialog open. Hide instead of
+        ' Close keeps the form and Get_Result usable after ShowDialog returns.
         Call oForm.STEtoTag()
         If AenderArt <> eAenderArt.Loeschen Then If Not Validierung() Then Exit Sub
-        Call Daten_Speichern()
+        If Not Daten_Speichern() Then Exit Sub
         result = AenderArt
         Me.Hide()
     End Sub
@@ -424,10 +424,10 @@ Public Class Form_Beitraege
     End Function
 
     ''' <summary>
-    ''' Writes into the caller's oEA. An exception is reported through Fehler and not rethrown, so
-    ''' the OK handler still sets result and hides.
+    ''' Writes into the caller's oEA. An exception is reported through Fehler and not rethrown; it
+    ''' returns False, so the OK handler neither sets result nor hides.
     ''' </summary>
-    Private Sub Daten_Speichern()
+    Private Function Daten_Speichern() As Boolean
         Try
             With oEA
                 If AenderArt = eAenderArt.Neu Then
@@ -527,8 +527,10 @@ Public Class Form_Beitraege
 
         Catch ex As Exception
             Fehler(ex, "Form_Beiträge > Daten_Speichern")
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
 
     Private Sub but_Abbrechen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_abbrechen.Click
