@@ -60,6 +60,18 @@ Public Class Test_004_Diagramme
     End Sub
 
     <Fact>
+    Public Sub Zukunftsansicht_listet_den_Vermoegenswert_unter_seiner_Kategorie()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_Bargeld)(M_Prog.eAbsender.Vermoegen, "Bargeld", "", AddressOf Test_004_Formulare.Tresor))
+        Hauptfenster.Aufrufen(f, "Form_EA_Entwicklung_Aufruf")
+        Assert.Equal("", Meldungen.Abholen())
+        Dim Kategorie As TreeNode = f.PanelF.Controls.OfType(Of Form_Zukunft).Single.TreeView1.Nodes.Cast(Of TreeNode).Single
+        Assert.Equal("Bargeld", Kategorie.Text)
+        Assert.Contains("Tresor, 500,-", Kategorie.Nodes.Cast(Of TreeNode).Single.Text)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    <Fact>
     Public Sub Gesamtdokument_fuegt_die_gewaehlten_Teile_zusammen()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
         Test_004_Formulare.Sql("INSERT INTO Vertragspartner (ID, txt_Firma1, jn__Auslandsbank) VALUES ({Guid {" & Guid.NewGuid.ToString & "}}, 'Testbank', False)")

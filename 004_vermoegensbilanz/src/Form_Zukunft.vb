@@ -24,6 +24,7 @@ Public Class Form_Zukunft
 
         M_Prog.Com_Pers_Fuellen(com_Pers)
 
+        Daten_einlesen_inDV()
         TreeView_Einlesen()
 
 
@@ -33,7 +34,9 @@ Public Class Form_Zukunft
     End Sub
 
     Private Sub Daten_einlesen_inDV()
-
+        ' The assets of the person whose number ends the combo text (0 = alle).
+        oVerm.Aus_DB_fuellen(False)
+        DV = oVerm.Get_DataView(1, False, Strings.Right(com_Pers.Text, 1))
     End Sub
 
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
