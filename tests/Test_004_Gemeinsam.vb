@@ -178,4 +178,35 @@ Public Class Test_004_Gemeinsam
         Hauptfenster.Schliessen(f)
     End Sub
 
+    <Fact>
+    Public Sub Monat_im_Feld_mit_Maske_wird_geprueft()
+        Dim f As New Form
+        Dim m As New MaskedTextBox With {.Name = "txtmAb", .Text = "032024"}
+        f.Controls.Add(m)
+        Dim oForm As New Class_Fenster(f)
+        oForm.MaskedTextBox_Validating(m, New System.ComponentModel.CancelEventArgs)
+        Assert.Equal(New Date(2024, 3, 1), m.Tag)
+        Assert.Equal("03.2024", m.Text)
+        ' month 13: the field's hint opens and Tag marks the value as empty
+        m.Text = "132024"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Feldfehler)(Sub() oForm.MaskedTextBox_Validating(m, New System.ComponentModel.CancelEventArgs),
+                                                                          Sub(d) d.but_OK.PerformClick()))
+        Assert.Equal(DateTime.MinValue, m.Tag)
+        Assert.Equal("", Meldungen.Abholen())
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Testfenster_zeigt_ein_leeres_Datum()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        ' Extras > "TEST-Nur in Entwicklung sichtbar", its button "Datum lesen"
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_TESTEN)(Sub() Hauptfenster.Aufrufen(f, "TEST_TSMI_Click", Nothing, Nothing),
+                                                                      Sub(d)
+                                                                          d.Button12.PerformClick()
+                                                                          d.Close()
+                                                                      End Sub))
+        Assert.Equal(": ", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

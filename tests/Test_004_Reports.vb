@@ -157,6 +157,67 @@ Public Class Test_004_Reports
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' The contract details report (reached from the contracts view's design button, in development only), as
+    ''' an object for the complete document: a deleted current account stays out, and an owner and the current
+    ''' contracts only narrow it as in the contracts report.
+    ''' </summary>
+    <Fact>
+    Public Sub Vertragsdetails_ohne_geloeschte_und_nach_Inhaber_und_Laufzeit()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        MitGirokonto()
+        Dim Partner As Guid = Guid.NewGuid
+        Ausfuehren("INSERT INTO Vertragspartner (ID, txt_Firma1) VALUES (?, 'Testbank')", Partner)
+        Ausfuehren("UPDATE Vertrag SET ID__Vertragspartner = ?, jn__geloescht = True WHERE txt_Vertragsnummer = 'GK 4711'", Partner)
+        For Each Vertrag As Object() In {({"V 1", 1, Nothing}), ({"V 2", 2, Nothing}), ({"V 3", 1, Today.AddYears(-1)})}
+            Ausfuehren("INSERT INTO Vertrag (ID, ID__idKunde, ID__Vertragspartner, txt_Vertragsbezeichnung, txt_Vertragsnummer, byt_Vertragseigner, dat_Vertragsbeginn, dat_Vertragsende, jn__geloescht) VALUES (?, ?, ?, 'Vertrag', ?, ?, ?, ?, False)",
+                       Guid.NewGuid, M_Prog.IDKunde, Partner, Vertrag(0), Vertrag(1), Today.AddYears(-2), If(Vertrag(2), DBNull.Value))
+        Next
+        Dim Details As Func(Of Byte, Boolean, String) = Function(Inhaber, Alle)
+                                                             Dim Bericht As DevExpress.XtraReports.UI.XtraReport = Nothing
+                                                             Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_DataGridView)(Sub() Bericht = New Class_Vertraege().Report_Vertraege_Details(3, Inhaber, Alle), Sub(g) g.Close()))
+                                                             Dim Datei As String = Path.Combine(Path.GetTempPath, "Test_004_Reports_" & Guid.NewGuid.ToString("N") & ".pdf")
+                                                             Bericht.ExportToPdf(Datei)
+                                                             Return PdfText(Datei)
+                                                         End Function
+        Dim Gesamt As String = Details(0, True)
+        Assert.Equal({"V 1", "V 2", "V 3"}, {"GK 4711", "V 1", "V 2", "V 3"}.Where(Function(n) Gesamt.Contains(n)))
+        Dim Aktuell As String = Details(1, False)
+        Assert.Equal({"V 1"}, {"V 1", "V 2", "V 3"}.Where(Function(n) Aktuell.Contains(n)))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>The insurance view's report with a statutory pension entered without a remark (its memo empty).</summary>
+    <Fact>
+    Public Sub Versicherungen_mit_Rente_ohne_Bemerkung_als_PDF()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Assert.Equal("", Test_004_Formulare.Neuanlage(Of Form_GRV)(M_Prog.eAbsender.Einnahme, "sonstige Einkommen", "gesetzliche Rente",
+                                                     Sub(d)
+                                                         d.txt_Vertragsnummer.Text = "12 345678 A 123"
+                                                         d.txtwRI_RenteMitWE.Text = "1.500,00"
+                                                         Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Beitraege)(Sub() d.but_Neu.PerformClick(),
+                                                                                                                         Sub(b)
+                                                                                                                             b.txt_AufwandBezeichnung.Text = "Rentenbeitrag"
+                                                                                                                             b.comiAufwandKategorie.Text = "Vorsorge, Sicherheit"
+                                                                                                                             b.txtwBetrag.Text = "400,00"
+                                                                                                                             b.txtdAb.Text = "01.01.2020"
+                                                                                                                             b.but_ok.PerformClick()
+                                                                                                                         End Sub))
+                                                         d.but_OK.PerformClick()
+                                                     End Sub))
+        Meldungen.Abholen()
+        ' its insurer, as the dialog's partner list links it
+        Dim Partner As Guid = Guid.NewGuid
+        Ausfuehren("INSERT INTO Vertragspartner (ID, txt_Firma1) VALUES (?, 'Deutsche Rentenversicherung')", Partner)
+        Ausfuehren("UPDATE Vertrag SET ID__Vertragspartner = ? WHERE txt_Vertragsnummer = '12 345678 A 123'", Partner)
+        Hauptfenster.Aufrufen(f, "VersicherungenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim v As Form_Versicherungen = f.PanelF.Controls.OfType(Of Form_Versicherungen).Single
+        Assert.Contains("12 345678 A 123", Vorschau(Sub() v.but_Repot.PerformClick()))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
     <Fact>
     Public Sub Vertragspartner_mit_zwei_Vertraegen_als_PDF_und_nach_Excel()
         Dim f As Form_Main = Hauptfenster.Oeffnen()
@@ -319,6 +380,73 @@ Public Class Test_004_Reports
         Assert.StartsWith("Der Report kann nicht erstellt werden: Zur Erstellung des Reports ""Vermögensentwicklung in Zahlen""", Meldungen.Abholen())
         Dim Vorschau As Form_Druckvorschau = f.PanelF.Controls.OfType(Of Form_Report_Einbettung).Single.Panel1.Controls.OfType(Of Form_Druckvorschau).Single
         Assert.True(Vorschau.PrintControl1.PrintingSystem.Pages.Count > 23)
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' The asset chart view (menu Diagramme) with an asset whose value is empty: its category and its entry count 0,
+    ''' in the bars of both sides and in the bars of the single assets.
+    ''' </summary>
+    <Fact>
+    Public Sub Vermoegensdiagramme_mit_einem_Wert_ohne_Betrag()
+        Dim f As Form_Main = MitBargeld()
+        MitGirokonto()
+        Test_004_Formulare.Sql("UPDATE VermVerb SET wae_WertAktuell = NULL WHERE txt_Art1 = 'Tresor'")
+        Hauptfenster.Aufrufen(f, "DiagrammeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim c As Form_VermVerbChart = f.PanelF.Controls.OfType(Of Form_VermVerbChart).Single
+        Dim Betraege As Func(Of Object, String) = Function(d) String.Join("|", CType(d, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("Kategorie").ToString & "=" & r("Betrag").ToString))
+        Assert.Equal("Bargeld=0|Bankguthaben=1234,56", Betraege(c.ChartControlBarVV.DataSource))
+        c.rad_Balken.Checked = True
+        c.rad_Verm.Checked = True
+        Assert.Equal("Bargeld  Tresor=0|Girokonto=1234,56", Betraege(c.ChartControlPie.DataSource))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' Class_VermVerb's sums by security, liquidity and use, for cash kept for retirement (use 4) beside an account
+    ''' without a value; asked for again after the balance was loaded, they read the stored uses anew.
+    ''' </summary>
+    <Fact>
+    Public Sub Sicherheit_Liquiditaet_Verwendung_auch_nach_der_Bilanz()
+        Dim f As Form_Main = MitBargeld()
+        MitGirokonto()
+        Test_004_Formulare.Sql("UPDATE VermVerb SET byt_Verwendung = 4 WHERE txt_Art1 = 'Tresor'")
+        Test_004_Formulare.Sql("UPDATE VermVerb SET wae_WertAktuell = NULL WHERE txt_Art1 = 'Girokonto'")
+        Dim v As New Class_VermVerb
+        Dim SLV As DataTable = v.Get_SLV_Daten(1, False, 0, {"1", "2", "3", "4", "5"})
+        Assert.Equal(500.0, CDbl(SLV.Select("Art = 'v' AND Beschreibung = 'Altersvorsorge'").Single()("Betrag")))
+        Assert.Equal(0.0, CDbl(SLV.Select("Art = 'v' AND Beschreibung = 'Vermögen'").Single()("Betrag")))
+        v.Aus_DB_fuellen(True)
+        Assert.Equal(500D, v.Get_Verwendung(1, False, 0, False)(4))
+        Assert.Equal("", Meldungen.Abholen())
+        Hauptfenster.Schliessen(f)
+    End Sub
+
+    ''' <summary>
+    ''' Class_VermVerb's asset table report on the loaded balance shows the liability as negative each time it is
+    ''' made, and leaves the balance's sums as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub Assettabelle_laesst_die_Bilanz_unveraendert()
+        Dim f As Form_Main = MitBargeld()
+        Dim s As New Form_Sonstiges
+        Assert.Equal("", Test_004_Formulare.Bedienen(Of Form_Sonstiges)(Sub() s.AufrufNeu(M_Prog.eAbsender.Verbindlichkeiten, "", ""),
+                                                                        Sub(d)
+                                                                            d.txt_Bezeichnung.Text = "Privatdarlehen Onkel"
+                                                                            d.txtwWertAktuell.Text = "2.500,00"
+                                                                            d.but_ok.PerformClick()
+                                                                        End Sub))
+        s.Dispose()
+        Dim v As New Class_VermVerb
+        v.Aus_DB_fuellen(True)
+        Dim Verbindlichkeit As Func(Of Double) = Function() CDbl(CType(v.Report_Assets(3, 3, False, 0).DataSource, DataTable).Select("lon_Art = 199999").Single()("wae_Wertaktuell"))
+        Assert.Equal(-2500.0, Verbindlichkeit())
+        Dim Verm, Verb As Double
+        v.Get_VVSummen(Verm, Verb, False, 0)
+        Assert.Equal(2500.0, Verb)
+        Assert.Equal(-2500.0, Verbindlichkeit())
+        Assert.Equal("", Meldungen.Abholen())
         Hauptfenster.Schliessen(f)
     End Sub
 

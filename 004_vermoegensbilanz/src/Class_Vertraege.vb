@@ -327,7 +327,7 @@ Public Class Class_Vertraege
                 ' Only the exact code 603010000 gets the pension lines, not the rest of the range
                 ' 603010000 to 603019999. The text goes into mem_memo of the returned table.
                 If dro("lon_VArt") = 603010000 Then ' Private Rentenversicherung
-                    If dro("mem_memo") <> "" Then
+                    If dro("mem_memo").ToString <> "" Then
                         dro("mem_memo") += vbCrLf
                     End If
                     dro("mem_memo") += "Regulärer Rentenbeginn: " & CDate(Service.AusDB(dro("dat_RegelAltersGrenze"), enDBextrasWIE.als_date)).ToShortDateString & vbCrLf & _
@@ -751,12 +751,11 @@ Public Class Class_Vertraege
                "FROM  ((Vertrag INNER JOIN  " & _
                "Vertragspartner ON Vertrag.ID__Vertragspartner = Vertragspartner.ID) LEFT OUTER JOIN  " & _
                "VermVerb ON Vertrag.ID__VermVerb = VermVerb.ID) "
-        ' SQL evaluates AND before OR, so this reads as: VermVerb customer match, OR (Vertrag
-        ' customer match AND not deleted). Contracts reached through the VermVerb customer are
-        ' kept even when deleted. Contracts without VermVerb can only match through the second
-        ' branch.
-        ASQL &= " WHERE vermverb.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}}" & _
-                " OR vertrag.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}}" & _
+        ' A contract matches through the VermVerb customer or the Vertrag customer, and deleted
+        ' contracts are left out either way. Contracts without VermVerb can only match through
+        ' the second branch.
+        ASQL &= " WHERE (vermverb.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}}" & _
+                " OR vertrag.ID__idKunde={Guid {" & M_Prog.IDKunde.ToString & "}})" & _
                 " AND Vertrag.jn__geloescht=false" ' nur nicht gelöschte Verträge anzeigen
 
         oVT.DT_aus_DB_fuellen(ASQL)
@@ -780,15 +779,27 @@ Public Class Class_Vertraege
                 sFilter = "(byt_Vertragseigner=" & bInhaber.ToString & ")" ' 'beide', ansonsten nur jeweilige Personen
         End Select
 
+        ' nur aktuelle Daten im Bericht
+        If AlleVertraege = False Then
+            If Not sFilter = "" Then
+                sFilter &= " AND "
+            End If
+
+            sFilter &= " ((dat_Vertragsende is Null OR dat_Vertragsende >= " & Service.DatumInSQL(Today) & ")" ' Daten, die seit dem Vertragsende noch existieren auswählen
+            sFilter &= " AND (dat_Vertragsbeginn is Null OR dat_Vertragsbeginn <= " & Service.DatumInSQL(Today) & ")"
+            sFilter &= " AND (jn__geloescht = false) )" ' nur nicht gelöschte Verträge anzeigen
+        End If
+
         Report_Vertraege_Details = New XtraReport
         sReport = "XRVertragDetails.repx"
 
         Report_Vertraege_Details.FilterString = ""
 
         ' The layout must have a PageFooter band with an xrPersonen control, the date as first
-        ' parameter and FuerPersonen. Its data comes from oVT, loaded above.
+        ' parameter and FuerPersonen. Its data comes from oVT, loaded above, with the owner and
+        ' date filters applied in memory as in Report_Vertraege.
         Report_Vertraege_Details.LoadLayout(IO.Path.Combine(My.Application.Info.DirectoryPath, sReport))
-        Report_Vertraege_Details.DataSource = oVT.Get_DT
+        Report_Vertraege_Details.DataSource = New DataView(oVT.Get_DT, sFilter, "", DataViewRowState.CurrentRows)
         DevExpress.XtraReports.UI.XtraReport.FromFile(System.IO.Path.Combine(My.Application.Info.DirectoryPath, sReport), True)
 
         ' Report der Personen - aus dem Report selbst aufrufen weil im Doku-Designer sichtbar
@@ -911,7 +922,7 @@ Public Class Class_Vertraege
 
                 ' Nächste Kündigung anpassen
                 If Service.AusDB(oTR("dat_KuendFruehestens"), enDBextrasWIE.als_date) <> Date.MinValue And _
-                    Service.AusDB(oTR("dat_gekuendigtZum"), enDBextrasWIE.als_date) <> Date.MinValue Then
+                    Service.AusDB(oTR("dat_gekuendigtZum"), enDBextrasWIE.als_date) = Date.MinValue Then
                     oNeuesDatum = oV.NaechsteKuendigungMoeglichBis
                     If CDate(oNeuesDatum) > Date.MinValue Then
 

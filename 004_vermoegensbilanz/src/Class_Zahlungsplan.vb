@@ -283,7 +283,8 @@ Public Class Class_Zahlungsplan
         For i As Integer = 0 To dv.Count - 1
             Datum = CDate(dv(i).Item("Datum"))
             ' Counts only rows strictly before bisDatum; a payment on bisDatum itself is excluded.
-            If Datum < bisDatum Then
+            ' Rows without a payment (rate change, deposit, withdrawal) leave ZinszahlungBrutto empty.
+            If Datum < bisDatum AndAlso dv(i).Item("ZinszahlungBrutto") IsNot DBNull.Value Then
                 SummeZinsen = SummeZinsen + CDbl(dv(i).Item("ZinszahlungBrutto"))
             End If
         Next
@@ -1097,7 +1098,7 @@ Public Class Class_Zahlungsplan
 
             ' The gross Double values are passed in as Decimal. Without ZASTAbSt the gross amount
             ' is returned unchanged.
-            Ret = cSt.NettoBerechnen(1L, Datum.Year, Brutto, Brutto, prKirSt, IIf(jnQuSt, prQuSt, 0), 0)
+            Ret = cSt.NettoBerechnen(1L, Datum.Year, Brutto, Brutto, IIf(jnKirSt, prKirSt, 0), IIf(jnQuSt, prQuSt, 0), 0)
         End If
 
         Return Ret

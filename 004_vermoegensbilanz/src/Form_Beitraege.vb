@@ -330,11 +330,11 @@ Public Class Form_Beitraege
 #End Region
     Private Sub but_OK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_ok.Click
         ' The Tags must be refreshed first, because Validierung and Daten_Speichern read Tag, not
-        ' Text. Deletion skips validation. Hide instead of Close keeps the form and Get_Result
-        ' usable after ShowDialog returns.
+        ' Text. Deletion skips validation; a failed copy keeps the dialog open. Hide instead of
+        ' Close keeps the form and Get_Result usable after ShowDialog returns.
         Call oForm.STEtoTag()
         If AenderArt <> eAenderArt.Loeschen Then If Not Validierung() Then Exit Sub
-        Call Daten_Speichern()
+        If Not Daten_Speichern() Then Exit Sub
         result = AenderArt
         Me.Hide()
     End Sub
@@ -424,10 +424,10 @@ Public Class Form_Beitraege
     End Function
 
     ''' <summary>
-    ''' Writes into the caller's oEA. An exception is reported through Fehler and not rethrown, so
-    ''' the OK handler still sets result and hides.
+    ''' Writes into the caller's oEA. An exception is reported through Fehler and not rethrown; it
+    ''' returns False, so the OK handler neither sets result nor hides.
     ''' </summary>
-    Private Sub Daten_Speichern()
+    Private Function Daten_Speichern() As Boolean
         Try
             With oEA
                 If AenderArt = eAenderArt.Neu Then
@@ -527,8 +527,10 @@ Public Class Form_Beitraege
 
         Catch ex As Exception
             Fehler(ex, "Form_Beiträge > Daten_Speichern")
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
 
     Private Sub but_Abbrechen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles but_abbrechen.Click
@@ -647,9 +649,11 @@ Public Class Form_Beitraege
     End Sub
     Private Sub txtdAb_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdAb.TextChanged
         If start = True Then Exit Sub
-        ' A start on day 31 becomes day 30; for example, 31.03. becomes 30.03. Setting Text
-        ' re-enters this handler once, and day 30 stays unchanged.
-        If IsDate(txtdAb.Text) AndAlso CDate(txtdAb.Text).Day = 31 Then
+        ' A whole start date on day 31, as typed in full or as the field's check writes it,
+        ' becomes day 30; for example, 31.03.2024 becomes 30.03.2024. A date still being typed,
+        ' such as 31.03, is left alone. Setting Text re-enters this handler once, and day 30
+        ' stays unchanged.
+        If IsDate(txtdAb.Text) AndAlso CDate(txtdAb.Text).Day = 31 AndAlso CDate(txtdAb.Text).ToShortDateString = txtdAb.Text Then
             txtdAb.Text = CDate(txtdAb.Text).AddDays(-1).ToShortDateString
         End If
         ' A valid new start invalidates count and end date. Clearing txtdBis also clears the count
