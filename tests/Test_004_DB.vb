@@ -205,4 +205,27 @@ Public Class Test_004_DB
         Hauptfenster.Schliessen(f)
     End Sub
 
+    ''' <summary>
+    ''' Class_Import_Export: a table exported to XML with its schema comes back through the import, and a file
+    ''' whose table the database lacks is reported by name, while the other files are still imported.
+    ''' </summary>
+    <Fact>
+    Public Sub Tabelle_kommt_aus_XML_zurueck_und_ein_fehlerhafter_Import_wird_gemeldet()
+        Dim f As Form_Main = Hauptfenster.Oeffnen()
+        Dim Ordner As String = Path.Combine(Path.GetTempPath, "Test_004_DB_" & Guid.NewGuid.ToString("N"))
+        Test_004_Formulare.Sql("INSERT INTO Laender (Land, ISONum) VALUES ('Testland', 999)")
+        Class_Import_Export.ExportTable(M_Prog.oDB.Conn.ConnectionString, "SELECT * FROM Laender WHERE Land = 'Testland'", "Laender", Ordner, "", "NewDataSet", True)
+        Test_004_Formulare.Sql("DELETE FROM Laender WHERE Land = 'Testland'")
+        Dim Fehlt As New DataSet
+        Fehlt.Tables.Add("Gibtsnicht").Columns.Add("Land")
+        Fehlt.Tables(0).Rows.Add("x")
+        Fehlt.WriteXml(Path.Combine(Ordner, "Gibtsnicht.XML"))
+        Fehlt.WriteXmlSchema(Path.Combine(Ordner, "Gibtsnicht.XSD"))
+        Meldungen.Abholen()
+        Class_Import_Export.ImportTablesToSQL(Ordner, M_Prog.oDB.Conn.ConnectionString)
+        Assert.Contains("Gibtsnicht.XML", Meldungen.Abholen())
+        Assert.Equal(999, CInt(Test_004_Formulare.Sql("SELECT ISONum FROM Laender WHERE Land = 'Testland'")))
+        Hauptfenster.Schliessen(f)
+    End Sub
+
 End Class

@@ -64,7 +64,7 @@ Public Class Class_Import_Export
 
     ''' <summary>
     ''' Imports every *.XML below aXMLSourceDirectory, including subfolders. A file that fails is
-    ''' skipped and the remaining files are still processed.
+    ''' reported and skipped, and the remaining files are still processed.
     ''' </summary>
     Public Shared Sub ImportTablesToSQL(ByVal aXMLSourceDirectory As String, ByVal aSQLConnectionString As String)
 
@@ -87,7 +87,7 @@ Public Class Class_Import_Export
                 ImportDatasetToSQL(SQLDataset, aSQLConnectionString)
 
             Catch ex As Exception
-
+                Class_Fehler.Fehler(ex, SourceXml)
             End Try
 
         Next
@@ -102,17 +102,17 @@ Public Class Class_Import_Export
             Try
                 SQLConnection.Open()
             Catch ex As Exception
-                Exit Sub
+                Throw
             End Try
 
             Try
                 ' An exception in one table ends this loop, so the remaining tables of the same
-                ' dataset are not imported.
+                ' dataset are not imported, and it is passed on to the caller.
                 For Each TableEntry As DataTable In aDataset.Tables
                     ImportTableToSQL(TableEntry, SQLConnection)
                 Next
             Catch ex As Exception
-
+                Throw
             End Try
             SQLConnection.Close()
         End Using
