@@ -586,7 +586,7 @@ Partial Public Class Class_DB_aktualisieren
             Class_DBCmd.db_ExecuteNonQuery(sSQL, oDB.Conn, otrans)
             sSQL = "INSERT INTO ListenKategorie (lon_KatNr, txt_Kategorie, txt_Text, byt_Nr, byt_Dialog, txt_Beschreibung, lon_identNr, lon_VNr) VALUES (22130, 'Versicherungen', 'Rechtsschutzversicherung privat für Selbständige', 57, 23, '', 213057, 606050000)"
             Class_DBCmd.db_ExecuteNonQuery(sSQL, oDB.Conn, otrans)
-            sSQL = "INSERT INTO ListenKategorie (lon_KatNr, txt_Kategorie, txt_Text, byt_Nr, byt_Dialog, txt_Beschreibung, lon_identNr, lon_VNr) VALUES (22130, 'Versicherungen', 'Firmenrechtsschutzversicherung', 57, 23, '', 213058, 606060000)"
+            sSQL = "INSERT INTO ListenKategorie (lon_KatNr, txt_Kategorie, txt_Text, byt_Nr, byt_Dialog, txt_Beschreibung, lon_identNr, lon_VNr) VALUES (22130, 'Versicherungen', 'Firmenrechtsschutzversicherung', 56, 23, '', 213056, 606060000)"
             Class_DBCmd.db_ExecuteNonQuery(sSQL, oDB.Conn, otrans)
             sSQL = "INSERT INTO ListenKategorie (lon_KatNr, txt_Kategorie, txt_Text, byt_Nr, byt_Dialog, txt_Beschreibung, lon_identNr, lon_VNr) VALUES (22130, 'Versicherungen', 'Rechtsschutzversicherung in Unterhaltssachen', 81, 23, '', 213081, 606070000)"
             Class_DBCmd.db_ExecuteNonQuery(sSQL, oDB.Conn, otrans)
